@@ -1,0 +1,2435 @@
+Option Strict On
+Option Explicit On
+
+Partial Public Class H0602画
+
+    '''<summary>
+    '''form1 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents form1 As Global.System.Web.UI.HtmlControls.HtmlForm
+
+    '''<summary>
+    '''ButtonDefault コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents ButtonDefault As Global.System.Web.UI.WebControls.Button
+
+    '''<summary>
+    '''Label1 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label1 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''NENDO コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents NENDO As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''見出し コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents 見出し As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label2 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label2 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label4 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label4 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label5 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label5 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label6 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label6 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label7 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label7 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label8 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label8 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label9 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label9 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label11 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label11 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label12 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label12 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label13 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label13 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Text001 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Text001 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label15 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label15 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label16 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label16 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0041 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0041 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''H0043 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0043 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label19 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label19 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label20 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label20 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label21 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label21 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label22 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label22 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label23 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label23 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label24 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label24 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label25 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label25 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label26 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label26 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0051 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0051 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''H0052 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0052 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''H0053 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0053 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label30 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label30 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label31 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label31 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label32 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label32 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label33 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label33 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label34 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label34 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label35 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label35 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0061 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0061 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label37 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label37 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label38 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label38 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label39 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label39 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label40 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label40 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label41 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label41 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0071 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0071 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''H0073 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0073 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''H0074 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0074 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label45 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label45 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label46 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label46 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label47 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label47 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label48 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label48 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label49 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label49 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0081 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0081 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label51 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label51 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label52 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label52 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label53 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label53 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label54 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label54 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0092 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0092 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label56 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label56 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label57 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label57 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label58 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label58 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0372 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0372 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label60 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label60 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label61 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label61 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label62 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label62 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0102 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0102 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label64 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label64 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label65 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label65 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label66 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label66 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0112 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0112 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label68 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label68 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label69 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label69 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label70 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label70 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label71 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label71 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0122 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0122 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label73 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label73 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label74 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label74 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label75 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label75 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label76 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label76 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0134 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0134 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label78 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label78 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label79 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label79 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label80 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label80 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0144 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0144 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label82 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label82 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label86 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label86 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label93 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label93 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label94 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label94 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0154 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0154 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label96 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label96 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label97 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label97 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label98 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label98 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0164 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0164 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label100 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label100 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label101 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label101 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label102 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label102 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0174 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0174 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label104 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label104 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label105 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label105 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label106 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label106 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0184 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0184 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label108 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label108 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Text002 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Text002 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label110 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label110 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label111 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label111 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label112 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label112 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0192 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0192 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label114 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label114 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label115 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label115 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label116 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label116 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0382 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0382 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label118 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label118 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label119 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label119 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label120 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label120 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0202 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0202 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label122 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label122 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label123 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label123 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label124 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label124 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label125 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label125 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0212 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0212 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label127 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label127 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label128 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label128 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label129 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label129 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0222 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0222 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label131 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label131 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label132 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label132 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label133 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label133 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label134 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label134 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0234 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0234 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label136 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label136 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label137 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label137 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label138 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label138 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0244 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0244 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label140 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label140 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label141 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label141 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label142 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label142 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label143 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label143 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0254 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0254 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label145 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label145 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label146 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label146 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label147 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label147 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0264 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0264 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label149 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label149 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label150 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label150 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label151 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label151 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0274 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0274 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label153 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label153 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label154 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label154 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label155 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label155 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0284 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0284 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label157 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label157 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label158 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label158 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label159 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label159 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label160 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label160 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label161 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label161 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label162 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label162 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label163 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label163 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label164 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label164 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label165 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label165 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0291 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0291 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''H0292 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0292 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''H0293 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0293 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label169 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label169 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label170 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label170 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label171 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label171 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label172 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label172 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label173 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label173 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label174 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label174 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0301 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0301 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label176 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label176 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label177 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label177 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label178 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label178 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label179 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label179 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label180 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label180 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0311 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0311 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''H0313 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0313 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''H0314 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0314 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label184 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label184 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label185 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label185 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label186 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label186 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label187 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label187 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label188 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label188 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0321 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0321 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label190 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label190 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label191 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label191 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label192 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label192 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label193 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label193 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label194 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label194 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label195 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label195 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label196 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label196 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label197 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label197 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label198 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label198 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label199 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label199 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label200 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label200 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label201 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label201 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label202 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label202 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label203 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label203 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label204 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label204 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label205 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label205 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0331 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0331 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''H0332 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0332 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''H0333 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0333 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''H0334 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0334 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label210 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label210 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label211 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label211 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label212 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label212 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label213 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label213 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label214 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label214 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label215 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label215 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label216 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label216 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label217 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label217 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Text003 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Text003 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label219 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label219 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0341 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0341 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''H0342 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0342 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''H0343 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0343 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''H0344 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0344 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label224 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label224 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label225 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label225 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label226 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label226 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label227 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label227 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label228 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label228 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label229 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label229 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label230 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label230 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label231 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label231 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label232 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label232 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''H0351 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0351 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''H0352 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0352 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''H0353 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0353 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''H0354 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents H0354 As Global.System.Web.UI.WebControls.TextBox
+
+    '''<summary>
+    '''Label237 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label237 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label238 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label238 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label239 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label239 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label240 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label240 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label241 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label241 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''登録ボタン コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents 登録ボタン As Global.System.Web.UI.WebControls.Button
+
+    '''<summary>
+    '''仕様ボタン コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents 仕様ボタン As Global.System.Web.UI.WebControls.Button
+
+    '''<summary>
+    '''戻るボタン コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents 戻るボタン As Global.System.Web.UI.WebControls.Button
+
+    '''<summary>
+    '''TCD コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents TCD As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''TNM コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents TNM As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''HCD コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents HCD As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''HNM コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents HNM As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label91 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label91 As Global.System.Web.UI.WebControls.Label
+
+    '''<summary>
+    '''Label92 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されたフィールド。
+    '''変更するには、フィールドの宣言をコード ファイルから
+    '''デザイナー ファイルに移動します。
+    '''</remarks>
+    Protected WithEvents Label92 As Global.System.Web.UI.WebControls.Label
+End Class

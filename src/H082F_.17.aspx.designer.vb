@@ -1,0 +1,4 @@
+Partial Public Class H082F画
+    Inherits System.Web.UI.Page
+
+End Class

@@ -1,0 +1,1708 @@
+Imports System.Web.UI
+
+Partial Public Class H083F画
+
+    Inherits System.Web.UI.Page
+#Region "Gamen_Check"
+    ''' <summary>
+    ''' 画面入力チェック
+    ''' </summary>
+    Private Function Gamen_Check() As Boolean
+        ' Returns True only when every checked field holds a number. The result is set to False
+        ' first, so any exit before the last line reports failure. The method also rewrites each
+        ' field's Text in place, whether or not the check passes: a valid field becomes a
+        ' comma-grouped whole number and an invalid one becomes "0". Code that reads the fields
+        ' afterwards therefore sees normalized text, and the original entry of an invalid field is
+        ' gone.
+        Gamen_Check = False
+
+        ' This flag is set by the first invalid field and never cleared, so later invalid fields
+        ' leave it True. Checking does not stop at the first error, so one pass normalizes or
+        ' zeroes every field on the page.
+        Dim Err_Flag As Boolean = False
+        ' Because this is typed as TextBox, only a TextBox control can become the focus target.
+        Dim Focus_Obj As System.Web.UI.WebControls.TextBox
+        ' This stays Nothing until the first invalid field is found. It is assigned in the same
+        ' branch that sets Err_Flag, so it is never Nothing while Err_Flag is True, and the Focus
+        ' call at the end depends on that pairing.
+        Focus_Obj = Nothing
+        '-----画面入力チェック-----
+        H001101.Text = StrConv(H001101.Text, VbStrConv.Narrow)
+        ' Every block below does the same four steps for one field: narrow, test, then either zero
+        ' the field or reformat it. Narrowing comes first because Decimal.Parse reads only
+        ' half-width digits. For example, a full-width "１２３４" becomes "1234" here and is then
+        ' shown as "1,234". A full-width comma narrows too, so "１，０００" arrives as "1,000". An
+        ' empty or blank field fails IsNumeric, so a blank field counts as an error, is set to "0"
+        ' and can take the focus.
+        If IsNumeric(H001101.Text) = False Then
+            ' The Integer 0 is converted to the text "0", which itself passes IsNumeric. A second
+            ' run over the same page therefore accepts this field unless the user changes it.
+            H001101.Text = 0
+            ' Only the first failing field in check order records the focus target, so the order
+            ' of these blocks decides where the cursor lands.
+            If Err_Flag = False Then
+                Err_Flag = True
+                ' The focus target follows the order in which the blocks run, not the numeric
+                ' order of the names. For each two-digit suffix from 01 upward, the checks run
+                ' through H0011nn, H0012nn, H0014nn, H0015nn and, while the suffix is 18 or less,
+                ' H0016nn, then move to the next suffix. If H001201 and H001102 are both invalid,
+                ' the cursor goes to H001201.
+                Focus_Obj = H001101
+            End If
+        Else
+            ' The custom format has no decimal point, so any fraction is rounded to a whole
+            ' number; "12.3" is shown as "12". The comma between digit placeholders turns on group
+            ' separators for the whole number, not just the eleven placeholders written, so
+            ' "123456789012" becomes "123,456,789,012". The final "0" makes a zero value show as
+            ' "0" rather than an empty string, and a sign is kept, so "-5000" becomes "-5,000".
+            ' IsNumeric and Decimal.Parse both use the current culture, and Decimal.Parse accepts
+            ' that culture's group separator. Text already formatted here, such as "1,234",
+            ' therefore passes the next check and comes out unchanged.
+            H001101.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001101.Text))
+        End If
+        ' The blocks share nothing except Err_Flag and Focus_Obj. To add a field, copy a whole
+        ' block and place it where that field should rank for focus. To remove a field, delete its
+        ' whole block; leaving half a block would break the link between the flag and the focus
+        ' target.
+        H001201.Text = StrConv(H001201.Text, VbStrConv.Narrow)
+        If IsNumeric(H001201.Text) = False Then
+            H001201.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001201
+            End If
+        Else
+            H001201.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001201.Text))
+        End If
+        H001401.Text = StrConv(H001401.Text, VbStrConv.Narrow)
+        If IsNumeric(H001401.Text) = False Then
+            H001401.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001401
+            End If
+        Else
+            H001401.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001401.Text))
+        End If
+        H001501.Text = StrConv(H001501.Text, VbStrConv.Narrow)
+        If IsNumeric(H001501.Text) = False Then
+            H001501.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001501
+            End If
+        Else
+            H001501.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001501.Text))
+        End If
+        H001601.Text = StrConv(H001601.Text, VbStrConv.Narrow)
+        If IsNumeric(H001601.Text) = False Then
+            H001601.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001601
+            End If
+        Else
+            H001601.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001601.Text))
+        End If
+        H001102.Text = StrConv(H001102.Text, VbStrConv.Narrow)
+        If IsNumeric(H001102.Text) = False Then
+            H001102.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001102
+            End If
+        Else
+            H001102.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001102.Text))
+        End If
+        H001202.Text = StrConv(H001202.Text, VbStrConv.Narrow)
+        If IsNumeric(H001202.Text) = False Then
+            H001202.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001202
+            End If
+        Else
+            H001202.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001202.Text))
+        End If
+        H001402.Text = StrConv(H001402.Text, VbStrConv.Narrow)
+        If IsNumeric(H001402.Text) = False Then
+            H001402.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001402
+            End If
+        Else
+            H001402.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001402.Text))
+        End If
+        H001502.Text = StrConv(H001502.Text, VbStrConv.Narrow)
+        If IsNumeric(H001502.Text) = False Then
+            H001502.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001502
+            End If
+        Else
+            H001502.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001502.Text))
+        End If
+        H001602.Text = StrConv(H001602.Text, VbStrConv.Narrow)
+        If IsNumeric(H001602.Text) = False Then
+            H001602.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001602
+            End If
+        Else
+            H001602.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001602.Text))
+        End If
+        H001103.Text = StrConv(H001103.Text, VbStrConv.Narrow)
+        If IsNumeric(H001103.Text) = False Then
+            H001103.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001103
+            End If
+        Else
+            H001103.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001103.Text))
+        End If
+        H001203.Text = StrConv(H001203.Text, VbStrConv.Narrow)
+        If IsNumeric(H001203.Text) = False Then
+            H001203.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001203
+            End If
+        Else
+            H001203.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001203.Text))
+        End If
+        H001403.Text = StrConv(H001403.Text, VbStrConv.Narrow)
+        If IsNumeric(H001403.Text) = False Then
+            H001403.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001403
+            End If
+        Else
+            H001403.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001403.Text))
+        End If
+        H001503.Text = StrConv(H001503.Text, VbStrConv.Narrow)
+        If IsNumeric(H001503.Text) = False Then
+            H001503.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001503
+            End If
+        Else
+            H001503.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001503.Text))
+        End If
+        H001603.Text = StrConv(H001603.Text, VbStrConv.Narrow)
+        If IsNumeric(H001603.Text) = False Then
+            H001603.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001603
+            End If
+        Else
+            H001603.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001603.Text))
+        End If
+        H001104.Text = StrConv(H001104.Text, VbStrConv.Narrow)
+        If IsNumeric(H001104.Text) = False Then
+            H001104.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001104
+            End If
+        Else
+            H001104.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001104.Text))
+        End If
+        H001204.Text = StrConv(H001204.Text, VbStrConv.Narrow)
+        If IsNumeric(H001204.Text) = False Then
+            H001204.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001204
+            End If
+        Else
+            H001204.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001204.Text))
+        End If
+        H001404.Text = StrConv(H001404.Text, VbStrConv.Narrow)
+        If IsNumeric(H001404.Text) = False Then
+            H001404.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001404
+            End If
+        Else
+            H001404.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001404.Text))
+        End If
+        H001504.Text = StrConv(H001504.Text, VbStrConv.Narrow)
+        If IsNumeric(H001504.Text) = False Then
+            H001504.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001504
+            End If
+        Else
+            H001504.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001504.Text))
+        End If
+        H001604.Text = StrConv(H001604.Text, VbStrConv.Narrow)
+        If IsNumeric(H001604.Text) = False Then
+            H001604.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001604
+            End If
+        Else
+            H001604.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001604.Text))
+        End If
+        H001105.Text = StrConv(H001105.Text, VbStrConv.Narrow)
+        If IsNumeric(H001105.Text) = False Then
+            H001105.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001105
+            End If
+        Else
+            H001105.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001105.Text))
+        End If
+        H001205.Text = StrConv(H001205.Text, VbStrConv.Narrow)
+        If IsNumeric(H001205.Text) = False Then
+            H001205.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001205
+            End If
+        Else
+            H001205.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001205.Text))
+        End If
+        H001405.Text = StrConv(H001405.Text, VbStrConv.Narrow)
+        If IsNumeric(H001405.Text) = False Then
+            H001405.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001405
+            End If
+        Else
+            H001405.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001405.Text))
+        End If
+        H001505.Text = StrConv(H001505.Text, VbStrConv.Narrow)
+        If IsNumeric(H001505.Text) = False Then
+            H001505.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001505
+            End If
+        Else
+            H001505.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001505.Text))
+        End If
+        H001605.Text = StrConv(H001605.Text, VbStrConv.Narrow)
+        If IsNumeric(H001605.Text) = False Then
+            H001605.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001605
+            End If
+        Else
+            H001605.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001605.Text))
+        End If
+        H001106.Text = StrConv(H001106.Text, VbStrConv.Narrow)
+        If IsNumeric(H001106.Text) = False Then
+            H001106.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001106
+            End If
+        Else
+            H001106.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001106.Text))
+        End If
+        H001206.Text = StrConv(H001206.Text, VbStrConv.Narrow)
+        If IsNumeric(H001206.Text) = False Then
+            H001206.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001206
+            End If
+        Else
+            H001206.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001206.Text))
+        End If
+        H001406.Text = StrConv(H001406.Text, VbStrConv.Narrow)
+        If IsNumeric(H001406.Text) = False Then
+            H001406.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001406
+            End If
+        Else
+            H001406.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001406.Text))
+        End If
+        H001506.Text = StrConv(H001506.Text, VbStrConv.Narrow)
+        If IsNumeric(H001506.Text) = False Then
+            H001506.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001506
+            End If
+        Else
+            H001506.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001506.Text))
+        End If
+        H001606.Text = StrConv(H001606.Text, VbStrConv.Narrow)
+        If IsNumeric(H001606.Text) = False Then
+            H001606.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001606
+            End If
+        Else
+            H001606.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001606.Text))
+        End If
+        H001107.Text = StrConv(H001107.Text, VbStrConv.Narrow)
+        If IsNumeric(H001107.Text) = False Then
+            H001107.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001107
+            End If
+        Else
+            H001107.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001107.Text))
+        End If
+        H001207.Text = StrConv(H001207.Text, VbStrConv.Narrow)
+        If IsNumeric(H001207.Text) = False Then
+            H001207.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001207
+            End If
+        Else
+            H001207.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001207.Text))
+        End If
+        H001407.Text = StrConv(H001407.Text, VbStrConv.Narrow)
+        If IsNumeric(H001407.Text) = False Then
+            H001407.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001407
+            End If
+        Else
+            H001407.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001407.Text))
+        End If
+        H001507.Text = StrConv(H001507.Text, VbStrConv.Narrow)
+        If IsNumeric(H001507.Text) = False Then
+            H001507.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001507
+            End If
+        Else
+            H001507.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001507.Text))
+        End If
+        H001607.Text = StrConv(H001607.Text, VbStrConv.Narrow)
+        If IsNumeric(H001607.Text) = False Then
+            H001607.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001607
+            End If
+        Else
+            H001607.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001607.Text))
+        End If
+        H001108.Text = StrConv(H001108.Text, VbStrConv.Narrow)
+        If IsNumeric(H001108.Text) = False Then
+            H001108.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001108
+            End If
+        Else
+            H001108.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001108.Text))
+        End If
+        H001208.Text = StrConv(H001208.Text, VbStrConv.Narrow)
+        If IsNumeric(H001208.Text) = False Then
+            H001208.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001208
+            End If
+        Else
+            H001208.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001208.Text))
+        End If
+        H001408.Text = StrConv(H001408.Text, VbStrConv.Narrow)
+        If IsNumeric(H001408.Text) = False Then
+            H001408.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001408
+            End If
+        Else
+            H001408.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001408.Text))
+        End If
+        H001508.Text = StrConv(H001508.Text, VbStrConv.Narrow)
+        If IsNumeric(H001508.Text) = False Then
+            H001508.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001508
+            End If
+        Else
+            H001508.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001508.Text))
+        End If
+        H001608.Text = StrConv(H001608.Text, VbStrConv.Narrow)
+        If IsNumeric(H001608.Text) = False Then
+            H001608.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001608
+            End If
+        Else
+            H001608.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001608.Text))
+        End If
+        H001109.Text = StrConv(H001109.Text, VbStrConv.Narrow)
+        If IsNumeric(H001109.Text) = False Then
+            H001109.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001109
+            End If
+        Else
+            H001109.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001109.Text))
+        End If
+        H001209.Text = StrConv(H001209.Text, VbStrConv.Narrow)
+        If IsNumeric(H001209.Text) = False Then
+            H001209.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001209
+            End If
+        Else
+            H001209.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001209.Text))
+        End If
+        H001409.Text = StrConv(H001409.Text, VbStrConv.Narrow)
+        If IsNumeric(H001409.Text) = False Then
+            H001409.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001409
+            End If
+        Else
+            H001409.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001409.Text))
+        End If
+        H001509.Text = StrConv(H001509.Text, VbStrConv.Narrow)
+        If IsNumeric(H001509.Text) = False Then
+            H001509.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001509
+            End If
+        Else
+            H001509.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001509.Text))
+        End If
+        H001609.Text = StrConv(H001609.Text, VbStrConv.Narrow)
+        If IsNumeric(H001609.Text) = False Then
+            H001609.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001609
+            End If
+        Else
+            H001609.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001609.Text))
+        End If
+        H001110.Text = StrConv(H001110.Text, VbStrConv.Narrow)
+        If IsNumeric(H001110.Text) = False Then
+            H001110.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001110
+            End If
+        Else
+            H001110.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001110.Text))
+        End If
+        H001210.Text = StrConv(H001210.Text, VbStrConv.Narrow)
+        If IsNumeric(H001210.Text) = False Then
+            H001210.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001210
+            End If
+        Else
+            H001210.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001210.Text))
+        End If
+        H001410.Text = StrConv(H001410.Text, VbStrConv.Narrow)
+        If IsNumeric(H001410.Text) = False Then
+            H001410.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001410
+            End If
+        Else
+            H001410.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001410.Text))
+        End If
+        H001510.Text = StrConv(H001510.Text, VbStrConv.Narrow)
+        If IsNumeric(H001510.Text) = False Then
+            H001510.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001510
+            End If
+        Else
+            H001510.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001510.Text))
+        End If
+        H001610.Text = StrConv(H001610.Text, VbStrConv.Narrow)
+        If IsNumeric(H001610.Text) = False Then
+            H001610.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001610
+            End If
+        Else
+            H001610.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001610.Text))
+        End If
+        H001111.Text = StrConv(H001111.Text, VbStrConv.Narrow)
+        If IsNumeric(H001111.Text) = False Then
+            H001111.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001111
+            End If
+        Else
+            H001111.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001111.Text))
+        End If
+        H001211.Text = StrConv(H001211.Text, VbStrConv.Narrow)
+        If IsNumeric(H001211.Text) = False Then
+            H001211.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001211
+            End If
+        Else
+            H001211.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001211.Text))
+        End If
+        H001411.Text = StrConv(H001411.Text, VbStrConv.Narrow)
+        If IsNumeric(H001411.Text) = False Then
+            H001411.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001411
+            End If
+        Else
+            H001411.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001411.Text))
+        End If
+        H001511.Text = StrConv(H001511.Text, VbStrConv.Narrow)
+        If IsNumeric(H001511.Text) = False Then
+            H001511.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001511
+            End If
+        Else
+            H001511.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001511.Text))
+        End If
+        H001611.Text = StrConv(H001611.Text, VbStrConv.Narrow)
+        If IsNumeric(H001611.Text) = False Then
+            H001611.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001611
+            End If
+        Else
+            H001611.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001611.Text))
+        End If
+        H001112.Text = StrConv(H001112.Text, VbStrConv.Narrow)
+        If IsNumeric(H001112.Text) = False Then
+            H001112.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001112
+            End If
+        Else
+            H001112.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001112.Text))
+        End If
+        H001212.Text = StrConv(H001212.Text, VbStrConv.Narrow)
+        If IsNumeric(H001212.Text) = False Then
+            H001212.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001212
+            End If
+        Else
+            H001212.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001212.Text))
+        End If
+        H001412.Text = StrConv(H001412.Text, VbStrConv.Narrow)
+        If IsNumeric(H001412.Text) = False Then
+            H001412.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001412
+            End If
+        Else
+            H001412.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001412.Text))
+        End If
+        H001512.Text = StrConv(H001512.Text, VbStrConv.Narrow)
+        If IsNumeric(H001512.Text) = False Then
+            H001512.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001512
+            End If
+        Else
+            H001512.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001512.Text))
+        End If
+        H001612.Text = StrConv(H001612.Text, VbStrConv.Narrow)
+        If IsNumeric(H001612.Text) = False Then
+            H001612.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001612
+            End If
+        Else
+            H001612.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001612.Text))
+        End If
+        H001113.Text = StrConv(H001113.Text, VbStrConv.Narrow)
+        If IsNumeric(H001113.Text) = False Then
+            H001113.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001113
+            End If
+        Else
+            H001113.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001113.Text))
+        End If
+        H001213.Text = StrConv(H001213.Text, VbStrConv.Narrow)
+        If IsNumeric(H001213.Text) = False Then
+            H001213.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001213
+            End If
+        Else
+            H001213.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001213.Text))
+        End If
+        H001413.Text = StrConv(H001413.Text, VbStrConv.Narrow)
+        If IsNumeric(H001413.Text) = False Then
+            H001413.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001413
+            End If
+        Else
+            H001413.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001413.Text))
+        End If
+        H001513.Text = StrConv(H001513.Text, VbStrConv.Narrow)
+        If IsNumeric(H001513.Text) = False Then
+            H001513.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001513
+            End If
+        Else
+            H001513.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001513.Text))
+        End If
+        H001613.Text = StrConv(H001613.Text, VbStrConv.Narrow)
+        If IsNumeric(H001613.Text) = False Then
+            H001613.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001613
+            End If
+        Else
+            H001613.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001613.Text))
+        End If
+        H001114.Text = StrConv(H001114.Text, VbStrConv.Narrow)
+        If IsNumeric(H001114.Text) = False Then
+            H001114.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001114
+            End If
+        Else
+            H001114.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001114.Text))
+        End If
+        H001214.Text = StrConv(H001214.Text, VbStrConv.Narrow)
+        If IsNumeric(H001214.Text) = False Then
+            H001214.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001214
+            End If
+        Else
+            H001214.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001214.Text))
+        End If
+        H001414.Text = StrConv(H001414.Text, VbStrConv.Narrow)
+        If IsNumeric(H001414.Text) = False Then
+            H001414.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001414
+            End If
+        Else
+            H001414.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001414.Text))
+        End If
+        H001514.Text = StrConv(H001514.Text, VbStrConv.Narrow)
+        If IsNumeric(H001514.Text) = False Then
+            H001514.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001514
+            End If
+        Else
+            H001514.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001514.Text))
+        End If
+        H001614.Text = StrConv(H001614.Text, VbStrConv.Narrow)
+        If IsNumeric(H001614.Text) = False Then
+            H001614.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001614
+            End If
+        Else
+            H001614.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001614.Text))
+        End If
+        H001115.Text = StrConv(H001115.Text, VbStrConv.Narrow)
+        If IsNumeric(H001115.Text) = False Then
+            H001115.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001115
+            End If
+        Else
+            H001115.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001115.Text))
+        End If
+        H001215.Text = StrConv(H001215.Text, VbStrConv.Narrow)
+        If IsNumeric(H001215.Text) = False Then
+            H001215.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001215
+            End If
+        Else
+            H001215.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001215.Text))
+        End If
+        H001415.Text = StrConv(H001415.Text, VbStrConv.Narrow)
+        If IsNumeric(H001415.Text) = False Then
+            H001415.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001415
+            End If
+        Else
+            H001415.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001415.Text))
+        End If
+        H001515.Text = StrConv(H001515.Text, VbStrConv.Narrow)
+        If IsNumeric(H001515.Text) = False Then
+            H001515.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001515
+            End If
+        Else
+            H001515.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001515.Text))
+        End If
+        H001615.Text = StrConv(H001615.Text, VbStrConv.Narrow)
+        If IsNumeric(H001615.Text) = False Then
+            H001615.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001615
+            End If
+        Else
+            H001615.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001615.Text))
+        End If
+        H001116.Text = StrConv(H001116.Text, VbStrConv.Narrow)
+        If IsNumeric(H001116.Text) = False Then
+            H001116.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001116
+            End If
+        Else
+            H001116.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001116.Text))
+        End If
+        H001216.Text = StrConv(H001216.Text, VbStrConv.Narrow)
+        If IsNumeric(H001216.Text) = False Then
+            H001216.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001216
+            End If
+        Else
+            H001216.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001216.Text))
+        End If
+        H001416.Text = StrConv(H001416.Text, VbStrConv.Narrow)
+        If IsNumeric(H001416.Text) = False Then
+            H001416.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001416
+            End If
+        Else
+            H001416.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001416.Text))
+        End If
+        H001516.Text = StrConv(H001516.Text, VbStrConv.Narrow)
+        If IsNumeric(H001516.Text) = False Then
+            H001516.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001516
+            End If
+        Else
+            H001516.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001516.Text))
+        End If
+        H001616.Text = StrConv(H001616.Text, VbStrConv.Narrow)
+        If IsNumeric(H001616.Text) = False Then
+            H001616.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001616
+            End If
+        Else
+            H001616.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001616.Text))
+        End If
+        H001117.Text = StrConv(H001117.Text, VbStrConv.Narrow)
+        If IsNumeric(H001117.Text) = False Then
+            H001117.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001117
+            End If
+        Else
+            H001117.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001117.Text))
+        End If
+        H001217.Text = StrConv(H001217.Text, VbStrConv.Narrow)
+        If IsNumeric(H001217.Text) = False Then
+            H001217.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001217
+            End If
+        Else
+            H001217.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001217.Text))
+        End If
+        H001417.Text = StrConv(H001417.Text, VbStrConv.Narrow)
+        If IsNumeric(H001417.Text) = False Then
+            H001417.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001417
+            End If
+        Else
+            H001417.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001417.Text))
+        End If
+        H001517.Text = StrConv(H001517.Text, VbStrConv.Narrow)
+        If IsNumeric(H001517.Text) = False Then
+            H001517.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001517
+            End If
+        Else
+            H001517.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001517.Text))
+        End If
+        H001617.Text = StrConv(H001617.Text, VbStrConv.Narrow)
+        If IsNumeric(H001617.Text) = False Then
+            H001617.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001617
+            End If
+        Else
+            H001617.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001617.Text))
+        End If
+        H001118.Text = StrConv(H001118.Text, VbStrConv.Narrow)
+        If IsNumeric(H001118.Text) = False Then
+            H001118.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001118
+            End If
+        Else
+            H001118.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001118.Text))
+        End If
+        H001218.Text = StrConv(H001218.Text, VbStrConv.Narrow)
+        If IsNumeric(H001218.Text) = False Then
+            H001218.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001218
+            End If
+        Else
+            H001218.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001218.Text))
+        End If
+        H001418.Text = StrConv(H001418.Text, VbStrConv.Narrow)
+        If IsNumeric(H001418.Text) = False Then
+            H001418.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001418
+            End If
+        Else
+            H001418.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001418.Text))
+        End If
+        H001518.Text = StrConv(H001518.Text, VbStrConv.Narrow)
+        If IsNumeric(H001518.Text) = False Then
+            H001518.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001518
+            End If
+        Else
+            H001518.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001518.Text))
+        End If
+        H001618.Text = StrConv(H001618.Text, VbStrConv.Narrow)
+        If IsNumeric(H001618.Text) = False Then
+            H001618.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001618
+            End If
+        Else
+            H001618.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001618.Text))
+        End If
+        H001119.Text = StrConv(H001119.Text, VbStrConv.Narrow)
+        If IsNumeric(H001119.Text) = False Then
+            H001119.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001119
+            End If
+        Else
+            H001119.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001119.Text))
+        End If
+        H001219.Text = StrConv(H001219.Text, VbStrConv.Narrow)
+        If IsNumeric(H001219.Text) = False Then
+            H001219.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001219
+            End If
+        Else
+            H001219.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001219.Text))
+        End If
+        H001419.Text = StrConv(H001419.Text, VbStrConv.Narrow)
+        If IsNumeric(H001419.Text) = False Then
+            H001419.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001419
+            End If
+        Else
+            H001419.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001419.Text))
+        End If
+        H001519.Text = StrConv(H001519.Text, VbStrConv.Narrow)
+        If IsNumeric(H001519.Text) = False Then
+            H001519.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001519
+            End If
+        Else
+            H001519.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001519.Text))
+        End If
+        ' From suffix 19 on, only the H0011, H0012, H0014 and H0015 groups are checked. No H0016nn
+        ' with nn above 18 goes through this method, so such a field is neither narrowed nor
+        ' formatted here and cannot cause this check to fail.
+        H001120.Text = StrConv(H001120.Text, VbStrConv.Narrow)
+        If IsNumeric(H001120.Text) = False Then
+            H001120.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001120
+            End If
+        Else
+            H001120.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001120.Text))
+        End If
+        H001220.Text = StrConv(H001220.Text, VbStrConv.Narrow)
+        If IsNumeric(H001220.Text) = False Then
+            H001220.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001220
+            End If
+        Else
+            H001220.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001220.Text))
+        End If
+        H001420.Text = StrConv(H001420.Text, VbStrConv.Narrow)
+        If IsNumeric(H001420.Text) = False Then
+            H001420.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001420
+            End If
+        Else
+            H001420.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001420.Text))
+        End If
+        H001520.Text = StrConv(H001520.Text, VbStrConv.Narrow)
+        If IsNumeric(H001520.Text) = False Then
+            H001520.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001520
+            End If
+        Else
+            H001520.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001520.Text))
+        End If
+        H001121.Text = StrConv(H001121.Text, VbStrConv.Narrow)
+        If IsNumeric(H001121.Text) = False Then
+            H001121.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001121
+            End If
+        Else
+            H001121.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001121.Text))
+        End If
+        H001221.Text = StrConv(H001221.Text, VbStrConv.Narrow)
+        If IsNumeric(H001221.Text) = False Then
+            H001221.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001221
+            End If
+        Else
+            H001221.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001221.Text))
+        End If
+        H001421.Text = StrConv(H001421.Text, VbStrConv.Narrow)
+        If IsNumeric(H001421.Text) = False Then
+            H001421.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001421
+            End If
+        Else
+            H001421.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001421.Text))
+        End If
+        H001521.Text = StrConv(H001521.Text, VbStrConv.Narrow)
+        If IsNumeric(H001521.Text) = False Then
+            H001521.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001521
+            End If
+        Else
+            H001521.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001521.Text))
+        End If
+        H001122.Text = StrConv(H001122.Text, VbStrConv.Narrow)
+        If IsNumeric(H001122.Text) = False Then
+            H001122.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001122
+            End If
+        Else
+            H001122.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001122.Text))
+        End If
+        H001222.Text = StrConv(H001222.Text, VbStrConv.Narrow)
+        If IsNumeric(H001222.Text) = False Then
+            H001222.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001222
+            End If
+        Else
+            H001222.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001222.Text))
+        End If
+        H001422.Text = StrConv(H001422.Text, VbStrConv.Narrow)
+        If IsNumeric(H001422.Text) = False Then
+            H001422.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001422
+            End If
+        Else
+            H001422.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001422.Text))
+        End If
+        H001522.Text = StrConv(H001522.Text, VbStrConv.Narrow)
+        If IsNumeric(H001522.Text) = False Then
+            H001522.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001522
+            End If
+        Else
+            H001522.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001522.Text))
+        End If
+        H001123.Text = StrConv(H001123.Text, VbStrConv.Narrow)
+        If IsNumeric(H001123.Text) = False Then
+            H001123.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001123
+            End If
+        Else
+            H001123.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001123.Text))
+        End If
+        H001223.Text = StrConv(H001223.Text, VbStrConv.Narrow)
+        If IsNumeric(H001223.Text) = False Then
+            H001223.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001223
+            End If
+        Else
+            H001223.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001223.Text))
+        End If
+        H001423.Text = StrConv(H001423.Text, VbStrConv.Narrow)
+        If IsNumeric(H001423.Text) = False Then
+            H001423.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001423
+            End If
+        Else
+            H001423.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001423.Text))
+        End If
+        H001523.Text = StrConv(H001523.Text, VbStrConv.Narrow)
+        If IsNumeric(H001523.Text) = False Then
+            H001523.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001523
+            End If
+        Else
+            H001523.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001523.Text))
+        End If
+        H001124.Text = StrConv(H001124.Text, VbStrConv.Narrow)
+        If IsNumeric(H001124.Text) = False Then
+            H001124.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001124
+            End If
+        Else
+            H001124.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001124.Text))
+        End If
+        H001224.Text = StrConv(H001224.Text, VbStrConv.Narrow)
+        If IsNumeric(H001224.Text) = False Then
+            H001224.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001224
+            End If
+        Else
+            H001224.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001224.Text))
+        End If
+        H001424.Text = StrConv(H001424.Text, VbStrConv.Narrow)
+        If IsNumeric(H001424.Text) = False Then
+            H001424.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001424
+            End If
+        Else
+            H001424.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001424.Text))
+        End If
+        H001524.Text = StrConv(H001524.Text, VbStrConv.Narrow)
+        If IsNumeric(H001524.Text) = False Then
+            H001524.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001524
+            End If
+        Else
+            H001524.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001524.Text))
+        End If
+        H001125.Text = StrConv(H001125.Text, VbStrConv.Narrow)
+        If IsNumeric(H001125.Text) = False Then
+            H001125.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001125
+            End If
+        Else
+            H001125.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001125.Text))
+        End If
+        H001225.Text = StrConv(H001225.Text, VbStrConv.Narrow)
+        If IsNumeric(H001225.Text) = False Then
+            H001225.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001225
+            End If
+        Else
+            H001225.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001225.Text))
+        End If
+        H001425.Text = StrConv(H001425.Text, VbStrConv.Narrow)
+        If IsNumeric(H001425.Text) = False Then
+            H001425.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001425
+            End If
+        Else
+            H001425.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001425.Text))
+        End If
+        H001525.Text = StrConv(H001525.Text, VbStrConv.Narrow)
+        If IsNumeric(H001525.Text) = False Then
+            H001525.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001525
+            End If
+        Else
+            H001525.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001525.Text))
+        End If
+        H001126.Text = StrConv(H001126.Text, VbStrConv.Narrow)
+        If IsNumeric(H001126.Text) = False Then
+            H001126.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001126
+            End If
+        Else
+            H001126.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001126.Text))
+        End If
+        H001226.Text = StrConv(H001226.Text, VbStrConv.Narrow)
+        If IsNumeric(H001226.Text) = False Then
+            H001226.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001226
+            End If
+        Else
+            H001226.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001226.Text))
+        End If
+        H001426.Text = StrConv(H001426.Text, VbStrConv.Narrow)
+        If IsNumeric(H001426.Text) = False Then
+            H001426.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001426
+            End If
+        Else
+            H001426.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001426.Text))
+        End If
+        H001526.Text = StrConv(H001526.Text, VbStrConv.Narrow)
+        If IsNumeric(H001526.Text) = False Then
+            H001526.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001526
+            End If
+        Else
+            H001526.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001526.Text))
+        End If
+        H001127.Text = StrConv(H001127.Text, VbStrConv.Narrow)
+        If IsNumeric(H001127.Text) = False Then
+            H001127.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001127
+            End If
+        Else
+            H001127.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001127.Text))
+        End If
+        H001227.Text = StrConv(H001227.Text, VbStrConv.Narrow)
+        If IsNumeric(H001227.Text) = False Then
+            H001227.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001227
+            End If
+        Else
+            H001227.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001227.Text))
+        End If
+        H001427.Text = StrConv(H001427.Text, VbStrConv.Narrow)
+        If IsNumeric(H001427.Text) = False Then
+            H001427.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001427
+            End If
+        Else
+            H001427.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001427.Text))
+        End If
+        H001527.Text = StrConv(H001527.Text, VbStrConv.Narrow)
+        If IsNumeric(H001527.Text) = False Then
+            H001527.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001527
+            End If
+        Else
+            H001527.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001527.Text))
+        End If
+        H001128.Text = StrConv(H001128.Text, VbStrConv.Narrow)
+        If IsNumeric(H001128.Text) = False Then
+            H001128.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001128
+            End If
+        Else
+            H001128.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001128.Text))
+        End If
+        H001228.Text = StrConv(H001228.Text, VbStrConv.Narrow)
+        If IsNumeric(H001228.Text) = False Then
+            H001228.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001228
+            End If
+        Else
+            H001228.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001228.Text))
+        End If
+        H001428.Text = StrConv(H001428.Text, VbStrConv.Narrow)
+        If IsNumeric(H001428.Text) = False Then
+            H001428.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001428
+            End If
+        Else
+            H001428.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001428.Text))
+        End If
+        H001528.Text = StrConv(H001528.Text, VbStrConv.Narrow)
+        If IsNumeric(H001528.Text) = False Then
+            H001528.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001528
+            End If
+        Else
+            H001528.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001528.Text))
+        End If
+        H001129.Text = StrConv(H001129.Text, VbStrConv.Narrow)
+        If IsNumeric(H001129.Text) = False Then
+            H001129.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001129
+            End If
+        Else
+            H001129.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001129.Text))
+        End If
+        H001229.Text = StrConv(H001229.Text, VbStrConv.Narrow)
+        If IsNumeric(H001229.Text) = False Then
+            H001229.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001229
+            End If
+        Else
+            H001229.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001229.Text))
+        End If
+        H001429.Text = StrConv(H001429.Text, VbStrConv.Narrow)
+        If IsNumeric(H001429.Text) = False Then
+            H001429.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001429
+            End If
+        Else
+            H001429.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001429.Text))
+        End If
+        H001529.Text = StrConv(H001529.Text, VbStrConv.Narrow)
+        If IsNumeric(H001529.Text) = False Then
+            H001529.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001529
+            End If
+        Else
+            H001529.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001529.Text))
+        End If
+        H001130.Text = StrConv(H001130.Text, VbStrConv.Narrow)
+        If IsNumeric(H001130.Text) = False Then
+            H001130.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001130
+            End If
+        Else
+            H001130.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001130.Text))
+        End If
+        H001230.Text = StrConv(H001230.Text, VbStrConv.Narrow)
+        If IsNumeric(H001230.Text) = False Then
+            H001230.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001230
+            End If
+        Else
+            H001230.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001230.Text))
+        End If
+        H001430.Text = StrConv(H001430.Text, VbStrConv.Narrow)
+        If IsNumeric(H001430.Text) = False Then
+            H001430.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001430
+            End If
+        Else
+            H001430.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001430.Text))
+        End If
+        H001530.Text = StrConv(H001530.Text, VbStrConv.Narrow)
+        If IsNumeric(H001530.Text) = False Then
+            H001530.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001530
+            End If
+        Else
+            H001530.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001530.Text))
+        End If
+        H001131.Text = StrConv(H001131.Text, VbStrConv.Narrow)
+        If IsNumeric(H001131.Text) = False Then
+            H001131.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001131
+            End If
+        Else
+            H001131.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001131.Text))
+        End If
+        H001231.Text = StrConv(H001231.Text, VbStrConv.Narrow)
+        If IsNumeric(H001231.Text) = False Then
+            H001231.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001231
+            End If
+        Else
+            H001231.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001231.Text))
+        End If
+        H001431.Text = StrConv(H001431.Text, VbStrConv.Narrow)
+        If IsNumeric(H001431.Text) = False Then
+            H001431.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001431
+            End If
+        Else
+            H001431.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001431.Text))
+        End If
+        H001531.Text = StrConv(H001531.Text, VbStrConv.Narrow)
+        If IsNumeric(H001531.Text) = False Then
+            H001531.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001531
+            End If
+        Else
+            H001531.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001531.Text))
+        End If
+        H001132.Text = StrConv(H001132.Text, VbStrConv.Narrow)
+        If IsNumeric(H001132.Text) = False Then
+            H001132.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001132
+            End If
+        Else
+            H001132.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001132.Text))
+        End If
+        H001232.Text = StrConv(H001232.Text, VbStrConv.Narrow)
+        If IsNumeric(H001232.Text) = False Then
+            H001232.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001232
+            End If
+        Else
+            H001232.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001232.Text))
+        End If
+        H001432.Text = StrConv(H001432.Text, VbStrConv.Narrow)
+        If IsNumeric(H001432.Text) = False Then
+            H001432.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001432
+            End If
+        Else
+            H001432.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001432.Text))
+        End If
+        H001532.Text = StrConv(H001532.Text, VbStrConv.Narrow)
+        If IsNumeric(H001532.Text) = False Then
+            H001532.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001532
+            End If
+        Else
+            H001532.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001532.Text))
+        End If
+        H001133.Text = StrConv(H001133.Text, VbStrConv.Narrow)
+        If IsNumeric(H001133.Text) = False Then
+            H001133.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001133
+            End If
+        Else
+            H001133.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001133.Text))
+        End If
+        H001233.Text = StrConv(H001233.Text, VbStrConv.Narrow)
+        If IsNumeric(H001233.Text) = False Then
+            H001233.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001233
+            End If
+        Else
+            H001233.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001233.Text))
+        End If
+        H001433.Text = StrConv(H001433.Text, VbStrConv.Narrow)
+        If IsNumeric(H001433.Text) = False Then
+            H001433.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001433
+            End If
+        Else
+            H001433.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001433.Text))
+        End If
+        H001533.Text = StrConv(H001533.Text, VbStrConv.Narrow)
+        If IsNumeric(H001533.Text) = False Then
+            H001533.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001533
+            End If
+        Else
+            H001533.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001533.Text))
+        End If
+        H001134.Text = StrConv(H001134.Text, VbStrConv.Narrow)
+        If IsNumeric(H001134.Text) = False Then
+            H001134.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001134
+            End If
+        Else
+            H001134.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001134.Text))
+        End If
+        H001234.Text = StrConv(H001234.Text, VbStrConv.Narrow)
+        If IsNumeric(H001234.Text) = False Then
+            H001234.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001234
+            End If
+        Else
+            H001234.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001234.Text))
+        End If
+        H001434.Text = StrConv(H001434.Text, VbStrConv.Narrow)
+        If IsNumeric(H001434.Text) = False Then
+            H001434.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001434
+            End If
+        Else
+            H001434.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001434.Text))
+        End If
+        H001534.Text = StrConv(H001534.Text, VbStrConv.Narrow)
+        If IsNumeric(H001534.Text) = False Then
+            H001534.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001534
+            End If
+        Else
+            H001534.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001534.Text))
+        End If
+        H001135.Text = StrConv(H001135.Text, VbStrConv.Narrow)
+        If IsNumeric(H001135.Text) = False Then
+            H001135.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001135
+            End If
+        Else
+            H001135.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001135.Text))
+        End If
+        H001235.Text = StrConv(H001235.Text, VbStrConv.Narrow)
+        If IsNumeric(H001235.Text) = False Then
+            H001235.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001235
+            End If
+        Else
+            H001235.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001235.Text))
+        End If
+        H001435.Text = StrConv(H001435.Text, VbStrConv.Narrow)
+        If IsNumeric(H001435.Text) = False Then
+            H001435.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001435
+            End If
+        Else
+            H001435.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001435.Text))
+        End If
+        H001535.Text = StrConv(H001535.Text, VbStrConv.Narrow)
+        If IsNumeric(H001535.Text) = False Then
+            H001535.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001535
+            End If
+        Else
+            H001535.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001535.Text))
+        End If
+        ' Suffix 36 is the last one checked. The H0011, H0012, H0014 and H0015 groups each run
+        ' from 01 to 36 and the H0016 group from 01 to 18, which makes 162 fields in all.
+        H001136.Text = StrConv(H001136.Text, VbStrConv.Narrow)
+        If IsNumeric(H001136.Text) = False Then
+            H001136.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001136
+            End If
+        Else
+            H001136.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001136.Text))
+        End If
+        H001236.Text = StrConv(H001236.Text, VbStrConv.Narrow)
+        If IsNumeric(H001236.Text) = False Then
+            H001236.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001236
+            End If
+        Else
+            H001236.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001236.Text))
+        End If
+        H001436.Text = StrConv(H001436.Text, VbStrConv.Narrow)
+        If IsNumeric(H001436.Text) = False Then
+            H001436.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001436
+            End If
+        Else
+            H001436.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001436.Text))
+        End If
+        H001536.Text = StrConv(H001536.Text, VbStrConv.Narrow)
+        If IsNumeric(H001536.Text) = False Then
+            H001536.Text = 0
+            If Err_Flag = False Then
+                Err_Flag = True
+                Focus_Obj = H001536
+            End If
+        Else
+            H001536.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H001536.Text))
+        End If
+
+        ' Err_Flag is True exactly when at least one field failed. By this point all 162 fields
+        ' have been rewritten, so the warning appears over a page where every rejected entry
+        ' already reads "0".
+        If Err_Flag = True Then
+            ' The title and message are fixed text and do not name a field, so the focus set below
+            ' is the only pointer to the first rejected entry.
+            JMsgBox("データチェック", _
+                         "入力内容を確認して下さい。")
+
+            ' No Nothing check is needed here because Focus_Obj is assigned whenever Err_Flag is
+            ' set. In Web Forms, Focus only records the control; the browser moves the cursor
+            ' there when the page is rendered, not at this line.
+            Focus_Obj.Focus()
+            Gamen_Check = False
+            Exit Function
+        End If
+        ' This line is reached only when every field passed. Every checked field now holds
+        ' comma-grouped whole-number text, so code that reads the values back has to accept group
+        ' separators, as Decimal.Parse with the current culture does, rather than expect plain
+        ' digits.
+        Gamen_Check = True
+    End Function
+
+#End Region
+
+End Class

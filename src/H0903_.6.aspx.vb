@@ -1,0 +1,569 @@
+Imports System.Web.UI.WebControls
+
+Partial Public Class H0903画
+    Inherits System.Web.UI.Page
+
+    ''' <summary>
+    ''' Normalises and checks every amount field. Returns True only when all 47 fields held numbers.
+    ''' Otherwise it warns the user, moves focus to the first bad field and returns False. Every
+    ''' field is rewritten either way, so the page shows normalised text even when the check fails.
+    ''' </summary>
+    Private Function Gamen_Check() As Boolean
+
+        ' err and errObj are only ever set together, so errObj is not Nothing whenever err is
+        ' True.
+        Dim err As Boolean = False
+        Dim errObj As TextBox = Nothing
+
+        ' Converting to narrow characters first lets full-width digits, commas and signs pass the
+        ' numeric test. For example, "１，２００" becomes "1,200".
+        H0011.Text = StrConv(H0011.Text, VbStrConv.Narrow)
+        ' An empty or blank field is not numeric. It is reset to 0 and counts as an error like any
+        ' other bad entry.
+        If Not IsNumeric(H0011.Text) Then
+            ' The rejected text is overwritten, so the user sees 0 rather than what was typed.
+            H0011.Text = CStr(0)
+            ' Only the first bad field in check order is remembered. Later bad fields are still
+            ' reset to 0 but do not take the focus, so the order of these blocks decides where the
+            ' cursor lands.
+            If Not err Then
+                err = True
+                errObj = H0011
+            End If
+        Else
+            ' Parsing and reformatting gives one canonical text per value. 1234567 becomes
+            ' "1,234,567" and -5000 becomes "-5,000". 0 stays "0" because of the final 0
+            ' placeholder. Any fraction is rounded off, so 1234.6 becomes "1,235". Text already in
+            ' this form parses back to the same value, so running the check again leaves it
+            ' unchanged. Parsing and separators both follow the current culture.
+            H0011.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0011.Text))
+        End If
+
+        ' Every field below repeats the same narrow, test, then reset-or-format steps; only the
+        ' control changes.
+        H0012.Text = StrConv(H0012.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0012.Text) Then
+            H0012.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0012
+            End If
+        Else
+            H0012.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0012.Text))
+        End If
+
+        H0014.Text = StrConv(H0014.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0014.Text) Then
+            H0014.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0014
+            End If
+        Else
+            H0014.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0014.Text))
+        End If
+
+        H0015.Text = StrConv(H0015.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0015.Text) Then
+            H0015.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0015
+            End If
+        Else
+            H0015.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0015.Text))
+        End If
+
+        H0016.Text = StrConv(H0016.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0016.Text) Then
+            H0016.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0016
+            End If
+        Else
+            H0016.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0016.Text))
+        End If
+
+        H0031.Text = StrConv(H0031.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0031.Text) Then
+            H0031.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0031
+            End If
+        Else
+            H0031.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0031.Text))
+        End If
+
+        H0032.Text = StrConv(H0032.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0032.Text) Then
+            H0032.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0032
+            End If
+        Else
+            H0032.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0032.Text))
+        End If
+
+        H0034.Text = StrConv(H0034.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0034.Text) Then
+            H0034.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0034
+            End If
+        Else
+            H0034.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0034.Text))
+        End If
+
+        H0035.Text = StrConv(H0035.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0035.Text) Then
+            H0035.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0035
+            End If
+        Else
+            H0035.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0035.Text))
+        End If
+
+        H0036.Text = StrConv(H0036.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0036.Text) Then
+            H0036.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0036
+            End If
+        Else
+            H0036.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0036.Text))
+        End If
+
+        H0051.Text = StrConv(H0051.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0051.Text) Then
+            H0051.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0051
+            End If
+        Else
+            H0051.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0051.Text))
+        End If
+
+        H0052.Text = StrConv(H0052.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0052.Text) Then
+            H0052.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0052
+            End If
+        Else
+            H0052.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0052.Text))
+        End If
+
+        H0054.Text = StrConv(H0054.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0054.Text) Then
+            H0054.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0054
+            End If
+        Else
+            H0054.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0054.Text))
+        End If
+
+        H0055.Text = StrConv(H0055.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0055.Text) Then
+            H0055.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0055
+            End If
+        Else
+            H0055.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0055.Text))
+        End If
+
+        H0056.Text = StrConv(H0056.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0056.Text) Then
+            H0056.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0056
+            End If
+        Else
+            H0056.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0056.Text))
+        End If
+
+        H0071.Text = StrConv(H0071.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0071.Text) Then
+            H0071.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0071
+            End If
+        Else
+            H0071.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0071.Text))
+        End If
+
+        H0072.Text = StrConv(H0072.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0072.Text) Then
+            H0072.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0072
+            End If
+        Else
+            H0072.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0072.Text))
+        End If
+
+        H0074.Text = StrConv(H0074.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0074.Text) Then
+            H0074.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0074
+            End If
+        Else
+            H0074.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0074.Text))
+        End If
+
+        H0075.Text = StrConv(H0075.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0075.Text) Then
+            H0075.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0075
+            End If
+        Else
+            H0075.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0075.Text))
+        End If
+
+        H0091.Text = StrConv(H0091.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0091.Text) Then
+            H0091.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0091
+            End If
+        Else
+            H0091.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0091.Text))
+        End If
+
+        H0092.Text = StrConv(H0092.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0092.Text) Then
+            H0092.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0092
+            End If
+        Else
+            H0092.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0092.Text))
+        End If
+
+        H0094.Text = StrConv(H0094.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0094.Text) Then
+            H0094.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0094
+            End If
+        Else
+            H0094.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0094.Text))
+        End If
+
+        H0095.Text = StrConv(H0095.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0095.Text) Then
+            H0095.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0095
+            End If
+        Else
+            H0095.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0095.Text))
+        End If
+
+        H0111.Text = StrConv(H0111.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0111.Text) Then
+            H0111.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0111
+            End If
+        Else
+            H0111.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0111.Text))
+        End If
+
+        H0112.Text = StrConv(H0112.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0112.Text) Then
+            H0112.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0112
+            End If
+        Else
+            H0112.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0112.Text))
+        End If
+
+        H0114.Text = StrConv(H0114.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0114.Text) Then
+            H0114.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0114
+            End If
+        Else
+            H0114.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0114.Text))
+        End If
+
+        H0115.Text = StrConv(H0115.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0115.Text) Then
+            H0115.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0115
+            End If
+        Else
+            H0115.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0115.Text))
+        End If
+
+        H0131.Text = StrConv(H0131.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0131.Text) Then
+            H0131.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0131
+            End If
+        Else
+            H0131.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0131.Text))
+        End If
+
+        H0132.Text = StrConv(H0132.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0132.Text) Then
+            H0132.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0132
+            End If
+        Else
+            H0132.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0132.Text))
+        End If
+
+        H0134.Text = StrConv(H0134.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0134.Text) Then
+            H0134.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0134
+            End If
+        Else
+            H0134.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0134.Text))
+        End If
+
+        H0135.Text = StrConv(H0135.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0135.Text) Then
+            H0135.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0135
+            End If
+        Else
+            H0135.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0135.Text))
+        End If
+
+        H0136.Text = StrConv(H0136.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0136.Text) Then
+            H0136.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0136
+            End If
+        Else
+            H0136.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0136.Text))
+        End If
+
+        H0141.Text = StrConv(H0141.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0141.Text) Then
+            H0141.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0141
+            End If
+        Else
+            H0141.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0141.Text))
+        End If
+
+        H0142.Text = StrConv(H0142.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0142.Text) Then
+            H0142.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0142
+            End If
+        Else
+            H0142.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0142.Text))
+        End If
+
+        H0144.Text = StrConv(H0144.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0144.Text) Then
+            H0144.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0144
+            End If
+        Else
+            H0144.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0144.Text))
+        End If
+
+        H0145.Text = StrConv(H0145.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0145.Text) Then
+            H0145.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0145
+            End If
+        Else
+            H0145.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0145.Text))
+        End If
+
+        H0146.Text = StrConv(H0146.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0146.Text) Then
+            H0146.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0146
+            End If
+        Else
+            H0146.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0146.Text))
+        End If
+
+        H0161.Text = StrConv(H0161.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0161.Text) Then
+            H0161.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0161
+            End If
+        Else
+            H0161.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0161.Text))
+        End If
+
+        H0162.Text = StrConv(H0162.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0162.Text) Then
+            H0162.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0162
+            End If
+        Else
+            H0162.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0162.Text))
+        End If
+
+        H0164.Text = StrConv(H0164.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0164.Text) Then
+            H0164.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0164
+            End If
+        Else
+            H0164.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0164.Text))
+        End If
+
+        H0165.Text = StrConv(H0165.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0165.Text) Then
+            H0165.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0165
+            End If
+        Else
+            H0165.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0165.Text))
+        End If
+
+        H0166.Text = StrConv(H0166.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0166.Text) Then
+            H0166.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0166
+            End If
+        Else
+            H0166.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0166.Text))
+        End If
+
+        H0171.Text = StrConv(H0171.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0171.Text) Then
+            H0171.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0171
+            End If
+        Else
+            H0171.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0171.Text))
+        End If
+
+        H0172.Text = StrConv(H0172.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0172.Text) Then
+            H0172.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0172
+            End If
+        Else
+            H0172.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0172.Text))
+        End If
+
+        H0174.Text = StrConv(H0174.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0174.Text) Then
+            H0174.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0174
+            End If
+        Else
+            H0174.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0174.Text))
+        End If
+
+        H0175.Text = StrConv(H0175.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0175.Text) Then
+            H0175.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0175
+            End If
+        Else
+            H0175.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0175.Text))
+        End If
+
+        ' This is the last field checked. A new field needs a block of the same shape, and its
+        ' position among the blocks sets its priority for receiving focus.
+        H0176.Text = StrConv(H0176.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0176.Text) Then
+            H0176.Text = CStr(0)
+            If Not err Then
+                err = True
+                errObj = H0176
+            End If
+        Else
+            H0176.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0176.Text))
+        End If
+
+        ' The check runs through every field before reporting, so all invalid fields are already
+        ' zeroed when the message appears.
+        If err Then
+            JMsgBox("データチェック", "入力内容を確認して下さい。")
+            ' Focus on a server control takes effect in the rendered page, putting the cursor in
+            ' the first invalid field after the response.
+            errObj.Focus()
+            ' A False result means at least one field was invalid; the zeroed and reformatted
+            ' values stay in the fields.
+            Return False
+        End If
+
+        'チェックOK
+        Return True
+
+    End Function
+
+End Class

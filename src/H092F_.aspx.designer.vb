@@ -1,0 +1,34 @@
+Partial Public Class H092F印
+
+    '''<summary>
+    '''form1 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されました。
+    '''</remarks>
+    Protected WithEvents form1 As Global.System.Web.UI.HtmlControls.HtmlForm
+
+    '''<summary>
+    '''ScriptManager1 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されました。
+    '''</remarks>
+    Protected WithEvents ScriptManager1 As Global.System.Web.UI.ScriptManager
+
+    '''<summary>
+    '''ReportViewer1 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されました。
+    '''</remarks>
+    Protected WithEvents ReportViewer1 As Global.Microsoft.Reporting.WebForms.ReportViewer
+
+    '''<summary>
+    '''ObjectDataSource1 コントロール。
+    '''</summary>
+    '''<remarks>
+    '''自動生成されました。
+    '''</remarks>
+    Protected WithEvents ObjectDataSource1 As Global.System.Web.UI.WebControls.ObjectDataSource
+End Class

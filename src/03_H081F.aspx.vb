@@ -32,7 +32,7 @@ Partial Public Class H081F画
             Data_Set = True
         Catch ex As Exception
             'データ設定に失敗しました。
-            Call JMsgBox("Data_Set", ex.Message, )
+            Call JMsgBox("Data_Set", ex.Message)
         End Try
 
     End Function
@@ -59,7 +59,7 @@ Partial Public Class H081F画
         Catch ex As Exception
             Dim WW_UserID As String = Web.HttpContext.Current.Request.UserHostAddress
             Dim WW_Browser As String = Page.Request.Browser.Browser & Page.Request.Browser.Version
-            cm.LogWrite(String.Format(ErrorLogMessageFormat, WW_UserID, WW_Browser, guserid, "H081F画", WW_MyName, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, WW_UserID, WW_Browser, guserid, "H081F画", WW_MyName, ex.Source, ex.Message))
             Throw ex
         Finally
         End Try
@@ -111,7 +111,7 @@ Partial Public Class H081F画
                 db.Disconnect()
             End If
             'データ更新に失敗しました。
-            Call JMsgBox("Data_Updatet", ex.Message, )
+            Call JMsgBox("Data_Updatet", ex.Message)
         Finally
         End Try
 
@@ -147,7 +147,7 @@ Partial Public Class H081F画
         Catch ex As Exception
             Dim WW_UserID As String = Web.HttpContext.Current.Request.UserHostAddress
             Dim WW_Browser As String = Page.Request.Browser.Browser & Page.Request.Browser.Version
-            cm.LogWrite(String.Format(ErrorLogMessageFormat, WW_UserID, WW_Browser, guserid, "H081F画", WW_MyName, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, WW_UserID, WW_Browser, guserid, "H081F画", WW_MyName, ex.Source, ex.Message))
             Throw ex
         Finally
         End Try
@@ -687,7 +687,7 @@ Partial Public Class H081F画
 
             Data_Check = True
         Catch ex As Exception
-            Call JMsgBox("Data_Check", ex.Message, )
+            Call JMsgBox("Data_Check", ex.Message)
         Finally
             chekk.Close()
         End Try

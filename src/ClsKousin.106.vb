@@ -95,7 +95,7 @@ Partial Public Class ClsKousin
                     Dim H0018 As Decimal = If(NYRYKFLG = 0, cm.Round((H0011 - H0014) * H0017, 0, 1), Rs("tb1_H0018"))
 
                     'H0019
-                    Dim H0019 As Decimal = If(NYRYKFLG = 0, cm.Round((If((H0011 - H0014) <> 0, (((cm.Round(cm.Round((((H0011 - H0014) * 8) / 10), 0, 1) + H0016) / (H0011 - H0014)), 4, 1)) * H0018, 0)), 0, 1), Rs("tb1_H0019"))
+                    Dim H0019 As Decimal = If(NYRYKFLG = 0, cm.Round((If((H0011 - H0014) <> 0, ((cm.Round((cm.Round((((H0011 - H0014) * 8) / 10), 0, 1) + H0016) / (H0011 - H0014), 4, 1))) * H0018, 0)), 0, 1), Rs("tb1_H0019"))
 
                     'H0014
                     Dim H0014_2 As Decimal = If(NYRYKFLG = 0, cm.Round(H0012 * H0017, 0, 1), Rs("tb1_H0019"))

@@ -162,10 +162,4 @@ Partial Public Class ClsKousin
 
         Return rtn
     End Function
-
-    Private Shared Function SqlText(value As Object) As String
-        ' Single quotes are doubled for use inside a quoted SQL literal, and Nothing becomes an
-        ' empty string.
-        Return Convert.ToString(value).Replace("'", "''")
-    End Function
 End Class

@@ -4,15 +4,6 @@ Imports System.Data.Odbc
 
 Partial Public Class ClsKousin
 
-    ''' <summary>
-    ''' Returns "" for Nothing or DBNull and doubles each single quote, so the value can sit inside
-    ''' a quoted SQL literal.
-    ''' </summary>
-    Private Function SqlText(ByVal value As Object) As String
-        If value Is Nothing OrElse IsDBNull(value) Then Return ""
-        Return CStr(value).Replace("'", "''")
-    End Function
-
     '実績報告書保険者用
     Public Function H0701Z更21(ByVal gikbn1 As Integer) As Boolean
         Dim dt As Odbc.OdbcDataReader = Nothing

@@ -1,6 +1,6 @@
 Option Explicit On
 
-Imports SELNETIX.Common
+Imports SELNETIX.ClsCommon
 Imports System.Data.Odbc
 Imports System.Runtime.CompilerServices
 Imports System.Web.UI.WebControls

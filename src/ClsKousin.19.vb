@@ -331,13 +331,4 @@ Partial Public Class ClsKousin
         Return r
 
     End Function
-
-    ''' <summary>
-    ''' Returns text ready to sit inside a single-quoted SQL literal. Nothing and DBNull give an
-    ''' empty string, and each quote is doubled, so a'b becomes a''b.
-    ''' </summary>
-    Private Shared Function SqlText(v As Object) As String
-        If v Is Nothing OrElse IsDBNull(v) Then Return ""
-        Return CStr(v).Replace("'", "''")
-    End Function
 End Class

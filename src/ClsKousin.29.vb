@@ -6,14 +6,6 @@ Imports SELNETIX.ModMain
 Imports SELNETIX.SharedModule
 Partial Public Class ClsKousin
 
-
-    ''' <summary>
-    ''' Makes a value fit inside a quoted SQL literal. Concatenating with "" turns Nothing into an
-    ''' empty string, and each single quote is doubled, so O'Neil becomes O''Neil.
-    ''' </summary>
-    Private Shared Function SqlText(ByVal value As Object) As String
-        Return (value & "").Replace("'", "''")
-    End Function
     ' ********************************************************************************************************
     '　処理      : H0702更21
     '

@@ -309,14 +309,6 @@ Partial Public Class ClsKousin
 
         Return ret
     End Function
-
-    ''' <summary>
-    ''' Doubles single quotes so a value can sit inside a quoted SQL literal. Nothing becomes empty
-    ''' text.
-    ''' </summary>
-    Private Shared Function SqlText(ByVal value As Object) As String
-        Return ("" & value).Replace("'", "''")
-    End Function
 #End Region
 
 End Class

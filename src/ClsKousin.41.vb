@@ -248,14 +248,5 @@ Partial Public Class ClsKousin
             rs.Dispose()
         End Try
     End Function
-
-    ''' <summary>
-    ''' Turns a value into text for a quoted SQL literal.
-    ''' </summary>
-    Private Shared Function SqlText(ByVal value As Object) As String
-        ' Concatenating with "" turns Nothing into an empty string. Doubling each single quote
-        ' keeps the value inside its quotes.
-        Return ("" & value).Replace("'", "''")
-    End Function
 #End Region
 End Class

@@ -2,15 +2,6 @@ Imports System.Data.Odbc
 
 Partial Public Class ClsKousin
 
-    ''' <summary>
-    ''' Doubles single quotes so any value can sit inside a quoted SQL literal. A Nothing or DBNull
-    ''' value becomes an empty string, so NULL source columns are written as ''.
-    ''' </summary>
-    Private Shared Function SqlText(value As Object) As String
-        Dim text As String = "" & value
-        Return text.Replace("'", "''")
-    End Function
-
     '20A()
     '   HENY08011
     '   →HENY08WK2

@@ -236,13 +236,4 @@ Partial Public Class ClsKousin
 
     End Function
 
-    ''' <summary>
-    ''' Turns a reader value into text for a quoted SQL literal. DBNull becomes an empty string.
-    ''' Single quotes are doubled so the value stays inside its quotes, e.g. it's becomes it''s.
-    ''' </summary>
-    Private Shared Function SqlText(value As Object) As String
-        If IsDBNull(value) Then Return String.Empty
-        Return CStr(value).Replace("'", "''")
-    End Function
-
 End Class

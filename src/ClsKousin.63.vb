@@ -210,13 +210,6 @@ Partial Public Class ClsKousin
         End Try
 
     End Function
-
-    Private Function SqlLiteral(ByVal v As Object) As String
-        ' Null and DBNull become an empty string. Single quotes are doubled so the value can sit
-        ' inside a quoted SQL literal.
-        If v Is Nothing OrElse IsDBNull(v) Then Return ""
-        Return CStr(v).Replace("'", "''")
-    End Function
 #End Region
 
 End Class

@@ -310,16 +310,4 @@ Partial Public Class ClsKousin
         End Try
     End Function
 
-    ''' <summary>
-    ''' Prepares a value for use inside a single-quoted SQL literal. Nothing and DBNull become an
-    ''' empty string. Other values are converted with CStr, and each single quote is doubled. For
-    ''' example, O'Neil becomes O''Neil.
-    ''' </summary>
-    Private Function SqlText(ByVal value As Object) As String
-        If IsDBNull(value) OrElse value Is Nothing Then
-            Return ""
-        End If
-        Return CStr(value).Replace("'", "''")
-    End Function
-
 End Class

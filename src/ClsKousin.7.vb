@@ -1,3 +1,4 @@
+Imports SELNETIX.ClsCommon
 Imports System.Data.Odbc
 Imports EX = System.Data.Entity
 Imports System.Web

@@ -129,11 +129,5 @@ Partial Public Class ClsKousin
         Return blnRtn
     End Function
 
-    Private Shared Function SqlText(ByVal value As Object) As String
-        ' Doubles single quotes so a value fits inside a quoted SQL literal. Nothing becomes an
-        ' empty string.
-        Return (value & "").Replace("'", "''")
-    End Function
-
 
 End Class

@@ -340,11 +340,4 @@ Partial Public Class ClsKousin
         H07更22 = res
     End Function
 
-    ' 文字列リテラル用に単一引用符を二重化する
-    Private Shared Function SqlText(ByVal value As Object) As String
-        ' "" & value turns Nothing or DBNull into an empty string, which is then written as ''.
-        ' Doubling the quotes keeps the value inside its literal: a'b becomes a''b.
-        Return CStr("" & value).Replace("'", "''")
-    End Function
-
 End Class

@@ -1,15 +1,6 @@
 Partial Public Class ClsKousin
 
     ''' <summary>
-    ''' Doubles single quotes so text can sit inside a quoted SQL literal. "" &amp; value turns
-    ''' Nothing or DBNull into an empty string. Values appended without quotes do not pass through
-    ''' here.
-    ''' </summary>
-    Private Shared Function SqlText(ByVal value As Object) As String
-        Return ("" & value).Replace("'", "''")
-    End Function
-
-    ''' <summary>
     ''' The gikbn1 parameter hides the field of the same name, so the filter uses the argument, not
     ''' the field. The year and prefecture still come from the fields.
     ''' </summary>

@@ -4,14 +4,6 @@ Imports Microsoft.VisualBasic
 Partial Public Class ClsKousin
 
     ''' <summary>
-    ''' Doubles single quotes so the value can sit inside a quoted SQL literal; a Nothing value
-    ''' becomes an empty string.
-    ''' </summary>
-    Private Shared Function SqlText(value As Object) As String
-        Return Convert.ToString(value).Replace("'", "''")
-    End Function
-
-    ''' <summary>
     ''' The parameter hides the gikbn1 field. 0 selects only insurer gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ; 1 selects every
     ''' insurer whose 保険者マスタ.SEL is 1. Either way, only HCD 001–887 of the prefecture and year are
     ''' read.

@@ -727,10 +727,10 @@ Partial Public Class ClsPrintH : Inherits System.Web.UI.Page
             &              " NENDO=tb1.NENDO " _
             &          " and  TCD=tb1.TCD " _
             &          " and  HCD=tb1.HCD) as H0151" _
-            & ",'" & GetWareki(DateAdd("yyyy", -2, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki02" _
-            & ",'" & GetWareki(DateAdd("yyyy", -1, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki01" _
-            & ",'" & GetWareki(gﾈﾝﾄﾞ).Replace(" ", "") & "' as Wareki" _
-            & ",'" & GetWareki(DateAdd("yyyy", 1, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki1" _
+            & ",'" & cm.GetWareki(DateAdd("yyyy", -2, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki02" _
+            & ",'" & cm.GetWareki(DateAdd("yyyy", -1, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki01" _
+            & ",'" & cm.GetWareki(gﾈﾝﾄﾞ).Replace(" ", "") & "' as Wareki" _
+            & ",'" & cm.GetWareki(DateAdd("yyyy", 1, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki1" _
             & ", hm1.TNM as hm1_TNM" _
             & ", hm1.HNM as hm1_HNM" _
             & ", tm1.TNM as tm1_TNM" _

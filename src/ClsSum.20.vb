@@ -1,13 +1,5 @@
 Partial Public Class ClsSum
 
-    ''' <summary>
-    ''' Doubles single quotes so the value can sit inside a quoted SQL literal. Nothing becomes
-    ''' empty text.
-    ''' </summary>
-    Private Shared Function SqlText(ByVal value As Object) As String
-        Return Convert.ToString(value).Replace("'", "''")
-    End Function
-
 
     ''' <summary>
     ''' 集計処理(HB35目次)　明細集計１

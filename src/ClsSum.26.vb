@@ -433,13 +433,4 @@ Partial Public Class ClsSum
 
     End Function
 
-    ''' <summary>
-    ''' Nothing or DBNull becomes empty text. Single quotes are doubled so the value can sit inside
-    ''' '...'. For example, a'b becomes a''b.
-    ''' </summary>
-    Private Function SqlText(ByVal value As Object) As String
-        Dim text As String = "" & value
-        Return text.Replace("'", "''")
-    End Function
-
 End Class

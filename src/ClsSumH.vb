@@ -224,7 +224,7 @@ Partial Public Class ClsSum
                 ' report numbers 1 to 299 summed above.
                 Dim xHCD999 As Decimal = 999
                 '
-                Dim x0001 As Decimal = Round(Refer2("基礎率", "率", "年度 = '" & Replace(CStr(gﾈﾝﾄﾞ), "'", "''") & "' And 区分コード = 01", ""), 4, MidpointRounding.ToEven)
+                Dim x0001 As Decimal = Math.Round(Refer2("基礎率", "率", "年度 = '" & Replace(CStr(gﾈﾝﾄﾞ), "'", "''") & "' And 区分コード = 01", ""), 4, MidpointRounding.ToEven)
 
                 '轄内（計）
                 Dim xH0017 As Decimal = dr("tb1_H0017")
@@ -559,7 +559,7 @@ Partial Public Class ClsSum
                 ' 4 places with halves away from zero. For example, 255000 / 1000000 = 0.255 is
                 ' written as 0.2550, and 0.12345 becomes 0.1235. A zero benefit total writes 0
                 ' instead of dividing by zero. A negative total gives a negative ratio.
-                txt &= "," & Round(If(tH0081 = 0, 0D, tH0082 / tH0081), 4, MidpointRounding.AwayFromZero).ToString()    '"H0193			decimal(15,0) ,	NULL	,	空白, "
+                txt &= "," & Math.Round(If(tH0081 = 0, 0D, tH0082 / tH0081), 4, MidpointRounding.AwayFromZero).ToString()    '"H0193			decimal(15,0) ,	NULL	,	空白, "
                 txt &= "," & 0.ToString                                      '"SEL				tinyint(4)		,		カーソル, "
                 txt &= ",'" & Now() & "'"                   '"CDATE			datetime			,	更新日 "
                 txt &= ");"

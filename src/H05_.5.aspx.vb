@@ -1,3 +1,4 @@
+Imports SELNETIX.ClsCommon
 Imports System.Data.OleDb
 Imports iTextSharp.text
 Imports iTextSharp.text.pdf

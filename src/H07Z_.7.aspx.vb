@@ -1,4 +1,4 @@
-Imports SELNETIX.cm
+Imports SELNETIX.ClsCommon
 Imports SELNETIX.pm
 Partial Public Class H07Z画
     Inherits System.Web.UI.Page
@@ -443,7 +443,7 @@ Partial Public Class H07Z画
 
         ' When gLock is 1 the user leaves at once, with no draft deletion and no trace log.
         ' Response.Redirect with one argument ends the response, so the code below does not run.
-        If gLock = 1 Then
+        If pm.gLock = 1 Then
             If gmenu = "" Then
                 Response.Redirect("HMENU1.aspx")
             Else
@@ -485,7 +485,7 @@ Partial Public Class H07Z画
 
             ' The delete runs only when Refer2 returns 0 for FLG59 in 変更有無表 for this year,
             ' prefecture and insurer. Otherwise the rows stay and only the cancel is logged.
-            If Refer2("変更有無表", "FLG59", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
+            If cm.Refer2("変更有無表", "FLG59", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 db1.Connect("kokuho", "kokuho", "kokuho", -1)
                 'SQL実行
                 db1.ExecuteSql5(DeleteSQL, -1)

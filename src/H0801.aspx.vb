@@ -154,7 +154,7 @@ Partial Public Class H0801画
     End Sub
 
     Protected Sub 登録ボタン_Click(sender As Object, e As EventArgs) Handles 登録ボタン.Click
-        Dim dbsub As New ComDB.OdbcDbIf
+        Dim dbsub As New OdbcDbIf
         Dim wupdchk() As String = {String.Empty, String.Empty, String.Empty}
         Dim wMethodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
         If Not Gamen_Check() Then Exit Sub
@@ -207,7 +207,7 @@ Partial Public Class H0801画
             hs.HS画(gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, 0, 1, 887)       '2020/04/07 Citrix対応
             Call cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式８－１", "")          '2016/06/09 
         Else
-            Dim dbsub As New ComDB.OdbcDbIf                             '2020/04/07 Citrix対応
+            Dim dbsub As New OdbcDbIf                             '2020/04/07 Citrix対応
             Dim delsql As String = "Delete From HENY091 Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
             If cm.Refer2("変更有無表", "FLG10", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 dbsub.Connect("kokuho", "kokuho", "kokuho", -1)

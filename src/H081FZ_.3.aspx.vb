@@ -64,7 +64,7 @@ Partial Class H081FZ画
         Catch ex As Exception
             Dim host As String = Web.HttpContext.Current.Request.UserHostAddress
             Dim JBrowser As String = Request.Browser.Browser + Request.Browser.Version
-            LogWrite(String.Format(ErrorLogMessageFormat, host, JBrowser, guserid, "H081FZ画", msg, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, host, JBrowser, guserid, "H081FZ画", msg, ex.Source, ex.Message))
             Throw ex
         End Try
 
@@ -163,7 +163,7 @@ Partial Class H081FZ画
         Catch ex As Exception
             Dim host As String = Web.HttpContext.Current.Request.UserHostAddress
             Dim JBrowser As String = Request.Browser.Browser + Request.Browser.Version
-            LogWrite(String.Format(ErrorLogMessageFormat, host, JBrowser, guserid, "H081FZ画", msg, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, host, JBrowser, guserid, "H081FZ画", msg, ex.Source, ex.Message))
             Throw ex
         End Try
         Return flag
@@ -316,7 +316,7 @@ Partial Class H081FZ画
 
             clscheck.HJERR削()
             clscheck.HJERRW削()
-            clscheck.H081FZCHK()
+            clscheck.H081FZCHK(0)
             clscheck.HJERR作(1)
 
             dtymd = gﾈﾝﾄﾞ

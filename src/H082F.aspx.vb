@@ -69,7 +69,7 @@ Partial Public Class H082F画
         Catch ex As Exception
             Dim rAddr As String = HttpContext.Current.Request.UserHostAddress
             Dim rBrows As String = Request.Browser.Browser + Request.Browser.Version
-            LogWrite(String.Format(ErrorLogMessageFormat, rAddr, rBrows, GUserID, "H082F画", nowMethod, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, rAddr, rBrows, GUserID, "H082F画", nowMethod, ex.Source, ex.Message))
             Throw ex
         Finally
         End Try
@@ -179,7 +179,7 @@ Partial Public Class H082F画
         Catch ex As Exception
             Dim rAddr As String = HttpContext.Current.Request.UserHostAddress
             Dim rBrows As String = Request.Browser.Browser + Request.Browser.Version
-            LogWrite(String.Format(ErrorLogMessageFormat, rAddr, rBrows, GUserID, "H082F画", nowMethod, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, rAddr, rBrows, GUserID, "H082F画", nowMethod, ex.Source, ex.Message))
             Throw ex
         Finally
         End Try

@@ -176,7 +176,7 @@ Partial Public Class H082FZ画
         End If
     End Sub
     Private Sub 入力_CheckedChanged(sender As Object, e As EventArgs) Handles 入力01.CheckedChanged, 入力16.CheckedChanged, 入力31.CheckedChanged, 入力46.CheckedChanged, 入力02.CheckedChanged, 入力17.CheckedChanged, 入力32.CheckedChanged, 入力47.CheckedChanged, 入力03.CheckedChanged, 入力18.CheckedChanged, 入力33.CheckedChanged, 入力48.CheckedChanged
-        Dim Num As Integer = CInt(modString.Right(CStr(sender.id), 2))
+        Dim Num As Integer = CInt(Right(CStr(sender.id), 2))
         If CType(Page.FindControl("入力" & Num.ToString("00")), CheckBox).Checked = True Then
             CType(Page.FindControl("H0018" & Num.ToString("00")), TextBox).ReadOnly = False
             CType(Page.FindControl("H0018" & Num.ToString("00")), TextBox).Style.Add("background-color", "#FFFFFF")

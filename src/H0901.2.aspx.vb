@@ -197,7 +197,7 @@ Partial Public Class H0901画
             戻るボタン.OnClientClick = ""
             ' ClsKousin is given the same odbc object, so its work joins the open transaction.
             Dim cK As New ClsKousin(odbc) With {.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ, .gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, .gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ}
-            cK.H0901更(DB.登録前) '前更新
+            cK.H0901更(0) '前更新
             'データセット
             Data_Set(odbc)
             ' Reached only if all three steps above complete without throwing.
@@ -212,7 +212,7 @@ Partial Public Class H0901画
             odbc.RollbackTransaction()
             Dim WsUserHostAddress As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim WsBrowser As String = Request.Browser.Browser & Request.Browser.Version
-            LogWrite(String.Format(ErrorLogMessageFormat, WsUserHostAddress, WsBrowser, guserid, "H0901画", WsProcName, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, WsUserHostAddress, WsBrowser, guserid, "H0901画", WsProcName, ex.Source, ex.Message))
             ' The exception text goes through JMsgBox, which strips quotes and line breaks before
             ' putting it in script.
             JMsgBox(WsProcName, ex.Message)
@@ -246,7 +246,7 @@ Partial Public Class H0901画
     Protected Sub 戻るボタン_Click(sender As Object, e As EventArgs) Handles 戻るボタン.Click
         ' Response.Redirect with one argument ends the response. A locked screen therefore leaves
         ' here without logging or deleting anything.
-        If gLock = 1 Then
+        If pm.gLock = 1 Then
             If gmenu = "" Then Response.Redirect("HMENU1.aspx") Else Response.Redirect(gmenu)
         End If
         ' Empty means the save path ran. Any other value is treated as an unsaved draft that may
@@ -254,7 +254,7 @@ Partial Public Class H0901画
         If 戻るボタン.OnClientClick = "" Then
             Dim cHS As New ClsHan
             cHS.HS画(gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, 0, 300, 887)
-            Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－１", "")
+            cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－１", "")
         Else
             '更新またはキャンセル
             Dim cSL As Decimal
@@ -262,7 +262,7 @@ Partial Public Class H0901画
             ' Deletes the whole row for this year, TCD and HCD. Unlike the update, this has no
             ' UPDCHK or HCD range condition.
             Dim Sql_Delstr As String = "Delete From HENY1011 Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
-            cSL = Refer2("変更有無表", "FLG17", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
+            cSL = cm.Refer2("変更有無表", "FLG17", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
             ' The draft row is deleted only when FLG17 in 変更有無表 is 0. Any other value keeps the
             ' row.
             If cSL = 0 Then
@@ -273,7 +273,7 @@ Partial Public Class H0901画
                 odbc.Disconnect() : odbc.Dispose()
             End If
             ' The cancellation is logged whether or not a row was deleted.
-            Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－１（キャンセル）", "")
+            cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－１（キャンセル）", "")
         End If
         If gmenu = "" Then Response.Redirect("HMENU1.aspx") Else Response.Redirect(gmenu)
     End Sub

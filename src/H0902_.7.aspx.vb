@@ -236,7 +236,7 @@ Partial Public Class H0902画
     Protected Sub 戻るボタン_Click(sender As Object, e As EventArgs) Handles 戻るボタン.Click
         Dim SqlCmd As String
         'メニューから呼ばれたら
-        If gLock = 1 Then
+        If pm.gLock = 1 Then
             If gmenu = "" Then
                 '自画面以外のメニュー呼び出しに戻る
                 Response.Redirect("HMENU1.aspx")

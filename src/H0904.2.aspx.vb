@@ -223,7 +223,7 @@ Partial Public Class H0904画
 
             ' The log line carries the client address, browser name and version, and the method
             ' name captured at the top of this handler.
-            LogWrite(String.Format(ErrorLogMessageFormat, remoteAdd, remoteUA, guserid, "H0904画", errLineNo, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, remoteAdd, remoteUA, guserid, "H0904画", errLineNo, ex.Source, ex.Message))
             JMsgBox(errLineNo, ex.Message)
 
         Finally
@@ -240,7 +240,7 @@ Partial Public Class H0904画
     Protected Sub 戻るボタン_Click(sender As Object, e As EventArgs) Handles 戻るボタン.Click
         ' Response.Redirect with its default arguments ends the request, so a locked screen goes
         ' straight back to the menu with no logging and no delete.
-        If gLock = 1 Then
+        If pm.gLock = 1 Then
             If gmenu = "" Then
                 Response.Redirect("HMENU1.aspx")
             Else
@@ -252,7 +252,7 @@ Partial Public Class H0904画
         If 戻るボタン.OnClientClick = "" Then
             Dim cHAN As New ClsHan
             cHAN.HS画(gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, 0, 300, 887)
-            Call Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－４", "")
+            Call cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－４", "")
         Else
             Dim db_access As New OdbcDbIf
             Dim SQLstring As String
@@ -261,7 +261,7 @@ Partial Public Class H0904画
             SQLstring = "Delete From HENY10114 Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
             ' The row is deleted only when FLG52 for the same NENDO, TCD and HCD reads 0. Any
             ' other value keeps it.
-            out = Refer2("変更有無表", "FLG52", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
+            out = cm.Refer2("変更有無表", "FLG52", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
             If out = 0 Then
                 ' This delete runs on its own connection with no transaction, separate from the
                 ' save path.
@@ -271,7 +271,7 @@ Partial Public Class H0904画
                 db_access.Dispose()
             End If
             ' The cancel path is logged whether or not the row was deleted.
-            Call Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－４（キャンセル）", "")
+            Call cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－４（キャンセル）", "")
         End If
         ' Both return paths end here. The stored menu address is used when set, and HMENU1.aspx
         ' otherwise.

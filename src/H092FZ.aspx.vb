@@ -195,7 +195,7 @@ Partial Public Class H092FZ画
         ' The last two characters of the checkbox ID give the pair number. For example, 入力07 gives
         ' 7, which becomes "07" and selects H001807 and H001907. Every handled checkbox needs both
         ' text boxes, or FindControl returns Nothing.
-        Dim ncode As Integer = modString.Right(sender.id, 2)
+        Dim ncode As Integer = Right(sender.id, 2)
 
         ' Ticked: both boxes are editable on white. Unticked: both are read-only on #FFFFC0.
         If CType(Me.Page.FindControl("入力" & ncode.ToString("00")), CheckBox).Checked Then

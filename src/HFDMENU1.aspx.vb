@@ -1976,7 +1976,7 @@ Check:
 
             If pDate = "" Then Return (wRtn)
             If Len(pDate) = 8 Then
-                pDate = modString.Mid(pDate, 1, 4) & "/" & modString.Mid(pDate, 5, 2) & "/" & modString.Mid(pDate, 7, 2)
+                pDate = Mid(pDate, 1, 4) & "/" & Mid(pDate, 5, 2) & "/" & Mid(pDate, 7, 2)
             End If
 
             Dim wDate As Date = Date.Parse(pDate)

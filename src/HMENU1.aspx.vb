@@ -58,11 +58,7 @@ Partial Public Class HMENU1
     Private gﾈﾝｹﾞﾂ As Date
     Private gﾈﾝﾄﾞ As Date
     Private gdiv As Integer
-    Private gken As String '検索時の県の番号等が入る
-    Private ggap As String
-    Private gopt1 As String
-    Private gopt2 As String
-    Private gopt3 As String
+    'gken (検索時の県の番号等が入る), ggap, gopt1～gopt3 は DMENU1.aspx.vb で宣言
 
     Private gmenu As String
     Private gmenu1 As String

@@ -8,14 +8,6 @@ Imports Microsoft.VisualBasic
 Partial Public Class ClsSum
 
     ''' <summary>
-    ''' Doubles each single quote so the value can go inside a SQL string literal. Nothing and
-    ''' DBNull become an empty string.
-    ''' </summary>
-    Private Shared Function SqlText(ByVal value As Object) As String
-        Return Convert.ToString(value).Replace("'", "''")
-    End Function
-
-    ''' <summary>
     ''' Rebuilds HENY08WK2 from HENY08WK with one row for each NENDO, TCD, HCD, DIV and CHKKEY,
     ''' holding the summed H0044 and H0048.
     ''' </summary>

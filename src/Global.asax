@@ -1,0 +1,1 @@
+<%@ Application Language="vb" Inherits="SELNETIX.Global_asax" %>

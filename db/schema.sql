@@ -6587,6 +6587,11 @@ CREATE TABLE IF NOT EXISTS GENGO2 (
     GENGO varchar(10),
     ADDNEN numeric
 );
+CREATE TABLE IF NOT EXISTS JISKT02 (
+    NENDO date,
+    TCD numeric,
+    HCD numeric
+);
 CREATE TABLE IF NOT EXISTS GNERR (
     ERRCD varchar(255) DEFAULT ''
 );

@@ -13,6 +13,12 @@ Partial Public Class H0703画
     Private gﾈﾝｹﾞﾂ As Date
     Private gdiv As Integer
     Private gikbn1 As Integer
+    Private gikbn2 As Integer           'ﾒﾆｭｰ表示制御
+    Private gikbn3 As Integer           'ﾒﾆｭｰ表示制御
+    Private gskbn1 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Private gskbn2 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Private gskbn3 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Private gchkkey As String      '排他制御用キー(年度＋月＋都道府県コード＋保険者コード)
 
     ''' <summary>
     ''' 画面表示用データを取得する

@@ -6,6 +6,15 @@ Partial Public Class H081F画
     Private gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ As Integer
     Private gﾈﾝﾄﾞ As Date
     Private gmenu As String
+    Private gﾈﾝｹﾞﾂ As Date
+    Private gdiv As Integer
+    Private gikbn1 As Integer           'ﾒﾆｭｰ表示制御
+    Private gikbn2 As Integer           'ﾒﾆｭｰ表示制御
+    Private gikbn3 As Integer           'ﾒﾆｭｰ表示制御
+    Private gskbn1 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Private gskbn2 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Private gskbn3 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Private gchkkey As String      '排他制御用キー(年度＋月＋都道府県コード＋保険者コード)
     Private pm As ClsCommon.Param_Struct
 
     Protected WithEvents NENDO As Global.System.Web.UI.WebControls.TextBox

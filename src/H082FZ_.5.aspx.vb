@@ -12,6 +12,15 @@ Partial Public Class H082FZ画
     Dim gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ As Integer    '保険者番号
     Dim gﾈﾝﾄﾞ As Date               '年度
     Dim gmenu As String             '戻り先のメニュー
+    Dim gﾈﾝｹﾞﾂ As Date
+    Dim gdiv As Integer
+    Dim gikbn1 As Integer           'ﾒﾆｭｰ表示制御
+    Dim gikbn2 As Integer           'ﾒﾆｭｰ表示制御
+    Dim gikbn3 As Integer           'ﾒﾆｭｰ表示制御
+    Dim gskbn1 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Dim gskbn2 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Dim gskbn3 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Dim gchkkey As String      '排他制御用キー(年度＋月＋都道府県コード＋保険者コード)
 
     ' Sql文作成( UPDATE : HENY092F22 )
     Private Function Sql_Update_Set_02() As String

@@ -7,6 +7,12 @@ Partial Public Class H084F画
     Private gﾈﾝｹﾞﾂ As Date
     Private gdiv As Integer
     Private gikbn1 As Integer
+    Private gikbn2 As Integer           'ﾒﾆｭｰ表示制御
+    Private gikbn3 As Integer           'ﾒﾆｭｰ表示制御
+    Private gskbn1 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Private gskbn2 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Private gskbn3 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Private gchkkey As String      '排他制御用キー(年度＋月＋都道府県コード＋保険者コード)
     '' スーパークラスのインスタンス
 
 #Region "データ取得処理"

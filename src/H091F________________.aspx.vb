@@ -15,6 +15,12 @@ Partial Public Class H091F画
     Dim gﾈﾝｹﾞﾂ As Date                              '処理年月
     Dim gdiv As Integer
     Dim gikbn1 As Integer                           '医療１画面住所移動区分
+    Dim gikbn2 As Integer           'ﾒﾆｭｰ表示制御
+    Dim gikbn3 As Integer           'ﾒﾆｭｰ表示制御
+    Dim gskbn1 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Dim gskbn2 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Dim gskbn3 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Dim gchkkey As String      '排他制御用キー(年度＋月＋都道府県コード＋保険者コード)
 
     ''' <summary>
     ''' データセット処理(1:オーバーロードなし)

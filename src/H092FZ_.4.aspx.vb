@@ -8,6 +8,12 @@ Partial Public Class H092FZ画
     Dim gﾈﾝｹﾞﾂ As Date
     Dim gdiv As Integer
     Dim gikbn1 As Integer
+    Dim gikbn2 As Integer           'ﾒﾆｭｰ表示制御
+    Dim gikbn3 As Integer           'ﾒﾆｭｰ表示制御
+    Dim gskbn1 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Dim gskbn2 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Dim gskbn3 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Dim gchkkey As String      '排他制御用キー(年度＋月＋都道府県コード＋保険者コード)
     '画面用変数　2017/01/18 追加↑
 
 

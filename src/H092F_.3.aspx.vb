@@ -12,6 +12,12 @@ Partial Public Class H092F画
     Dim gﾈﾝﾄﾞ As Date
     Dim gdiv As Integer
     Dim gikbn1 As Integer
+    Dim gikbn2 As Integer           'ﾒﾆｭｰ表示制御
+    Dim gikbn3 As Integer           'ﾒﾆｭｰ表示制御
+    Dim gskbn1 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Dim gskbn2 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Dim gskbn3 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Dim gchkkey As String      '排他制御用キー(年度＋月＋都道府県コード＋保険者コード)
     '共通部品
 
     'データセット

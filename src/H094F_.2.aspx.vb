@@ -8,6 +8,12 @@ Partial Public Class H094F画
     Dim gﾈﾝｹﾞﾂ As Date
     Dim gdiv As Integer
     Dim gikbn1 As Integer ' 0:入力 1:確認
+    Dim gikbn2 As Integer           'ﾒﾆｭｰ表示制御
+    Dim gikbn3 As Integer           'ﾒﾆｭｰ表示制御
+    Dim gskbn1 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Dim gskbn2 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Dim gskbn3 As String        'ﾒﾆｭｰ表示制御(支部名)
+    Dim gchkkey As String      '排他制御用キー(年度＋月＋都道府県コード＋保険者コード)
 
     ''' <summary>
     ''' Opens its own connection for the read. Any failure is shown with JMsgBox and the function

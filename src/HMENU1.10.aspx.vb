@@ -386,7 +386,7 @@ Partial Class HMENU1
             OdbcAdapter = ODBC.ExecuteSql2(sqlTxt, -1)
 
             If OdbcAdapter.HasRows = True Then
-
+                OdbcAdapter.Read()
                 If IsDBNull(OdbcAdapter("SELNETIX_YM")) = False Then
                     ' SELNETIX_YM is widened to a full date by appending "/01/01". For example, a
                     ' year value Y becomes Y/01/01, i.e. January 1 of that year.

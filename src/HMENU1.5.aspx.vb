@@ -405,9 +405,9 @@ Partial Public Class HMENU1
 
     End Sub
     ''' <summary>
-    ''' This handler has no Handles clause, so it runs only where the markup attaches it.
+    ''' Switching between one insurer and several insurers recomputes the buttons.
     ''' </summary>
-    Protected Sub 複保_CheckedChanged(sender As Object, e As EventArgs)
+    Protected Sub 複保_CheckedChanged(sender As Object, e As EventArgs) Handles 複保.CheckedChanged
 
         Prs_ボタンCtrl()
 

@@ -142,7 +142,7 @@ Partial Public Class HMENU1
 
     ''複数選択
     '    2013(H25).12.14(土)
-    Protected Sub 複数保険者設定_Click(sender As Object, e As EventArgs)
+    Protected Sub 複数保険者設定_Click(sender As Object, e As EventArgs) Handles 複数保険者設定.Click
 
         Call Prs_処理Ctrl()
         pm.gmenu = "HMENU1.aspx"
@@ -157,7 +157,7 @@ Partial Public Class HMENU1
     End Sub
 
 
-    Protected Sub 一括処理_Click(sender As Object, e As EventArgs)
+    Protected Sub 一括処理_Click(sender As Object, e As EventArgs) Handles 一括処理.Click
 
         Dim s As Integer = 0
         If 複保.Checked Then
@@ -305,7 +305,7 @@ Partial Public Class HMENU1
     End Function
 
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs)
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
 
         '処理でダウンロードを行う
         If 処理.Value = "ダウンロード" Then

@@ -348,6 +348,7 @@ Partial Public Class HMENU2
 
             drDBL = objDBL.ExecuteSql2(SQL, -1)
             If drDBL.HasRows = True Then
+                drDBL.Read()
                 If IsDBNull(drDBL("SELNETIX_YM")) = False Then
                     ' A stored value like YYYY becomes YYYY/01/01, the first day of that year.
                     ' NULL, or anything that does not parse as a date, is treated as unlocked.

@@ -6119,7 +6119,11 @@ CREATE TABLE IF NOT EXISTS 変更有無表 (
     PRIMARY KEY (NENDO, TCD, HCD)
 );
 CREATE TABLE IF NOT EXISTS log情報 (
+    ID varchar(255),
     NENDO date,
+    NENDO2 date,
+    名称 varchar(255),
+    備考 varchar(255),
     業務 varchar(255),
     動作内容 varchar(255),
     日付 timestamp

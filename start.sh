@@ -6,9 +6,10 @@
 #   ./start.sh stop   stop nginx and fastcgi-mono-server4 (PostgreSQL keeps running)
 set -e
 ROOT=$(cd "$(dirname "$0")" && pwd)
-RUN=/tmp/selnetix                      # runtime folders (Web.config appSettings), logs, pids
+DATA=/tmp/selnetix                     # runtime folders (Web.config appSettings)
+RUN=${RUN:-$DATA}                      # logs, pids, nginx files of this host
 PORT=${PORT:-8080}                     # nginx on 127.0.0.1:$PORT
-FCGI=127.0.0.1:9000                    # fastcgi-mono-server4
+FCGI=127.0.0.1:$((PORT + 1000))         # fastcgi-mono-server4
 DB=selnetix                            # database, role and password (as in odbc.ini)
 
 db() {
@@ -38,7 +39,7 @@ stop() {                               # only the processes this script started 
 
 host() {
   stop
-  mkdir -p $RUN/work $RUN/up $RUN/comp $RUN/pdf $RUN/log $RUN/nginx
+  mkdir -p $DATA/work $DATA/up $DATA/comp $DATA/pdf $DATA/log $RUN/log $RUN/nginx
   cat > $RUN/nginx.conf <<EOF
 user root;
 daemon on;
@@ -57,7 +58,7 @@ http {
   server {
     listen 127.0.0.1:$PORT;
     location = / { return 302 /KLKYO/KLMENU.aspx; }
-    location /pdf/ { alias $RUN/pdf/; }
+    location /pdf/ { alias $DATA/pdf/; }
     location / {
       include /etc/nginx/fastcgi_params;
       fastcgi_param PATH_INFO "";

@@ -167,7 +167,7 @@ Partial Public Class 報告選択HF
                     End If
                     Dim chk = CType(Page.FindControl("H_FPD" & kk & hk.ToString("00")), CheckBox)
                     db.ExecuteSql5("UPDATE 報告マスタ SET H_FPD = ? WHERE TCD = ? AND HCD = ?", -1,
-                                   New Object() {IIf(chk.Checked, 1, 0), tcdNo, Integer.Parse(HCD.Text)})
+                                   New Object() {IIf(chk.Checked, "1", "0"), tcdNo, Integer.Parse(HCD.Text)})
                 Next
             Next
             db.CommitTransaction()

@@ -1,0 +1,175 @@
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0102.aspx.vb" Inherits="SELNETIX.H0102画" %>
+<!DOCTYPE html>
+<html xmlns="http://www.w3.org/1999/xhtml">
+<head runat="server">
+  <meta charset="utf-8" />
+  <title>H0102画</title>
+</head>
+<body>
+<form id="form1" runat="server" defaultbutton="ButtonDefault">
+  <asp:Button ID="ButtonDefault" runat="server" OnClientClick="return false;" style="display:none" />
+  <asp:Label ID="Label1" runat="server" />
+  <asp:TextBox ID="NENDO" runat="server" />
+  <asp:Label ID="Label3" runat="server" />
+  <asp:Label ID="Label4" runat="server" />
+  <asp:Label ID="Label5" runat="server" />
+  <asp:Label ID="Text001" runat="server" />
+  <asp:Label ID="Label7" runat="server" />
+  <asp:Label ID="Label8" runat="server" />
+  <asp:Label ID="Label9" runat="server" />
+  <asp:Label ID="Label10" runat="server" />
+  <asp:Label ID="Label11" runat="server" />
+  <asp:Label ID="Label12" runat="server" />
+  <asp:Label ID="Label13" runat="server" />
+  <asp:Label ID="Label14" runat="server" />
+  <asp:Label ID="Label19" runat="server" />
+  <asp:Label ID="Label15" runat="server" />
+  <asp:Label ID="Label16" runat="server" />
+  <asp:Label ID="Label17" runat="server" />
+  <asp:Label ID="Label18" runat="server" />
+  <asp:Label ID="Label20" runat="server" />
+  <asp:Label ID="H0061MK" runat="server" />
+  <asp:Label ID="H0063MK" runat="server" />
+  <asp:Label ID="H0064MK" runat="server" />
+  <asp:Label ID="H0065MK" runat="server" />
+  <asp:Label ID="H0066MK" runat="server" />
+  <asp:Label ID="Label23" runat="server" />
+  <asp:Label ID="Label24" runat="server" />
+  <asp:Label ID="Label25" runat="server" />
+  <asp:Label ID="Label26" runat="server" />
+  <asp:Label ID="Label30" runat="server" />
+  <asp:TextBox ID="H0061" runat="server" />
+  <asp:TextBox ID="H0063" runat="server" />
+  <asp:TextBox ID="H0064" runat="server" />
+  <asp:TextBox ID="H0065" runat="server" />
+  <asp:TextBox ID="H0066" runat="server" />
+  <asp:Label ID="Label31" runat="server" />
+  <asp:Label ID="Label32" runat="server" />
+  <asp:Label ID="Label33" runat="server" />
+  <asp:Label ID="Label34" runat="server" />
+  <asp:Label ID="Label21" runat="server" />
+  <asp:Label ID="Label35" runat="server" />
+  <asp:Label ID="Label36" runat="server" />
+  <asp:Label ID="Label37" runat="server" />
+  <asp:Label ID="Label38" runat="server" />
+  <asp:Label ID="Label39" runat="server" />
+  <asp:Label ID="Label40" runat="server" />
+  <asp:Label ID="Label41" runat="server" />
+  <asp:Label ID="Label42" runat="server" />
+  <asp:Label ID="Label43" runat="server" />
+  <asp:Label ID="Label44" runat="server" />
+  <asp:Label ID="Label45" runat="server" />
+  <asp:Label ID="Label46" runat="server" />
+  <asp:Label ID="Label47" runat="server" />
+  <asp:Label ID="Label48" runat="server" />
+  <asp:Label ID="Label49" runat="server" />
+  <asp:Label ID="Label50" runat="server" />
+  <asp:Label ID="Label51" runat="server" />
+  <asp:TextBox ID="H0071" runat="server" />
+  <asp:TextBox ID="H0072" runat="server" />
+  <asp:TextBox ID="H0073" runat="server" />
+  <asp:TextBox ID="H0074" runat="server" />
+  <asp:TextBox ID="H0075" runat="server" />
+  <asp:Label ID="Label57" runat="server" />
+  <asp:Label ID="Label58" runat="server" />
+  <asp:Label ID="Label59" runat="server" />
+  <asp:Label ID="Label60" runat="server" />
+  <asp:Label ID="Label61" runat="server" />
+  <asp:Label ID="Label62" runat="server" />
+  <asp:Label ID="Label63" runat="server" />
+  <asp:Label ID="Label64" runat="server" />
+  <asp:Label ID="Label65" runat="server" />
+  <asp:Label ID="Label66" runat="server" />
+  <asp:Label ID="Label67" runat="server" />
+  <asp:Label ID="Label68" runat="server" />
+  <asp:Label ID="Label69" runat="server" />
+  <asp:Label ID="Label70" runat="server" />
+  <asp:Label ID="Label71" runat="server" />
+  <asp:Label ID="Label72" runat="server" />
+  <asp:TextBox ID="H0081" runat="server" />
+  <asp:TextBox ID="H0082" runat="server" />
+  <asp:TextBox ID="H0083" runat="server" />
+  <asp:TextBox ID="H0084" runat="server" />
+  <asp:TextBox ID="H0085" runat="server" />
+  <asp:Label ID="Label78" runat="server" />
+  <asp:Label ID="Label79" runat="server" />
+  <asp:Label ID="Label80" runat="server" />
+  <asp:Label ID="Label81" runat="server" />
+  <asp:Label ID="Label82" runat="server" />
+  <asp:Label ID="Label83" runat="server" />
+  <asp:Label ID="Label84" runat="server" />
+  <asp:Label ID="Label85" runat="server" />
+  <asp:Label ID="Label86" runat="server" />
+  <asp:Label ID="Label87" runat="server" />
+  <asp:Label ID="Label88" runat="server" />
+  <asp:Label ID="Label89" runat="server" />
+  <asp:Label ID="Label90" runat="server" />
+  <asp:Label ID="Label91" runat="server" />
+  <asp:Label ID="Label92" runat="server" />
+  <asp:Label ID="Label93" runat="server" />
+  <asp:Label ID="Label94" runat="server" />
+  <asp:TextBox ID="H0141" runat="server" />
+  <asp:TextBox ID="H0142" runat="server" />
+  <asp:TextBox ID="H0143" runat="server" />
+  <asp:TextBox ID="H0144" runat="server" />
+  <asp:TextBox ID="H0145" runat="server" />
+  <asp:Label ID="Label100" runat="server" />
+  <asp:Label ID="Label101" runat="server" />
+  <asp:Label ID="Label102" runat="server" />
+  <asp:Label ID="Label103" runat="server" />
+  <asp:Label ID="Label104" runat="server" />
+  <asp:Label ID="Label105" runat="server" />
+  <asp:Label ID="Label106" runat="server" />
+  <asp:Label ID="Label107" runat="server" />
+  <asp:Label ID="Label108" runat="server" />
+  <asp:Label ID="Label109" runat="server" />
+  <asp:Label ID="Label110" runat="server" />
+  <asp:Label ID="Label111" runat="server" />
+  <asp:Label ID="Label112" runat="server" />
+  <asp:Label ID="Label113" runat="server" />
+  <asp:Label ID="Label114" runat="server" />
+  <asp:Label ID="Label115" runat="server" />
+  <asp:TextBox ID="H0121" runat="server" />
+  <asp:TextBox ID="H0122" runat="server" />
+  <asp:TextBox ID="H0123" runat="server" />
+  <asp:TextBox ID="H0124" runat="server" />
+  <asp:TextBox ID="H0125" runat="server" />
+  <asp:Label ID="Label121" runat="server" />
+  <asp:Label ID="Label122" runat="server" />
+  <asp:Label ID="Label123" runat="server" />
+  <asp:Label ID="Label124" runat="server" />
+  <asp:Label ID="Label125" runat="server" />
+  <asp:Label ID="Label132" runat="server" />
+  <asp:Label ID="Label133" runat="server" />
+  <asp:Label ID="Label134" runat="server" />
+  <asp:Label ID="Label2" runat="server" />
+  <asp:Label ID="Label6" runat="server" />
+  <asp:Label ID="Label137" runat="server" />
+  <asp:Label ID="Label138" runat="server" />
+  <asp:Label ID="Label139" runat="server" />
+  <asp:Label ID="Label140" runat="server" />
+  <asp:Label ID="Label141" runat="server" />
+  <asp:Label ID="Label142" runat="server" />
+  <asp:TextBox ID="H0171" runat="server" />
+  <asp:TextBox ID="H0172" runat="server" />
+  <asp:TextBox ID="H0173" runat="server" />
+  <asp:TextBox ID="H0174" runat="server" />
+  <asp:TextBox ID="H0175" runat="server" />
+  <asp:Label ID="Label148" runat="server" />
+  <asp:Label ID="Label149" runat="server" />
+  <asp:Label ID="Label150" runat="server" />
+  <asp:Label ID="Label151" runat="server" />
+  <asp:Label ID="Label152" runat="server" />
+  <asp:Button ID="登録ボタン" runat="server" Text="登録" />
+  <asp:Button ID="ﾁｪｯｸボタン" runat="server" Text="ﾁｪｯｸ" />
+  <asp:Button ID="仕様ボタン" runat="server" Text="仕様" />
+  <asp:Button ID="戻るボタン" runat="server" Text="戻る" />
+  <asp:Label ID="TCD" runat="server" />
+  <asp:Label ID="TNM" runat="server" />
+  <asp:Label ID="HCD" runat="server" />
+  <asp:Label ID="HNM" runat="server" />
+  <asp:Label ID="Label135" runat="server" />
+  <asp:Label ID="Label136" runat="server" />
+</form>
+</body>
+</html>

@@ -1,0 +1,15 @@
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HB31_.aspx.vb" Inherits="SELNETIX.HB31印" %>
+<!DOCTYPE html>
+<html xmlns="http://www.w3.org/1999/xhtml">
+<head runat="server">
+  <meta charset="utf-8" />
+  <title>HB31印</title>
+</head>
+<body>
+<form id="form1" runat="server">
+  <asp:ScriptManager ID="ScriptManager1" runat="server" />
+  <rsweb:ReportViewer ID="ReportViewer1" runat="server" />
+  <asp:ObjectDataSource ID="ObjectDataSource1" runat="server" />
+</form>
+</body>
+</html>

@@ -272,7 +272,7 @@ CREATE TABLE IF NOT EXISTS 保険者マスタ (
     SEL numeric DEFAULT 0,
     ADD1 varchar(255) DEFAULT '',
     ADD2 varchar(255) DEFAULT '',
-    ZKM varchar(255) DEFAULT '',
+    ZKM numeric DEFAULT 0,
     TNM varchar(255) DEFAULT '',
     HNM varchar(255) DEFAULT '',
     OLDHCD numeric DEFAULT 0,
@@ -5980,6 +5980,7 @@ CREATE TABLE IF NOT EXISTS HENY08021A (
     H2183 numeric DEFAULT 0,
     H2187 numeric DEFAULT 0,
     SEL numeric DEFAULT 0,
+    UPDCHK varchar(20) DEFAULT '',
     CDATE timestamp,
     PRIMARY KEY (NENDO, TCD, HCD, DIV)
 );

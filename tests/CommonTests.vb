@@ -5,12 +5,11 @@ Public Class CommonTests
 
     <Fact>
     Public Sub Round_mode_1_is_half_away_from_zero_and_mode_0_half_to_even()
-        Dim cm As New ClsCommon
-        Assert.Equal(3D, cm.Round(2.5D, 0, 1))
-        Assert.Equal(-3D, cm.Round(-2.5D, 0, 1))
-        Assert.Equal(2D, cm.Round(2.5D, 0, 0))
-        Assert.Equal(0.1235D, cm.Round(0.12345D, 4, MidpointRounding.AwayFromZero))
-        Assert.Equal(0.1234D, cm.Round(0.12345D, 4, MidpointRounding.ToEven))
+        Assert.Equal(3D, ClsCommon.Round(2.5D, 0, 1))
+        Assert.Equal(-3D, ClsCommon.Round(-2.5D, 0, 1))
+        Assert.Equal(2D, ClsCommon.Round(2.5D, 0, 0))
+        Assert.Equal(0.1235D, ClsCommon.Round(0.12345D, 4, MidpointRounding.AwayFromZero))
+        Assert.Equal(0.1234D, ClsCommon.Round(0.12345D, 4, MidpointRounding.ToEven))
     End Sub
 
     <Fact>

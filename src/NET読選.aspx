@@ -14,6 +14,7 @@
 </head>
 <body id="bodyid" runat="server">
 <form id="form1" runat="server">
+  <%-- Mono 6.8 misses base members whose names hold full-width letters (読込Ｆ...): their Handles never fire, so OnCheckedChanged wires the handlers here. --%>
   <asp:Label ID="Label1" runat="server" />
   <asp:Label ID="Label2" runat="server" />
   <asp:Label ID="Label3" runat="server" />

@@ -1,0 +1,145 @@
+''' <summary>
+''' Input screens of the forms 01–07 family (H01画1 … H0703Z画, H01公画, H07B公画), opened from the
+''' menus as a user would: save (UPDCHK lock + ClsKousin in one transaction), check (ClsCheck → HJERR),
+''' back (status or cancel). Prefectures 1–4 only.
+''' </summary>
+Public Class ScreensATests
+    Private Const Year As Integer = 2020
+    Private Const Nendo As String = "2020/01/01"
+
+    ''' <summary>Prefecture and insurer masters, and no form rows or status left from an earlier run.</summary>
+    Private Shared Sub Prepare(ByVal tcd As Integer, ByVal hcd As Integer, ByVal ParamArray tables() As String)
+        TestDb.Exec("DELETE FROM 都道府県ﾏｽﾀ WHERE TCD = ?", tcd)
+        TestDb.Exec("INSERT INTO 都道府県ﾏｽﾀ (TCD, TNM) VALUES (?, ?)", tcd, "県" & tcd)
+        TestDb.Exec("DELETE FROM 保険者マスタ WHERE TCD = ? AND HCD = ?", tcd, hcd)
+        TestDb.Exec("INSERT INTO 保険者マスタ (TCD, HCD, DIV, HNM) VALUES (?, ?, ?, ?)", tcd, hcd, If(hcd < 300, 1, 2), "保険者" & hcd)
+        For Each t As String In tables.Concat({"変更有無表", "状況F"})
+            TestDb.Exec("DELETE FROM " & t & " WHERE TCD = ? AND HCD = ?", tcd, hcd)
+        Next
+    End Sub
+
+    ''' <summary>Portal → HMENU1 → 処理2 (入力/更新) → form button.</summary>
+    Private Shared Function OpenForm(ByVal user As String, ByVal tcd As Integer, ByVal hcd As Integer, ByVal button As String) As Browser
+        Dim b As New Browser
+        b.Enter(user, tcd, hcd, Year)
+        b.Post("", New Dictionary(Of String, String) From {{"__EVENTTARGET", "処理2"}, {"処理G", "処理2"}})
+        b.Post(button)
+        Return b
+    End Function
+
+    Private Shared Function Page(ByVal b As Browser) As String
+        Return Uri.UnescapeDataString(b.Url.AbsolutePath)
+    End Function
+
+    Private Shared Function Val(ByVal sql As String, ByVal tcd As Integer, ByVal hcd As Integer) As Decimal
+        Return CDec(TestDb.Scalar(sql & " WHERE NENDO = ? AND TCD = ? AND HCD = ?", CDate(Nendo), tcd, hcd))
+    End Function
+
+    <Fact>
+    Public Sub Form1_save_recalculates_HENY01_against_form_12()
+        Prepare(1, 301, "HENY01", "HENY13")
+        TestDb.Exec("INSERT INTO HENY13 (NENDO, TCD, HCD, DIV, H0062) VALUES (?, 1, 301, 0, 4)", CDate(Nendo))
+        Dim b As Browser = OpenForm("sa1", 1, 301, "様0100")
+        Assert.Equal("/H01画2.aspx", Page(b))
+
+        b.Post("登録ボタン", New Dictionary(Of String, String) From {{"H0092", "10"}})
+
+        Assert.Contains("入力したデータを登録しました。", b.Html)
+        Assert.Equal(10D, Val("SELECT H0082 FROM HENY01", 1, 301))     ' the 概算額 added up
+        Assert.Equal(6D, Val("SELECT H0095 FROM HENY01", 1, 301))      ' 還付額: 10 − HENY13.H0062
+    End Sub
+
+    <Fact>
+    Public Sub Form2_save_recalculates_the_year_totals_and_back_marks_the_screen_done()
+        Prepare(2, 301, "HENY02")
+        Dim b As Browser = OpenForm("sa2", 2, 301, "様02")
+        Assert.Equal("/H02画.aspx", Page(b))
+
+        b.Post("登録ボタン", New Dictionary(Of String, String) From {{"H0011", "120"}, {"H0021", "240"}})
+        Assert.Equal(360D, Val("SELECT H0131 FROM HENY02", 2, 301))    ' sum of the months
+        Assert.Equal(30D, Val("SELECT H0141 FROM HENY02", 2, 301))     ' monthly average
+        Assert.Contains("value=""360""", b.Html)
+
+        b.Post("戻るボタン")
+        Assert.Equal("/HMENU1.aspx", Page(b))
+        Assert.Equal(1D, CDec(TestDb.Scalar("SELECT 画面F FROM 状況F WHERE NENDO = ? AND TCD = 2 AND HCD = 301", CDate(Nendo))))
+        Assert.Equal(1L, CLng(TestDb.Scalar("SELECT count(*) FROM HENY02 WHERE NENDO = ? AND TCD = 2 AND HCD = 301", CDate(Nendo))))
+    End Sub
+
+    <Fact>
+    Public Sub Form7A_save_recalculates_the_case_totals()
+        Prepare(3, 1, "HENY08001", "HENY08002", "HENY08003")
+        Dim b As Browser = OpenForm("sa3", 3, 1, "様070A")
+        Assert.Equal("/H07画.aspx", Page(b))
+
+        b.Post("登録ボタン", New Dictionary(Of String, String) From {{"H104401", "3"}, {"H104402", "4"}})
+
+        Assert.Contains("入力したデータを登録しました。", b.Html)
+        Assert.Equal(7D, Val("SELECT H1204 FROM HENY08001", 3, 1))     ' H104401 + … + H104415
+    End Sub
+
+    <Fact>
+    Public Sub Prefecture_form7B_save_carries_the_total_into_form1_and_back_returns_to_HMENU3()
+        Prepare(4, 999, "HENY08002公", "HENY01公")
+        TestDb.Exec("INSERT INTO HENY08002公 (NENDO, TCD, HCD, DIV) VALUES (?, 4, 999, 0)", CDate(Nendo))
+        TestDb.Exec("INSERT INTO HENY01公 (NENDO, TCD, HCD, DIV) VALUES (?, 4, 999, 0)", CDate(Nendo))
+        Dim b As New Browser
+        b.Enter("sa4", 4, 0, Year)
+        b.Post("", New Dictionary(Of String, String) From {{"__EVENTTARGET", "処理3"}, {"処理G", "処理3"}})
+        b.Post("様070B")
+        Assert.Equal("/H07B公画.aspx", Page(b))
+
+        b.Post("登録ボタン", New Dictionary(Of String, String) From {{"H5241", "10"}, {"H5252", "20"}})
+
+        Assert.Equal(30D, Val("SELECT H5244 FROM HENY08002公", 4, 999))  ' H5241 + H5252
+        Assert.Equal(30D, Val("SELECT H0063 FROM HENY01公", 4, 999))     ' H01公集2 takes it over
+        b.Post("戻るボタン")
+        Assert.Equal("/HMENU3.aspx", Page(b))
+    End Sub
+
+    <Fact>
+    Public Sub Save_with_a_stale_stamp_changes_nothing()
+        Prepare(2, 302, "HENY08031", "HENY08032", "HENY08031A")
+        Dim first As Browser = OpenForm("sa5", 2, 302, "様0703")
+        Dim second As Browser = OpenForm("sa6", 2, 302, "様0703")
+        Assert.Equal("/H0703画.aspx", Page(second))
+
+        first.Post("登録ボタン", New Dictionary(Of String, String) From {{"H104401", "5"}})
+        Dim stamp As Object = TestDb.Scalar("SELECT UPDCHK FROM HENY08031 WHERE NENDO = ? AND TCD = 2 AND HCD = 302", CDate(Nendo))
+        second.Post("登録ボタン", New Dictionary(Of String, String) From {{"H104401", "9"}})
+
+        Assert.Contains("他のユーザが処理しました。メニューに戻ってください。", second.Html)
+        Assert.Equal(5D, Val("SELECT H104401 FROM HENY08031", 2, 302))
+        Assert.Equal(stamp, TestDb.Scalar("SELECT UPDCHK FROM HENY08031 WHERE NENDO = ? AND TCD = 2 AND HCD = 302", CDate(Nendo)))
+    End Sub
+
+    <Fact>
+    Public Sub Back_without_saving_drops_the_new_row_unless_the_form_was_reported()
+        Prepare(3, 302, "HENY051")
+        Dim b As Browser = OpenForm("sa7", 3, 302, "様04")
+        Assert.Equal("/H04画.aspx", Page(b))
+        b.Post("戻るボタン")
+        Assert.Equal("/HMENU1.aspx", Page(b))
+        Assert.Equal(0L, CLng(TestDb.Scalar("SELECT count(*) FROM HENY051 WHERE TCD = 3 AND HCD = 302")))
+
+        b = OpenForm("sa7", 3, 302, "様04")
+        TestDb.Exec("UPDATE 変更有無表 SET FLG02 = 1 WHERE TCD = 3 AND HCD = 302")
+        b.Post("戻るボタン")
+        Assert.Equal(1L, CLng(TestDb.Scalar("SELECT count(*) FROM HENY051 WHERE TCD = 3 AND HCD = 302")))
+    End Sub
+
+    <Fact>
+    Public Sub Check_marks_a_form1_figure_that_no_longer_matches_form10_and_opens_the_error_list()
+        Prepare(1, 2, "HENY01", "HENY11", "HENY12", "HENY08002")
+        TestDb.Exec("INSERT INTO HJERRMST (NENDO, ERRCD, LEVEL, 対象項目, ﾁｪｯｸ内容) SELECT ?, 'EH01001', 1, '被保険者数', '様式１と様式１０' " &
+                    "WHERE NOT EXISTS (SELECT 1 FROM HJERRMST WHERE NENDO = ? AND ERRCD = 'EH01001')", CDate(Nendo), CDate(Nendo))
+        Dim b As Browser = OpenForm("sa8", 1, 2, "様0100")
+        TestDb.Exec("INSERT INTO HENY11 (NENDO, TCD, HCD, DIV, H0535) VALUES (?, 1, 2, 0, 42)", CDate(Nendo))
+
+        b.Post("ﾁｪｯｸボタン")
+
+        Assert.Matches("<span id=""H0061MK"">ERR</span>", b.Html)
+        Assert.Contains("window.open('HPRINT.aspx?P=ERR1'", b.Html)
+        Assert.Equal("×", TestDb.Scalar("SELECT 正誤 FROM HJERR WHERE TCD = 1 AND HCD = 2 AND ERRCD = 'EH01001'"))
+    End Sub
+End Class

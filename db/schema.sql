@@ -2892,7 +2892,10 @@ CREATE TABLE IF NOT EXISTS HJERR (
 );
 CREATE TABLE IF NOT EXISTS HJERRMST (
     NENDO date,
-    ERRCD varchar(255)
+    ERRCD varchar(255),
+    LEVEL numeric DEFAULT 0,
+    対象項目 varchar(255) DEFAULT '',
+    ﾁｪｯｸ内容 varchar(255) DEFAULT ''
 );
 CREATE TABLE IF NOT EXISTS HENY1011 (
     NENDO date,

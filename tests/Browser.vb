@@ -44,7 +44,7 @@ Public Class Browser
             Dim type As String = Attr(m.Value, "type").ToLower
             If name = "" OrElse type = "submit" OrElse type = "button" OrElse type = "image" Then Continue For
             If (type = "checkbox" OrElse type = "radio") AndAlso Not m.Value.Contains("checked") Then Continue For
-            form(name) = WebUtility.HtmlDecode(Attr(m.Value, "value"))
+            form(name) = If(type = "checkbox" AndAlso Attr(m.Value, "value") = "", "on", WebUtility.HtmlDecode(Attr(m.Value, "value")))
         Next
         For Each m As Match In Regex.Matches(Html, "<select\b[^>]*name=""([^""]+)""[^>]*>(.*?)</select>", RegexOptions.Singleline Or RegexOptions.IgnoreCase)
             Dim sel As Match = Regex.Match(m.Groups(2).Value, "<option[^>]*selected[^>]*value=""([^""]*)""|<option[^>]*value=""([^""]*)""[^>]*selected")

@@ -3726,9 +3726,9 @@ CREATE TABLE IF NOT EXISTS HENY101F21 (
     H0011 numeric DEFAULT 0,
     PKSEQ serial,
     H0001 varchar(255) DEFAULT '',
-    H0002 numeric DEFAULT 0,
+    H0002 varchar(255) DEFAULT '',
     H0003 varchar(255) DEFAULT '',
-    H0004 numeric DEFAULT 0,
+    H0004 varchar(255) DEFAULT '',
     H0012 numeric DEFAULT 0,
     H0013 numeric DEFAULT 0,
     H0014 numeric DEFAULT 0,
@@ -6616,6 +6616,14 @@ CREATE TABLE IF NOT EXISTS 組合調整率 (
     HCD numeric,
     支給調整率 numeric DEFAULT 0,
     HJKBN numeric DEFAULT 0,
+    定率2 numeric DEFAULT 0,
+    定率4 numeric DEFAULT 0,
+    定率6 numeric DEFAULT 0,
+    定率7 numeric DEFAULT 0,
+    定率8 numeric DEFAULT 0,
+    定率11 numeric DEFAULT 0,
+    定率12 numeric DEFAULT 0,
+    定率13 numeric DEFAULT 0,
     PRIMARY KEY (NENDO, TCD, HCD)
 );
 CREATE TABLE IF NOT EXISTS 別表07 (

@@ -317,7 +317,7 @@ Partial Public Class H0801画
                 For Each x As Object In I.Controls
                     ' The type is compared by exact name, so controls derived from TextBox are not
                     ' matched.
-                    If x.GetType().ToString = "System.Web.UI.WebControls.TextBox" AndAlso x.Visible = True And x.ReadOnly = False Then
+                    If x.GetType().ToString = "System.Web.UI.WebControls.TextBox" AndAlso (x.Visible = True And x.ReadOnly = False) Then
                         x.Focus()
                         Exit For
 

@@ -290,7 +290,7 @@ Partial Public Class H0804画
         '先頭テキストボックスにフォーカス設定
         For Each ctrl In Me.Page.Controls
             For Each c In ctrl.Controls
-                If c.GetType.ToString = "System.Web.UI.WebControls.TextBox" AndAlso c.Visible = True And c.ReadOnly = False Then
+                If c.GetType.ToString = "System.Web.UI.WebControls.TextBox" AndAlso (c.Visible = True And c.ReadOnly = False) Then
                     c.Focus()
                     Exit For
                 End If

@@ -1500,7 +1500,7 @@ Partial Public Class H082FZ画
                     ' TextBox is never chosen. Visible reads as False when any parent container is
                     ' hidden, so text boxes inside a hidden container are skipped as well.
                     If ctlchild.GetType().ToString() = "System.Web.UI.WebControls.TextBox" _
-                       AndAlso ctlchild.Visible = True And ctlchild.ReadOnly = False Then
+                       AndAlso (ctlchild.Visible = True And ctlchild.ReadOnly = False) Then
                         ' Focus records this control on the page, and the rendered page then
                         ' carries a script that moves the browser's focus to this field after
                         ' loading.

@@ -1476,7 +1476,7 @@ Partial Public Class H082F画
             For Each ctl々 As Object In Page.Controls
                 For Each ctl々々 As Object In ctl々.Controls
                     If ctl々々.GetType().ToString() = "System.Web.UI.WebControls.TextBox" _
-                    AndAlso ctl々々.Visible = True And ctl々々.ReadOnly = False Then
+                    AndAlso (ctl々々.Visible = True And ctl々々.ReadOnly = False) Then
                         ctl々々.Focus()
                         Exit For
                     End If

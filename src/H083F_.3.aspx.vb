@@ -1037,7 +1037,7 @@ Partial Public Class H083F画
                     ' The type name must match exactly, so a class derived from TextBox is
                     ' skipped. Visible also reads false when a parent is hidden, so a box inside a
                     ' hidden container is skipped as well.
-                    If ctrl.GetType().ToString = "System.Web.UI.WebControls.TextBox" AndAlso ctrl.Visible = True And ctrl.ReadOnly = False Then
+                    If ctrl.GetType().ToString = "System.Web.UI.WebControls.TextBox" AndAlso (ctrl.Visible = True And ctrl.ReadOnly = False) Then
                         ' Focus only records the target control. The last call made during the
                         ' request decides which box gets the focus script.
                         ctrl.Focus()

@@ -462,7 +462,7 @@ Partial Public Class H0903画
                     ' And binds tighter than AndAlso, so the late-bound ReadOnly is read only
                     ' after the type test has passed. Controls without a ReadOnly member are never
                     ' asked for it.
-                    If child.GetType().ToString() = "System.Web.UI.WebControls.TextBox" AndAlso child.Visible = True And child.ReadOnly = False Then
+                    If child.GetType().ToString() = "System.Web.UI.WebControls.TextBox" AndAlso (child.Visible = True And child.ReadOnly = False) Then
                         child.Focus()
                         Exit For
                     End If

@@ -235,7 +235,7 @@ Partial Public Class H10画
                 For Each txtBox In ctl.Controls
                     ' The type is compared by its full name, so a TextBox subclass is never
                     ' chosen. Only controls one level inside each top-level control are searched.
-                    If txtBox.GetType.ToString() = "System.Web.UI.WebControls.TextBox" AndAlso txtBox.Visible = True And txtBox.ReadOnly = False Then
+                    If txtBox.GetType.ToString() = "System.Web.UI.WebControls.TextBox" AndAlso (txtBox.Visible = True And txtBox.ReadOnly = False) Then
                         txtBox.Focus()
                         Exit For
                     End If

@@ -33,9 +33,9 @@ Public Class OdbcDbIf
         mCon = con
     End Sub
 
-    ''' <summary>DB接続（Connect と同じ）</summary>
+    ''' <summary>DB接続（Connect と同じ。DSN が空なら kokuho: メニューは ClsPrtput の gdsn を設定せずに Open する）</summary>
     Public Sub Connect2(ByVal pDsn As String, Optional ByVal pUser As String = Nothing, Optional ByVal pPwd As String = Nothing, Optional ByVal pTimeout As Integer = -1)
-        Connect(pDsn)
+        Connect(If(String.IsNullOrEmpty(pDsn), "kokuho", pDsn))
     End Sub
 
     ''' <summary>共通DB接続（DSN klkyo: KLSYSLOCK, KLUSER）</summary>

@@ -9741,3 +9741,6 @@ SELECT v.* FROM (VALUES
     ('平成', '19890108', '20190430'),
     ('令和', '20190501', '99991231')) AS v(GENGO, SDATE, EDATE)
 WHERE NOT EXISTS (SELECT 1 FROM GENGO);
+-- the install's one row: SYSTEM 1 = insurer (市町村・組合), 2 = prefecture (HMENU3 sets 2 when entered)
+INSERT INTO 運用環境 (SYSTEM)
+SELECT '1' WHERE NOT EXISTS (SELECT 1 FROM 運用環境);

@@ -36,8 +36,10 @@ Public Class Browser
         Return Send(New HttpRequestMessage(HttpMethod.Get, path))
     End Function
 
-    ''' <summary>Posts the current page's form back as the browser would, with the named button (or field changes).</summary>
-    Public Function Post(ByVal button As String, Optional ByVal changes As Dictionary(Of String, String) = Nothing) As String
+    ''' <summary>Posts the current page's form back as the browser would, with the named button (or field changes),
+    ''' and a file in the file field fileField (multipart/form-data) when one is given.</summary>
+    Public Function Post(ByVal button As String, Optional ByVal changes As Dictionary(Of String, String) = Nothing,
+                         Optional ByVal fileField As String = Nothing, Optional ByVal fileName As String = "", Optional ByVal file As Byte() = Nothing) As String
         Dim form As New Dictionary(Of String, String)
         For Each m As Match In Regex.Matches(Html, "<input\b[^>]*>", RegexOptions.IgnoreCase)
             Dim name As String = Attr(m.Value, "name")
@@ -57,7 +59,23 @@ Public Class Browser
             Next
         End If
         Dim action As String = WebUtility.HtmlDecode(Attr(Regex.Match(Html, "<form\b[^>]*>").Value, "action"))
-        Return Send(New HttpRequestMessage(HttpMethod.Post, New Uri(Url, action)) With {.Content = New FormUrlEncodedContent(form)})
+        If fileField Is Nothing Then
+            Return Send(New HttpRequestMessage(HttpMethod.Post, New Uri(Url, action)) With {.Content = New FormUrlEncodedContent(form)})
+        End If
+        ' Multipart body by hand: a browser writes the field and file names as raw UTF-8.
+        Dim boundary As String = "----selnetix" & Guid.NewGuid.ToString("N")
+        Dim body As New IO.MemoryStream
+        Dim put As Action(Of String) = Sub(t) body.Write(Text.Encoding.UTF8.GetBytes(t), 0, Text.Encoding.UTF8.GetByteCount(t))
+        For Each kv In form
+            put("--" & boundary & vbCrLf & "Content-Disposition: form-data; name=""" & kv.Key & """" & vbCrLf & vbCrLf & kv.Value & vbCrLf)
+        Next
+        put("--" & boundary & vbCrLf & "Content-Disposition: form-data; name=""" & fileField & """; filename=""" & fileName & """" & vbCrLf &
+            "Content-Type: application/octet-stream" & vbCrLf & vbCrLf)
+        body.Write(file, 0, file.Length)
+        put(vbCrLf & "--" & boundary & "--" & vbCrLf)
+        Dim content As New ByteArrayContent(body.ToArray)
+        content.Headers.TryAddWithoutValidation("Content-Type", "multipart/form-data; boundary=" & boundary)
+        Return Send(New HttpRequestMessage(HttpMethod.Post, New Uri(Url, action)) With {.Content = content})
     End Function
 
     Private Shared Function Attr(ByVal tag As String, ByVal name As String) As String
@@ -76,7 +94,11 @@ Public Class Browser
                 Next
             End If
             If CInt(response.StatusCode) \ 100 = 3 Then
-                Return Send(New HttpRequestMessage(HttpMethod.Get, New Uri(response.RequestMessage.RequestUri, response.Headers.Location)))
+                ' Mono sends a Location with Japanese page names as raw UTF-8 and its HttpClient reads it as
+                ' Latin-1; a browser reads it as UTF-8.
+                Dim location As String = response.Headers.Location.OriginalString
+                If location.All(Function(ch) AscW(ch) < 256) Then location = Text.Encoding.UTF8.GetString(Text.Encoding.GetEncoding(28591).GetBytes(location))
+                Return Send(New HttpRequestMessage(HttpMethod.Get, New Uri(response.RequestMessage.RequestUri, location)))
             End If
             Url = response.RequestMessage.RequestUri
             ContentType = If(response.Content.Headers.ContentType Is Nothing, "", response.Content.Headers.ContentType.MediaType)

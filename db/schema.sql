@@ -2892,7 +2892,10 @@ CREATE TABLE IF NOT EXISTS HJERR (
 );
 CREATE TABLE IF NOT EXISTS HJERRMST (
     NENDO date,
-    ERRCD varchar(255)
+    ERRCD varchar(255),
+    LEVEL numeric DEFAULT 0,
+    対象項目 varchar(255) DEFAULT '',
+    ﾁｪｯｸ内容 varchar(255) DEFAULT ''
 );
 CREATE TABLE IF NOT EXISTS HENY1011 (
     NENDO date,
@@ -6183,6 +6186,18 @@ CREATE TABLE IF NOT EXISTS 地単コード (
     CD208 varchar(255) DEFAULT '',
     CD109 varchar(255) DEFAULT '',
     CD209 varchar(255) DEFAULT '',
+    CD110 varchar(255) DEFAULT '',
+    CD210 varchar(255) DEFAULT '',
+    CD111 varchar(255) DEFAULT '',
+    CD211 varchar(255) DEFAULT '',
+    CD112 varchar(255) DEFAULT '',
+    CD212 varchar(255) DEFAULT '',
+    CD113 varchar(255) DEFAULT '',
+    CD213 varchar(255) DEFAULT '',
+    CD114 varchar(255) DEFAULT '',
+    CD214 varchar(255) DEFAULT '',
+    CD115 varchar(255) DEFAULT '',
+    CD215 varchar(255) DEFAULT '',
     PRIMARY KEY (NENDO, TCD, HCD, DIV)
 );
 CREATE TABLE IF NOT EXISTS 附表事業名 (

@@ -94,11 +94,7 @@ Public Class Browser
                 Next
             End If
             If CInt(response.StatusCode) \ 100 = 3 Then
-                ' Mono sends a Location with Japanese page names as raw UTF-8 and its HttpClient reads it as
-                ' Latin-1; a browser reads it as UTF-8.
-                Dim location As String = response.Headers.Location.OriginalString
-                If location.All(Function(ch) AscW(ch) < 256) Then location = Text.Encoding.UTF8.GetString(Text.Encoding.GetEncoding(28591).GetBytes(location))
-                Return Send(New HttpRequestMessage(HttpMethod.Get, New Uri(response.RequestMessage.RequestUri, location)))
+                Return Send(New HttpRequestMessage(HttpMethod.Get, New Uri(response.RequestMessage.RequestUri, response.Headers.Location)))
             End If
             Url = response.RequestMessage.RequestUri
             ContentType = If(response.Content.Headers.ContentType Is Nothing, "", response.Content.Headers.ContentType.MediaType)

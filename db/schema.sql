@@ -5980,6 +5980,7 @@ CREATE TABLE IF NOT EXISTS HENY08021A (
     H2183 numeric DEFAULT 0,
     H2187 numeric DEFAULT 0,
     SEL numeric DEFAULT 0,
+    UPDCHK varchar(20) DEFAULT '',
     CDATE timestamp,
     PRIMARY KEY (NENDO, TCD, HCD, DIV)
 );
@@ -6191,7 +6192,7 @@ CREATE TABLE IF NOT EXISTS 附表事業名 (
     区分 numeric DEFAULT 0,
     CD varchar(255) DEFAULT '',
     中名称 varchar(255) DEFAULT '',
-    小CD numeric DEFAULT 0,
+    小CD varchar(255) DEFAULT '',
     市組区分 numeric DEFAULT 0
 );
 CREATE TABLE IF NOT EXISTS 基礎率 (

@@ -23,8 +23,8 @@ Public Class Browser
     End Sub
 
     ''' <summary>The portal form: user, prefecture, insurer (0 = prefecture user), fiscal year.</summary>
-    Public Function Enter(ByVal user As String, ByVal tcd As Integer, ByVal hcd As Integer, ByVal year As Integer) As String
-        Dim values() As String = {user, tcd.ToString, hcd.ToString, year & "/04", year.ToString, "0", "0", "", "1", "", "", "", "0"}
+    Public Function Enter(ByVal user As String, ByVal tcd As Integer, ByVal hcd As Integer, ByVal year As Integer, Optional ByVal opt3 As String = "0") As String
+        Dim values() As String = {user, tcd.ToString, hcd.ToString, year & "/04", year.ToString, "0", "0", "", "1", "", "", "", opt3}
         Dim form As New Dictionary(Of String, String)
         For i As Integer = 0 To 12
             form("k" & i) = values(i)
@@ -45,6 +45,7 @@ Public Class Browser
             If name = "" OrElse type = "submit" OrElse type = "button" OrElse type = "image" Then Continue For
             If (type = "checkbox" OrElse type = "radio") AndAlso Not m.Value.Contains("checked") Then Continue For
             form(name) = WebUtility.HtmlDecode(Attr(m.Value, "value"))
+            If type = "checkbox" AndAlso Not m.Value.Contains("value=") Then form(name) = "on"     ' as a browser sends it
         Next
         For Each m As Match In Regex.Matches(Html, "<select\b[^>]*name=""([^""]+)""[^>]*>(.*?)</select>", RegexOptions.Singleline Or RegexOptions.IgnoreCase)
             Dim sel As Match = Regex.Match(m.Groups(2).Value, "<option[^>]*selected[^>]*value=""([^""]*)""|<option[^>]*value=""([^""]*)""[^>]*selected")
@@ -76,7 +77,10 @@ Public Class Browser
                 Next
             End If
             If CInt(response.StatusCode) \ 100 = 3 Then
-                Return Send(New HttpRequestMessage(HttpMethod.Get, New Uri(response.RequestMessage.RequestUri, response.Headers.Location)))
+                ' Mono's Response.Redirect sends the page name as raw UTF-8, which a browser reads as UTF-8.
+                Dim location As String = Uri.UnescapeDataString(response.Headers.Location.OriginalString)
+                If location.All(Function(c) AscW(c) < 256) Then location = Text.Encoding.UTF8.GetString(Text.Encoding.GetEncoding("iso-8859-1").GetBytes(location))
+                Return Send(New HttpRequestMessage(HttpMethod.Get, New Uri(response.RequestMessage.RequestUri, location)))
             End If
             Url = response.RequestMessage.RequestUri
             ContentType = If(response.Content.Headers.ContentType Is Nothing, "", response.Content.Headers.ContentType.MediaType)

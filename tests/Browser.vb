@@ -44,8 +44,7 @@ Public Class Browser
             Dim type As String = Attr(m.Value, "type").ToLower
             If name = "" OrElse type = "submit" OrElse type = "button" OrElse type = "image" Then Continue For
             If (type = "checkbox" OrElse type = "radio") AndAlso Not m.Value.Contains("checked") Then Continue For
-            form(name) = WebUtility.HtmlDecode(Attr(m.Value, "value"))
-            If type = "checkbox" AndAlso Not m.Value.Contains("value=") Then form(name) = "on"     ' as a browser sends it
+            form(name) = If(type = "checkbox" AndAlso Attr(m.Value, "value") = "", "on", WebUtility.HtmlDecode(Attr(m.Value, "value")))
         Next
         For Each m As Match In Regex.Matches(Html, "<select\b[^>]*name=""([^""]+)""[^>]*>(.*?)</select>", RegexOptions.Singleline Or RegexOptions.IgnoreCase)
             Dim sel As Match = Regex.Match(m.Groups(2).Value, "<option[^>]*selected[^>]*value=""([^""]*)""|<option[^>]*value=""([^""]*)""[^>]*selected")
@@ -77,10 +76,7 @@ Public Class Browser
                 Next
             End If
             If CInt(response.StatusCode) \ 100 = 3 Then
-                ' Mono's Response.Redirect sends the page name as raw UTF-8, which a browser reads as UTF-8.
-                Dim location As String = Uri.UnescapeDataString(response.Headers.Location.OriginalString)
-                If location.All(Function(c) AscW(c) < 256) Then location = Text.Encoding.UTF8.GetString(Text.Encoding.GetEncoding("iso-8859-1").GetBytes(location))
-                Return Send(New HttpRequestMessage(HttpMethod.Get, New Uri(response.RequestMessage.RequestUri, location)))
+                Return Send(New HttpRequestMessage(HttpMethod.Get, New Uri(response.RequestMessage.RequestUri, response.Headers.Location)))
             End If
             Url = response.RequestMessage.RequestUri
             ContentType = If(response.Content.Headers.ContentType Is Nothing, "", response.Content.Headers.ContentType.MediaType)

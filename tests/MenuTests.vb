@@ -56,6 +56,29 @@ Public Class MenuTests
     End Sub
 
     <Fact>
+    Public Sub Check_confirmed_from_HMENU2_completes_the_insurer()
+        Insurer(41, 341, "試験県41", "試験組合41")
+        Dim b As New Browser
+        b.Enter("pref41", 41, 0, 2020)
+        b.Post("保険者処理")
+        b.Post("", New Dictionary(Of String, String) From {{"HCD", "341"}, {"__EVENTTARGET", "HCD"}})
+        TestDb.Exec("UPDATE 状況F SET ﾁｪｯｸF = 1, ﾌﾛｯﾋﾟｨF = 0, 完了F = 0 WHERE TCD = 41 AND HCD = 341 AND DIV = 'H'")   ' input done
+        Mode(b, 3)
+        b.Post("一括処理")
+        For i As Integer = 1 To 120                             ' HCHECK's timer until the result page
+            If Not b.Html.Contains("id=""Timer1""") Then Exit For
+            Threading.Thread.Sleep(500)
+            b.Post("", New Dictionary(Of String, String) From {{"__EVENTTARGET", "Timer1"}})
+        Next
+        Assert.EndsWith("/HJERR様.aspx", Uri.UnescapeDataString(b.Url.AbsolutePath))
+        b.Post("次へ")
+        Assert.EndsWith("/HSCK1.aspx", b.Url.AbsolutePath)
+        b.Post("終了", New Dictionary(Of String, String) From {{"チェック完了", "on"}})
+        Assert.EndsWith("/HMENU2.aspx", b.Url.AbsolutePath)
+        Assert.Equal("1,1", TestDb.Scalar("SELECT ﾌﾛｯﾋﾟｨF || ',' || 完了F FROM 状況F WHERE TCD = 41 AND HCD = 341 AND DIV = 'H'"))
+    End Sub
+
+    <Fact>
     Public Sub Exit_returns_to_the_portal_with_the_cookie_kept()
         Insurer(44, 344, "福岡県", "試験組合44")
         Dim b As New Browser

@@ -21,14 +21,14 @@ Public Class MenuTests
         TestDb.Exec("DELETE FROM HENY111 WHERE TCD = 44")
         Dim b As New Browser
         b.Enter("ins44", 44, 344, 2020)
-        Assert.EndsWith("/HMENU1.aspx", Uri.UnescapeDataString(b.Url.AbsolutePath))
+        Assert.EndsWith("/HMENU1.aspx", Page(b))
         Assert.Equal("令和 2年度", Value(b, "NENDO"))
         Assert.Equal("福岡県", Value(b, "TNM"))
         Assert.Equal("344", Value(b, "HCD"))
 
         Mode(b, 2)
         b.Post("様1001")
-        Assert.EndsWith("/H1001画.aspx", Uri.UnescapeDataString(b.Url.AbsolutePath))
+        Assert.EndsWith("/H1001画.aspx", Page(b))
         ' The menu made the screen's row for the insurer of the session before opening it.
         Assert.Equal(1, CInt(TestDb.Scalar("SELECT COUNT(*) FROM HENY111 WHERE NENDO = '2020/01/01' AND TCD = 44 AND HCD = 344")))
     End Sub
@@ -40,19 +40,19 @@ Public Class MenuTests
         Dim b As New Browser
         b.Enter("pref41", 41, 0, 2020)
         b.Post("保険者処理")
-        Assert.EndsWith("/HMENU2.aspx", Uri.UnescapeDataString(b.Url.AbsolutePath))
+        Assert.EndsWith("/HMENU2.aspx", Page(b))
         b.Post("", New Dictionary(Of String, String) From {{"HCD", "341"}, {"__EVENTTARGET", "HCD"}})
         Mode(b, 2)
         b.Post("様1001")
-        Assert.EndsWith("/H1001画.aspx", Uri.UnescapeDataString(b.Url.AbsolutePath))
+        Assert.EndsWith("/H1001画.aspx", Page(b))
         Assert.Equal(1, CInt(TestDb.Scalar("SELECT COUNT(*) FROM HENY111 WHERE NENDO = '2020/01/01' AND TCD = 41 AND HCD = 341")))
         b.Post("戻るボタン")
-        Assert.EndsWith("/HMENU2.aspx", Uri.UnescapeDataString(b.Url.AbsolutePath))
+        Assert.EndsWith("/HMENU2.aspx", Page(b))
         Assert.Equal("341", Value(b, "HCD"))
         Assert.Contains("id=""処理2"" type=""radio"" name=""処理G"" value=""処理2"" checked=""checked""", b.Html)
 
         b.Post("終了")
-        Assert.EndsWith("/HMENU3.aspx", Uri.UnescapeDataString(b.Url.AbsolutePath))
+        Assert.EndsWith("/HMENU3.aspx", Page(b))
     End Sub
 
     <Fact>
@@ -70,11 +70,11 @@ Public Class MenuTests
             Threading.Thread.Sleep(500)
             b.Post("", New Dictionary(Of String, String) From {{"__EVENTTARGET", "Timer1"}})
         Next
-        Assert.EndsWith("/HJERR様.aspx", Uri.UnescapeDataString(b.Url.AbsolutePath))
+        Assert.EndsWith("/HJERR様.aspx", Page(b))
         b.Post("次へ")
-        Assert.EndsWith("/HSCK1.aspx", b.Url.AbsolutePath)
+        Assert.EndsWith("/HSCK1.aspx", Page(b))
         b.Post("終了", New Dictionary(Of String, String) From {{"チェック完了", "on"}})
-        Assert.EndsWith("/HMENU2.aspx", b.Url.AbsolutePath)
+        Assert.EndsWith("/HMENU2.aspx", Page(b))
         Assert.Equal("1,1", TestDb.Scalar("SELECT ﾌﾛｯﾋﾟｨF || ',' || 完了F FROM 状況F WHERE TCD = 41 AND HCD = 341 AND DIV = 'H'"))
     End Sub
 
@@ -84,7 +84,7 @@ Public Class MenuTests
         Dim b As New Browser
         b.Enter("ins44", 44, 344, 2020)
         b.Post("終了")
-        Assert.EndsWith("/KLKYO/KLMENU.aspx", Uri.UnescapeDataString(b.Url.AbsolutePath))
+        Assert.EndsWith("/KLKYO/KLMENU.aspx", Page(b))
         ' The portal fills its form back from klparam.
         Assert.Contains("name=""k0"" value=""ins44""", b.Html)
         Assert.Contains("name=""k2"" value=""344""", b.Html)
@@ -168,7 +168,7 @@ Public Class MenuTests
         Dim b As New Browser
         b.Enter("ins43", 43, 43, 2020)
         b.Post("事業名設定")
-        Assert.EndsWith("/附表設定H.aspx", Uri.UnescapeDataString(b.Url.AbsolutePath))
+        Assert.EndsWith("/附表設定H.aspx", Page(b))
         b.Post("", New Dictionary(Of String, String) From {{"様式名", "0801F"}, {"__EVENTTARGET", "様式名"}})
         Assert.Equal("一般分", Value(b, "被保区分"))
         b.Post("実行", New Dictionary(Of String, String) From {{"事業名1_01", "4399"}, {"調整率1_01", "01"}})
@@ -176,7 +176,7 @@ Public Class MenuTests
         ' The page comes back with the form and the saved row chosen.
         Assert.Matches("<option selected=""selected"" value=""01"">", b.Html)
         b.Post("終了")
-        Assert.EndsWith("/HMENU1.aspx", Uri.UnescapeDataString(b.Url.AbsolutePath))
+        Assert.EndsWith("/HMENU1.aspx", Page(b))
     End Sub
 
     Private Shared Sub Insurer(ByVal tcd As Integer, ByVal hcd As Integer, ByVal tnm As String, ByVal hnm As String)
@@ -185,6 +185,10 @@ Public Class MenuTests
         TestDb.Exec("DELETE FROM 保険者マスタ WHERE TCD = ? AND HCD = ?", tcd, hcd)
         TestDb.Exec("INSERT INTO 保険者マスタ (TCD, HCD, SEL, TNM, HNM) VALUES (?, ?, 0, ?, ?)", tcd, hcd, tnm, hnm)
     End Sub
+
+    Private Shared Function Page(ByVal b As Browser) As String
+        Return Uri.UnescapeDataString(b.Url.AbsolutePath)
+    End Function
 
     ''' <summary>Clicks a 処理 radio button (AutoPostBack).</summary>
     Private Shared Sub Mode(ByVal b As Browser, ByVal n As Integer)

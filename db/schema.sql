@@ -6207,7 +6207,7 @@ CREATE TABLE IF NOT EXISTS 附表事業名 (
     区分 numeric DEFAULT 0,
     CD varchar(255) DEFAULT '',
     中名称 varchar(255) DEFAULT '',
-    小CD numeric DEFAULT 0,
+    小CD varchar(255) DEFAULT '',
     市組区分 numeric DEFAULT 0
 );
 CREATE TABLE IF NOT EXISTS 基礎率 (

@@ -23,8 +23,8 @@ Public Class Browser
     End Sub
 
     ''' <summary>The portal form: user, prefecture, insurer (0 = prefecture user), fiscal year.</summary>
-    Public Function Enter(ByVal user As String, ByVal tcd As Integer, ByVal hcd As Integer, ByVal year As Integer) As String
-        Dim values() As String = {user, tcd.ToString, hcd.ToString, year & "/04", year.ToString, "0", "0", "", "1", "", "", "", "0"}
+    Public Function Enter(ByVal user As String, ByVal tcd As Integer, ByVal hcd As Integer, ByVal year As Integer, Optional ByVal opt3 As String = "0") As String
+        Dim values() As String = {user, tcd.ToString, hcd.ToString, year & "/04", year.ToString, "0", "0", "", "1", "", "", "", opt3}
         Dim form As New Dictionary(Of String, String)
         For i As Integer = 0 To 12
             form("k" & i) = values(i)

@@ -31,7 +31,7 @@
     <ContentTemplate>
       <asp:Label ID="ﾁｪｯｸ日時" runat="server" />
       <asp:Label ID="印刷日時" runat="server" />
-      <asp:RadioButton ID="処理1" runat="server" GroupName="処理G" Text="処理1" AutoPostBack="true" />
+      <asp:RadioButton ID="処理1" runat="server" GroupName="処理G" Text="処理1" AutoPostBack="true" Checked="true" />
       <asp:RadioButton ID="処理2" runat="server" GroupName="処理G" Text="処理2" AutoPostBack="true" />
       <asp:RadioButton ID="処理3" runat="server" GroupName="処理G" Text="処理3" AutoPostBack="true" />
       <asp:RadioButton ID="処理4" runat="server" GroupName="処理G" Text="処理4" AutoPostBack="true" />

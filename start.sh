@@ -47,6 +47,7 @@ pid $RUN/nginx.pid;
 error_log $RUN/log/nginx-error.log;
 events {}
 http {
+  include /etc/nginx/mime.types;
   access_log $RUN/log/nginx-access.log;
   client_body_temp_path $RUN/nginx/body;
   fastcgi_temp_path $RUN/nginx/fastcgi;

@@ -8537,7 +8537,7 @@ CREATE TABLE IF NOT EXISTS HENYFINP1 (
     H201006 varchar(255),
     H201007 varchar(255),
     H201008 varchar(255),
-    H201009 numeric,
+    H201009 varchar(255),
     H201901 numeric,
     H201902 numeric,
     H201903 numeric,

@@ -435,8 +435,6 @@ Partial Public Class ClsPrtput
                     InsertSql = InsertSql & "," & "" & 0
                     InsertSql = InsertSql & "," & "" & 0
                     InsertSql = InsertSql & "," & "" & 0
-                    InsertSql = InsertSql & "," & "" & 0
-                    InsertSql = InsertSql & "," & "" & 0
                     InsertSql = InsertSql & ");"
 
                     ' Each row is inserted by its own statement. Rows written before a failure

@@ -396,9 +396,6 @@ Partial Public Class ClsPrtput
                     strin = strin & "," & "0"
                     strin = strin & "," & "0"
                     strin = strin & "," & "0"
-                    strin = strin & "," & "0"
-                    strin = strin & "," & "0"
-                    strin = strin & "," & "0"
                     strin = strin & ");"
                     db.ExecuteSql(strin, -1)
                 End While
@@ -650,10 +647,6 @@ Partial Public Class ClsPrtput
                     strin = strin & ",null"
                     ' Zeros from here on. Any column change in the list above must be mirrored at
                     ' the same position here.
-                    strin = strin & "," & "0"
-                    strin = strin & "," & "0"
-                    strin = strin & "," & "0"
-                    strin = strin & "," & "0"
                     strin = strin & "," & "0"
                     strin = strin & "," & "0"
                     strin = strin & "," & "0"

@@ -346,12 +346,6 @@ Partial Public Class ClsPrtput
                     wSQL += ",0"
                     wSQL += ",0"
                     wSQL += ",0"
-                    wSQL += ",0"
-                    wSQL += ",0"
-                    wSQL += ",0"
-                    wSQL += ",0"
-                    wSQL += ",0"
-                    wSQL += ",0"
                     wSQL += ");"
 
                     '更新SQL実行
@@ -582,10 +576,6 @@ Partial Public Class ClsPrtput
                     wSQL += ",null"
                     wSQL += ",null"
                     wSQL += ",null"
-                    wSQL += ",0"
-                    wSQL += ",0"
-                    wSQL += ",0"
-                    wSQL += ",0"
                     wSQL += ",0"
                     wSQL += ",0"
                     wSQL += ",0"

@@ -541,15 +541,6 @@ Partial Public Class ClsPrtput
                     sSqlIns = sSqlIns & ",0"
 
 
-                    sSqlIns = sSqlIns & ",0"
-                    sSqlIns = sSqlIns & ",0"
-                    sSqlIns = sSqlIns & ",0"
-                    sSqlIns = sSqlIns & ",0"
-                    sSqlIns = sSqlIns & ",0"
-                    sSqlIns = sSqlIns & ",0"
-                    sSqlIns = sSqlIns & ",0"
-                    sSqlIns = sSqlIns & ",0"
-                    sSqlIns = sSqlIns & ",0"
 
                     sSqlIns = sSqlIns & ");"
 

@@ -22,7 +22,7 @@ Partial Public Class ClsPrtput
     ''' <summary>
     ''' Data source name passed to Connect2 in Open.
     ''' </summary>
-    Public gdsn As String
+    Public gdsn As String = "kokuho"
     Private gchkkey As String                    'チェック用キー
     Dim cm As New ClsCommon
     Dim db As New OdbcDbIf
@@ -460,20 +460,6 @@ Partial Public Class ClsPrtput
                     cmdText += ",0"
                     cmdText += ",0"
                     cmdText += ",0"
-                    cmdText += ",0"
-                    cmdText += ",0"
-                    cmdText += ",0"
-                    cmdText += ",0"
-                    cmdText += ",0"
-                    cmdText += ",0"
-                    cmdText += ",0"
-                    cmdText += ",0"
-                    cmdText += ",0"
-                    cmdText += ",0"
-                    cmdText += ",0"
-                    cmdText += ",0"
-                    cmdText += ",0"
-                    cmdText += ",0"
                     cmdText += ");"
 
                     ' This runs while dr is still open and reading. The connection behind db must
@@ -736,10 +722,6 @@ Partial Public Class ClsPrtput
                     cmdText += ",null"
                     cmdText += ",null"
                     cmdText += ",null"
-                    cmdText += ",0"
-                    cmdText += ",0"
-                    cmdText += ",0"
-                    cmdText += ",0"
                     cmdText += ",0"
                     cmdText += ",0"
                     cmdText += ",0"

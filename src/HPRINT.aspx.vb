@@ -828,14 +828,13 @@ Public Class HPRINT
             End If
 
             'Pdf結合
+            ' As in PrintER1, Pdf_Add is not run when nothing printed (it cannot merge an empty
+            ' slot), so the no-data message is the result. Otherwise success is taken only from
+            ' Pdf_Add's return value; if it is False, fileurl stays "" and the caller shows the
+            ' fixed failure message.
             If i = 0 Then
-                ' Pdf_Add still runs after this line. If it returns True, the "0" result replaces
-                ' this no-data message. If it returns False, the message stands.
                 fileurl = "1,印刷データが有りません。"
-            End If
-            ' Success is taken only from Pdf_Add's return value. If it is False and i is above 0,
-            ' fileurl stays "" and the caller shows the fixed failure message.
-            If pr1.Pdf_Add(pdfarray) = True Then
+            ElseIf pr1.Pdf_Add(pdfarray) = True Then
                 '終了メッセージ
                 fileurl = "0," & pr1.gPdfFileUrl
             End If
@@ -1177,8 +1176,7 @@ Public Class HPRINT
             'Pdf結合
             If i = 0 Then
                 fileurl = "1,印刷データが有りません。"
-            End If
-            If pr1.Pdf_Add(pdfarray) = True Then
+            ElseIf pr1.Pdf_Add(pdfarray) = True Then
                 '終了メッセージ
                 fileurl = "0," & pr1.gPdfFileUrl
             End If

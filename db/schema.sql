@@ -272,7 +272,7 @@ CREATE TABLE IF NOT EXISTS 保険者マスタ (
     SEL numeric DEFAULT 0,
     ADD1 varchar(255) DEFAULT '',
     ADD2 varchar(255) DEFAULT '',
-    ZKM varchar(255) DEFAULT '',
+    ZKM numeric DEFAULT 0,
     TNM varchar(255) DEFAULT '',
     HNM varchar(255) DEFAULT '',
     OLDHCD numeric DEFAULT 0,
@@ -2892,7 +2892,10 @@ CREATE TABLE IF NOT EXISTS HJERR (
 );
 CREATE TABLE IF NOT EXISTS HJERRMST (
     NENDO date,
-    ERRCD varchar(255)
+    ERRCD varchar(255),
+    LEVEL numeric DEFAULT 0,
+    対象項目 varchar(255) DEFAULT '',
+    ﾁｪｯｸ内容 varchar(255) DEFAULT ''
 );
 CREATE TABLE IF NOT EXISTS HENY1011 (
     NENDO date,
@@ -3726,9 +3729,9 @@ CREATE TABLE IF NOT EXISTS HENY101F21 (
     H0011 numeric DEFAULT 0,
     PKSEQ serial,
     H0001 varchar(255) DEFAULT '',
-    H0002 numeric DEFAULT 0,
+    H0002 varchar(255) DEFAULT '',
     H0003 varchar(255) DEFAULT '',
-    H0004 numeric DEFAULT 0,
+    H0004 varchar(255) DEFAULT '',
     H0012 numeric DEFAULT 0,
     H0013 numeric DEFAULT 0,
     H0014 numeric DEFAULT 0,
@@ -5980,6 +5983,7 @@ CREATE TABLE IF NOT EXISTS HENY08021A (
     H2183 numeric DEFAULT 0,
     H2187 numeric DEFAULT 0,
     SEL numeric DEFAULT 0,
+    UPDCHK varchar(20) DEFAULT '',
     CDATE timestamp,
     PRIMARY KEY (NENDO, TCD, HCD, DIV)
 );
@@ -6183,6 +6187,18 @@ CREATE TABLE IF NOT EXISTS 地単コード (
     CD208 varchar(255) DEFAULT '',
     CD109 varchar(255) DEFAULT '',
     CD209 varchar(255) DEFAULT '',
+    CD110 varchar(255) DEFAULT '',
+    CD210 varchar(255) DEFAULT '',
+    CD111 varchar(255) DEFAULT '',
+    CD211 varchar(255) DEFAULT '',
+    CD112 varchar(255) DEFAULT '',
+    CD212 varchar(255) DEFAULT '',
+    CD113 varchar(255) DEFAULT '',
+    CD213 varchar(255) DEFAULT '',
+    CD114 varchar(255) DEFAULT '',
+    CD214 varchar(255) DEFAULT '',
+    CD115 varchar(255) DEFAULT '',
+    CD215 varchar(255) DEFAULT '',
     PRIMARY KEY (NENDO, TCD, HCD, DIV)
 );
 CREATE TABLE IF NOT EXISTS 附表事業名 (
@@ -6191,7 +6207,7 @@ CREATE TABLE IF NOT EXISTS 附表事業名 (
     区分 numeric DEFAULT 0,
     CD varchar(255) DEFAULT '',
     中名称 varchar(255) DEFAULT '',
-    小CD numeric DEFAULT 0,
+    小CD varchar(255) DEFAULT '',
     市組区分 numeric DEFAULT 0
 );
 CREATE TABLE IF NOT EXISTS 基礎率 (
@@ -6616,6 +6632,14 @@ CREATE TABLE IF NOT EXISTS 組合調整率 (
     HCD numeric,
     支給調整率 numeric DEFAULT 0,
     HJKBN numeric DEFAULT 0,
+    定率2 numeric DEFAULT 0,
+    定率4 numeric DEFAULT 0,
+    定率6 numeric DEFAULT 0,
+    定率7 numeric DEFAULT 0,
+    定率8 numeric DEFAULT 0,
+    定率11 numeric DEFAULT 0,
+    定率12 numeric DEFAULT 0,
+    定率13 numeric DEFAULT 0,
     PRIMARY KEY (NENDO, TCD, HCD)
 );
 CREATE TABLE IF NOT EXISTS 別表07 (
@@ -9741,3 +9765,6 @@ SELECT v.* FROM (VALUES
     ('平成', '19890108', '20190430'),
     ('令和', '20190501', '99991231')) AS v(GENGO, SDATE, EDATE)
 WHERE NOT EXISTS (SELECT 1 FROM GENGO);
+-- the install's one row: SYSTEM 1 = insurer (市町村・組合), 2 = prefecture (HMENU3 sets 2 when entered)
+INSERT INTO 運用環境 (SYSTEM)
+SELECT '1' WHERE NOT EXISTS (SELECT 1 FROM 運用環境);

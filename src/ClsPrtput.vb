@@ -22,7 +22,7 @@ Partial Public Class ClsPrtput
     ''' <summary>
     ''' Data source name passed to Connect2 in Open.
     ''' </summary>
-    Public gdsn As String = "kokuho"
+    Public gdsn As String
     Private gchkkey As String                    'チェック用キー
     Dim cm As New ClsCommon
     Dim db As New OdbcDbIf

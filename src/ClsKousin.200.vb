@@ -160,16 +160,15 @@ Partial Public Class ClsKousin
         ' With gikbn1 = 0 only the insurer in gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ is selected. With 1, every insurer
         ' whose 保険者マスタ SEL is 1 is selected. Any other value matches no row. In every case HCD
         ' must also lie in 001–887, the range the rate lookup below splits into two classes.
-        strSQL1 &= "  where tb1.NENDO =  '" & gﾈﾝﾄﾞ & "' " _
-            & " and  tb1.TCD =  " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ.ToString _
-            & "  and  ((tb1.HCD =  " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ.ToString & "  and   " & gikbn1.ToString & " = 0) or ( (select SEL from 保険者マスタ where  TCD = tb1.TCD  and  HCD = tb1.HCD)  = 1  and   " & gikbn1.ToString & "= 1)) " _
+        strSQL1 &= "  where tb1.NENDO = ? and tb1.TCD = ?" _
+            & "  and  ((tb1.HCD = ? and ? = 0) or ( (select SEL from 保険者マスタ where  TCD = tb1.TCD  and  HCD = tb1.HCD)  = 1  and ? = 1)) " _
             & " and  tb1.HCD between 001 and 887 "
 
         Try
 
             ' dr1 stays open for the whole loop, so each UPDATE below runs while this reader is
             ' still reading HENY0913.
-            dr1 = db.ExecuteSql2(strSQL1)
+            dr1 = db.ExecuteSql2(strSQL1, -1, New Object() {gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, gikbn1, gikbn1})
 
             ' When no rows match, nothing is written and the function still returns True.
             If dr1.HasRows = True Then
@@ -318,162 +317,240 @@ Partial Public Class ClsKousin
                     '-----------------------------------
                     '制度
                     strSQL1 = "UPDATE HENY0913 SET "
+                    Dim prm As New List(Of Object)
                     ' The rate written here is WH0001, taken from 基礎率 for the year. HCD 001–299
                     ' takes 区分コード 01, HCD 300–887 takes 05, and anything else gets 0, rounded to 4
                     ' places. The same value weights WH0138 and WH0168, so changing the class
                     ' mapping changes those figures too.
-                    strSQL1 &= " H0001 =  " & Cm.Round(WH0001, 4, 0)
+                    strSQL1 &= " H0001 = ?"
+                    prm.Add(Cm.Round(WH0001, 4, 0))
                     '対象者数Ａ
-                    strSQL1 &= ",H0013 =  " & (WH0011 - WH0012 - WH0014 - WH0015)
+                    strSQL1 &= ",H0013 = ?"
+                    prm.Add((WH0011 - WH0012 - WH0014 - WH0015))
                     '被保険者・検診数Ａ
-                    strSQL1 &= ",H0017 =  " & WH0017
-                    strSQL1 &= ",H0018 =  " & WH0018
+                    strSQL1 &= ",H0017 = ?"
+                    prm.Add(WH0017)
+                    strSQL1 &= ",H0018 = ?"
+                    prm.Add(WH0018)
                     '健保組合
                     '対象者数Ｂ
-                    strSQL1 &= ",H0021 =  " & Refer2("HENY09F32", "H1141", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0021 = ?"
+                    prm.Add(Refer2("HENY09F32", "H1141", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), ""))
                     '該当者のうち
                     '一般該当者数
-                    strSQL1 &= ",H0022 =  " & WH1142
+                    strSQL1 &= ",H0022 = ?"
+                    prm.Add(WH1142)
                     '特定内臓脂肪蓄積者
-                    strSQL1 &= ",H0023 =  " & Refer2("HENY09F32", "H1143", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0023 = ?"
+                    prm.Add(Refer2("HENY09F32", "H1143", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), ""))
                     '要経過観察者
-                    strSQL1 &= ",H0024 =  " & Refer2("HENY09F32", "H1144", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0024 = ?"
+                    prm.Add(Refer2("HENY09F32", "H1144", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), ""))
                     '受診勧奨対象者
-                    strSQL1 &= ",H0025 =  " & Refer2("HENY09F32", "H1145", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0025 = ?"
+                    prm.Add(Refer2("HENY09F32", "H1145", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), ""))
                     '結果が不明な者のうち
                     '程度以上
-                    strSQL1 &= ",H0026 =  " & WH1146
+                    strSQL1 &= ",H0026 = ?"
+                    prm.Add(WH1146)
                     '過程度未満
-                    strSQL1 &= ",H0027 =  " & WH1148
+                    strSQL1 &= ",H0027 = ?"
+                    prm.Add(WH1148)
                     '不明
-                    strSQL1 &= ",H0028 =  " & WH1149
+                    strSQL1 &= ",H0028 = ?"
+                    prm.Add(WH1149)
                     '共済組合員
                     '対象者数Ｂ
-                    strSQL1 &= ",H0033 =  " & (WH0031 - WH0032 - WH0034 - WH0035)
+                    strSQL1 &= ",H0033 = ?"
+                    prm.Add((WH0031 - WH0032 - WH0034 - WH0035))
                     '組合員・検診数Ｂ
-                    strSQL1 &= ",H0037 =  " & WH0037
-                    strSQL1 &= ",H0038 =  " & WH0038
+                    strSQL1 &= ",H0037 = ?"
+                    prm.Add(WH0037)
+                    strSQL1 &= ",H0038 = ?"
+                    prm.Add(WH0038)
                     '該当者のうち
                     '一般該当者数
-                    strSQL1 &= ",H0041 =  " & Refer2("HENY09F32", "H2141", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
-                    strSQL1 &= ",H0042 =  " & WH2142
+                    strSQL1 &= ",H0041 = ?"
+                    prm.Add(Refer2("HENY09F32", "H2141", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), ""))
+                    strSQL1 &= ",H0042 = ?"
+                    prm.Add(WH2142)
                     '特定内臓脂肪蓄積者
-                    strSQL1 &= ",H0043 =  " & Refer2("HENY09F32", "H2143", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0043 = ?"
+                    prm.Add(Refer2("HENY09F32", "H2143", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), ""))
                     '要経過観察者
-                    strSQL1 &= ",H0044 =  " & Refer2("HENY09F32", "H2144", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0044 = ?"
+                    prm.Add(Refer2("HENY09F32", "H2144", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), ""))
                     '受診勧奨対象者
-                    strSQL1 &= ",H0045 =  " & Refer2("HENY09F32", "H2145", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0045 = ?"
+                    prm.Add(Refer2("HENY09F32", "H2145", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), ""))
                     '結果が不明な者のうち
                     '程度以上
-                    strSQL1 &= ",H0046 =  " & WH2146
+                    strSQL1 &= ",H0046 = ?"
+                    prm.Add(WH2146)
                     '過程度未満
-                    strSQL1 &= ",H0047 =  " & WH2148
+                    strSQL1 &= ",H0047 = ?"
+                    prm.Add(WH2148)
                     '不明
-                    strSQL1 &= ",H0048 =  " & WH2149
+                    strSQL1 &= ",H0048 = ?"
+                    prm.Add(WH2149)
                     '共済組合員被扶養者
                     '対象者数Ｂ
-                    strSQL1 &= ",H0053 =  " & (WH0051 - WH0052 - WH0054 - WH0055)
+                    strSQL1 &= ",H0053 = ?"
+                    prm.Add((WH0051 - WH0052 - WH0054 - WH0055))
                     '組合員被扶養者・検診数Ｂ
-                    strSQL1 &= ",H0057 =  " & WH0057
-                    strSQL1 &= ",H0058 =  " & WH0058
+                    strSQL1 &= ",H0057 = ?"
+                    prm.Add(WH0057)
+                    strSQL1 &= ",H0058 = ?"
+                    prm.Add(WH0058)
                     '該当者のうち
                     '一般該当者数
-                    strSQL1 &= ",H0061 =  " & WH0061
+                    strSQL1 &= ",H0061 = ?"
+                    prm.Add(WH0061)
                     ' H0061/H0062 receive 合計１, not single-category counts. H0063 below is filled
                     ' only for HCD 001–299, as (H1142 + H1146 − H1149) + (H2142 + H2146 − H2149)
                     ' from HENY09F32. Other insurers get 0.
-                    strSQL1 &= ",H0062 =  " & WH0062
+                    strSQL1 &= ",H0062 = ?"
+                    prm.Add(WH0062)
                     '健診結果が不明な者のうち
                     '程度以上
-                    strSQL1 &= ",H0063 =  " & If(dr1("tb1_HCD") >= "001" And dr1("tb1_HCD") <= "299", WH1142 + WH1146 - WH1149 + (WH2142 + WH2146 - WH2149), 0)
+                    strSQL1 &= ",H0063 = ?"
+                    prm.Add(If(dr1("tb1_HCD") >= "001" And dr1("tb1_HCD") <= "299", WH1142 + WH1146 - WH1149 + (WH2142 + WH2146 - WH2149), 0))
                     '被扶保険者
                     '対象者数Ｄ
-                    strSQL1 &= ",H0073 =  " & (WH0071 - WH0072 - WH0074 - WH0075)
+                    strSQL1 &= ",H0073 = ?"
+                    prm.Add((WH0071 - WH0072 - WH0074 - WH0075))
                     '対象者・検診数Ｃ
-                    strSQL1 &= ",H0077 =  " & WH0077
-                    strSQL1 &= ",H0078 =  " & WH0078
+                    strSQL1 &= ",H0077 = ?"
+                    prm.Add(WH0077)
+                    strSQL1 &= ",H0078 = ?"
+                    prm.Add(WH0078)
                     '該当者のうち
                     '一般該当者数
-                    strSQL1 &= ",H0081 =  " & Refer2("HENY09F32", "H3141", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
-                    strSQL1 &= ",H0082 =  " & WH3142
+                    strSQL1 &= ",H0081 = ?"
+                    prm.Add(Refer2("HENY09F32", "H3141", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), ""))
+                    strSQL1 &= ",H0082 = ?"
+                    prm.Add(WH3142)
                     '特定内臓脂肪蓄積者
-                    strSQL1 &= ",H0083 =  " & Refer2("HENY09F32", "H3143", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0083 = ?"
+                    prm.Add(Refer2("HENY09F32", "H3143", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), ""))
                     '要経過観察者
-                    strSQL1 &= ",H0084 =  " & Refer2("HENY09F32", "H3144", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0084 = ?"
+                    prm.Add(Refer2("HENY09F32", "H3144", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), ""))
                     '受診勧奨対象者
-                    strSQL1 &= ",H0085 =  " & Refer2("HENY09F32", "H3145", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0085 = ?"
+                    prm.Add(Refer2("HENY09F32", "H3145", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), ""))
                     '健診結果が不明な者のうち
                     '過程度未満
-                    strSQL1 &= ",H0087 =  " & WH3148
+                    strSQL1 &= ",H0087 = ?"
+                    prm.Add(WH3148)
                     '不明
-                    strSQL1 &= ",H0088 =  " & WH3149
-                    strSQL1 &= ",H0093 =  " & (WH0091 - WH0092 - WH0094 - WH0095)
+                    strSQL1 &= ",H0088 = ?"
+                    prm.Add(WH3149)
+                    strSQL1 &= ",H0093 = ?"
+                    prm.Add((WH0091 - WH0092 - WH0094 - WH0095))
                     '保険者・検診数Ｃ
-                    strSQL1 &= ",H0097 =  " & WH0097
-                    strSQL1 &= ",H0098 =  " & WH0098
+                    strSQL1 &= ",H0097 = ?"
+                    prm.Add(WH0097)
+                    strSQL1 &= ",H0098 = ?"
+                    prm.Add(WH0098)
                     '該当者のうち
                     '一般該当者数
-                    strSQL1 &= ",H0101 =  " & Refer2("HENY09F32", "H4141", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
-                    strSQL1 &= ",H0102 =  " & WH4142
+                    strSQL1 &= ",H0101 = ?"
+                    prm.Add(Refer2("HENY09F32", "H4141", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), ""))
+                    strSQL1 &= ",H0102 = ?"
+                    prm.Add(WH4142)
                     '特定内臓脂肪蓄積者
-                    strSQL1 &= ",H0103 =  " & Refer2("HENY09F32", "H4143", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0103 = ?"
+                    prm.Add(Refer2("HENY09F32", "H4143", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), ""))
                     '要経過観察者
-                    strSQL1 &= ",H0104 =  " & Refer2("HENY09F32", "H4144", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0104 = ?"
+                    prm.Add(Refer2("HENY09F32", "H4144", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), ""))
                     '受診勧奨対象者
-                    strSQL1 &= ",H0105 =  " & Refer2("HENY09F32", "H4145", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0105 = ?"
+                    prm.Add(Refer2("HENY09F32", "H4145", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), ""))
                     '健診結果が不明な者のうち
                     '過程度未満
-                    strSQL1 &= ",H0107 =  " & WH4148
+                    strSQL1 &= ",H0107 = ?"
+                    prm.Add(WH4148)
                     '不明
-                    strSQL1 &= ",H0108 =  " & WH4149
-                    strSQL1 &= ",H0113 =  " & (WH0111 - WH0112 - WH0114 - WH0115)
+                    strSQL1 &= ",H0108 = ?"
+                    prm.Add(WH4149)
+                    strSQL1 &= ",H0113 = ?"
+                    prm.Add((WH0111 - WH0112 - WH0114 - WH0115))
                     '任継被保険者・検診数Ｉ
-                    strSQL1 &= ",H0117 =  " & WH0117
-                    strSQL1 &= ",H0118 =  " & WH0118
+                    strSQL1 &= ",H0117 = ?"
+                    prm.Add(WH0117)
+                    strSQL1 &= ",H0118 = ?"
+                    prm.Add(WH0118)
                     '該当者のうち
                     '一般該当者数
-                    strSQL1 &= ",H0121 =  " & WH0121
+                    strSQL1 &= ",H0121 = ?"
+                    prm.Add(WH0121)
                     ' H0121/H0122 receive 合計２. H0123 below follows the H0063 rule: (H3142 − H3149)
                     ' + (H4142 − H4149) for HCD 001–299, otherwise 0.
-                    strSQL1 &= ",H0122 =  " & WH0122
+                    strSQL1 &= ",H0122 = ?"
+                    prm.Add(WH0122)
                     '任継被扶養者
-                    strSQL1 &= ",H0123 =  " & If(dr1("tb1_HCD") >= "001" And dr1("tb1_HCD") <= "299", WH3142 - WH3149 + (WH4142 - WH4149), 0)
-                    strSQL1 &= ",H0133 =  " & (WH0131 - WH0132 - WH0134 - WH0135)
+                    strSQL1 &= ",H0123 = ?"
+                    prm.Add(If(dr1("tb1_HCD") >= "001" And dr1("tb1_HCD") <= "299", WH3142 - WH3149 + (WH4142 - WH4149), 0))
+                    strSQL1 &= ",H0133 = ?"
+                    prm.Add((WH0131 - WH0132 - WH0134 - WH0135))
                     ' H0136 is written back as read. H0166 below is handled the same way.
-                    strSQL1 &= ",H0136 =  " & WH0136
+                    strSQL1 &= ",H0136 = ?"
+                    prm.Add(WH0136)
                     '任継被保険者・検診数Ｆ
-                    strSQL1 &= ",H0137 =  " & WH0137
-                    strSQL1 &= ",H0138 =  " & WH0138
-                    strSQL1 &= ",H0143 =  " & (WH0141 - WH0142 - WH0144 - WH0145)
+                    strSQL1 &= ",H0137 = ?"
+                    prm.Add(WH0137)
+                    strSQL1 &= ",H0138 = ?"
+                    prm.Add(WH0138)
+                    strSQL1 &= ",H0143 = ?"
+                    prm.Add((WH0141 - WH0142 - WH0144 - WH0145))
                     '任継被扶養者検診数Ｆ
-                    strSQL1 &= ",H0147 =  " & WH0147
-                    strSQL1 &= ",H0148 =  " & WH0148
+                    strSQL1 &= ",H0147 = ?"
+                    prm.Add(WH0147)
+                    strSQL1 &= ",H0148 = ?"
+                    prm.Add(WH0148)
                     '任意継続被保険者の合計
-                    strSQL1 &= ",H0151 =  " & WH0151
-                    strSQL1 &= ",H0152 =  " & WH0152
+                    strSQL1 &= ",H0151 = ?"
+                    prm.Add(WH0151)
+                    strSQL1 &= ",H0152 = ?"
+                    prm.Add(WH0152)
                     '国保組合被用者
-                    strSQL1 &= ",H0163 =  " & (WH0161 - WH0162 - WH0164 - WH0165)
-                    strSQL1 &= ",H0166 =  " & WH0166
-                    strSQL1 &= ",H0167 =  " & WH0167
+                    strSQL1 &= ",H0163 = ?"
+                    prm.Add((WH0161 - WH0162 - WH0164 - WH0165))
+                    strSQL1 &= ",H0166 = ?"
+                    prm.Add(WH0166)
+                    strSQL1 &= ",H0167 = ?"
+                    prm.Add(WH0167)
                     ' When 入力フラグ09 is not 0, a stored fractional H0168 is rounded only here.
                     ' WH0182 and WH0192 were already summed from the unrounded value.
-                    strSQL1 &= ",H0168 =  " & Cm.Round(WH0168, 0, 1)
+                    strSQL1 &= ",H0168 = ?"
+                    prm.Add(Cm.Round(WH0168, 0, 1))
                     '国保組合国保組合被扶養者
-                    strSQL1 &= ",H0173 =  " & (WH0171 - WH0172 - WH0174 - WH0175)
-                    strSQL1 &= ",H0177 =  " & WH0177
-                    strSQL1 &= ",H0178 =  " & WH0178
+                    strSQL1 &= ",H0173 = ?"
+                    prm.Add((WH0171 - WH0172 - WH0174 - WH0175))
+                    strSQL1 &= ",H0177 = ?"
+                    prm.Add(WH0177)
+                    strSQL1 &= ",H0178 = ?"
+                    prm.Add(WH0178)
                     '国保組合国保合計
-                    strSQL1 &= ",H0181 =  " & WH0181
-                    strSQL1 &= ",H0182 =  " & WH0182
+                    strSQL1 &= ",H0181 = ?"
+                    prm.Add(WH0181)
+                    strSQL1 &= ",H0182 = ?"
+                    prm.Add(WH0182)
                     '総合計
-                    strSQL1 &= ",H0191 =  " & WH0191
-                    strSQL1 &= ",H0192 =  " & WH0192
+                    strSQL1 &= ",H0191 = ?"
+                    prm.Add(WH0191)
+                    strSQL1 &= ",H0192 = ?"
+                    prm.Add(WH0192)
                     '検診率
-                    strSQL1 &= ",H0193 =  " & Cm.Round(If(WH0191 <> 0, WH0192 / WH0191, 0), 4, 1)
+                    strSQL1 &= ",H0193 = ?"
+                    prm.Add(Cm.Round(If(WH0191 <> 0, WH0192 / WH0191, 0), 4, 1))
                     ' One UPDATE is issued per source row, matched by its PKSEQ.
-                    strSQL1 += " where PKSEQ = " & dr1("tb1_PKSEQ") & ";"
+                    strSQL1 += " where PKSEQ = ?;"
+                    prm.Add(dr1("tb1_PKSEQ"))
 
-                    Call db.ExecuteSql(strSQL1)
+                    Call db.ExecuteSql(strSQL1, -1, prm.ToArray())
 
                 Loop
 

@@ -14,7 +14,7 @@ Partial Public Class ClsPrtput
     ' * 戻り値    : True（正常終了）
     ' * 備考      : 新規作成
     '**********************************************************
-    Public Function H082FS3(ByVal g選択 As Integer) As Boolean
+    Public Function H082FS3(ByVal g選択 As Integer, Optional ByVal pTable As String = "HENY09F21") As Boolean
 
         ' This method empties HENYFINP32 and then writes one starting row per selected insurer of
         ' the chosen year and prefecture. The first benefit group starts as null and all the
@@ -32,7 +32,7 @@ Partial Public Class ClsPrtput
         SqlSt += " tb1.NENDO as tb1_NENDO"
         SqlSt += ",tb1.TCD as tb1_TCD"
         SqlSt += ",tb1.HCD as tb1_HCD"
-        SqlSt += " from HENY09F21 as tb1"
+        SqlSt += " from " & pTable & " as tb1"
 
         ' The selection flag is pasted into the SQL as a literal, so one branch reduces to "0 = 0"
         ' or "1 = 1". With 0 only the insurer in gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ is taken. With 1 every insurer whose
@@ -435,7 +435,7 @@ Partial Public Class ClsPrtput
     ' * 戻り値    : True（正常終了）
     ' * 備考      : 新規作成
     '**********************************************************
-    Public Function H082FS4(ByVal g選択 As Integer) As Boolean
+    Public Function H082FS4(ByVal g選択 As Integer, Optional ByVal pTable As String = "HENY09F21") As Boolean
 
         ' This method does the same work as H082FS3 but fills HENYFINP42 and the H401xxxx columns.
         ' The 入院外 group starts as null and the other eight groups as 0.
@@ -452,7 +452,7 @@ Partial Public Class ClsPrtput
         SqlSt += " tb1.NENDO as tb1_NENDO"
         SqlSt += ",tb1.TCD as tb1_TCD"
         SqlSt += ",tb1.HCD as tb1_HCD"
-        SqlSt += " from HENY09F21 as tb1"
+        SqlSt += " from " & pTable & " as tb1"
 
         ' The filter is the same as in H082FS3: flag 0 takes the single insurer, flag 1 takes
         ' those with SEL = 1, and any other value matches nothing. The two copies must be changed

@@ -9,7 +9,7 @@ Partial Public Class ClsPrtput
     ''' UPDATE per joined row. Any failure is rethrown, so the method never returns False. If
     ''' nothing matches, no row is touched and it still returns True.
     ''' </summary>
-    Public Function H093FS4() As Boolean
+    Public Function H093FS4(Optional ByVal pTable As String = "HENY101F31") As Boolean
         Dim dr As OdbcDataReader = Nothing
         Dim flag As Boolean = False
         Dim SQL As String = ""
@@ -160,7 +160,7 @@ Partial Public Class ClsPrtput
         ' The join is on NENDO, TCD and HCD only, not on DIV. One HENYFINP2 row can therefore
         ' match several HENY101F31 rows, and each match sends its own UPDATE to that same target
         ' row.
-        SQL = SQL & " inner join HENY101F31 as tb2 on tb1.NENDO =  tb2.NENDO and tb1.TCD =  tb2.TCD and tb1.HCD =  tb2.HCD"
+        SQL = SQL & " inner join " & pTable & " as tb2 on tb1.NENDO =  tb2.NENDO and tb1.TCD =  tb2.TCD and tb1.HCD =  tb2.HCD"
         ' This range also admits DIV 26, 27, 35 and 36, which have no mapping below. Such a row
         ' still sends an UPDATE, but that UPDATE only sets NENDO to its own value, so the row is
         ' unchanged. Ordering by DIV fixes the order across codes. If two rows share a key and a

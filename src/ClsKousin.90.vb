@@ -10,7 +10,7 @@ Partial Public Class ClsKousin
     ''' <summary>
     ''' H0804検診費用情報
     ''' </summary>
-    Public Function H0804更(gikbn1 As Integer) As Boolean
+    Public Function H0804更(gikbn1 As Integer, Optional pTbl As String = "HENY0914", Optional pTblF As String = "HENY09F42") As Boolean
 
         Dim dr1 As OdbcDataReader = Nothing
         Dim strSQL1 As String = ""
@@ -160,7 +160,7 @@ Partial Public Class ClsKousin
         strSQL1 &= ",tb1.入力フラグ09 as tb1_入力フラグ09"
         strSQL1 &= ",tb1.入力フラグ10 as tb1_入力フラグ10"
 
-        strSQL1 &= " from HENY0914 as tb1"
+        strSQL1 &= " from " & pTbl & " as tb1"
         ' With gikbn1 = 0 only the insurer in gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ is selected. With 1, every insurer
         ' whose 保険者マスタ SEL is 1 is selected. Any other value matches no row. In every case HCD
         ' must also lie in 001–887, the range the rate lookup below splits into two classes.
@@ -191,20 +191,20 @@ Partial Public Class ClsKousin
                     Dim WH0016 As Decimal = CDec(dr1("tb1_H0016"))
                     ' Each HENY09F42 value is a separate query keyed by this row's NENDO, TCD and
                     ' HCD, so each insurer costs one lookup per referenced column.
-                    Dim WH1142 As Decimal = Me.Refer2("HENY09F42", "H1142", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
-                    Dim WH1146 As Decimal = Me.Refer2("HENY09F42", "H1146", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
-                    Dim WH1148 As Decimal = Me.Refer2("HENY09F42", "H1148", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
-                    Dim WH1149 As Decimal = Me.Refer2("HENY09F42", "H1149", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    Dim WH1142 As Decimal = Me.Refer2(pTblF, "H1142", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    Dim WH1146 As Decimal = Me.Refer2(pTblF, "H1146", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    Dim WH1148 As Decimal = Me.Refer2(pTblF, "H1148", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    Dim WH1149 As Decimal = Me.Refer2(pTblF, "H1149", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
                     '保険者率B
                     Dim WH0031 As Decimal = CDec(dr1("tb1_H0031"))
                     Dim WH0032 As Decimal = CDec(dr1("tb1_H0032"))
                     Dim WH0034 As Decimal = CDec(dr1("tb1_H0034"))
                     Dim WH0035 As Decimal = CDec(dr1("tb1_H0035"))
                     Dim WH0036 As Decimal = CDec(dr1("tb1_H0036"))
-                    Dim WH2142 As Decimal = Me.Refer2("HENY09F42", "H2142", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
-                    Dim WH2146 As Decimal = Me.Refer2("HENY09F42", "H2146", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
-                    Dim WH2148 As Decimal = Me.Refer2("HENY09F42", "H2148", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
-                    Dim WH2149 As Decimal = Me.Refer2("HENY09F42", "H2149", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    Dim WH2142 As Decimal = Me.Refer2(pTblF, "H2142", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    Dim WH2146 As Decimal = Me.Refer2(pTblF, "H2146", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    Dim WH2148 As Decimal = Me.Refer2(pTblF, "H2148", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    Dim WH2149 As Decimal = Me.Refer2(pTblF, "H2149", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
                     '共済組合員数A
                     Dim WH0051 As Decimal = CDec(dr1("tb1_H0051"))
                     Dim WH0052 As Decimal = CDec(dr1("tb1_H0052"))
@@ -216,17 +216,17 @@ Partial Public Class ClsKousin
                     Dim WH0072 As Decimal = CDec(dr1("tb1_H0072"))
                     Dim WH0074 As Decimal = CDec(dr1("tb1_H0074"))
                     Dim WH0075 As Decimal = CDec(dr1("tb1_H0075"))
-                    Dim WH3142 As Decimal = Me.Refer2("HENY09F42", "H3142", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
-                    Dim WH3148 As Decimal = Me.Refer2("HENY09F42", "H3148", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
-                    Dim WH3149 As Decimal = Me.Refer2("HENY09F42", "H3149", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    Dim WH3142 As Decimal = Me.Refer2(pTblF, "H3142", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    Dim WH3148 As Decimal = Me.Refer2(pTblF, "H3148", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    Dim WH3149 As Decimal = Me.Refer2(pTblF, "H3149", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
                     '共済組合員数B
                     Dim WH0091 As Decimal = CDec(dr1("tb1_H0091"))
                     Dim WH0092 As Decimal = CDec(dr1("tb1_H0092"))
                     Dim WH0094 As Decimal = CDec(dr1("tb1_H0094"))
                     Dim WH0095 As Decimal = CDec(dr1("tb1_H0095"))
-                    Dim WH4142 As Decimal = Me.Refer2("HENY09F42", "H4142", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
-                    Dim WH4148 As Decimal = Me.Refer2("HENY09F42", "H4148", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
-                    Dim WH4149 As Decimal = Me.Refer2("HENY09F42", "H4149", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    Dim WH4142 As Decimal = Me.Refer2(pTblF, "H4142", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    Dim WH4148 As Decimal = Me.Refer2(pTblF, "H4148", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    Dim WH4149 As Decimal = Me.Refer2(pTblF, "H4149", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
                     '共済被扶養者数B
                     Dim WH0111 As Decimal = CDec(dr1("tb1_H0111"))
                     Dim WH0112 As Decimal = CDec(dr1("tb1_H0112"))
@@ -321,7 +321,7 @@ Partial Public Class ClsKousin
                     '検診費用情報テーブル・更新
                     '-----------------------------------
                     '制度
-                    strSQL1 = "UPDATE HENY0914 SET "
+                    strSQL1 = "UPDATE " & pTbl & " SET "
                     ' The rate written here is WH0001, taken from 基礎率 for the year. HCD 001–299
                     ' takes 区分コード 01, HCD 300–887 takes 05, and anything else gets 0, rounded to 4
                     ' places. The same value weights WH0138 and WH0168, so changing the class
@@ -334,16 +334,16 @@ Partial Public Class ClsKousin
                     strSQL1 &= ",H0018 =  " & WH0018
                     '健保組合
                     '対象者数Ｂ
-                    strSQL1 &= ",H0021 =  " & Refer2("HENY09F42", "H1141", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0021 =  " & Refer2(pTblF, "H1141", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
                     '該当者のうち
                     '一般該当者数
                     strSQL1 &= ",H0022 =  " & WH1142
                     '特定内臓脂肪蓄積者
-                    strSQL1 &= ",H0023 =  " & Refer2("HENY09F42", "H1143", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0023 =  " & Refer2(pTblF, "H1143", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
                     '要経過観察者
-                    strSQL1 &= ",H0024 =  " & Refer2("HENY09F42", "H1144", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0024 =  " & Refer2(pTblF, "H1144", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
                     '受診勧奨対象者
-                    strSQL1 &= ",H0025 =  " & Refer2("HENY09F42", "H1145", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0025 =  " & Refer2(pTblF, "H1145", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
                     '結果が不明な者のうち
                     '程度以上
                     strSQL1 &= ",H0026 =  " & WH1146
@@ -359,14 +359,14 @@ Partial Public Class ClsKousin
                     strSQL1 &= ",H0038 =  " & WH0038
                     '該当者のうち
                     '一般該当者数
-                    strSQL1 &= ",H0041 =  " & Refer2("HENY09F42", "H2141", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0041 =  " & Refer2(pTblF, "H2141", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
                     strSQL1 &= ",H0042 =  " & WH2142
                     '特定内臓脂肪蓄積者
-                    strSQL1 &= ",H0043 =  " & Refer2("HENY09F42", "H2143", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0043 =  " & Refer2(pTblF, "H2143", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
                     '要経過観察者
-                    strSQL1 &= ",H0044 =  " & Refer2("HENY09F42", "H2144", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0044 =  " & Refer2(pTblF, "H2144", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
                     '受診勧奨対象者
-                    strSQL1 &= ",H0045 =  " & Refer2("HENY09F42", "H2145", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0045 =  " & Refer2(pTblF, "H2145", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
                     '結果が不明な者のうち
                     '程度以上
                     strSQL1 &= ",H0046 =  " & WH2146
@@ -398,14 +398,14 @@ Partial Public Class ClsKousin
                     strSQL1 &= ",H0078 =  " & WH0078
                     '該当者のうち
                     '一般該当者数
-                    strSQL1 &= ",H0081 =  " & Refer2("HENY09F42", "H3141", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0081 =  " & Refer2(pTblF, "H3141", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
                     strSQL1 &= ",H0082 =  " & WH3142
                     '特定内臓脂肪蓄積者
-                    strSQL1 &= ",H0083 =  " & Refer2("HENY09F42", "H3143", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0083 =  " & Refer2(pTblF, "H3143", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
                     '要経過観察者
-                    strSQL1 &= ",H0084 =  " & Refer2("HENY09F42", "H3144", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0084 =  " & Refer2(pTblF, "H3144", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
                     '受診勧奨対象者
-                    strSQL1 &= ",H0085 =  " & Refer2("HENY09F42", "H3145", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0085 =  " & Refer2(pTblF, "H3145", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
                     '健診結果が不明な者のうち
                     '過程度未満
                     strSQL1 &= ",H0087 =  " & WH3148
@@ -417,14 +417,14 @@ Partial Public Class ClsKousin
                     strSQL1 &= ",H0098 =  " & WH0098
                     '該当者のうち
                     '一般該当者数
-                    strSQL1 &= ",H0101 =  " & Refer2("HENY09F42", "H4141", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0101 =  " & Refer2(pTblF, "H4141", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
                     strSQL1 &= ",H0102 =  " & WH4142
                     '特定内臓脂肪蓄積者
-                    strSQL1 &= ",H0103 =  " & Refer2("HENY09F42", "H4143", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0103 =  " & Refer2(pTblF, "H4143", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
                     '要経過観察者
-                    strSQL1 &= ",H0104 =  " & Refer2("HENY09F42", "H4144", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0104 =  " & Refer2(pTblF, "H4144", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
                     '受診勧奨対象者
-                    strSQL1 &= ",H0105 =  " & Refer2("HENY09F42", "H4145", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
+                    strSQL1 &= ",H0105 =  " & Refer2(pTblF, "H4145", "NENDO = '" & dr1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr1("tb1_TCD") & " And " & "HCD" & " = " & dr1("tb1_HCD"), "")
                     '健診結果が不明な者のうち
                     '過程度未満
                     strSQL1 &= ",H0107 =  " & WH4148

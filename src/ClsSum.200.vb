@@ -26,16 +26,14 @@ Partial Public Class ClsSum
         sql = "select "
         sql = sql & " tb1.PKSEQ as tb1_PKSEQ"
         sql = sql & " from HB03082 as tb1"
-        ' The year is inserted as the Date's string form, so its format follows the current
-        ' culture and must match how NENDO is stored.
-        sql = sql & "  where tb1.NENDO =  '" & gﾈﾝﾄﾞ & "' "  '年度
+        sql = sql & "  where tb1.NENDO = ?"  '年度
         sql = sql & "  and "
-        sql = sql & " tb1.TCD =  " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ.ToString & " " '都道府県ページ選択画面
+        sql = sql & " tb1.TCD = ?" '都道府県ページ選択画面
         ' Only DIV01 = 0 rows are summarised, and the same value filters the three source tables.
         sql = sql & " and  tb1.DIV01 = 0 "
         Try
 
-            rd1 = db.ExecuteSql2(sql)
+            rd1 = db.ExecuteSql2(sql, -1, New Object() {gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ})
             If rd1.HasRows Then
 
                 While rd1.Read
@@ -62,8 +60,8 @@ Partial Public Class ClsSum
                     sql = sql & ",tb1.HB021402 as tb1_HB021402"
                     sql = sql & ",tb1.HB021403 as tb1_HB021403"
                     sql = sql & " from HB03082 as tb1"
-                    sql += " where PKSEQ = " & rd1("tb1_PKSEQ") & ";"
-                    rd2 = db.ExecuteSql2(sql)
+                    sql += " where PKSEQ = ?;"
+                    rd2 = db.ExecuteSql2(sql, -1, New Object() {rd1("tb1_PKSEQ")})
                     ' The PKSEQ comes from rd1 under the same filter, so the row is expected to
                     ' exist and only one is read.
                     rd2.Read()
@@ -79,21 +77,21 @@ Partial Public Class ClsSum
                     ' example, 100 here and 20, 30, 0 there give HB021101 = 0, HB021102 = 150 and
                     ' HB021103 = 150.
                     sql2 = "UPDATE HB03082 SET "
-                    sql2 = sql2 & " HB021101 =  " & 0
-                    sql2 = sql2 & ",HB021102 =  " & 年前期纏越額
-                    sql2 = sql2 & ",HB021103 =  " & 年前期纏越額
-                    sql2 = sql2 & ",HB021201 =  " & 0
-                    sql2 = sql2 & ",HB021202 =  " & 年前期一般会計繰入額
-                    sql2 = sql2 & ",HB021203 =  " & 年前期一般会計繰入額
-                    sql2 = sql2 & ",HB021301 =  " & 0
-                    sql2 = sql2 & ",HB021302 =  " & 前期一般会計繰入額
-                    sql2 = sql2 & ",HB021303 =  " & 前期一般会計繰入額
-                    sql2 = sql2 & ",HB021401 =  " & 0
-                    sql2 = sql2 & ",HB021402 =  " & 年後期一般会計繰入額
-                    sql2 = sql2 & ",HB021403 =  " & 年後期一般会計繰入額
+                    sql2 = sql2 & " HB021101 = ?"
+                    sql2 = sql2 & ",HB021102 = ?"
+                    sql2 = sql2 & ",HB021103 = ?"
+                    sql2 = sql2 & ",HB021201 = ?"
+                    sql2 = sql2 & ",HB021202 = ?"
+                    sql2 = sql2 & ",HB021203 = ?"
+                    sql2 = sql2 & ",HB021301 = ?"
+                    sql2 = sql2 & ",HB021302 = ?"
+                    sql2 = sql2 & ",HB021303 = ?"
+                    sql2 = sql2 & ",HB021401 = ?"
+                    sql2 = sql2 & ",HB021402 = ?"
+                    sql2 = sql2 & ",HB021403 = ?"
 
-                    sql2 += " where PKSEQ = " & rd1("tb1_PKSEQ") & ";"
-                    db.ExecuteSql(sql2)
+                    sql2 += " where PKSEQ = ?;"
+                    db.ExecuteSql(sql2, -1, New Object() {0, 年前期纏越額, 年前期纏越額, 0, 年前期一般会計繰入額, 年前期一般会計繰入額, 0, 前期一般会計繰入額, 前期一般会計繰入額, 0, 年後期一般会計繰入額, 年後期一般会計繰入額, rd1("tb1_PKSEQ")})
                     rd2.Dispose()
 
                 End While
@@ -121,9 +119,9 @@ Partial Public Class ClsSum
         HB39集0 = False
         mySql = ""
         mySql &= "  Delete From HB03091 as tb1 "
-        mySql &= "  where tb1.NENDO = " & " '" & gﾈﾝﾄﾞ & "' "
+        mySql &= "  where tb1.NENDO = ?"
         Try
-            db.ExecuteSql(mySql)
+            db.ExecuteSql(mySql, -1, New Object() {gﾈﾝﾄﾞ})
             HB39集0 = True
         Catch ex As Exception
             Throw New Exception("HB39集0 " & ex.Message, ex)
@@ -138,9 +136,9 @@ Partial Public Class ClsSum
         HB39集0G = False
         mySql = ""
         mySql &= "  Delete From HB03092 as tb1 "
-        mySql &= "  where tb1.NENDO = " & " '" & gﾈﾝﾄﾞ & "' "
+        mySql &= "  where tb1.NENDO = ?"
         Try
-            db.ExecuteSql(mySql)
+            db.ExecuteSql(mySql, -1, New Object() {gﾈﾝﾄﾞ})
             HB39集0G = True
         Catch ex As Exception
             Throw New Exception("HB39集0G " & ex.Message, ex)
@@ -209,9 +207,9 @@ Partial Public Class ClsSum
         Dim sql As String
         HK31公集0 = False
         sql = "  Delete From HENK03公 as tb1 "
-        sql &= "  where tb1.NENDO =  '" & gﾈﾝﾄﾞ & "' "
+        sql &= "  where tb1.NENDO = ?"
         Try
-            db.ExecuteSql(sql)
+            db.ExecuteSql(sql, -1, New Object() {gﾈﾝﾄﾞ})
             HK31公集0 = True
         Catch oExcept As Exception
             Throw New Exception("HK31公集0 " & oExcept.Message, oExcept)
@@ -225,9 +223,9 @@ Partial Public Class ClsSum
         Dim sql As String
         HK31B公集0 = False
         sql = "  Delete From HENK03B公 as tb1 "
-        sql &= "  where tb1.NENDO =  '" & gﾈﾝﾄﾞ & "' "
+        sql &= "  where tb1.NENDO = ?"
         Try
-            db.ExecuteSql(sql)
+            db.ExecuteSql(sql, -1, New Object() {gﾈﾝﾄﾞ})
             HK31B公集0 = True
         Catch oExcept As Exception
             Throw New Exception("HK31B公集0 " & oExcept.Message, oExcept)

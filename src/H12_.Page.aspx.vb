@@ -142,7 +142,7 @@ Partial Public Class H12画
         Try
             db.Connect("kokuho", "kokuho", "kokuho", -1)
 
-            Rd = db.ExecuteSql2(sql, -1)
+            Rd = db.ExecuteSql2(sql, -1, New Object() {gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ})
 
             If Rd.HasRows = True Then
                 Rd.Read()
@@ -169,7 +169,7 @@ Partial Public Class H12画
         sql = Sql_Select_Set()
 
         Try
-            Rd = db.ExecuteSql2(sql, -1)
+            Rd = db.ExecuteSql2(sql, -1, New Object() {gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ})
 
             If Rd.HasRows = True Then
                 Rd.Read()
@@ -370,9 +370,7 @@ Partial Public Class H12画
 
         sql += " from HENY13 as tb1"
 
-        sql += "  where tb1.NENDO =  '" & gﾈﾝﾄﾞ & "'"
-        sql += "  and  tb1.TCD =  " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ.ToString()
-        sql += "  and  tb1.HCD =  " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ.ToString()
+        sql += "  where tb1.NENDO = ? and tb1.TCD = ? and tb1.HCD = ?"
         sql += " and  tb1.HCD between 300 and 887"
         sql += ";"
 

@@ -109,6 +109,15 @@ Partial Public Class H12画
             H0271.ReadOnly = True
             H0272.ReadOnly = True
             H0275.ReadOnly = True
+            '率は Gamen_Set がフラグの立つものだけ開ける
+            H0214.ReadOnly = True
+            H0216.ReadOnly = True
+            H0218.ReadOnly = True
+            H0219.ReadOnly = True
+            H0223.ReadOnly = True
+            H0224.ReadOnly = True
+            H0227.ReadOnly = True
+            H0228.ReadOnly = True
             NENDO.Text = gﾈﾝﾄﾞ.ToString("yyyy/MM/dd")        '年度
             TCD.Text = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ.ToString("00")
             TNM.Text = cm.Refer("都道府県ﾏｽﾀ", "TNM", "TCD = " & TCD.Text, "")

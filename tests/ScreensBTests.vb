@@ -94,6 +94,22 @@ Public Class ScreensBTests
     End Sub
 
     <Fact>
+    Public Sub Form_12_opens_a_rate_box_only_when_its_flag_is_set()
+        TestDb.Exec("DELETE FROM HENY13 WHERE TCD = 5")
+        TestDb.Exec("DELETE FROM 組合調整率 WHERE TCD = 5")
+        TestDb.Exec("INSERT INTO HENY13 (NENDO, TCD, HCD, DIV, H0902, H0903) VALUES (?, 5, 300, 0, 1, 0)", Nendo)
+        TestDb.Exec("INSERT INTO 組合調整率 (NENDO, TCD, HCD, HJKBN, 定率2, 定率4) VALUES (?, 5, 300, 1, 3.5, 4.5)", Nendo)
+        Dim b As Browser = OpenForm(300, "様12")
+        Assert.Equal("/H12画.aspx", PagePath(b))
+        Assert.DoesNotMatch("<input[^>]*readonly[^>]*id=""H0214""", b.Html)     ' H0902 = 1
+        Assert.Matches("<input[^>]*readonly[^>]*id=""H0216""", b.Html)          ' H0903 = 0
+        Save(b, "H0214", "9.9", "H0216", "9.9")
+        Assert.Contains("入力したデータを登録しました。", b.Html)
+        Assert.Equal(9.9D, Value("HENY13", "H0214", 300))
+        Assert.Equal(4.5D, Value("HENY13", "H0216", 300))           ' 組合調整率.定率4
+    End Sub
+
+    <Fact>
     Public Sub Grant_3_5_save_takes_the_form_1_2_figures_again()
         TestDb.Exec("DELETE FROM HENK032 WHERE TCD = 5")
         TestDb.Exec("DELETE FROM HENY012 WHERE TCD = 5")

@@ -90,12 +90,11 @@ Partial Public Class ClsKousin
                     strSQL &= ",'" & SqlText(dt("tb1_H0010")) & "'"                        'H0040
                     ' Own H0011 minus H0014, plus the same difference read from the DIV+30 partner
                     ' row. For example, 500 - 120 + (80 - 30) = 430.
-                    strSQL &= "," & (dt("tb1_H0011") - dt("tb1_H0014") + Refer2("HENY092F21", "H0011-H0014", "NENDO = '" & SqlText(dt("tb1_NENDO")) & "'" & " And " & "TCD" & " = " & dt("tb1_TCD") & " And " & "HCD" & " = " & dt("tb1_HCD") & " And " & "DIV" & " = " & dt("tb1_DIV") + 30, "") + 0)
-                    strSQL &= ",0"                                                         'H0042
+                    strSQL &= "," & (dt("tb1_H0011") - dt("tb1_H0014") + Refer2("HENY092F21", "H0011-H0014", "NENDO = '" & SqlText(dt("tb1_NENDO")) & "'" & " And " & "TCD" & " = " & dt("tb1_TCD") & " And " & "HCD" & " = " & dt("tb1_HCD") & " And " & "DIV" & " = " & dt("tb1_DIV") + 30, "") + 0) 'H0042
                     strSQL &= ",0"                                                         'H0043
                     strSQL &= ",0"                                                         'H0044
-                    strSQL &= ",'" & dt("tb1_H0017") + 0 & "'"                             'H0045
-                    strSQL &= ",0"                                                         'H0047
+                    strSQL &= ",0"                                                         'H0045
+                    strSQL &= ",'" & dt("tb1_H0017") + 0 & "'"                             'H0047
                     strSQL &= ",0"                                                         'H0048
                     strSQL &= ");"
 

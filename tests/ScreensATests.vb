@@ -114,6 +114,21 @@ Public Class ScreensATests
     End Sub
 
     <Fact>
+    Public Sub Form7_3_of_a_kumiai_carries_its_annex_rows_past_the_ninth_into_the_continuation_sheet()
+        Prepare(4, 303, "HENY09F11", "HENY09F21", "HENY08031", "HENY08032", "HENY08031A")
+        ' 様式８－１附表: one business; 様式８－２附表: ten, B01 … B10, of which the form holds nine and its 続紙 (HENY08031A) the tenth.
+        TestDb.Exec("INSERT INTO HENY09F11 (NENDO, TCD, HCD, DIV, CHKKEY, H0001, H0010, H0011) VALUES (?, 4, 303, 1, ?, '110101', ?, 50)", CDate(Nendo), "202000000403001", "事業A")
+        TestDb.Exec("INSERT INTO HENY09F21 (NENDO, TCD, HCD, DIV, CHKKEY, H0001, H0010, H0011) SELECT ?, 4, 303, d, ? || d, 'B' || lpad(d::text, 2, '0'), ?, 1 FROM generate_series(1, 10) d",
+                    CDate(Nendo), "2020000004030", "事業B")
+
+        Dim b As Browser = OpenForm("sa9", 4, 303, "様0703")
+
+        Assert.Equal("/H0703画.aspx", Page(b))
+        Assert.Equal("110101", TestDb.Scalar("SELECT H100101 FROM HENY08031 WHERE NENDO = ? AND TCD = 4 AND HCD = 303", CDate(Nendo)))
+        Assert.Equal("B10", TestDb.Scalar("SELECT H200101 FROM HENY08031A WHERE NENDO = ? AND TCD = 4 AND HCD = 303", CDate(Nendo)))
+    End Sub
+
+    <Fact>
     Public Sub Back_without_saving_drops_the_new_row_unless_the_form_was_reported()
         Prepare(3, 302, "HENY051")
         Dim b As Browser = OpenForm("sa7", 3, 302, "様04")

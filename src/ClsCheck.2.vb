@@ -210,6 +210,7 @@ Partial Public Class ClsCheck
                 SORT_TEXT = SORT_TEXT & "," & KEY6 & " ASC "
             End If
 
+            If SORT_TEXT.StartsWith(",") Then SORT_TEXT = SORT_TEXT.Substring(1)
             DV.Sort = SORT_TEXT
 
             DVCNT = 0
@@ -646,7 +647,7 @@ Partial Public Class ClsCheck
                             SQLTEXT = SQLTEXT & ",'" & Replace(HJERRW(245 + i, j), "'", "''") & "'"
                             SQLTEXT = SQLTEXT & ")"
 
-                            dbj.ExecuteSql2(SQLTEXT)
+                            dbj.ExecuteSql(SQLTEXT)
                         End If
                     End If
                 Next

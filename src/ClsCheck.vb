@@ -79,7 +79,7 @@ Partial Public Class ClsCheck
         Catch ex As Exception
             Throw New Exception("GetWareki " + ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
     End Function
     Public Function GetWarekiYM(ByVal pDate As String) As String
@@ -112,7 +112,7 @@ Partial Public Class ClsCheck
         Catch ex As Exception
             Throw New Exception("GetWarekiYM " + ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
     End Function
     Public Function GetWareki2(ByVal pDate As String, ByVal FMT As String) As String
@@ -143,7 +143,7 @@ Partial Public Class ClsCheck
                 WK_SDATE = WK_SDATE.Substring(0, 4)
                 WK_wareki = Integer.Parse(pDate.Substring(0, 4)) - Integer.Parse(WK_SDATE) + 1
                 GetWareki2 = WK_FMT
-                GetWareki2 = GetWareki2.Replace("gg", WK_Gengo)
+                GetWareki2 = GetWareki2.Replace("GG", WK_Gengo)
                 GetWareki2 = GetWareki2.Replace("JJ", Val(WK_wareki).ToString("00"))
                 GetWareki2 = GetWareki2.Replace("MM", WK_pDate.Substring(4, 2))
                 GetWareki2 = GetWareki2.Replace("DD", WK_pDate.Substring(6, 2))
@@ -152,7 +152,7 @@ Partial Public Class ClsCheck
         Catch ex As Exception
             Throw New Exception("GetWarekiYM " + ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
     End Function
 
@@ -226,6 +226,8 @@ Partial Public Class ClsCheck
 
         Catch ex As Exception
             Throw New Exception("Refer", ex)
+        Finally
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
 
     End Function
@@ -249,12 +251,14 @@ Partial Public Class ClsCheck
             myReader = dbj.ExecuteSql2(sqlstr)
             If myReader.HasRows Then
                 myReader.Read()
-                Refer2 = myReader(0)
+                If Not myReader.IsDBNull(0) Then Refer2 = myReader(0)
             End If
             myReader.Dispose()
 
         Catch ex As Exception
             Throw New Exception("Refer2 " + ex.Message, ex)
+        Finally
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
 
     End Function
@@ -325,7 +329,7 @@ Partial Public Class ClsCheck
         Catch ex As Exception
             Throw New Exception("Exist1 " + ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
 
     End Function
@@ -339,7 +343,7 @@ Partial Public Class ClsCheck
 
         sqlstr = "SELECT " + pItem + " FROM " + pTable + " Where " + pItem + "= " & pData
         If pCond <> "" Then
-            sqlstr = sqlstr & "AND " & pCond
+            sqlstr = sqlstr & " AND " & pCond
         End If
         sqlstr = sqlstr & ";"
 
@@ -362,7 +366,7 @@ Partial Public Class ClsCheck
         Catch ex As Exception
             Throw New Exception("Exist2 " + ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
 
     End Function
@@ -376,7 +380,7 @@ Partial Public Class ClsCheck
 
         sqlstr = "SELECT " + pItem + " FROM " + pTable + " Where " + pItem + "= " & pData
         If pCond <> "" Then
-            sqlstr = sqlstr & "AND " & pCond
+            sqlstr = sqlstr & " AND " & pCond
         End If
         sqlstr = sqlstr & ";"
 
@@ -399,7 +403,7 @@ Partial Public Class ClsCheck
         Catch ex As Exception
             Throw New Exception("Exist3 " + ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
 
     End Function
@@ -523,11 +527,11 @@ Partial Public Class ClsCheck
             Next
             WK_FLD = Split(FDWFLD(WK_COL, 1), ",")
             For k = 0 To WK.GetLength(0) - 1
-                WK_FLD(i) = WK_FLD(i).Replace(""""c, "")
                 If WK(k, 0) = "" Then
                     Exit For
                 End If
                 For i = 0 To WK_FLD.Length - 1
+                    WK_FLD(i) = WK_FLD(i).Replace(""""c, "")
                     If WK(k, 0) = WK_FLD(i) Then
                         WK(k, 2) = i
                         Exit For

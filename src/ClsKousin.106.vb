@@ -113,29 +113,29 @@ Partial Public Class ClsKousin
                     Dim SqlstrA As String
                     SqlstrA = "UPDATE HENY102F21 SET "
                     SqlstrA += " DIV8 =  " & div8
-                    SqlstrA += ",H0001 =  '" & H0001 & "'"
+                    SqlstrA += ",H0001 =  '" & Replace(H0001, "'", "''") & "'"
 
                     Dim H0002 As String = If(NYRYK = 0,
                                     Refer("HENY09F21", "H0002", "NENDO = '" & Rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & Rs("tb1_TCD") & " And " & "HCD" & " = " & Rs("tb1_HCD") & " And " & "DIV" & " = " & div8, ""),
                                     Refer("HENY092F21", "H0002", "NENDO = '" & Rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & Rs("tb1_TCD") & " And " & "HCD" & " = " & Rs("tb1_HCD") & " And " & "DIV" & " = " & div8, ""))
-                    SqlstrA += ",H0002 =  '" & H0002 & "'"
+                    SqlstrA += ",H0002 =  '" & Replace(H0002, "'", "''") & "'"
                     Dim H0003 As String = If(NYRYK = 0,
                                     Refer("HENY09F21", "H0003", "NENDO = '" & Rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & Rs("tb1_TCD") & " And " & "HCD" & " = " & Rs("tb1_HCD") & " And " & "DIV" & " = " & div8, ""),
                                     Refer("HENY092F21", "H0003", "NENDO = '" & Rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & Rs("tb1_TCD") & " And " & "HCD" & " = " & Rs("tb1_HCD") & " And " & "DIV" & " = " & div8, ""))
 
-                    SqlstrA += ",H0003 =  '" & H0003 & "'"
+                    SqlstrA += ",H0003 =  '" & Replace(H0003, "'", "''") & "'"
                     Dim H0004 As String = If(NYRYK = 0,
                                     Refer("HENY09F21", "H0004", "NENDO = '" & Rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & Rs("tb1_TCD") & " And " & "HCD" & " = " & Rs("tb1_HCD") & " And " & "DIV" & " = " & div8, ""),
                                     Refer("HENY092F21", "H0004", "NENDO = '" & Rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & Rs("tb1_TCD") & " And " & "HCD" & " = " & Rs("tb1_HCD") & " And " & "DIV" & " = " & div8, ""))
 
-                    SqlstrA += ",H0004 =  '" & H0004 & "'"
+                    SqlstrA += ",H0004 =  '" & Replace(H0004, "'", "''") & "'"
 
                     'H0010
                     Dim H0010 As String = If(NYRYK = 0,
                                     Refer("HENY09F21", "H0010", "NENDO = '" & Rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & Rs("tb1_TCD") & " And " & "HCD" & " = " & Rs("tb1_HCD") & " And " & "DIV" & " = " & div8, ""),
                                     Refer("HENY092F21", "H0010", "NENDO = '" & Rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & Rs("tb1_TCD") & " And " & "HCD" & " = " & Rs("tb1_HCD") & " And " & "DIV" & " = " & div8, ""))
 
-                    SqlstrA += ",H0010 =  '" & H0010 & "'"
+                    SqlstrA += ",H0010 =  '" & Replace(H0010, "'", "''") & "'"
 
                     ' This uses the H0014 and H0015 values read from the row, not the recalculated
                     ' H0014_2 or H0015_2.

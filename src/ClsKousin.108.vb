@@ -90,11 +90,11 @@ Partial Public Class ClsKousin
                     ostrsql = "UPDATE HENY101F31 SET "
                     ' H0001 through H0010 are copied from HENY09F31 even for hand-entered rows. A
                     ' missing reference writes empty strings.
-                    ostrsql &= " H0001 =  '" & Refer同一世帯番号 & "'"
-                    ostrsql &= ",H0002 =  '" & Refer("HENY09F31", "H0002", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rs("tb1_TCD") & " And " & "HCD" & " = " & rs("tb1_HCD") & " And " & "DIV" & " = " & rs("tb1_DIV"), "") & "'"
-                    ostrsql &= ",H0003 =  '" & Refer("HENY09F31", "H0003", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rs("tb1_TCD") & " And " & "HCD" & " = " & rs("tb1_HCD") & " And " & "DIV" & " = " & rs("tb1_DIV"), "") & "'"
-                    ostrsql &= ",H0004 =  '" & Refer("HENY09F31", "H0004", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rs("tb1_TCD") & " And " & "HCD" & " = " & rs("tb1_HCD") & " And " & "DIV" & " = " & rs("tb1_DIV"), "") & "'"
-                    ostrsql &= ",H0010 =  '" & Refer("HENY09F31", "H0010", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rs("tb1_TCD") & " And " & "HCD" & " = " & rs("tb1_HCD") & " And " & "DIV" & " = " & rs("tb1_DIV"), "") & "'"
+                    ostrsql &= " H0001 =  '" & Refer同一世帯番号.Replace("'", "''") & "'"
+                    ostrsql &= ",H0002 =  '" & Refer("HENY09F31", "H0002", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rs("tb1_TCD") & " And " & "HCD" & " = " & rs("tb1_HCD") & " And " & "DIV" & " = " & rs("tb1_DIV"), "").Replace("'", "''") & "'"
+                    ostrsql &= ",H0003 =  '" & Refer("HENY09F31", "H0003", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rs("tb1_TCD") & " And " & "HCD" & " = " & rs("tb1_HCD") & " And " & "DIV" & " = " & rs("tb1_DIV"), "").Replace("'", "''") & "'"
+                    ostrsql &= ",H0004 =  '" & Refer("HENY09F31", "H0004", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rs("tb1_TCD") & " And " & "HCD" & " = " & rs("tb1_HCD") & " And " & "DIV" & " = " & rs("tb1_DIV"), "").Replace("'", "''") & "'"
+                    ostrsql &= ",H0010 =  '" & Refer("HENY09F31", "H0010", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rs("tb1_TCD") & " And " & "HCD" & " = " & rs("tb1_HCD") & " And " & "DIV" & " = " & rs("tb1_DIV"), "").Replace("'", "''") & "'"
                     ' H0013 is always recomputed, whatever the flag.
                     ostrsql &= ",H0013 =  " & (H0011 - H0012 - H0014 - H0015)
                     ostrsql &= ",H0017 =  " & cm.Round(H0017, 4, 0)

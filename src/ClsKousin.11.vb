@@ -111,7 +111,7 @@ Partial Public Class ClsKousin
         Catch ex As Exception
             Throw New Exception("H0701Z更21 " + ex.Message, ex)
         Finally
-            dt.Dispose()
+            If dt IsNot Nothing Then dt.Dispose()
         End Try
 
     End Function
@@ -320,7 +320,7 @@ Partial Public Class ClsKousin
         Catch ex As Exception
             Throw New Exception("H0701Z更22 " + ex.Message, ex)
         Finally
-            dt.Dispose()
+            If dt IsNot Nothing Then dt.Dispose()
         End Try
 
     End Function

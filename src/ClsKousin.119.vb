@@ -181,8 +181,11 @@ Partial Public Class ClsKousin
 
 
         Finally
-            ' Only the outer reader is disposed here. Each inner reader is disposed inside the
+            ' Both readers are disposed here. Each inner reader is also disposed inside the
             ' loop.
+            If dr2 IsNot Nothing Then
+                dr2.Dispose()
+            End If
             If dr IsNot Nothing Then
                 dr.Dispose()
             End If

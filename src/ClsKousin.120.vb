@@ -261,6 +261,8 @@ Partial Public Class ClsKousin
         Catch ex As Exception
             ' Errors are rethrown rather than returned as "".
             Throw New Exception("Refer " + ex.Message(), ex)
+        Finally
+            If R IsNot Nothing Then R.Dispose()
         End Try
     End Function
 

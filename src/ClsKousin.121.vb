@@ -79,7 +79,9 @@ Partial Public Class ClsKousin
             reader = db.ExecuteSql2(sql)
             If reader.HasRows Then
                 reader.Read()
-                ret = reader(0)
+                If Not IsDBNull(reader(0)) Then
+                    ret = reader(0)
+                End If
             End If
             reader.Dispose()
 
@@ -122,13 +124,16 @@ Partial Public Class ClsKousin
             reader = db.ExecuteSql2(sql, -1)
             If reader.HasRows Then
                 reader.Read()
-                ret = reader(0)
+                If Not IsDBNull(reader(0)) Then
+                    ret = reader(0)
+                End If
             End If
-            db.Disconnect()
-            reader.Dispose()
 
         Catch ex As Exception
             Throw New Exception("Refer3 " & ex.Message, ex)
+        Finally
+            If reader IsNot Nothing Then reader.Dispose()
+            db.Disconnect()
         End Try
 
         Return ret

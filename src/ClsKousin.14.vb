@@ -336,7 +336,7 @@ Partial Public Class ClsKousin
             ' the inner exception.
             Throw New Exception("H0701更13 " & ex.Message, ex)
         Finally
-            dr.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
         End Try
     End Function
 End Class

@@ -274,7 +274,7 @@ Partial Public Class ClsKousin
             ' rather than a False result.
             Throw New Exception("H0701更33 " & ex.Message, ex)
         Finally
-            Dr.Dispose()
+            If Dr IsNot Nothing Then Dr.Dispose()
         End Try
     End Function
 #End Region

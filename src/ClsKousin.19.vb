@@ -127,7 +127,7 @@ Partial Public Class ClsKousin
         Catch ex As Exception
             Throw New Exception("H0701更41 " & ex.Message, ex)
         Finally
-            dr.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
         End Try
         Return r
 
@@ -326,7 +326,7 @@ Partial Public Class ClsKousin
         Catch ex As Exception
             Throw New Exception("H0701更42 " & ex.Message, ex)
         Finally
-            dr.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
         End Try
         Return r
 

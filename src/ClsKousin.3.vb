@@ -457,7 +457,7 @@ Partial Public Class ClsKousin
             ' Prefixes the method name and keeps the original exception as InnerException.
             Throw New Exception("H01更2 " + ex.Message, ex)
         Finally
-            odr.Dispose()
+            If odr IsNot Nothing Then odr.Dispose()
         End Try
         Return RetBoo
     End Function

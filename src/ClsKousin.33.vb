@@ -146,7 +146,7 @@ Partial Public Class ClsKousin
         Catch ex As Exception
             Throw New Exception("H0702更41 " & ex.Message, ex)
         Finally
-            readeru.Dispose()
+            If readeru IsNot Nothing Then readeru.Dispose()
         End Try
 
     End Function
@@ -358,7 +358,7 @@ Partial Public Class ClsKousin
         Catch ex As Exception
             Throw New Exception("H0702更42 " & ex.Message, ex)
         Finally
-            readeru.Dispose()
+            If readeru IsNot Nothing Then readeru.Dispose()
         End Try
 
     End Function

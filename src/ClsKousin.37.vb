@@ -363,7 +363,7 @@ Partial Public Class ClsKousin
             ' InnerException.
             Throw New Exception("H0702更CL2 " & ex.Message, ex)
         Finally
-            reader.Dispose()
+            If reader IsNot Nothing Then reader.Dispose()
         End Try
 
         ' Only reached after Rtn = True, since the Catch always throws.

@@ -245,7 +245,7 @@ Partial Public Class ClsKousin
             ' original exception is kept as the inner exception.
             Throw New Exception("H0703Z更22 " & ex.Message, ex)
         Finally
-            rs.Dispose()
+            If rs IsNot Nothing Then rs.Dispose()
         End Try
     End Function
 #End Region

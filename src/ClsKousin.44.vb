@@ -97,20 +97,20 @@ Partial Public Class ClsKousin
                     ' GYO repeats DIV, and the HENY08WK2 sums below are matched on GYO.
                     strSQL = String.Concat(strSQL, ",'" & reader("tb1_DIV") & "'") 'GYO
                     strSQL = String.Concat(strSQL, ",'" & reader("tb1_CHKKEY") & "'") 'CHKKEY
-                    strSQL = String.Concat(strSQL, ",'" & reader("tb1_H0001") & "'") 'H0001
-                    strSQL = String.Concat(strSQL, ",'" & reader("tb1_H0002") & "'") 'H0002
-                    strSQL = String.Concat(strSQL, ",'" & reader("tb1_H0003") & "'") 'H0003
-                    strSQL = String.Concat(strSQL, ",'" & reader("tb1_H0004") & "'") 'H0004
-                    strSQL = String.Concat(strSQL, ",'" & reader("tb1_H0010") & "'") 'H0040
+                    strSQL = String.Concat(strSQL, ",'" & (reader("tb1_H0001") & "").Replace("'", "''") & "'") 'H0001
+                    strSQL = String.Concat(strSQL, ",'" & (reader("tb1_H0002") & "").Replace("'", "''") & "'") 'H0002
+                    strSQL = String.Concat(strSQL, ",'" & (reader("tb1_H0003") & "").Replace("'", "''") & "'") 'H0003
+                    strSQL = String.Concat(strSQL, ",'" & (reader("tb1_H0004") & "").Replace("'", "''") & "'") 'H0004
+                    strSQL = String.Concat(strSQL, ",'" & (reader("tb1_H0010") & "").Replace("'", "''") & "'") 'H0040
                     ' These sums cover HENY08WK2 rows with the same year, prefecture, insurer,
                     ' H0001 and GYO.
-                    strSQL = strSQL & "," & Refer2("HENY08WK2", "sum(H0042)", "NENDO = '" & reader("tb1_NENDO") & "'" & " And " & "TCD" & " = " & reader("tb1_TCD") & " And " & "HCD" & " = " & reader("tb1_HCD") & " And " & "H0001" & " = " & "'" & reader("tb1_H0001") & "'" & " And " & "GYO" & " = " & reader("tb1_DIV"), "") + 0 'H0042
+                    strSQL = strSQL & "," & Refer2("HENY08WK2", "sum(H0042)", "NENDO = '" & reader("tb1_NENDO") & "'" & " And " & "TCD" & " = " & reader("tb1_TCD") & " And " & "HCD" & " = " & reader("tb1_HCD") & " And " & "H0001" & " = " & "'" & (reader("tb1_H0001") & "").Replace("'", "''") & "'" & " And " & "GYO" & " = " & reader("tb1_DIV"), "") + 0 'H0042
                     ' H0043 and H0045 are always zero.
                     strSQL = strSQL & ",0" 'H0043
-                    strSQL = strSQL & "," & Refer2("HENY08WK2", "sum(H0044)", "NENDO = '" & reader("tb1_NENDO") & "'" & " And " & "TCD" & " = " & reader("tb1_TCD") & " And " & "HCD" & " = " & reader("tb1_HCD") & " And " & "H0001" & " = " & "'" & reader("tb1_H0001") & "'" & " And " & "GYO" & " = " & reader("tb1_DIV"), "") + 0 'H0044
+                    strSQL = strSQL & "," & Refer2("HENY08WK2", "sum(H0044)", "NENDO = '" & reader("tb1_NENDO") & "'" & " And " & "TCD" & " = " & reader("tb1_TCD") & " And " & "HCD" & " = " & reader("tb1_HCD") & " And " & "H0001" & " = " & "'" & (reader("tb1_H0001") & "").Replace("'", "''") & "'" & " And " & "GYO" & " = " & reader("tb1_DIV"), "") + 0 'H0044
                     strSQL = strSQL & "," & "0" 'H0045
                     strSQL = String.Concat(strSQL, ",'" & reader("tb1_H0017") + 0 & "'") 'H0047
-                    strSQL = strSQL & "," & Refer2("HENY08WK2", "sum(H0048)", "NENDO = '" & reader("tb1_NENDO") & "'" & " And " & "TCD" & " = " & reader("tb1_TCD") & " And " & "HCD" & " = " & reader("tb1_HCD") & " And " & "H0001" & " = " & "'" & reader("tb1_H0001") & "'" & " And " & "GYO" & " = " & reader("tb1_DIV"), "") + 0 'H0048
+                    strSQL = strSQL & "," & Refer2("HENY08WK2", "sum(H0048)", "NENDO = '" & reader("tb1_NENDO") & "'" & " And " & "TCD" & " = " & reader("tb1_TCD") & " And " & "HCD" & " = " & reader("tb1_HCD") & " And " & "H0001" & " = " & "'" & (reader("tb1_H0001") & "").Replace("'", "''") & "'" & " And " & "GYO" & " = " & reader("tb1_DIV"), "") + 0 'H0048
                     strSQL &= ");"
                     db.ExecuteSql(strSQL)
 

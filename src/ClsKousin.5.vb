@@ -179,7 +179,7 @@ Partial Public Class ClsKousin
             ' the inner exception.
             Throw New Exception("H02転 " & ex.Message, ex)
         Finally
-            MeisaiReader.Dispose()
+            If MeisaiReader IsNot Nothing Then MeisaiReader.Dispose()
         End Try
 
     End Function

@@ -458,7 +458,9 @@ Partial Public Class ClsKousin
 
         Finally
 
-            OdR.Dispose()
+            If OdR IsNot Nothing Then
+                OdR.Dispose()
+            End If
 
         End Try
 

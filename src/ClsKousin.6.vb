@@ -196,7 +196,7 @@ Partial Public Class ClsKousin
             ' InnerException.
             Throw New Exception("H04更 " & ex.Message, ex)
         Finally
-            MyReader.Dispose()
+            If MyReader IsNot Nothing Then MyReader.Dispose()
         End Try
     End Function
 #End Region

@@ -72,7 +72,7 @@ Partial Public Class ClsKousin
         Catch ex As Exception
             Throw New Exception("H07Z更24 " & ex.Message, ex)
         Finally
-            odr.Dispose()
+            If odr IsNot Nothing Then odr.Dispose()
         End Try
 
         Return H07Z更24
@@ -172,7 +172,7 @@ Partial Public Class ClsKousin
         Catch ex As Exception
             Throw New Exception("H07Z更55 " & ex.Message, ex)
         Finally
-            odr.Dispose()
+            If odr IsNot Nothing Then odr.Dispose()
         End Try
 
         Return H07Z更55
@@ -292,7 +292,7 @@ Partial Public Class ClsKousin
         Catch ex As Exception
             Throw New Exception("H07更11 " & ex.Message, ex)
         Finally
-            odr.Dispose()
+            If odr IsNot Nothing Then odr.Dispose()
         End Try
 
         Return H07更11

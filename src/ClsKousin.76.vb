@@ -203,11 +203,11 @@ Partial Public Class ClsKousin
                     ' The work entry's DIV picks the slot. For example, DIV 3 formats as "03", so
                     ' H0001 goes to H300103 and H0040 goes to H304003.
                     Dim i As Integer = CType(HENY08002_reader("tb2_DIV"), Integer)
-                    strUPD += ",H3001" & i.ToString("d2") & "='" & HENY08002_reader("tb2_H0001") & "'"
-                    strUPD += ",H3002" & i.ToString("d2") & "='" & HENY08002_reader("tb2_H0002") & "'"
-                    strUPD += ",H3003" & i.ToString("d2") & "='" & HENY08002_reader("tb2_H0003") & "'"
-                    strUPD += ",H3004" & i.ToString("d2") & "='" & HENY08002_reader("tb2_H0004") & "'"
-                    strUPD += ",H3040" & i.ToString("d2") & "='" & HENY08002_reader("tb2_H0040") & "'"
+                    strUPD += ",H3001" & i.ToString("d2") & "='" & HENY08002_reader("tb2_H0001").ToString().Replace("'", "''") & "'"
+                    strUPD += ",H3002" & i.ToString("d2") & "='" & HENY08002_reader("tb2_H0002").ToString().Replace("'", "''") & "'"
+                    strUPD += ",H3003" & i.ToString("d2") & "='" & HENY08002_reader("tb2_H0003").ToString().Replace("'", "''") & "'"
+                    strUPD += ",H3004" & i.ToString("d2") & "='" & HENY08002_reader("tb2_H0004").ToString().Replace("'", "''") & "'"
+                    strUPD += ",H3040" & i.ToString("d2") & "='" & HENY08002_reader("tb2_H0040").ToString().Replace("'", "''") & "'"
                     ' The slot numbers do not follow the source names: H0042 fills H3041 and H0047
                     ' fills H3046. These two are written without quotes, unlike the four text
                     ' slots above.

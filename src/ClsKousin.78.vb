@@ -101,7 +101,7 @@ Partial Public Class ClsKousin
             ' exception, never False.
             Throw New Exception("H07更41 " & ex.Message, ex)
         Finally
-            reader.Dispose()
+            If reader IsNot Nothing Then reader.Dispose()
         End Try
 
         Return blnExec
@@ -343,7 +343,7 @@ Partial Public Class ClsKousin
             ' Same rethrow as in H07更41: the method returns True or throws.
             Throw New Exception("H07更42 " & ex.Message, ex)
         Finally
-            reader.Dispose()
+            If reader IsNot Nothing Then reader.Dispose()
         End Try
 
         Return blnExec

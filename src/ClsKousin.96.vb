@@ -45,12 +45,12 @@ Partial Public Class ClsKousin
                                            If((OdbcReader("tb1_DIV") >= "16") And (OdbcReader("tb1_DIV") <= "30") = True, Refer("地単コード", "CD2Rd!tb1_DIV-15", "NENDO = '" & OdbcReader("tb1_NENDO") & "'" & " And " & "TCD" & " = " & OdbcReader("tb1_TCD") & " And " & "HCD" & " = " & OdbcReader("tb1_HCD") & " And " & "HJKBN" & " = " & "1" & " And " & "DIV" & " = " & "2", ""),
                                            If((OdbcReader("tb1_DIV") >= "31") And (OdbcReader("tb1_DIV") <= "45") = True, Refer("地単コード", "CD1Rd!tb1_DIV-30", "NENDO = '" & OdbcReader("tb1_NENDO") & "'" & " And " & "TCD" & " = " & OdbcReader("tb1_TCD") & " And " & "HCD" & " = " & OdbcReader("tb1_HCD") & " And " & "HJKBN" & " = " & "1" & " And " & "DIV" & " = " & "2", ""),
                                            If((OdbcReader("tb1_DIV") >= "46") And (OdbcReader("tb1_DIV") <= "60") = True, Refer("地単コード", "CD2Rd!tb1_DIV-45", "NENDO = '" & OdbcReader("tb1_NENDO") & "'" & " And " & "TCD" & " = " & OdbcReader("tb1_TCD") & " And " & "HCD" & " = " & OdbcReader("tb1_HCD") & " And " & "HJKBN" & " = " & "1" & " And " & "DIV" & " = " & "2", ""), "")))) & "'"
-                    ' The three parts skip the first character, so the code needs at least 7
-                    ' characters. With "ABCDEFG", H0002 = "BC", H0003 = "DE" and H0004 = "FG". A
-                    ' shorter or empty code throws here and stops the remaining rows.
-                    sqlU += ",H0002 =  '" & bango.Substring(1, 2) & "'"
-                    sqlU += ",H0003 =  '" & bango.Substring(3, 2) & "'"
-                    sqlU += ",H0004 =  '" & bango.Substring(5, 2) & "'"
+                    ' The three parts are cut from the first character. With "ABCDEF", H0002 = "AB",
+                    ' H0003 = "CD" and H0004 = "EF". A shorter or empty code gives shorter or empty
+                    ' parts.
+                    sqlU += ",H0002 =  '" & Mid(bango, 1, 2) & "'"
+                    sqlU += ",H0003 =  '" & Mid(bango, 3, 2) & "'"
+                    sqlU += ",H0004 =  '" & Mid(bango, 5, 2) & "'"
                     ' The rate is found by the full code with 区分 = 1 for the record's year.
                     sqlU += ",H0017 =  " & cm.Round(Refer2("附表事業名", "調整率", "NENDO = '" & OdbcReader("tb1_NENDO") & "'" & " And " & "区分" & " = " & "1" & " And " & "CD" & " = " & "'" & bango & "'", ""), 4, 0)
                     sqlU += " where PKSEQ = " & OdbcReader("tb1_PKSEQ") & ";"

@@ -41,12 +41,11 @@ Partial Public Class ClsKousin
                     upSql = "UPDATE HENY09F31 SET "
                     ' This repeats the lookup that produced tb, so both must change together.
                     upSql = upSql + " H0001 =  '" & If(rs("tb1_DIV") >= "01" And rs("tb1_DIV") <= "09", Refer("地単コード", "CD1Rd!tb1_DIV-00", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rs("tb1_TCD") & " And " & "HCD" & " = " & rs("tb1_HCD") & " And " & "HJKBN" & " = " & "1" & " And " & "DIV" & " = " & "3", ""), If(rs("tb1_DIV") >= "10" And rs("tb1_DIV") <= "18", Refer("地単コード", "CD2Rd!tb1_DIV-09", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rs("tb1_TCD") & " And " & "HCD" & " = " & rs("tb1_HCD") & " And " & "HJKBN" & " = " & "1" & " And " & "DIV" & " = " & "3", ""), If(rs("tb1_DIV") >= "19" And rs("tb1_DIV") <= "27", Refer("地単コード", "CD1Rd!tb1_DIV-18", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rs("tb1_TCD") & " And " & "HCD" & " = " & rs("tb1_HCD") & " And " & "HJKBN" & " = " & "1" & " And " & "DIV" & " = " & "3", ""), If(rs("tb1_DIV") >= "28" And rs("tb1_DIV") <= "36", Refer("地単コード", "CD2Rd!tb1_DIV-27", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rs("tb1_TCD") & " And " & "HCD" & " = " & rs("tb1_HCD") & " And " & "HJKBN" & " = " & "1" & " And " & "DIV" & " = " & "3", ""), "")))) & "'"
-                    ' tb must hold at least seven characters. The first is skipped and characters
-                    ' 2–7 become three two-digit segments. An empty tb throws here, and the catch
-                    ' below rethrows it.
-                    upSql = upSql + ",H0002 =  '" & tb.Substring(1, 2) & "'"
-                    upSql = upSql + ",H0003 =  '" & tb.Substring(3, 2) & "'"
-                    upSql = upSql + ",H0004 =  '" & tb.Substring(5, 2) & "'"
+                    ' Characters 1–6 of tb become three two-digit segments. A shorter or empty tb
+                    ' yields shorter or empty segments.
+                    upSql = upSql + ",H0002 =  '" & Mid(tb, 1, 2) & "'"
+                    upSql = upSql + ",H0003 =  '" & Mid(tb, 3, 2) & "'"
+                    upSql = upSql + ",H0004 =  '" & Mid(tb, 5, 2) & "'"
                     ' The rate is looked up by the full code tb with 区分 = 1.
                     upSql = upSql + ",H0017 =  " & cm.Round(Refer2("附表事業名", "調整率", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "区分" & " = " & "1" & " And " & "CD" & " = " & "'" & tb & "'", ""), 4, 0)
                     upSql += " where PKSEQ = " & rs("tb1_PKSEQ") & ";"

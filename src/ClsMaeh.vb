@@ -166,6 +166,8 @@ Public Class ClsMaeh
         Catch ex As Exception
             Throw New Exception(String.Format("{0} {1}", System.Reflection.MethodBase.GetCurrentMethod().Name, ex.Message), ex)
         Finally
+            If wReader IsNot Nothing Then wReader.Dispose()
+            If Tcd IsNot Nothing Then Tcd.Dispose()
         End Try
 
     End Function
@@ -266,6 +268,8 @@ Public Class ClsMaeh
         Catch ex As Exception
             Throw New Exception(String.Format("{0} {1}", System.Reflection.MethodBase.GetCurrentMethod().Name, ex.Message), ex)
         Finally
+            If wReader IsNot Nothing Then wReader.Dispose()
+            If Tcd IsNot Nothing Then Tcd.Dispose()
         End Try
 
     End Function

@@ -372,10 +372,9 @@ Partial Public Class ClsPrintH
         sql = sql & ", gm3.GENGO as gm3_GENGO"
         sql = sql & ", gm3.SDATE as gm3_SDATE"
         Dim dp As Date
-        ' dp still follows the selected gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, not the 999 row read here. A gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ of
-        ' 300 or more, other than 999, therefore shifts stuki and gm3 by two months instead of
-        ' three.
-        dp = IIf((gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ >= 1 And gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ <= 299) Or gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = 0 Or gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = 999, DateAdd("m", -3, gﾈﾝｹﾞﾂ), DateAdd("m", -2, gﾈﾝｹﾞﾂ))
+        ' dp follows the 999 row read here, not the selected gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, so stuki and gm3 are
+        ' always three months before gﾈﾝｹﾞﾂ.
+        dp = DateAdd("m", -3, gﾈﾝｹﾞﾂ)
         sql = sql & ",'" & dp & "' as stuki"
         sql = sql & " from HENY0912公 as tb1"
         sql = sql & " left join 保険者マスタ as hm1 on hm1.TCD = tb1.TCD and  hm1.HCD = tb1.HCD"

@@ -98,6 +98,12 @@ Partial Public Class ClsPrintH
 
         Try
 
+            If pPdf.Count = 0 Then
+                gPdfFile = ""
+                gPdfFileUrl = ""
+                Exit Function
+            End If
+
             For i = 0 To pPdf.Count - 1
                 ' The output document is opened only on the first pass. An empty array never
                 ' creates a file.
@@ -131,9 +137,9 @@ Partial Public Class ClsPrintH
 
                 If Not IsNothing(objPreader.AcroForm) Then
                     objPdfCp.CopyAcroForm(objPreader)
-                    objPreader.Close()
-                    objPreader = Nothing
                 End If
+                objPreader.Close()
+                objPreader = Nothing
 
                 ' Each source file is deleted as soon as its pages are copied. If a later file
                 ' fails, the earlier sources are already gone and the merged file is left partial.

@@ -460,7 +460,7 @@ Partial Public Class ClsPrtput
 
         Finally
 
-            dr.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
 
         End Try
 
@@ -895,7 +895,7 @@ Partial Public Class ClsPrtput
 
         Finally
 
-            dr.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
 
         End Try
 

@@ -421,7 +421,7 @@ Partial Public Class ClsPrtput
             ' the inner exception, so its type and stack are not lost.
             Throw New Exception("H082FS3 " & ex.Message, ex)
         Finally
-            cmd1.Dispose()
+            If cmd1 IsNot Nothing Then cmd1.Dispose()
         End Try
 
         Return rtn
@@ -829,7 +829,7 @@ Partial Public Class ClsPrtput
             ' exception stays as the inner exception.
             Throw New Exception("H082FS4 " & ex.Message, ex)
         Finally
-            cmd1.Dispose()
+            If cmd1 IsNot Nothing Then cmd1.Dispose()
         End Try
 
         Return rtn

@@ -201,49 +201,49 @@ Partial Public Class ClsPrtput
                     Dim strSQL As String = "UPDATE HENYFINP12 SET "
                     strSQL += " NENDO =  " & "'" + DR("tb1_NENDO") + "'"
                     If DR("tb2_DIV") = 1 Then
-                        strSQL += ",H101001 =  " & "'" + DR("tb2_H0010") + "'"
+                        strSQL += ",H101001 =  " & "'" + DR("tb2_H0010").ToString.Replace("'", "''") + "'"
                     End If
                     If DR("tb2_DIV") = 2 Then
-                        strSQL += ",H101002 =  " & "'" + DR("tb2_H0010") + "'"
+                        strSQL += ",H101002 =  " & "'" + DR("tb2_H0010").ToString.Replace("'", "''") + "'"
                     End If
                     If DR("tb2_DIV") = 3 Then
-                        strSQL += ",H101003 =  " & "'" + DR("tb2_H0010") + "'"
+                        strSQL += ",H101003 =  " & "'" + DR("tb2_H0010").ToString.Replace("'", "''") + "'"
                     End If
                     If DR("tb2_DIV") = 4 Then
-                        strSQL += ",H101004 =  " & "'" + DR("tb2_H0010") + "'"
+                        strSQL += ",H101004 =  " & "'" + DR("tb2_H0010").ToString.Replace("'", "''") + "'"
                     End If
                     If DR("tb2_DIV") = 5 Then
-                        strSQL += ",H101005 =  " & "'" + DR("tb2_H0010") + "'"
+                        strSQL += ",H101005 =  " & "'" + DR("tb2_H0010").ToString.Replace("'", "''") + "'"
                     End If
                     If DR("tb2_DIV") = 6 Then
-                        strSQL += ",H101006 =  " & "'" + DR("tb2_H0010") + "'"
+                        strSQL += ",H101006 =  " & "'" + DR("tb2_H0010").ToString.Replace("'", "''") + "'"
                     End If
                     If DR("tb2_DIV") = 7 Then
-                        strSQL += ",H101007 =  " & "'" + DR("tb2_H0010") + "'"
+                        strSQL += ",H101007 =  " & "'" + DR("tb2_H0010").ToString.Replace("'", "''") + "'"
                     End If
                     If DR("tb2_DIV") = 8 Then
-                        strSQL += ",H101008 =  " & "'" + DR("tb2_H0010") + "'"
+                        strSQL += ",H101008 =  " & "'" + DR("tb2_H0010").ToString.Replace("'", "''") + "'"
                     End If
                     If DR("tb2_DIV") = 9 Then
-                        strSQL += ",H101009 =  " & "'" + DR("tb2_H0010") + "'"
+                        strSQL += ",H101009 =  " & "'" + DR("tb2_H0010").ToString.Replace("'", "''") + "'"
                     End If
                     If DR("tb2_DIV") = 10 Then
-                        strSQL += ",H101010 =  " & "'" + DR("tb2_H0010") + "'"
+                        strSQL += ",H101010 =  " & "'" + DR("tb2_H0010").ToString.Replace("'", "''") + "'"
                     End If
                     If DR("tb2_DIV") = 11 Then
-                        strSQL += ",H101011 =  " & "'" + DR("tb2_H0010") + "'"
+                        strSQL += ",H101011 =  " & "'" + DR("tb2_H0010").ToString.Replace("'", "''") + "'"
                     End If
                     If DR("tb2_DIV") = 12 Then
-                        strSQL += ",H101012 =  " & "'" + DR("tb2_H0010") + "'"
+                        strSQL += ",H101012 =  " & "'" + DR("tb2_H0010").ToString.Replace("'", "''") + "'"
                     End If
                     If DR("tb2_DIV") = 13 Then
-                        strSQL += ",H101013 =  " & "'" + DR("tb2_H0010") + "'"
+                        strSQL += ",H101013 =  " & "'" + DR("tb2_H0010").ToString.Replace("'", "''") + "'"
                     End If
                     If DR("tb2_DIV") = 14 Then
-                        strSQL += ",H101014 =  " & "'" + DR("tb2_H0010") + "'"
+                        strSQL += ",H101014 =  " & "'" + DR("tb2_H0010").ToString.Replace("'", "''") + "'"
                     End If
                     If DR("tb2_DIV") = 15 Then
-                        strSQL += ",H101015 =  " & "'" + DR("tb2_H0010") + "'"
+                        strSQL += ",H101015 =  " & "'" + DR("tb2_H0010").ToString.Replace("'", "''") + "'"
                     End If
 
                     If DR("tb2_DIV") = 1 Then

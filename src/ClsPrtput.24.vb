@@ -371,16 +371,16 @@ Partial Public Class ClsPrtput
                     InsSql &= "," & "0"
                     InsSql &= "," & "0"
                     InsSql &= "," & "0"
-                    InsSql &= "," & "null"
-                    InsSql &= "," & "null"
-                    InsSql &= "," & "null"
-                    InsSql &= "," & "null"
-                    InsSql &= "," & "null"
-                    InsSql &= "," & "null"
-                    InsSql &= "," & "null"
-                    InsSql &= "," & "null"
-                    InsSql &= "," & "null"
                     InsSql &= "," & "0"
+                    InsSql &= "," & "null"
+                    InsSql &= "," & "null"
+                    InsSql &= "," & "null"
+                    InsSql &= "," & "null"
+                    InsSql &= "," & "null"
+                    InsSql &= "," & "null"
+                    InsSql &= "," & "null"
+                    InsSql &= "," & "null"
+                    InsSql &= "," & "null"
                     InsSql &= "," & "0"
                     InsSql &= "," & "0"
                     InsSql &= "," & "0"
@@ -485,7 +485,7 @@ Partial Public Class ClsPrtput
             Throw New Exception("H083FS1 " + ex.Message, ex)
         Finally
             'リーダークローズ
-            dataReader.Dispose()
+            If dataReader IsNot Nothing Then dataReader.Dispose()
         End Try
         ' Callers get True or an exception. False is never returned, because every failure
         ' inside the Try is rethrown.
@@ -890,7 +890,7 @@ Partial Public Class ClsPrtput
             Throw New Exception("H083FS2 " + ex.Message, ex)
         Finally
             'リーダークローズ
-            dataReader.Dispose()
+            If dataReader IsNot Nothing Then dataReader.Dispose()
         End Try
         ' As in H083FS1, the result is True or an exception, never False.
         H083FS2 = rtn

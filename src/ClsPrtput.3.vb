@@ -776,7 +776,7 @@ Partial Public Class ClsPrtput
         Finally
             ' This runs on success and on failure, so the reader is released even when an update
             ' throws mid-loop.
-            dataReader.Dispose()
+            If dataReader IsNot Nothing Then dataReader.Dispose()
         End Try
     End Function
 

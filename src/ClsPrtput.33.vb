@@ -486,7 +486,7 @@ Partial Public Class ClsPrtput
         Finally
             ' The Exit Function above still passes through this block, so the reader is released
             ' before a successful return.
-            dr1.Dispose()
+            If dr1 IsNot Nothing Then dr1.Dispose()
         End Try
 
     End Function
@@ -894,7 +894,7 @@ Partial Public Class ClsPrtput
         Finally
             ' The Exit Function above still passes through this block, so the reader is released
             ' before a successful return.
-            dr1.Dispose()
+            If dr1 IsNot Nothing Then dr1.Dispose()
         End Try
 
     End Function

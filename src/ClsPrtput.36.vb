@@ -503,7 +503,7 @@ Partial Public Class ClsPrtput
             Throw New Exception("H092FZS1 " & errs.Message, errs)
 
         Finally
-            readDr.Dispose()
+            If readDr IsNot Nothing Then readDr.Dispose()
         End Try
 
     End Function
@@ -918,7 +918,7 @@ Partial Public Class ClsPrtput
             Throw New Exception("H092FZS2 " & errs.Message, errs)
 
         Finally
-            readDr.Dispose()
+            If readDr IsNot Nothing Then readDr.Dispose()
         End Try
 
     End Function

@@ -484,7 +484,7 @@ Partial Public Class ClsPrtput
         Finally
             ' Once the select has produced a reader, the reader is released here on success
             ' and when a statement in the loop throws.
-            odr.Dispose()
+            If odr IsNot Nothing Then odr.Dispose()
         End Try
 
         Return bolRfn
@@ -887,7 +887,7 @@ Partial Public Class ClsPrtput
         Finally
             ' Releases the reader from the select on both the normal and the exception path.
             ' This matters because inserts are issued while the reader is still open.
-            odr.Dispose()
+            If odr IsNot Nothing Then odr.Dispose()
         End Try
 
         Return bolRfn

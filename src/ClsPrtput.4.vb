@@ -256,63 +256,63 @@ Partial Public Class ClsPrtput
                         ' H0010 is wrapped in single quotes and written as text. Every other field
                         ' below is written unquoted through ToString, so those target columns must
                         ' accept the value as a bare literal.
-                        UpSql += ",H201001 =  " & "'" + myOdbcReader.Item("tb2_H0010") + "'"
+                        UpSql += ",H201001 =  " & "'" + myOdbcReader.Item("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If myOdbcReader.Item("tb2_DIV") = 17 Then
-                        UpSql += ",H201002 =  " & "'" + myOdbcReader.Item("tb2_H0010") + "'"
+                        UpSql += ",H201002 =  " & "'" + myOdbcReader.Item("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If myOdbcReader.Item("tb2_DIV") = 18 Then
-                        UpSql += ",H201003 =  " & "'" + myOdbcReader.Item("tb2_H0010") + "'"
+                        UpSql += ",H201003 =  " & "'" + myOdbcReader.Item("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If myOdbcReader.Item("tb2_DIV") = 19 Then
-                        UpSql += ",H201004 =  " & "'" + myOdbcReader.Item("tb2_H0010") + "'"
+                        UpSql += ",H201004 =  " & "'" + myOdbcReader.Item("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If myOdbcReader.Item("tb2_DIV") = 20 Then
-                        UpSql += ",H201005 =  " & "'" + myOdbcReader.Item("tb2_H0010") + "'"
+                        UpSql += ",H201005 =  " & "'" + myOdbcReader.Item("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If myOdbcReader.Item("tb2_DIV") = 21 Then
-                        UpSql += ",H201006 =  " & "'" + myOdbcReader.Item("tb2_H0010") + "'"
+                        UpSql += ",H201006 =  " & "'" + myOdbcReader.Item("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If myOdbcReader.Item("tb2_DIV") = 22 Then
-                        UpSql += ",H201007 =  " & "'" + myOdbcReader.Item("tb2_H0010") + "'"
+                        UpSql += ",H201007 =  " & "'" + myOdbcReader.Item("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If myOdbcReader.Item("tb2_DIV") = 23 Then
-                        UpSql += ",H201008 =  " & "'" + myOdbcReader.Item("tb2_H0010") + "'"
+                        UpSql += ",H201008 =  " & "'" + myOdbcReader.Item("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If myOdbcReader.Item("tb2_DIV") = 24 Then
-                        UpSql += ",H201009 =  " & "'" + myOdbcReader.Item("tb2_H0010") + "'"
+                        UpSql += ",H201009 =  " & "'" + myOdbcReader.Item("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If myOdbcReader.Item("tb2_DIV") = 25 Then
-                        UpSql += ",H201010 =  " & "'" + myOdbcReader.Item("tb2_H0010") + "'"
+                        UpSql += ",H201010 =  " & "'" + myOdbcReader.Item("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If myOdbcReader.Item("tb2_DIV") = 26 Then
-                        UpSql += ",H201011 =  " & "'" + myOdbcReader.Item("tb2_H0010") + "'"
+                        UpSql += ",H201011 =  " & "'" + myOdbcReader.Item("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If myOdbcReader.Item("tb2_DIV") = 27 Then
-                        UpSql += ",H201012 =  " & "'" + myOdbcReader.Item("tb2_H0010") + "'"
+                        UpSql += ",H201012 =  " & "'" + myOdbcReader.Item("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If myOdbcReader.Item("tb2_DIV") = 28 Then
-                        UpSql += ",H201013 =  " & "'" + myOdbcReader.Item("tb2_H0010") + "'"
+                        UpSql += ",H201013 =  " & "'" + myOdbcReader.Item("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If myOdbcReader.Item("tb2_DIV") = 29 Then
-                        UpSql += ",H201014 =  " & "'" + myOdbcReader.Item("tb2_H0010") + "'"
+                        UpSql += ",H201014 =  " & "'" + myOdbcReader.Item("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If myOdbcReader.Item("tb2_DIV") = 30 Then
-                        UpSql += ",H201015 =  " & "'" + myOdbcReader.Item("tb2_H0010") + "'"
+                        UpSql += ",H201015 =  " & "'" + myOdbcReader.Item("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     '--------------------------------------------------------------------------

@@ -668,7 +668,7 @@ Partial Public Class ClsPrtput
         Finally
             ' Runs on success, on an empty result and on an exception, so the reader is released
             ' on every path that reaches the Try.
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
     End Function
 

@@ -82,6 +82,8 @@ Partial Public Class ClsPrtput
 
         Catch ex As Exception
             Throw New Exception("Refer " & ex.Message, ex)
+        Finally
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
 
     End Function
@@ -113,13 +115,15 @@ Partial Public Class ClsPrtput
 
             If myReader.HasRows Then
                 myReader.Read()
-                Refer2 = myReader(0)
+                If Not myReader.IsDBNull(0) Then Refer2 = myReader(0)
             End If
 
             myReader.Dispose()
 
         Catch ex As Exception
             Throw New Exception("Refer2 " & ex.Message, ex)
+        Finally
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
 
     End Function
@@ -289,6 +293,7 @@ Partial Public Class ClsPrtput
         Catch ex As Exception
             Throw New Exception("GetWareki " & ex.Message, ex)
         Finally
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
     End Function
 
@@ -319,6 +324,7 @@ Partial Public Class ClsPrtput
         Catch ex As Exception
             Throw New Exception("GetSeireki " & ex.Message, ex)
         Finally
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
     End Function
 

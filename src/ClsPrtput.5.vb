@@ -203,63 +203,63 @@ Partial Public Class ClsPrtput
                         ' Only the H0010 group is written as a quoted string literal. The other
                         ' eight groups are appended as bare text, so this difference must be kept
                         ' if the column types change. DIV 31 maps to suffix 01.
-                        strUpdateSQL += ",H301001 =  " & "'" + rs("tb2_H0010") + "'"
+                        strUpdateSQL += ",H301001 =  " & "'" + rs("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
                     '加工型枠工型枠工事（機械）
                     If rs("tb2_DIV") = 32 Then
-                        strUpdateSQL += ",H301002 =  " & "'" + rs("tb2_H0010") + "'"
+                        strUpdateSQL += ",H301002 =  " & "'" + rs("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
                     '加工鉄筋工（人力）
                     If rs("tb2_DIV") = 33 Then
-                        strUpdateSQL += ",H301003 =  " & "'" + rs("tb2_H0010") + "'"
+                        strUpdateSQL += ",H301003 =  " & "'" + rs("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
                     '加工鉄筋工（機械）
                     If rs("tb2_DIV") = 34 Then
-                        strUpdateSQL += ",H301004 =  " & "'" + rs("tb2_H0010") + "'"
+                        strUpdateSQL += ",H301004 =  " & "'" + rs("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
                     '加工番線工
                     If rs("tb2_DIV") = 35 Then
-                        strUpdateSQL += ",H301005 =  " & "'" + rs("tb2_H0010") + "'"
+                        strUpdateSQL += ",H301005 =  " & "'" + rs("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
                     '加工鉄筋工（建方・組立）
                     If rs("tb2_DIV") = 36 Then
-                        strUpdateSQL += ",H301006 =  " & "'" + rs("tb2_H0010") + "'"
+                        strUpdateSQL += ",H301006 =  " & "'" + rs("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
                     '加工溶接工
                     If rs("tb2_DIV") = 37 Then
-                        strUpdateSQL += ",H301007 =  " & "'" + rs("tb2_H0010") + "'"
+                        strUpdateSQL += ",H301007 =  " & "'" + rs("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
                     '加工運搬工（人力）
                     If rs("tb2_DIV") = 38 Then
-                        strUpdateSQL += ",H301008 =  " & "'" + rs("tb2_H0010") + "'"
+                        strUpdateSQL += ",H301008 =  " & "'" + rs("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
                     '加工運搬工（機械）
                     If rs("tb2_DIV") = 39 Then
-                        strUpdateSQL += ",H301009 =  " & "'" + rs("tb2_H0010") + "'"
+                        strUpdateSQL += ",H301009 =  " & "'" + rs("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
                     'コンクリート打設工（人力）
                     If rs("tb2_DIV") = 40 Then
-                        strUpdateSQL += ",H301010 =  " & "'" + rs("tb2_H0010") + "'"
+                        strUpdateSQL += ",H301010 =  " & "'" + rs("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
                     'コンクリート打設工（機械）
                     If rs("tb2_DIV") = 41 Then
-                        strUpdateSQL += ",H301011 =  " & "'" + rs("tb2_H0010") + "'"
+                        strUpdateSQL += ",H301011 =  " & "'" + rs("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
                     '生コンクリート工（コンクリート費）
                     If rs("tb2_DIV") = 42 Then
-                        strUpdateSQL += ",H301012 =  " & "'" + rs("tb2_H0010") + "'"
+                        strUpdateSQL += ",H301012 =  " & "'" + rs("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
                     '生コンクリート工（運賃）
                     If rs("tb2_DIV") = 43 Then
-                        strUpdateSQL += ",H301013 =  " & "'" + rs("tb2_H0010") + "'"
+                        strUpdateSQL += ",H301013 =  " & "'" + rs("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
                     '生コンクリート工（運賃）
                     If rs("tb2_DIV") = 44 Then
-                        strUpdateSQL += ",H301014 =  " & "'" + rs("tb2_H0010") + "'"
+                        strUpdateSQL += ",H301014 =  " & "'" + rs("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
                     '生コンクリート工（ポンプ経費）
                     If rs("tb2_DIV") = 45 Then
-                        strUpdateSQL += ",H301015 =  " & "'" + rs("tb2_H0010") + "'"
+                        strUpdateSQL += ",H301015 =  " & "'" + rs("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     '加工型枠工型枠工事（人力）

@@ -152,4 +152,30 @@ Public Class PrintTests
                                           " FROM HENYFINP1 a JOIN HENYFINP2 b ON b.TCD = a.TCD AND b.HCD = a.HCD WHERE a.TCD = 17 AND a.HCD = 301")
         Assert.Equal("事業Ａ,777,事業Ｂ,888,事業Ｃ,999,事業Ｄ,1111,0", got)
     End Sub
+
+    <Fact>
+    Public Sub Annex_8_2_prints_a_business_name_with_an_apostrophe()
+        Prepare(18, 301, "HENY09F21")
+        TestDb.Exec("INSERT INTO HENY09F21 (NENDO, TCD, HCD, DIV, H0010, H0011) VALUES (?, 18, 301, 1, ?, 55)", NENDO, "健診'21")
+        Dim b As New Browser
+        b.Enter("pr18", 18, 301, 2020)
+
+        PrintWindow(b, Menu(b, "処理4", "様0802F"))
+
+        Assert.Contains("tb1_h101001=健診'21 ", PdfText(b))
+    End Sub
+
+    <Fact>
+    Public Sub Annex_8_3_leaves_empty_business_name_slots_blank()
+        Prepare(19, 301, "HENY09F31")
+        TestDb.Exec("INSERT INTO HENY09F31 (NENDO, TCD, HCD, DIV, H0010, H0011) VALUES (?, 19, 301, 1, ?, 66)", NENDO, "事業Ａ")
+        Dim b As New Browser
+        b.Enter("pr19", 19, 301, 2020)
+
+        PrintWindow(b, Menu(b, "処理4", "様0803F"))
+
+        Dim txt As String = PdfText(b)
+        Assert.Contains("tb1_h101001=事業Ａ ", txt)
+        Assert.Contains("tb1_h201008= tb1_h201009= tb1_h201901=", txt)       ' no business in slot 9: blank, not 0
+    End Sub
 End Class

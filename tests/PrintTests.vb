@@ -178,4 +178,21 @@ Public Class PrintTests
         Assert.Contains("tb1_h101001=事業Ａ ", txt)
         Assert.Contains("tb1_h201008= tb1_h201009= tb1_h201901=", txt)       ' no business in slot 9: blank, not 0
     End Sub
+
+    <Fact>
+    Public Sub Annex_8_1_prints_a_business_name_with_an_apostrophe_in_each_band()
+        Prepare(21, 301, "HENY09F11")
+        For Each d As Integer In {1, 16, 31}
+            TestDb.Exec("INSERT INTO HENY09F11 (NENDO, TCD, HCD, DIV, H0010, H0011) VALUES (?, 21, 301, ?, ?, ?)", NENDO, d, "Mary's 建設", d)
+        Next
+        Dim b As New Browser
+        b.Enter("pr21", 21, 301, 2020)
+
+        PrintWindow(b, Menu(b, "処理4", "様0801F"))
+
+        Dim txt As String = PdfText(b)
+        For Each f As String In {"tb1_h101001", "tb2_h201001", "tb3_h301001"}       ' DIV 1, 16 (H081FS6) and 31 (H081FS7)
+            Assert.Contains(f & "=Mary's 建設 ", txt)
+        Next
+    End Sub
 End Class

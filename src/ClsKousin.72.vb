@@ -123,7 +123,7 @@ Partial Public Class ClsKousin
             ' exception.
             Throw New Exception("H07更21 " + ex.Message, ex)
         Finally
-            OdrKari.Dispose()
+            If OdrKari IsNot Nothing Then OdrKari.Dispose()
         End Try
 
         Return blnRtn

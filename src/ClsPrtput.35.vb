@@ -364,7 +364,7 @@ Partial Public Class ClsPrtput
         Catch ex As Exception
             Throw New Exception("H092FS4 " & ex.Message, ex)
         Finally
-            gReader.Dispose()
+            If gReader IsNot Nothing Then gReader.Dispose()
         End Try
 Exit_Renamed:
         Return rtn

@@ -358,7 +358,7 @@ Partial Public Class ClsPrtput
         Finally
             ' This runs on success and on error, so the reader is closed before the method returns
             ' or the exception leaves it.
-            reader.Dispose()
+            If reader IsNot Nothing Then reader.Dispose()
         End Try
 
         Return ret
@@ -704,7 +704,7 @@ Partial Public Class ClsPrtput
             ' The original exception is kept as InnerException behind this prefixed message.
             Throw New Exception("H081FS4 " & ex.Message, ex)
         Finally
-            reader.Dispose()
+            If reader IsNot Nothing Then reader.Dispose()
         End Try
 
         Return ret

@@ -143,7 +143,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB31集1 " & ex.Message, ex)
         Finally
-            dataReader.Dispose()
+            If dataReader IsNot Nothing Then dataReader.Dispose()
         End Try
 
     End Function
@@ -241,7 +241,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB31集12 " & ex.Message, ex)
         Finally
-            dataReader.Dispose()
+            If dataReader IsNot Nothing Then dataReader.Dispose()
         End Try
 
     End Function
@@ -331,7 +331,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB31集2 " & ex.Message, ex)
         Finally
-            dataReader.Dispose()
+            If dataReader IsNot Nothing Then dataReader.Dispose()
         End Try
 
     End Function

@@ -76,7 +76,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB31集3 " & ex.Message, ex)
         Finally
-            odrReader.Dispose()
+            If odrReader IsNot Nothing Then odrReader.Dispose()
         End Try
         Return blnRet
     End Function
@@ -162,7 +162,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB31集4 " & ex.Message, ex)
         Finally
-            odrReader.Dispose()
+            If odrReader IsNot Nothing Then odrReader.Dispose()
         End Try
         Return blnRet
     End Function
@@ -251,7 +251,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB31集5 " & ex.Message, ex)
         Finally
-            odrReader.Dispose()
+            If odrReader IsNot Nothing Then odrReader.Dispose()
         End Try
         Return blnRet
     End Function
@@ -354,7 +354,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB31集6 " & ex.Message, ex)
         Finally
-            odrReader.Dispose()
+            If odrReader IsNot Nothing Then odrReader.Dispose()
         End Try
         Return blnRet
     End Function

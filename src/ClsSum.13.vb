@@ -83,7 +83,7 @@ Partial Public Class ClsSum
             Throw New Exception("HB31集7 " & ex.Message, ex)
 
         Finally
-            reader.Dispose()
+            If reader IsNot Nothing Then reader.Dispose()
         End Try
 
 
@@ -224,7 +224,7 @@ Partial Public Class ClsSum
             Throw New Exception("HB32集1 " & ex.Message, ex)
 
         Finally
-            reader.Dispose()
+            If reader IsNot Nothing Then reader.Dispose()
         End Try
 
 
@@ -319,7 +319,7 @@ Partial Public Class ClsSum
             Throw New Exception("HB32集12 " & ex.Message, ex)
 
         Finally
-            reader.Dispose()
+            If reader IsNot Nothing Then reader.Dispose()
         End Try
 
 

@@ -101,7 +101,7 @@ Partial Public Class ClsSum
             ' exception.
             Throw New Exception("HB32集6 " & ex.Message, ex)
         Finally
-            rd.Dispose()
+            If rd IsNot Nothing Then rd.Dispose()
         End Try
 
         Return ret
@@ -249,7 +249,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB32集7 " & ex.Message, ex)
         Finally
-            ﾄﾞｳｼﾞ.Dispose()
+            If ﾄﾞｳｼﾞ IsNot Nothing Then ﾄﾞｳｼﾞ.Dispose()
         End Try
 
         Return ret
@@ -422,7 +422,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB33集1 " & ex.Message, ex)
         Finally
-            rd.Dispose()
+            If rd IsNot Nothing Then rd.Dispose()
         End Try
 
         Return ret

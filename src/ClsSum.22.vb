@@ -125,7 +125,7 @@ Partial Public Class ClsSum
             ' inner exception. Callers therefore get either True or an exception, never False.
             Throw New Exception("HB36集1 " & ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
 
         End Try
 
@@ -232,7 +232,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB36集12 " & ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
 
         End Try
 
@@ -341,7 +341,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB36集2 " & ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
 
         End Try
 
@@ -430,7 +430,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB36集3 " & ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
 
         End Try
 

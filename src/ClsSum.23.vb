@@ -86,7 +86,7 @@ Partial Public Class ClsSum
             ' exception names the method and keeps the original as its inner exception.
             Throw New Exception("HB36集4 " & ex.Message, ex)
         Finally
-            rs.Dispose()
+            If rs IsNot Nothing Then rs.Dispose()
         End Try
 
     End Function
@@ -183,7 +183,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB36集5 " & ex.Message, ex)
         Finally
-            rs.Dispose()
+            If rs IsNot Nothing Then rs.Dispose()
         End Try
 
     End Function
@@ -290,7 +290,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB36集6 " & ex.Message, ex)
         Finally
-            rs.Dispose()
+            If rs IsNot Nothing Then rs.Dispose()
         End Try
 
     End Function
@@ -392,7 +392,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB36集7 " & ex.Message, ex)
         Finally
-            rs.Dispose()
+            If rs IsNot Nothing Then rs.Dispose()
         End Try
 
     End Function

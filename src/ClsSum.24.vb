@@ -119,7 +119,7 @@ Partial Public Class ClsSum
             ' inner exception.
             Throw New Exception("HB37集1 " + ex.Message(), ex)
         Finally
-            dr.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
         End Try
 
         Return pblnRet
@@ -217,7 +217,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB37集2 " + ex.Message(), ex)
         Finally
-            dr.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
         End Try
 
         Return pblnRet
@@ -298,7 +298,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB37集3 " + ex.Message(), ex)
         Finally
-            dr.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
         End Try
 
         Return pblnRet
@@ -395,7 +395,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB37集4 " + ex.Message(), ex)
         Finally
-            dr1.Dispose()
+            If dr1 IsNot Nothing Then dr1.Dispose()
         End Try
 
         Return pblnRet

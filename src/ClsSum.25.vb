@@ -96,7 +96,7 @@ Partial Public Class ClsSum
             ' exception.
             Throw New Exception("HB37集5 " & ex.Message, ex)
         Finally
-            rs.Dispose()
+            If rs IsNot Nothing Then rs.Dispose()
         End Try
     End Function
 
@@ -188,7 +188,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB37集6 " & ex.Message, ex)
         Finally
-            rs.Dispose()
+            If rs IsNot Nothing Then rs.Dispose()
         End Try
     End Function
     Public Function HB37集7() As Boolean
@@ -281,7 +281,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB37集7 " & ex.Message, ex)
         Finally
-            rs.Dispose()
+            If rs IsNot Nothing Then rs.Dispose()
         End Try
     End Function
     Public Function HB38集0() As Boolean

@@ -129,7 +129,7 @@ Partial Public Class ClsSum
             ' inner one.
             Throw New Exception("HB38集1 " & ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
 
     End Function
@@ -238,7 +238,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB38集2 " & ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
 
     End Function
@@ -328,7 +328,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB38集3 " & ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
 
     End Function
@@ -428,7 +428,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB38集4 " & ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
 
     End Function

@@ -95,7 +95,7 @@ Partial Public Class ClsSum
 
             Throw New Exception("HB38集5 " & ex.Message, ex)
         Finally
-            OdRd.Dispose()
+            If OdRd IsNot Nothing Then OdRd.Dispose()
         End Try
     End Function
     ''' <summary>
@@ -184,7 +184,7 @@ Partial Public Class ClsSum
 
             Throw New Exception("HB38集6 " & ex.Message, ex)
         Finally
-            OdRd.Dispose()
+            If OdRd IsNot Nothing Then OdRd.Dispose()
         End Try
     End Function
     ''' <summary>
@@ -275,7 +275,7 @@ Partial Public Class ClsSum
 
             Throw New Exception("HB38集7 " & ex.Message, ex)
         Finally
-            OdRdA.Dispose()
+            If OdRdA IsNot Nothing Then OdRdA.Dispose()
         End Try
     End Function
 

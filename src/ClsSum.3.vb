@@ -407,7 +407,7 @@ Partial Public Class ClsSum
             ' exception.
             Throw New Exception("H06公集1 " & ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
 
     End Function
@@ -541,7 +541,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("H07B公集1 " & ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
 
     End Function

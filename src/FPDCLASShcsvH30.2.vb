@@ -302,7 +302,7 @@ Partial Public Class FPDCLASShcsvH30
         Catch ex As Exception
             Throw New Exception("保険者マスタ取得エラー " + ex.Message, ex)
         Finally
-            DR.Dispose()
+            If DR IsNot Nothing Then DR.Dispose()
         End Try
     End Function
     Public Function WORK_SET() As Boolean

@@ -71,7 +71,7 @@ Partial Public Class FPDCLASShcsvH30
         Catch ex As Exception
             Throw New Exception("GetWareki " + ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
     End Function
 
@@ -103,7 +103,7 @@ Partial Public Class FPDCLASShcsvH30
         Catch ex As Exception
             Throw New Exception("GetWarekiYM " + ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
     End Function
 
@@ -153,7 +153,7 @@ Partial Public Class FPDCLASShcsvH30
         Catch ex As Exception
             Throw New Exception("GetWarekiYM2 " + ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
     End Function
 
@@ -444,7 +444,7 @@ Partial Public Class FPDCLASShcsvH30
         Catch ex As Exception
             Throw New Exception("Exist1 " + ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
     End Function
 
@@ -467,7 +467,7 @@ Partial Public Class FPDCLASShcsvH30
         Catch ex As Exception
             Throw New Exception("Exist2 " + ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
     End Function
 
@@ -490,7 +490,7 @@ Partial Public Class FPDCLASShcsvH30
         Catch ex As Exception
             Throw New Exception("Exist3 " + ex.Message, ex)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
     End Function
 

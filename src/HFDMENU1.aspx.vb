@@ -1959,7 +1959,7 @@ Check:
         Catch ex As Exception
 
         Finally
-            dr.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
             FD.Dispose()
             FD.Disconnect()
         End Try

@@ -605,7 +605,7 @@ Public Class HMENU3
         Finally
             If cf1 = True Then
                 db1.Disconnect()
-                dr.Dispose()
+                If dr IsNot Nothing Then dr.Dispose()
             End If
             db1.Dispose()
         End Try
@@ -1514,7 +1514,7 @@ Public Class HMENU3
             Session("Param") = pm
         Catch ex As Exception
         Finally
-            dr.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
             db1.Dispose()
             db1.Disconnect()
         End Try

@@ -433,7 +433,7 @@ Partial Public Class NET読選
             ' エラー内容をメッセージで返す
             Throw New Exception("GetWareki " & oExcept.Message, oExcept)
         Finally
-            myReader.Dispose()
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
     End Function
 

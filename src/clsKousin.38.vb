@@ -276,7 +276,7 @@ Partial Public Class ClsKousin
             ' InnerException.
             Throw New Exception("H0702Z更CL1 " + ex.Message, ex)
         Finally
-            sr.Dispose()
+            If sr IsNot Nothing Then sr.Dispose()
         End Try
     End Function
     ''' <summary>
@@ -343,7 +343,7 @@ Partial Public Class ClsKousin
         Catch ex As Exception
             Throw New Exception("H0702更ST " + ex.Message, ex)
         Finally
-            sr.Dispose()
+            If sr IsNot Nothing Then sr.Dispose()
         End Try
     End Function
     ''' <summary>
@@ -460,7 +460,7 @@ Partial Public Class ClsKousin
         Catch ex As Exception
             Throw New Exception("H0703Z更20A " + ex.Message, ex)
         Finally
-            sr.Dispose()
+            If sr IsNot Nothing Then sr.Dispose()
         End Try
     End Function
 End Class

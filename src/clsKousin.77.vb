@@ -415,7 +415,7 @@ Partial Public Class ClsKousin
             ' InnerException.
             Throw New Exception("H07更33 " & ex.Message, ex)
         Finally
-            dr.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
         End Try
         Return rtn
     End Function

@@ -100,7 +100,7 @@ Partial Public Class ClsSum
             ' exception.
             Throw New Exception("HB33集6 " & ex.Message, ex)
         Finally
-            dr.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
         End Try
 
         Return ret
@@ -195,7 +195,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB33集7 " & ex.Message, ex)
         Finally
-            dr.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
         End Try
 
         Return ret
@@ -341,7 +341,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB34集1 " & ex.Message, ex)
         Finally
-            dr.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
         End Try
 
         Return ret

@@ -560,7 +560,7 @@ Partial Public Class ClsPrtput
             Throw New Exception("H094FS1 " & ex.Message, ex)
         Finally
 
-            dr.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
 
 
         End Try
@@ -1027,7 +1027,7 @@ Partial Public Class ClsPrtput
             Throw New Exception("H094FS2 " & ex.Message, ex)
         Finally
 
-            dr.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
 
 
         End Try

@@ -121,7 +121,7 @@ Partial Public Class ClsSum
             Throw New Exception("HB35集1 " & ex.Message, ex)
         Finally
             '終了処理
-            myReader1.Dispose()
+            If myReader1 IsNot Nothing Then myReader1.Dispose()
         End Try
         Return result
     End Function
@@ -223,7 +223,7 @@ Partial Public Class ClsSum
             Throw New Exception("HB35集2 " & ex.Message, ex)
         Finally
             '終了処理
-            myReader1.Dispose()
+            If myReader1 IsNot Nothing Then myReader1.Dispose()
         End Try
         Return result
     End Function
@@ -314,7 +314,7 @@ Partial Public Class ClsSum
             Throw New Exception("HB35集3 " & ex.Message, ex)
         Finally
             '終了処理
-            myReader1.Dispose()
+            If myReader1 IsNot Nothing Then myReader1.Dispose()
         End Try
         Return result
     End Function
@@ -416,7 +416,7 @@ Partial Public Class ClsSum
             Throw New Exception("HB35集4 " & ex.Message, ex)
         Finally
             '終了処理
-            myReader1.Dispose()
+            If myReader1 IsNot Nothing Then myReader1.Dispose()
         End Try
         Return result
     End Function

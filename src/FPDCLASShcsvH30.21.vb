@@ -380,7 +380,7 @@ Partial Public Class FPDCLASShcsvH30
                 HENCNT = HENCNT + saveCnt
             End If
 
-            dr.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
 
         End Try
 

@@ -1879,7 +1879,7 @@ Partial Public Class FPDCLASShcsvH30
             End If
             ' The reader is disposed after the file has been closed and, if it had no data lines,
             ' deleted.
-            RS.Dispose()
+            If RS IsNot Nothing Then RS.Dispose()
         End Try
 
         '読込結果

@@ -1020,7 +1020,7 @@ Partial Public Class FPDCLASShcsvH30
                 HENCNT = HENCNT + cntRec
             End If
             ' Released last, after the writer is closed and the empty-file check is done.
-            dbReader.Dispose()
+            If dbReader IsNot Nothing Then dbReader.Dispose()
         End Try
         ' Reached only when the Try block completed without an exception.
         HY070AZCV = True

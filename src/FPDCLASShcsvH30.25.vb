@@ -523,7 +523,7 @@ Partial Public Class FPDCLASShcsvH30
                 HENCNT = HENCNT + r
             End If
 
-            RS.Dispose()
+            If RS IsNot Nothing Then RS.Dispose()
         End Try
 
         HY0801CV = True

@@ -491,7 +491,7 @@ Partial Public Class FPDCLASShcsvH30
                 HENCNT += REC_CNT
             End If
             ' The reader is released whether or not the export succeeded.
-            odb.Dispose()
+            If odb IsNot Nothing Then odb.Dispose()
         End Try
 
         ' This is reached only when no exception was raised, so a False result is never returned.

@@ -1291,7 +1291,7 @@ Partial Public Class FPDCLASShcsvH30
                 HENCNT = HENCNT + lngFILE_CNT
             End If
 
-            drData.Dispose()
+            If drData IsNot Nothing Then drData.Dispose()
         End Try
 
         ' This is reached only when neither the loop nor Finally threw.

@@ -1326,7 +1326,7 @@ Partial Public Class FPDCLASShcsvH30
                 HENCNT = HENCNT + intCNT
             End If
 
-            odrA.Dispose()
+            If odrA IsNot Nothing Then odrA.Dispose()
         End Try
 
         'Nothing Err

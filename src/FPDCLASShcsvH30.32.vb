@@ -1352,7 +1352,7 @@ Partial Public Class FPDCLASShcsvH30
                 ' nothing when no line was written.
                 HENCNT += WW_CNT
             End If
-            dr.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
         End Try
         ' This is reached only when the Try block completed without an exception.
         rtn = True

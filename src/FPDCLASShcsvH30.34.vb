@@ -1257,7 +1257,7 @@ Partial Public Class FPDCLASShcsvH30
                 HENCNT = HENCNT + SW
             End If
             ' The reader is disposed after the file cleanup above.
-            READER.Dispose()
+            If READER IsNot Nothing Then READER.Dispose()
         End Try
 
         ' This line is reached only when no exception was thrown, so every normal return gives

@@ -479,7 +479,7 @@ Partial Public Class FPDCLASShcsvH30
                 HENCNT += 出力件数
             End If
             ' The reader is disposed on every path that reaches this point.
-            RS1.Dispose()
+            If RS1 IsNot Nothing Then RS1.Dispose()
         End Try
 FIN:
         HY0903CV = True

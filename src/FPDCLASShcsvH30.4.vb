@@ -421,7 +421,7 @@ Partial Public Class FPDCLASShcsvH30
             End If
             ' Runs on both the success and the failure path, after the writer is closed and the
             ' empty file is removed.
-            drAccdb.Dispose()
+            If drAccdb IsNot Nothing Then drAccdb.Dispose()
 
         End Try
 

@@ -327,7 +327,7 @@ Partial Public Class FPDCLASShcsvH30
             Else
                 HENCNT += WHENCNT
             End If
-            RS.Dispose()
+            If RS IsNot Nothing Then RS.Dispose()
         End Try
         HY10CV = True
     End Function

@@ -324,7 +324,7 @@ Partial Public Class FPDCLASShcsvH30
             Else
                 HENCNT = HENCNT + cnt
             End If
-            rs.Dispose()
+            If rs IsNot Nothing Then rs.Dispose()
         End Try
 
         ' This line is reached only when no exception occurred. Every failure leaves by throwing,

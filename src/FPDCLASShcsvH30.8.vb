@@ -290,7 +290,7 @@ Partial Public Class FPDCLASShcsvH30
             Else
                 HENCNT = HENCNT + HENCNT1
             End If
-            RD.Dispose()
+            If RD IsNot Nothing Then RD.Dispose()
         End Try
 
         ' Reached only when nothing was thrown. Failures surface as the wrapped exception, never

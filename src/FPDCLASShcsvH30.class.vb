@@ -291,7 +291,7 @@ Partial Public Class FPDCLASShcsvH30
                 HENCNT = HENCNT + cnt
             End If
 
-            MyReader.Dispose()
+            If MyReader IsNot Nothing Then MyReader.Dispose()
         End Try
 
         HY06CV = True

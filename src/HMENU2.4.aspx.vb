@@ -177,7 +177,7 @@ Partial Public Class HMENU2
             ' Connect throws, the connection is only disposed.
             If blnOpen Then
                 odc.Disconnect()
-                d.Dispose()
+                If d IsNot Nothing Then d.Dispose()
             End If
             odc.Dispose()
         End Try

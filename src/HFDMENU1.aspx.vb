@@ -815,7 +815,7 @@ Public Class HFDMENU1
                     BD.HTFD1(CDate(sv_nendo), sv_tcd, sv_hcd)
 
                     '履歴情報の書き込み
-                    cm.Log_Put(userid.Value, sv_nendo, sv_nendo, HNAME.Text, "変更申請", "都道府県への報告（成功）", "")
+                    cm.Log_Put(userid.Value, sv_nendo, sv_nendo, HNAME.Text, "変更申請", "県への報告（成功）", "")
 
                     終了.OnClientClick = ""
                     MSG_STR.Value = "県への報告を行いました。"
@@ -1846,7 +1846,7 @@ Check:
             BD.HTFD1(CDate(SV_NENDO), sv_tcd, sv_hcd)
 
             '履歴情報の書き込み
-            cm.Log_Put(userid.Value, SV_NENDO, SV_NENDO, HNAME.Text, "変更申請", "都道府県への報告（成功）", "")
+            cm.Log_Put(userid.Value, SV_NENDO, SV_NENDO, HNAME.Text, "変更申請", "県への報告（成功）", "")
 
             終了.OnClientClick = ""
             MSG_STR.Value = "県への報告を行いました。"

@@ -129,6 +129,30 @@ Public Class ScreensATests
     End Sub
 
     <Fact>
+    Public Sub Form7_1_of_a_kumiai_carries_its_annex_rows_past_the_ninth_into_the_continuation_sheet()
+        Prepare(4, 304, "HENY09F11", "HENY09F21", "HENY092F11", "HENY092F21", "HENY08011", "HENY08012", "HENY08011A")
+        ' 様式８－２附表 (HENY092F21): ten businesses, B01 … B10, of which the form holds nine and its 続紙 (HENY08011A) the tenth.
+        TestDb.Exec("INSERT INTO HENY092F21 (NENDO, TCD, HCD, DIV, CHKKEY, H0001, H0010, H0011) SELECT ?, 4, 304, d, ? || lpad(d::text, 2, '0'), 'B' || lpad(d::text, 2, '0'), ?, 1 FROM generate_series(1, 10) d",
+                    CDate(Nendo), "2020000004304", "事業B")
+
+        Dim b As Browser = OpenForm("sa10", 4, 304, "様0701")
+
+        Assert.Equal("/H0701画.aspx", Page(b))
+        Assert.Equal("B10", TestDb.Scalar("SELECT H200101 FROM HENY08011A WHERE NENDO = ? AND TCD = 4 AND HCD = 304", CDate(Nendo)))
+    End Sub
+
+    <Fact>
+    Public Sub Form7_3_takes_over_a_business_name_with_an_apostrophe()
+        Prepare(4, 305, "HENY09F11", "HENY09F21", "HENY101F11", "HENY08031", "HENY08032", "HENY08031A")
+        TestDb.Exec("INSERT INTO HENY09F11 (NENDO, TCD, HCD, DIV, CHKKEY, H0001, H0010, H0011) VALUES (?, 4, 305, 1, ?, '110101', ?, 50)", CDate(Nendo), "202000000430501", "St. Mary's")
+
+        Dim b As Browser = OpenForm("sa11", 4, 305, "様0703")
+
+        Assert.Equal("/H0703画.aspx", Page(b))
+        Assert.Equal("St. Mary's", TestDb.Scalar("SELECT H104001 FROM HENY08031 WHERE NENDO = ? AND TCD = 4 AND HCD = 305", CDate(Nendo)))
+    End Sub
+
+    <Fact>
     Public Sub Back_without_saving_drops_the_new_row_unless_the_form_was_reported()
         Prepare(3, 302, "HENY051")
         Dim b As Browser = OpenForm("sa7", 3, 302, "様04")

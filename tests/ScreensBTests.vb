@@ -84,6 +84,20 @@ Public Class ScreensBTests
     End Sub
 
     <Fact>
+    Public Sub Annexes_9_2_and_9_3_take_over_a_business_name_with_an_apostrophe_from_8_2_and_8_3()
+        For Each t As String In {"HENY09F21", "HENY102F21", "HENY09F31", "HENY101F31"}
+            TestDb.Exec("DELETE FROM " & t & " WHERE TCD = 5")
+        Next
+        TestDb.Exec("INSERT INTO HENY09F21 (NENDO, TCD, HCD, DIV, H0001, H0010, H0011) VALUES (?, 5, 300, 10, 'B01', ?, 100)", Nendo, "St. Mary's")
+        TestDb.Exec("INSERT INTO HENY09F31 (NENDO, TCD, HCD, DIV, H0001, H0010, H0011) VALUES (?, 5, 300, 1, 'C01', ?, 100)", Nendo, "St. Mary's")
+
+        Assert.Equal("/H092FZ画.aspx", PagePath(OpenForm(300, "様0902FZ")))
+        Assert.Equal("St. Mary's", TestDb.Scalar("SELECT H0010 FROM HENY102F21 WHERE NENDO = ? AND TCD = 5 AND HCD = 300 AND DIV = 1", Nendo))   ' DIV 1 reads DIV 10
+        Assert.Equal("/H093F画.aspx", PagePath(OpenForm(300, "様0903F")))
+        Assert.Equal("St. Mary's", TestDb.Scalar("SELECT H0010 FROM HENY101F31 WHERE NENDO = ? AND TCD = 5 AND HCD = 300 AND DIV = 1", Nendo))
+    End Sub
+
+    <Fact>
     Public Sub Form_10_save_recalculates_HENY11()
         TestDb.Exec("DELETE FROM HENY11 WHERE TCD = 5")
         Dim b As Browser = OpenForm(1, "様1000")

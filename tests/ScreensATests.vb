@@ -79,6 +79,17 @@ Public Class ScreensATests
     End Sub
 
     <Fact>
+    Public Sub Form7A_takes_over_a_business_name_with_an_apostrophe_from_annex_8_3()
+        Prepare(3, 2, "HENY09F31", "HENY08001", "HENY08002", "HENY08003")
+        TestDb.Exec("INSERT INTO HENY09F31 (NENDO, TCD, HCD, DIV, H0001, H0010, H0011) VALUES (?, 3, 2, 1, '330303', ?, 300)", CDate(Nendo), "O'Hara医院")
+
+        Dim b As Browser = OpenForm("sa12", 3, 2, "様070A")
+
+        Assert.Equal("/H07画.aspx", Page(b))
+        Assert.Equal("O'Hara医院", TestDb.Scalar("SELECT H304001 FROM HENY08002 WHERE NENDO = ? AND TCD = 3 AND HCD = 2", CDate(Nendo)))
+    End Sub
+
+    <Fact>
     Public Sub Prefecture_form7B_save_carries_the_total_into_form1_and_back_returns_to_HMENU3()
         Prepare(4, 999, "HENY08002公", "HENY01公")
         TestDb.Exec("INSERT INTO HENY08002公 (NENDO, TCD, HCD, DIV) VALUES (?, 4, 999, 0)", CDate(Nendo))

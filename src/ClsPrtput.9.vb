@@ -248,49 +248,49 @@ Partial Public Class ClsPrtput
                     ' the only source value wrapped in quotes, so it is written as a text literal.
                     ' The comparison of the Object field with an Integer is late-bound.
                     If dr("tb2_DIV") = 1 Then
-                        sup_ssql += ",H101001 =  " & "'" + dr("tb2_H0010") + "'"
+                        sup_ssql += ",H101001 =  " & "'" + Replace(dr("tb2_H0010").ToString, "'", "''") + "'"
                     End If
                     If dr("tb2_DIV") = 2 Then
-                        sup_ssql += ",H101002 =  " & "'" + dr("tb2_H0010") + "'"
+                        sup_ssql += ",H101002 =  " & "'" + Replace(dr("tb2_H0010").ToString, "'", "''") + "'"
                     End If
                     If dr("tb2_DIV") = 3 Then
-                        sup_ssql += ",H101003 =  " & "'" + dr("tb2_H0010") + "'"
+                        sup_ssql += ",H101003 =  " & "'" + Replace(dr("tb2_H0010").ToString, "'", "''") + "'"
                     End If
                     If dr("tb2_DIV") = 4 Then
-                        sup_ssql += ",H101004 =  " & "'" + dr("tb2_H0010") + "'"
+                        sup_ssql += ",H101004 =  " & "'" + Replace(dr("tb2_H0010").ToString, "'", "''") + "'"
                     End If
                     If dr("tb2_DIV") = 5 Then
-                        sup_ssql += ",H101005 =  " & "'" + dr("tb2_H0010") + "'"
+                        sup_ssql += ",H101005 =  " & "'" + Replace(dr("tb2_H0010").ToString, "'", "''") + "'"
                     End If
                     If dr("tb2_DIV") = 6 Then
-                        sup_ssql += ",H101006 =  " & "'" + dr("tb2_H0010") + "'"
+                        sup_ssql += ",H101006 =  " & "'" + Replace(dr("tb2_H0010").ToString, "'", "''") + "'"
                     End If
                     If dr("tb2_DIV") = 7 Then
-                        sup_ssql += ",H101007 =  " & "'" + dr("tb2_H0010") + "'"
+                        sup_ssql += ",H101007 =  " & "'" + Replace(dr("tb2_H0010").ToString, "'", "''") + "'"
                     End If
                     If dr("tb2_DIV") = 8 Then
-                        sup_ssql += ",H101008 =  " & "'" + dr("tb2_H0010") + "'"
+                        sup_ssql += ",H101008 =  " & "'" + Replace(dr("tb2_H0010").ToString, "'", "''") + "'"
                     End If
                     If dr("tb2_DIV") = 9 Then
-                        sup_ssql += ",H101009 =  " & "'" + dr("tb2_H0010") + "'"
+                        sup_ssql += ",H101009 =  " & "'" + Replace(dr("tb2_H0010").ToString, "'", "''") + "'"
                     End If
                     If dr("tb2_DIV") = 10 Then
-                        sup_ssql += ",H101010 =  " & "'" + dr("tb2_H0010") + "'"
+                        sup_ssql += ",H101010 =  " & "'" + Replace(dr("tb2_H0010").ToString, "'", "''") + "'"
                     End If
                     If dr("tb2_DIV") = 11 Then
-                        sup_ssql += ",H101011 =  " & "'" + dr("tb2_H0010") + "'"
+                        sup_ssql += ",H101011 =  " & "'" + Replace(dr("tb2_H0010").ToString, "'", "''") + "'"
                     End If
                     If dr("tb2_DIV") = 12 Then
-                        sup_ssql += ",H101012 =  " & "'" + dr("tb2_H0010") + "'"
+                        sup_ssql += ",H101012 =  " & "'" + Replace(dr("tb2_H0010").ToString, "'", "''") + "'"
                     End If
                     If dr("tb2_DIV") = 13 Then
-                        sup_ssql += ",H101013 =  " & "'" + dr("tb2_H0010") + "'"
+                        sup_ssql += ",H101013 =  " & "'" + Replace(dr("tb2_H0010").ToString, "'", "''") + "'"
                     End If
                     If dr("tb2_DIV") = 14 Then
-                        sup_ssql += ",H101014 =  " & "'" + dr("tb2_H0010") + "'"
+                        sup_ssql += ",H101014 =  " & "'" + Replace(dr("tb2_H0010").ToString, "'", "''") + "'"
                     End If
                     If dr("tb2_DIV") = 15 Then
-                        sup_ssql += ",H101015 =  " & "'" + dr("tb2_H0010") + "'"
+                        sup_ssql += ",H101015 =  " & "'" + Replace(dr("tb2_H0010").ToString, "'", "''") + "'"
                     End If
 
                     ' H0011 goes to H1011dd, so DIV 3 writes H101103. Numeric values are appended

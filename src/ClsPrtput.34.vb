@@ -293,43 +293,43 @@ Partial Public Class ClsPrtput
                         ' two-digit DIV. So DIV 5 from H0010 gives H101005. H0010 is the only
                         ' source column written as a quoted literal; H0011 to H0019 are written
                         ' unquoted through ToString.
-                        myStrSQLUpdate += ",H101001 =  " & "'" + myReader("tb2_H0010") & "'"
+                        myStrSQLUpdate += ",H101001 =  " & "'" + Replace(myReader("tb2_H0010").ToString, "'", "''") & "'"
                     End If
 
                     '土地　不起農
                     If myReader("tb2_DIV") = 2 Then
-                        myStrSQLUpdate += ",H101002 =  " & "'" + myReader("tb2_H0010") & "'"
+                        myStrSQLUpdate += ",H101002 =  " & "'" + Replace(myReader("tb2_H0010").ToString, "'", "''") & "'"
                     End If
 
                     '土地　農地以外
                     If myReader("tb2_DIV") = 3 Then
-                        myStrSQLUpdate += ",H101003 =  " & "'" + myReader("tb2_H0010") & "'"
+                        myStrSQLUpdate += ",H101003 =  " & "'" + Replace(myReader("tb2_H0010").ToString, "'", "''") & "'"
                     End If
 
                     '土地　合計
                     If myReader("tb2_DIV") = 4 Then
-                        myStrSQLUpdate += ",H101004 =  " & "'" + myReader("tb2_H0010") & "'"
+                        myStrSQLUpdate += ",H101004 =  " & "'" + Replace(myReader("tb2_H0010").ToString, "'", "''") & "'"
                     End If
 
                     '毛田
                     If myReader("tb2_DIV") = 5 Then
-                        myStrSQLUpdate += ",H101005 =  " & "'" + myReader("tb2_H0010") & "'"
+                        myStrSQLUpdate += ",H101005 =  " & "'" + Replace(myReader("tb2_H0010").ToString, "'", "''") & "'"
                     End If
 
 
                     '新開田
                     If myReader("tb2_DIV") = 6 Then
-                        myStrSQLUpdate += ",H101006 =  " & "'" + myReader("tb2_H0010") & "'"
+                        myStrSQLUpdate += ",H101006 =  " & "'" + Replace(myReader("tb2_H0010").ToString, "'", "''") & "'"
                     End If
 
                     '開田予定地（荒廃農地）
                     If myReader("tb2_DIV") = 7 Then
-                        myStrSQLUpdate += ",H101007 =  " & "'" + myReader("tb2_H0010") & "'"
+                        myStrSQLUpdate += ",H101007 =  " & "'" + Replace(myReader("tb2_H0010").ToString, "'", "''") & "'"
                     End If
 
                     '開田予定地（農地以外）
                     If myReader("tb2_DIV") = 8 Then
-                        myStrSQLUpdate += ",H101008 =  " & "'" + myReader("tb2_H0010") & "'"
+                        myStrSQLUpdate += ",H101008 =  " & "'" + Replace(myReader("tb2_H0010").ToString, "'", "''") & "'"
                     End If
 
                     '計
@@ -337,7 +337,7 @@ Partial Public Class ClsPrtput
                         ' The 計 position (09) is copied from the DIV 9 row as stored. Nothing here
                         ' adds positions 01 to 08, so the total only agrees with its parts if the
                         ' source rows agree.
-                        myStrSQLUpdate += ",H101009 =  " & "'" + myReader("tb2_H0010") & "'"
+                        myStrSQLUpdate += ",H101009 =  " & "'" + Replace(myReader("tb2_H0010").ToString, "'", "''") & "'"
                     End If
 
 
@@ -763,50 +763,50 @@ Partial Public Class ClsPrtput
                         ' to 01 and DIV 24 maps to 09. For example, DIV 18 with H0013 writes
                         ' H201303. The standard set and this set never write in the same
                         ' statement, because their DIV ranges do not overlap.
-                        myStrSQLUpdate += ",H201001 =  " & "'" + myReader("tb2_H0010") & "'"
+                        myStrSQLUpdate += ",H201001 =  " & "'" + Replace(myReader("tb2_H0010").ToString, "'", "''") & "'"
                     End If
 
                     '土地　不起農
                     If myReader("tb2_DIV") = 17 Then
-                        myStrSQLUpdate += ",H201002 =  " & "'" + myReader("tb2_H0010") & "'"
+                        myStrSQLUpdate += ",H201002 =  " & "'" + Replace(myReader("tb2_H0010").ToString, "'", "''") & "'"
                     End If
 
                     '土地　農地以外
                     If myReader("tb2_DIV") = 18 Then
-                        myStrSQLUpdate += ",H201003 =  " & "'" + myReader("tb2_H0010") & "'"
+                        myStrSQLUpdate += ",H201003 =  " & "'" + Replace(myReader("tb2_H0010").ToString, "'", "''") & "'"
                     End If
 
 
                     '土地　合計
                     If myReader("tb2_DIV") = 19 Then
-                        myStrSQLUpdate += ",H201004 =  " & "'" + myReader("tb2_H0010") & "'"
+                        myStrSQLUpdate += ",H201004 =  " & "'" + Replace(myReader("tb2_H0010").ToString, "'", "''") & "'"
                     End If
 
 
                     '毛田
                     If myReader("tb2_DIV") = 20 Then
-                        myStrSQLUpdate += ",H201005 =  " & "'" + myReader("tb2_H0010") & "'"
+                        myStrSQLUpdate += ",H201005 =  " & "'" + Replace(myReader("tb2_H0010").ToString, "'", "''") & "'"
                     End If
 
 
                     '新開田
                     If myReader("tb2_DIV") = 21 Then
-                        myStrSQLUpdate += ",H201006 =  " & "'" + myReader("tb2_H0010") & "'"
+                        myStrSQLUpdate += ",H201006 =  " & "'" + Replace(myReader("tb2_H0010").ToString, "'", "''") & "'"
                     End If
 
                     '開田予定地（荒廃農地）
                     If myReader("tb2_DIV") = 22 Then
-                        myStrSQLUpdate += ",H201007 =  " & "'" + myReader("tb2_H0010") & "'"
+                        myStrSQLUpdate += ",H201007 =  " & "'" + Replace(myReader("tb2_H0010").ToString, "'", "''") & "'"
                     End If
 
                     '開田予定地（農地以外）
                     If myReader("tb2_DIV") = 23 Then
-                        myStrSQLUpdate += ",H201008 =  " & "'" + myReader("tb2_H0010") & "'"
+                        myStrSQLUpdate += ",H201008 =  " & "'" + Replace(myReader("tb2_H0010").ToString, "'", "''") & "'"
                     End If
 
                     '計
                     If myReader("tb2_DIV") = 24 Then
-                        myStrSQLUpdate += ",H201009 =  " & "'" + myReader("tb2_H0010") & "'"
+                        myStrSQLUpdate += ",H201009 =  " & "'" + Replace(myReader("tb2_H0010").ToString, "'", "''") & "'"
                     End If
 
 

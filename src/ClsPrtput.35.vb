@@ -191,15 +191,15 @@ Partial Public Class ClsPrtput
                 While gReader.Read
                     Dim sql As String = "UPDATE HENYFINP2 SET "
                     sql += " NENDO =  " & "'" + gReader("tb1_NENDO") + "'"
-                    If gReader("tb2_DIV") = 31 Then sql += ",H301001 =  " & "'" + gReader("tb2_H0010") + "'"
-                    If gReader("tb2_DIV") = 32 Then sql += ",H301002 =  " & "'" + gReader("tb2_H0010") + "'"
-                    If gReader("tb2_DIV") = 33 Then sql += ",H301003 =  " & "'" + gReader("tb2_H0010") + "'"
-                    If gReader("tb2_DIV") = 34 Then sql += ",H301004 =  " & "'" + gReader("tb2_H0010") + "'"
-                    If gReader("tb2_DIV") = 35 Then sql += ",H301005 =  " & "'" + gReader("tb2_H0010") + "'"
-                    If gReader("tb2_DIV") = 36 Then sql += ",H301006 =  " & "'" + gReader("tb2_H0010") + "'"
-                    If gReader("tb2_DIV") = 37 Then sql += ",H301007 =  " & "'" + gReader("tb2_H0010") + "'"
-                    If gReader("tb2_DIV") = 38 Then sql += ",H301008 =  " & "'" + gReader("tb2_H0010") + "'"
-                    If gReader("tb2_DIV") = 39 Then sql += ",H301009 =  " & "'" + gReader("tb2_H0010") + "'"
+                    If gReader("tb2_DIV") = 31 Then sql += ",H301001 =  " & "'" + gReader("tb2_H0010").ToString.Replace("'", "''") + "'"
+                    If gReader("tb2_DIV") = 32 Then sql += ",H301002 =  " & "'" + gReader("tb2_H0010").ToString.Replace("'", "''") + "'"
+                    If gReader("tb2_DIV") = 33 Then sql += ",H301003 =  " & "'" + gReader("tb2_H0010").ToString.Replace("'", "''") + "'"
+                    If gReader("tb2_DIV") = 34 Then sql += ",H301004 =  " & "'" + gReader("tb2_H0010").ToString.Replace("'", "''") + "'"
+                    If gReader("tb2_DIV") = 35 Then sql += ",H301005 =  " & "'" + gReader("tb2_H0010").ToString.Replace("'", "''") + "'"
+                    If gReader("tb2_DIV") = 36 Then sql += ",H301006 =  " & "'" + gReader("tb2_H0010").ToString.Replace("'", "''") + "'"
+                    If gReader("tb2_DIV") = 37 Then sql += ",H301007 =  " & "'" + gReader("tb2_H0010").ToString.Replace("'", "''") + "'"
+                    If gReader("tb2_DIV") = 38 Then sql += ",H301008 =  " & "'" + gReader("tb2_H0010").ToString.Replace("'", "''") + "'"
+                    If gReader("tb2_DIV") = 39 Then sql += ",H301009 =  " & "'" + gReader("tb2_H0010").ToString.Replace("'", "''") + "'"
                     If gReader("tb2_DIV") = 31 Then sql += ",H301101 =  " & gReader("tb2_H0011").ToString
                     If gReader("tb2_DIV") = 32 Then sql += ",H301102 =  " & gReader("tb2_H0011").ToString
                     If gReader("tb2_DIV") = 33 Then sql += ",H301103 =  " & gReader("tb2_H0011").ToString
@@ -272,15 +272,15 @@ Partial Public Class ClsPrtput
                     If gReader("tb2_DIV") = 37 Then sql += ",H301907 =  " & gReader("tb2_H0019").ToString
                     If gReader("tb2_DIV") = 38 Then sql += ",H301908 =  " & gReader("tb2_H0019").ToString
                     If gReader("tb2_DIV") = 39 Then sql += ",H301909 =  " & gReader("tb2_H0019").ToString
-                    If gReader("tb2_DIV") = 46 Then sql += ",H401001 =  " & "'" + gReader("tb2_H0010") + "'"
-                    If gReader("tb2_DIV") = 47 Then sql += ",H401002 =  " & "'" + gReader("tb2_H0010") + "'"
-                    If gReader("tb2_DIV") = 48 Then sql += ",H401003 =  " & "'" + gReader("tb2_H0010") + "'"
-                    If gReader("tb2_DIV") = 49 Then sql += ",H401004 =  " & "'" + gReader("tb2_H0010") + "'"
-                    If gReader("tb2_DIV") = 50 Then sql += ",H401005 =  " & "'" + gReader("tb2_H0010") + "'"
-                    If gReader("tb2_DIV") = 51 Then sql += ",H401006 =  " & "'" + gReader("tb2_H0010") + "'"
-                    If gReader("tb2_DIV") = 52 Then sql += ",H401007 =  " & "'" + gReader("tb2_H0010") + "'"
-                    If gReader("tb2_DIV") = 53 Then sql += ",H401008 =  " & "'" + gReader("tb2_H0010") + "'"
-                    If gReader("tb2_DIV") = 54 Then sql += ",H401009 =  " & "'" + gReader("tb2_H0010") + "'"
+                    If gReader("tb2_DIV") = 46 Then sql += ",H401001 =  " & "'" + gReader("tb2_H0010").ToString.Replace("'", "''") + "'"
+                    If gReader("tb2_DIV") = 47 Then sql += ",H401002 =  " & "'" + gReader("tb2_H0010").ToString.Replace("'", "''") + "'"
+                    If gReader("tb2_DIV") = 48 Then sql += ",H401003 =  " & "'" + gReader("tb2_H0010").ToString.Replace("'", "''") + "'"
+                    If gReader("tb2_DIV") = 49 Then sql += ",H401004 =  " & "'" + gReader("tb2_H0010").ToString.Replace("'", "''") + "'"
+                    If gReader("tb2_DIV") = 50 Then sql += ",H401005 =  " & "'" + gReader("tb2_H0010").ToString.Replace("'", "''") + "'"
+                    If gReader("tb2_DIV") = 51 Then sql += ",H401006 =  " & "'" + gReader("tb2_H0010").ToString.Replace("'", "''") + "'"
+                    If gReader("tb2_DIV") = 52 Then sql += ",H401007 =  " & "'" + gReader("tb2_H0010").ToString.Replace("'", "''") + "'"
+                    If gReader("tb2_DIV") = 53 Then sql += ",H401008 =  " & "'" + gReader("tb2_H0010").ToString.Replace("'", "''") + "'"
+                    If gReader("tb2_DIV") = 54 Then sql += ",H401009 =  " & "'" + gReader("tb2_H0010").ToString.Replace("'", "''") + "'"
                     If gReader("tb2_DIV") = 46 Then sql += ",H401101 =  " & gReader("tb2_H0011").ToString
                     If gReader("tb2_DIV") = 47 Then sql += ",H401102 =  " & gReader("tb2_H0011").ToString
                     If gReader("tb2_DIV") = 48 Then sql += ",H401103 =  " & gReader("tb2_H0011").ToString

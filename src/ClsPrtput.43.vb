@@ -191,31 +191,31 @@ Partial Public Class ClsPrtput
                     updateSQL += " NENDO =  " & "'" + drTMP("tb1_NENDO") + "'"
 
                     If drTMP("tb2_DIV") = 1 Then
-                        updateSQL += ",H101001 =  " & "'" + drTMP("tb2_H0010") + "'"
+                        updateSQL += ",H101001 =  " & "'" + drTMP("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If drTMP("tb2_DIV") = 2 Then
-                        updateSQL += ",H101002 =  " & "'" + drTMP("tb2_H0010") + "'"
+                        updateSQL += ",H101002 =  " & "'" + drTMP("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If drTMP("tb2_DIV") = 3 Then
-                        updateSQL += ",H101003 =  " & "'" + drTMP("tb2_H0010") + "'"
+                        updateSQL += ",H101003 =  " & "'" + drTMP("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If drTMP("tb2_DIV") = 4 Then
-                        updateSQL += ",H101004 =  " & "'" + drTMP("tb2_H0010") + "'"
+                        updateSQL += ",H101004 =  " & "'" + drTMP("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If drTMP("tb2_DIV") = 5 Then
-                        updateSQL += ",H101005 =  " & "'" + drTMP("tb2_H0010") + "'"
+                        updateSQL += ",H101005 =  " & "'" + drTMP("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If drTMP("tb2_DIV") = 6 Then
-                        updateSQL += ",H101006 =  " & "'" + drTMP("tb2_H0010") + "'"
+                        updateSQL += ",H101006 =  " & "'" + drTMP("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If drTMP("tb2_DIV") = 7 Then
-                        updateSQL += ",H101007 =  " & "'" + drTMP("tb2_H0010") + "'"
+                        updateSQL += ",H101007 =  " & "'" + drTMP("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If drTMP("tb2_DIV") = 1 Then
@@ -472,31 +472,31 @@ Partial Public Class ClsPrtput
 
 
                     If drTMP("tb2_DIV") = 10 Then
-                        updateSQL += ",H201001 =  " & "'" + drTMP("tb2_H0010") + "'"
+                        updateSQL += ",H201001 =  " & "'" + drTMP("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If drTMP("tb2_DIV") = 11 Then
-                        updateSQL += ",H201002 =  " & "'" + drTMP("tb2_H0010") + "'"
+                        updateSQL += ",H201002 =  " & "'" + drTMP("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If drTMP("tb2_DIV") = 12 Then
-                        updateSQL += ",H201003 =  " & "'" + drTMP("tb2_H0010") + "'"
+                        updateSQL += ",H201003 =  " & "'" + drTMP("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If drTMP("tb2_DIV") = 13 Then
-                        updateSQL += ",H201004 =  " & "'" + drTMP("tb2_H0010") + "'"
+                        updateSQL += ",H201004 =  " & "'" + drTMP("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If drTMP("tb2_DIV") = 14 Then
-                        updateSQL += ",H201005 =  " & "'" + drTMP("tb2_H0010") + "'"
+                        updateSQL += ",H201005 =  " & "'" + drTMP("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If drTMP("tb2_DIV") = 15 Then
-                        updateSQL += ",H201006 =  " & "'" + drTMP("tb2_H0010") + "'"
+                        updateSQL += ",H201006 =  " & "'" + drTMP("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If drTMP("tb2_DIV") = 16 Then
-                        updateSQL += ",H201007 =  " & "'" + drTMP("tb2_H0010") + "'"
+                        updateSQL += ",H201007 =  " & "'" + drTMP("tb2_H0010").ToString().Replace("'", "''") + "'"
                     End If
 
                     If drTMP("tb2_DIV") = 10 Then

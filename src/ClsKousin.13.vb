@@ -80,7 +80,7 @@ Partial Public Class ClsKousin
                     sql = sql & ",'" & reader("tb1_H0002") & "'"
                     sql = sql & ",'" & reader("tb1_H0003") & "'"
                     sql = sql & ",'" & reader("tb1_H0004") & "'"
-                    sql = sql & ",'" & reader("tb1_H0010") & "'"
+                    sql = sql & ",'" & reader("tb1_H0010").ToString.Replace("'", "''") & "'"
                     sql = sql & "," & reader("tb1_H0011") - reader("tb1_H0014") + Refer2("HENY09F11", "H0011-H0014", "NENDO = '" & reader("tb1_NENDO") & "'" & " And " & "TCD" & " = " _
                   & reader("tb1_TCD") & " And " & "HCD" & " = " & reader("tb1_HCD") & " And " & "DIV" & " = " & reader("tb1_DIV") + 30, "") _
                   + 0

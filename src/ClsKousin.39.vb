@@ -196,7 +196,7 @@ Partial Public Class ClsKousin
                     WSQL += ",'" & gr1("tb1_H0002") & "'"
                     WSQL += ",'" & gr1("tb1_H0003") & "'"
                     WSQL += ",'" & gr1("tb1_H0004") & "'"
-                    WSQL += ",'" & gr1("tb1_H0010") & "'"
+                    WSQL += ",'" & gr1("tb1_H0010").ToString().Replace("'", "''") & "'"
 
                     WSQL += "," & Refer2("HENY08WK2", "sum(H0042)", "" &
                                             "NENDO" & " = " & "'" & gr1("tb1_NENDO") & "'" & " And " &

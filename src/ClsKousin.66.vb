@@ -150,7 +150,7 @@ Partial Public Class ClsKousin
                     UpSQLSTR &= "," & "'" & Dr.Item("tb1_H0004") & "'"
                     ' Value order must match the column list: H0010 goes to H0040, and H0017 goes
                     ' to H0047.
-                    UpSQLSTR &= "," & "'" & Dr.Item("tb1_H0010") & "'"
+                    UpSQLSTR &= "," & "'" & Dr.Item("tb1_H0010").ToString.Replace("'", "''") & "'"
                     ' H0042 is the net amount of the pair: this row's H0011 − H0014 plus the same
                     ' difference from its DIV+30 row. For example, 100 − 20 plus 50 − 10 gives
                     ' 120.

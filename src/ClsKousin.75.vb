@@ -94,7 +94,7 @@ Partial Public Class ClsKousin
                     sqlINS &= ",'" & dr("tb1_H0002") & "'"                        'H02000
                     sqlINS &= ",'" & dr("tb1_H0003") & "'"                                'H03000
                     sqlINS &= ",'" & dr("tb1_H0004") & "'"                                    'H04000
-                    sqlINS &= ",'" & dr("tb1_H0010") & "'"                                         '40
+                    sqlINS &= ",'" & dr("tb1_H0010").ToString.Replace("'", "''") & "'"                                         '40
                     ' The net amount is the row's H0011-H0014 plus the same difference from the
                     ' DIV+18 row. For example, DIV 5 pairs with DIV 23, and (100-30)+(50-10) gives
                     ' 110.

@@ -115,7 +115,7 @@ Partial Public Class ClsKousin
                     strSQL2 &= ",'" & dataReader.Item("tb1_H0002") & "'"
                     strSQL2 &= ",'" & dataReader.Item("tb1_H0003") & "'"
                     strSQL2 &= ",'" & dataReader.Item("tb1_H0004") & "'"
-                    strSQL2 &= ",'" & dataReader.Item("tb1_H0010") & "'"
+                    strSQL2 &= ",'" & dataReader.Item("tb1_H0010").ToString().Replace("'", "''") & "'"
                     ' H0042, H0044 and H0048 are sums over HENY08WK2 rows with the same year,
                     ' prefecture, insurer, H0001 and row number. H0043 and H0045 are always 0.
                     strSQL2 &= "," & Refer2("HENY08WK2", "sum(H0042)",

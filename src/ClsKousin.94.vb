@@ -48,12 +48,11 @@ Partial Public Class ClsKousin
                     ' This repeats the 値郡名称 lookup. Both copies must stay identical so that H0001
                     ' agrees with its three parts and with the rate lookup.
                     WW_SQL += " H0001 = " + " " & "'" & If((or_reader("tb1_DIV")) >= "01" And (or_reader("tb1_DIV") <= "15"), Refer("地単コード", "CD1Rd!tb1_DIV-00", "NENDO = '" & or_reader("tb1_NENDO") & "'" & " And " & "TCD" & " = " & or_reader("tb1_TCD") & " And " & "HCD" & " = " & or_reader("tb1_HCD") & " And " & "HJKBN" & " = " & "1" & " And " & "DIV" & " = " & "5"), If((or_reader("tb1_DIV")) >= "16" And (or_reader("tb1_DIV") <= "30"), Refer("地単コード", "CD2Rd!tb1_DIV-15", "NENDO = '" & or_reader("tb1_NENDO") & "'" & " And " & "TCD" & " = " & or_reader("tb1_TCD") & " And " & "HCD" & " = " & or_reader("tb1_HCD") & " And " & "HJKBN" & " = " & "1" & " And " & "DIV" & " = " & "5"), If((or_reader("tb1_DIV")) >= "31" And (or_reader("tb1_DIV") <= "45"), Refer("地単コード", "CD1Rd!tb1_DIV-30", "NENDO = '" & or_reader("tb1_NENDO") & "'" & " And " & "TCD" & " = " & or_reader("tb1_TCD") & " And " & "HCD" & " = " & or_reader("tb1_HCD") & " And " & "HJKBN" & " = " & "1" & " And " & "DIV" & " = " & "5"), If((or_reader("tb1_DIV")) >= "46" And (or_reader("tb1_DIV") <= "60"), Refer("地単コード", "CD2Rd!tb1_DIV-45", "NENDO = '" & or_reader("tb1_NENDO") & "'" & " And " & "TCD" & " = " & or_reader("tb1_TCD") & " And " & "HCD" & " = " & or_reader("tb1_HCD") & " And " & "HJKBN" & " = " & "1" & " And " & "DIV" & " = " & "5"), "")))) & "'"
-                    ' The code needs at least seven characters. The first is skipped, so "X010203"
-                    ' gives 01, 02 and 03. An empty or shorter code throws, which stops the whole
-                    ' run at the rethrow below.
-                    WW_SQL += ",H0002 = " + " " & "'" & 値郡名称.Substring(1, 2) & "'"
-                    WW_SQL += ",H0003 = " + " " & "'" & 値郡名称.Substring(3, 2) & "'"
-                    WW_SQL += ",H0004 = " + " " & "'" & 値郡名称.Substring(5, 2) & "'"
+                    ' The code's characters 1-6 give its three parts, so "010203" gives 01, 02 and
+                    ' 03. A shorter or empty code gives shorter or empty parts.
+                    WW_SQL += ",H0002 = " + " " & "'" & Mid(値郡名称, 1, 2) & "'"
+                    WW_SQL += ",H0003 = " + " " & "'" & Mid(値郡名称, 3, 2) & "'"
+                    WW_SQL += ",H0004 = " + " " & "'" & Mid(値郡名称, 5, 2) & "'"
                     ' The adjustment rate is written unquoted as a number, rounded to four decimal
                     ' places.
                     WW_SQL += ",H0017 = " + " " & "" & cm.Round(Refer2("附表事業名", "調整率", "NENDO = '" & or_reader("tb1_NENDO") & "'" & " And " & "区分" & " = " & "1" & " And " & "CD" & " = " & "'" & 値郡名称 & "'", ""), 4, 0) & ""

@@ -56,14 +56,13 @@ Partial Public Class ClsKousin
                                     If(rs_h084f("tb1_DIV") >= "19" And rs_h084f("tb1_DIV") <= "27" = True, Refer("地単コード", "CD1Rd!tb1_DIV-18", "NENDO = '" & rs_h084f("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rs_h084f("tb1_TCD") & " And " & "HCD" & " = " & rs_h084f("tb1_HCD") & " And " & "HJKBN" & " = " & "1" & " And " & "DIV" & " = " & "4"),
                                     If(rs_h084f("tb1_DIV") >= "28" And rs_h084f("tb1_DIV") <= "36" = True, Refer("地単コード", "CD2Rd!tb1_DIV-27", "NENDO = '" & rs_h084f("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rs_h084f("tb1_TCD") & " And " & "HCD" & " = " & rs_h084f("tb1_HCD") & " And " & "HJKBN" & " = " & "1" & " And " & "DIV" & " = " & "4"), "")))) & "'"
 
-                    ' Characters 1-6 give three two-digit parts. For example, "X112233" gives 11,
-                    ' 22 and 33. A code shorter than 7 characters throws here and stops the
-                    ' remaining rows.
-                    sql += ",H0002 = " & " '" & wk地単コード.Substring(1, 2) & "'"
+                    ' Characters 1-6 give three two-digit parts. For example, "112233" gives 11,
+                    ' 22 and 33. A shorter or empty code gives shorter or empty parts.
+                    sql += ",H0002 = " & " '" & Mid(wk地単コード, 1, 2) & "'"
 
-                    sql += ",H0003 = " & " '" & wk地単コード.Substring(3, 2) & "'"
+                    sql += ",H0003 = " & " '" & Mid(wk地単コード, 3, 2) & "'"
 
-                    sql += ",H0004 = " & " '" & wk地単コード.Substring(5, 2) & "'"
+                    sql += ",H0004 = " & " '" & Mid(wk地単コード, 5, 2) & "'"
 
                     ' The rate from the program master is rounded to 4 places.
                     sql += ",H0017 = " & " " & cm.Round(Refer2("附表事業名", "調整率", "NENDO = '" & rs_h084f("tb1_NENDO") & "'" & " And " & "区分" & " = " & "1" & " And " & "CD" & " = " & "'" & wk地単コード & "'", ""), 4, 0)

@@ -55,12 +55,11 @@ Partial Public Class ClsKousin
                     ' This must stay identical to the WK_MADO expression so that H0001 agrees with
                     ' the parts written to H0002-H0004.
                     UP_SQL &= " H0001 =  '" & If(dr("tb1_DIV") >= "01" And dr("tb1_DIV") <= "15" = True, Refer("地単コード", "CD1Rd!" & "tb1_DIV" & "-" & "00", "NENDO" & " = '" & dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD") & " And " & "HJKBN" & " = " & "1" & " And " & "DIV" & " = " & "1", ""), If(dr("tb1_DIV") >= "16" And dr("tb1_DIV") <= "30" = True, Refer("地単コード", "CD2Rd!" & "tb1_DIV" & "-" & "15", "NENDO" & " = '" & dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD") & " And " & "HJKBN" & " = " & "1" & " And " & "DIV" & " = " & "1", ""), If(dr("tb1_DIV") >= "31" And dr("tb1_DIV") <= "45" = True, Refer("地単コード", "CD1Rd!" & "tb1_DIV" & "-" & "30", "NENDO" & " = '" & dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD") & " And " & "HJKBN" & " = " & "1" & " And " & "DIV" & " = " & "1", ""), If(dr("tb1_DIV") >= "46" And dr("tb1_DIV") <= "60" = True, Refer("地単コード", "CD2Rd!" & "tb1_DIV" & "-" & "45", "NENDO" & " = '" & dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD") & " And " & "HJKBN" & " = " & "1" & " And " & "DIV" & " = " & "1", ""), "")))) & "'"
-                    ' The parts skip the first character, so the code needs at least 7 characters.
-                    ' For "X123456" they are "12", "34" and "56". An empty or shorter code makes
-                    ' Substring throw, which ends the whole run through the Catch.
-                    UP_SQL &= ",H0002 =  '" & WK_MADO.Substring(1, 2) & "'"
-                    UP_SQL &= ",H0003 =  '" & WK_MADO.Substring(3, 2) & "'"
-                    UP_SQL &= ",H0004 =  '" & WK_MADO.Substring(5, 2) & "'"
+                    ' The parts are cut from the first character: for "123456" they are "12", "34"
+                    ' and "56". An empty or shorter code gives empty or shorter parts.
+                    UP_SQL &= ",H0002 =  '" & Mid(WK_MADO, 1, 2) & "'"
+                    UP_SQL &= ",H0003 =  '" & Mid(WK_MADO, 3, 2) & "'"
+                    UP_SQL &= ",H0004 =  '" & Mid(WK_MADO, 5, 2) & "'"
                     UP_SQL &= ",H0017 =  " & cm.Round(Refer2("附表事業名", "調整率", "NENDO" & " = '" & dr("tb1_NENDO") & "'" & " And " & "区分" & " = " & "1" & " And " & "CD" & " = " & "'" & WK_MADO & "'", ""), 4, 0)
                     ' Each row is updated by its own PKSEQ while the reader stays open.
                     UP_SQL = UP_SQL + " where PKSEQ = " & dr("tb1_PKSEQ") & ";"

@@ -185,14 +185,14 @@ Partial Public Class ClsKousin
                     inSQL += ",'" & SqlLiteral(r("tb1_H0003")) & "'"
                     inSQL += ",'" & SqlLiteral(r("tb1_H0004")) & "'"
                     inSQL += ",'" & SqlLiteral(r("tb1_H0010")) & "'"
-                    ' H0040 adds this row's H0011-H0014 to the partner row's. For example,
-                    ' (100-30) + (50-10) gives 110.
+                    ' H0040 takes the name H0010. H0042 adds this row's H0011-H0014 to the partner
+                    ' row's. For example, (100-30) + (50-10) gives 110.
                     inSQL += "," & (r("tb1_H0011") - r("tb1_H0014") + Refer2("HENY092F11", "H0011-H0014",
                                    "NENDO = '" & SqlLiteral(r("tb1_NENDO")) & "'" & " And " & _
                                    "TCD" & " = " & r("tb1_TCD") & " And " & _
                                    "HCD" & " = " & r("tb1_HCD") & " And " & _
                                    "DIV" & " = " & r("tb1_DIV") + 30, "") + 0)
-                    ' H0042 through H0045 and H0048 start at 0 in the work table.
+                    ' H0043 through H0045 and H0048 start at 0 in the work table; H0047 takes H0017.
                     inSQL += ",0"
                     inSQL += ",0"
                     inSQL += ",0"

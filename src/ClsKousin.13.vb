@@ -76,10 +76,10 @@ Partial Public Class ClsKousin
                     sql = sql & ",'" & reader("tb1_DIV") & "'"
                     sql = sql & ",'" & reader("tb1_DIV") & "'"
                     sql = sql & ",'" & reader("tb1_CHKKEY") & "'"
-                    sql = sql & ",'" & reader("tb1_H0001") & "'"
-                    sql = sql & ",'" & reader("tb1_H0002") & "'"
-                    sql = sql & ",'" & reader("tb1_H0003") & "'"
-                    sql = sql & ",'" & reader("tb1_H0004") & "'"
+                    sql = sql & ",'" & reader("tb1_H0001").ToString.Replace("'", "''") & "'"
+                    sql = sql & ",'" & reader("tb1_H0002").ToString.Replace("'", "''") & "'"
+                    sql = sql & ",'" & reader("tb1_H0003").ToString.Replace("'", "''") & "'"
+                    sql = sql & ",'" & reader("tb1_H0004").ToString.Replace("'", "''") & "'"
                     sql = sql & ",'" & reader("tb1_H0010").ToString.Replace("'", "''") & "'"
                     sql = sql & "," & reader("tb1_H0011") - reader("tb1_H0014") + Refer2("HENY09F11", "H0011-H0014", "NENDO = '" & reader("tb1_NENDO") & "'" & " And " & "TCD" & " = " _
                   & reader("tb1_TCD") & " And " & "HCD" & " = " & reader("tb1_HCD") & " And " & "DIV" & " = " & reader("tb1_DIV") + 30, "") _
@@ -269,11 +269,11 @@ Partial Public Class ClsKousin
                     sql = sql & ",H1032 =  " & reader("tb1_H1032")
                     sql = sql & ",H1033 =  " & reader("tb1_H1033")
                     Dim DIV As Integer = reader("tb2_DIV")
-                    sql = sql & ",H1001" & DIV.ToString("d2") & "='" & reader("tb2_H0001") & "'"
-                    sql = sql & ",H1002" & DIV.ToString("d2") & "='" & reader("tb2_H0002") & "'"
-                    sql = sql & ",H1003" & DIV.ToString("d2") & "='" & reader("tb2_H0003") & "'"
-                    sql = sql & ",H1004" & DIV.ToString("d2") & "='" & reader("tb2_H0004") & "'"
-                    sql = sql & ",H1040" & DIV.ToString("d2") & "='" & reader("tb2_H0040") & "'"
+                    sql = sql & ",H1001" & DIV.ToString("d2") & "='" & reader("tb2_H0001").ToString.Replace("'", "''") & "'"
+                    sql = sql & ",H1002" & DIV.ToString("d2") & "='" & reader("tb2_H0002").ToString.Replace("'", "''") & "'"
+                    sql = sql & ",H1003" & DIV.ToString("d2") & "='" & reader("tb2_H0003").ToString.Replace("'", "''") & "'"
+                    sql = sql & ",H1004" & DIV.ToString("d2") & "='" & reader("tb2_H0004").ToString.Replace("'", "''") & "'"
+                    sql = sql & ",H1040" & DIV.ToString("d2") & "='" & reader("tb2_H0040").ToString.Replace("'", "''") & "'"
                     sql = sql & ",HGYO1" & DIV.ToString("d2") & "=" & reader("tb2_GYO")
                     sql = sql & ",H1041" & DIV.ToString("d2") & "=" & reader("tb2_H0042")
                     sql = sql & ",H1046" & DIV.ToString("d2") & "=" & reader("tb2_H0047")

@@ -72,11 +72,11 @@ Partial Public Class ClsKousin
                     WSQL += ",02"
                     WSQL += ",'" & gr1("tb1_HGYO2") & "'"
                     WSQL += ",'" & gr1("tb1_CHKKEY") & "'"
-                    WSQL += ",'" & gr1("tb1_H2001") & "'"
-                    WSQL += ",'" & gr1("tb1_H2002") & "'"
-                    WSQL += ",'" & gr1("tb1_H2003") & "'"
-                    WSQL += ",'" & gr1("tb1_H2004") & "'"
-                    WSQL += ",'" & gr1("tb1_H2040") & "'"
+                    WSQL += ",'" & gr1("tb1_H2001").ToString().Replace("'", "''") & "'"
+                    WSQL += ",'" & gr1("tb1_H2002").ToString().Replace("'", "''") & "'"
+                    WSQL += ",'" & gr1("tb1_H2003").ToString().Replace("'", "''") & "'"
+                    WSQL += ",'" & gr1("tb1_H2004").ToString().Replace("'", "''") & "'"
+                    WSQL += ",'" & gr1("tb1_H2040").ToString().Replace("'", "''") & "'"
                     WSQL += ",'" & gr1("tb1_H2041") & "'"
                     WSQL += ",'" & gr1("tb1_H2043") & "'"
                     WSQL += ",'" & gr1("tb1_H2047") & "'"
@@ -192,17 +192,17 @@ Partial Public Class ClsKousin
                     WSQL += ",'" & gr1("tb1_DIV") + 30 & "'"
                     WSQL += ",'" & gr1("tb1_CHKKEY").ToString().Substring(0, 15) & gr1("tb1_DIV") + 30 & "'"
 
-                    WSQL += ",'" & gr1("tb1_H0001") & "'"
-                    WSQL += ",'" & gr1("tb1_H0002") & "'"
-                    WSQL += ",'" & gr1("tb1_H0003") & "'"
-                    WSQL += ",'" & gr1("tb1_H0004") & "'"
+                    WSQL += ",'" & gr1("tb1_H0001").ToString().Replace("'", "''") & "'"
+                    WSQL += ",'" & gr1("tb1_H0002").ToString().Replace("'", "''") & "'"
+                    WSQL += ",'" & gr1("tb1_H0003").ToString().Replace("'", "''") & "'"
+                    WSQL += ",'" & gr1("tb1_H0004").ToString().Replace("'", "''") & "'"
                     WSQL += ",'" & gr1("tb1_H0010").ToString().Replace("'", "''") & "'"
 
                     WSQL += "," & Refer2("HENY08WK2", "sum(H0042)", "" &
                                             "NENDO" & " = " & "'" & gr1("tb1_NENDO") & "'" & " And " &
                                             "TCD" & " = " & gr1("tb1_TCD") & " And " &
                                             "HCD" & " = " & gr1("tb1_HCD") & " And " &
-                                            "H0001" & " = " & "'" & gr1("tb1_H0001") & "'" & " And " &
+                                            "H0001" & " = " & "'" & gr1("tb1_H0001").ToString().Replace("'", "''") & "'" & " And " &
                                             "GYO" & " = " & gr1("tb1_DIV") + 30, ""
                                             ) + 0
                     WSQL += ",0"
@@ -210,7 +210,7 @@ Partial Public Class ClsKousin
                                             "NENDO" & " = " & "'" & gr1("tb1_NENDO") & "'" & " And " &
                                             "TCD" & " = " & gr1("tb1_TCD") & " And " &
                                             "HCD" & " = " & gr1("tb1_HCD") & " And " &
-                                            "H0001" & " = " & "'" & gr1("tb1_H0001") & "'" & " And " &
+                                            "H0001" & " = " & "'" & gr1("tb1_H0001").ToString().Replace("'", "''") & "'" & " And " &
                                             "GYO" & " = " & gr1("tb1_DIV") + 30, ""
                                             ) + 0
                     WSQL += ",0"
@@ -219,7 +219,7 @@ Partial Public Class ClsKousin
                                             "NENDO" & " = " & "'" & gr1("tb1_NENDO") & "'" & " And " &
                                             "TCD" & " = " & gr1("tb1_TCD") & " And " &
                                             "HCD" & " = " & gr1("tb1_HCD") & " And " &
-                                            "H0001" & " = " & "'" & gr1("tb1_H0001") & "'" & " And " &
+                                            "H0001" & " = " & "'" & gr1("tb1_H0001").ToString().Replace("'", "''") & "'" & " And " &
                                             "GYO" & " = " & gr1("tb1_DIV") + 30, ""
                                             ) + 0
                     WSQL += ");"

@@ -144,10 +144,10 @@ Partial Public Class ClsKousin
                     ' CHKKEY must be at least 15 characters long. A shorter key throws and ends
                     ' the whole run.
                     UpSQLSTR &= "," & "'" & Dr.Item("tb1_CHKKEY").ToString.Substring(0, 15) & (Dr.Item("tb1_DIV") + 30) & "'"
-                    UpSQLSTR &= "," & "'" & Dr.Item("tb1_H0001") & "'"
-                    UpSQLSTR &= "," & "'" & Dr.Item("tb1_H0002") & "'"
-                    UpSQLSTR &= "," & "'" & Dr.Item("tb1_H0003") & "'"
-                    UpSQLSTR &= "," & "'" & Dr.Item("tb1_H0004") & "'"
+                    UpSQLSTR &= "," & "'" & Dr.Item("tb1_H0001").ToString.Replace("'", "''") & "'"
+                    UpSQLSTR &= "," & "'" & Dr.Item("tb1_H0002").ToString.Replace("'", "''") & "'"
+                    UpSQLSTR &= "," & "'" & Dr.Item("tb1_H0003").ToString.Replace("'", "''") & "'"
+                    UpSQLSTR &= "," & "'" & Dr.Item("tb1_H0004").ToString.Replace("'", "''") & "'"
                     ' Value order must match the column list: H0010 goes to H0040, and H0017 goes
                     ' to H0047.
                     UpSQLSTR &= "," & "'" & Dr.Item("tb1_H0010").ToString.Replace("'", "''") & "'"

@@ -90,10 +90,10 @@ Partial Public Class ClsKousin
                     sqlINS &= "," & dr("tb1_HCD").ToString
                     sqlINS &= ",'" & dr("tb1_DIV") & "'"
                     sqlINS &= ",'" & dr("tb1_CHKKEY") & "'"
-                    sqlINS &= ",'" & dr("tb1_H0001") & "'"                     'H04000
-                    sqlINS &= ",'" & dr("tb1_H0002") & "'"                        'H02000
-                    sqlINS &= ",'" & dr("tb1_H0003") & "'"                                'H03000
-                    sqlINS &= ",'" & dr("tb1_H0004") & "'"                                    'H04000
+                    sqlINS &= ",'" & dr("tb1_H0001").ToString.Replace("'", "''") & "'"                     'H04000
+                    sqlINS &= ",'" & dr("tb1_H0002").ToString.Replace("'", "''") & "'"                        'H02000
+                    sqlINS &= ",'" & dr("tb1_H0003").ToString.Replace("'", "''") & "'"                                'H03000
+                    sqlINS &= ",'" & dr("tb1_H0004").ToString.Replace("'", "''") & "'"                                    'H04000
                     sqlINS &= ",'" & dr("tb1_H0010").ToString.Replace("'", "''") & "'"                                         '40
                     ' The net amount is the row's H0011-H0014 plus the same difference from the
                     ' DIV+18 row. For example, DIV 5 pairs with DIV 23, and (100-30)+(50-10) gives

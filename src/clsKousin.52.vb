@@ -111,10 +111,10 @@ Partial Public Class ClsKousin
                     strSQL2 &= "," & If(dataReader.Item("tb1_DIV") >= 10, dataReader.Item("tb1_DIV") + 6, dataReader.Item("tb1_DIV"))
 
                     strSQL2 &= ",'" & dataReader.Item("tb1_CHKKEY") & "'"
-                    strSQL2 &= ",'" & dataReader.Item("tb1_H0001") & "'"
-                    strSQL2 &= ",'" & dataReader.Item("tb1_H0002") & "'"
-                    strSQL2 &= ",'" & dataReader.Item("tb1_H0003") & "'"
-                    strSQL2 &= ",'" & dataReader.Item("tb1_H0004") & "'"
+                    strSQL2 &= ",'" & dataReader.Item("tb1_H0001").ToString().Replace("'", "''") & "'"
+                    strSQL2 &= ",'" & dataReader.Item("tb1_H0002").ToString().Replace("'", "''") & "'"
+                    strSQL2 &= ",'" & dataReader.Item("tb1_H0003").ToString().Replace("'", "''") & "'"
+                    strSQL2 &= ",'" & dataReader.Item("tb1_H0004").ToString().Replace("'", "''") & "'"
                     strSQL2 &= ",'" & dataReader.Item("tb1_H0010").ToString().Replace("'", "''") & "'"
                     ' H0042, H0044 and H0048 are sums over HENY08WK2 rows with the same year,
                     ' prefecture, insurer, H0001 and row number. H0043 and H0045 are always 0.
@@ -122,14 +122,14 @@ Partial Public Class ClsKousin
                                             "NENDO = '" & dataReader.Item("tb1_NENDO") & "'" &
                                             " And " & "TCD" & " = " & dataReader.Item("tb1_TCD") &
                                             " And " & "HCD" & " = " & dataReader.Item("tb1_HCD") &
-                                            " And " & "H0001" & " = " & "'" & dataReader.Item("tb1_H0001") & "'" &
+                                            " And " & "H0001" & " = " & "'" & dataReader.Item("tb1_H0001").ToString().Replace("'", "''") & "'" &
                                             " And " & "GYO" & " = " & "'" & wDIV & "'", "") + 0
                     strSQL2 &= ",0"
                     strSQL2 &= "," & Refer2("HENY08WK2", "sum(H0044)",
                                             "NENDO = '" & dataReader.Item("tb1_NENDO") & "'" &
                                             " And " & "TCD" & " = " & dataReader.Item("tb1_TCD") &
                                             " And " & "HCD" & " = " & dataReader.Item("tb1_HCD") &
-                                            " And " & "H0001" & " = " & "'" & dataReader.Item("tb1_H0001") & "'" &
+                                            " And " & "H0001" & " = " & "'" & dataReader.Item("tb1_H0001").ToString().Replace("'", "''") & "'" &
                                             " And " & "GYO" & " = " & "'" & wDIV & "'", "") + 0
 
                     strSQL2 &= ",0"
@@ -138,7 +138,7 @@ Partial Public Class ClsKousin
                                             "NENDO = '" & dataReader.Item("tb1_NENDO") & "'" &
                                             " And " & "TCD" & " = " & dataReader.Item("tb1_TCD") &
                                             " And " & "HCD" & " = " & dataReader.Item("tb1_HCD") &
-                                            " And " & "H0001" & " = " & "'" & dataReader.Item("tb1_H0001") & "'" &
+                                            " And " & "H0001" & " = " & "'" & dataReader.Item("tb1_H0001").ToString().Replace("'", "''") & "'" &
                                             " And " & "GYO" & " = " & "'" & wDIV & "'", "") + 0
                     strSQL2 &= ");"
 

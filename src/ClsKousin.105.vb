@@ -94,11 +94,11 @@ Partial Public Class ClsKousin
                     Dim f63G0A0N0 As Decimal = If(dr("tb1_DIV") >= "31" And dr("tb1_DIV") <= "60", f61A, If(dr("tb1_DIV") >= "16" And dr("tb1_DIV") <= "30", f61C0A1A0B0, f79))
 
                     strSQL2 = "UPDATE HENY101F11 SET "
-                    strSQL2 = strSQL2 & " H0001 =  '" & strH0001 & "'"
-                    strSQL2 = strSQL2 & ",H0002 =  '" & Refer("HENY09F11", "H0002", "NENDO = '" & dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD") & " And " & "DIV" & " = " & dr("tb1_DIV"), "") & "'"
-                    strSQL2 = strSQL2 & ",H0003 =  '" & Refer("HENY09F11", "H0003", "NENDO = '" & dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD") & " And " & "DIV" & " = " & dr("tb1_DIV"), "") & "'"
-                    strSQL2 = strSQL2 & ",H0004 =  '" & Refer("HENY09F11", "H0004", "NENDO = '" & dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD") & " And " & "DIV" & " = " & dr("tb1_DIV"), "") & "'"
-                    strSQL2 = strSQL2 & ",H0010 =  '" & Refer("HENY09F11", "H0010", "NENDO = '" & dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD") & " And " & "DIV" & " = " & dr("tb1_DIV"), "") & "'"
+                    strSQL2 = strSQL2 & " H0001 =  '" & strH0001.Replace("'", "''") & "'"
+                    strSQL2 = strSQL2 & ",H0002 =  '" & Refer("HENY09F11", "H0002", "NENDO = '" & dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD") & " And " & "DIV" & " = " & dr("tb1_DIV"), "").Replace("'", "''") & "'"
+                    strSQL2 = strSQL2 & ",H0003 =  '" & Refer("HENY09F11", "H0003", "NENDO = '" & dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD") & " And " & "DIV" & " = " & dr("tb1_DIV"), "").Replace("'", "''") & "'"
+                    strSQL2 = strSQL2 & ",H0004 =  '" & Refer("HENY09F11", "H0004", "NENDO = '" & dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD") & " And " & "DIV" & " = " & dr("tb1_DIV"), "").Replace("'", "''") & "'"
+                    strSQL2 = strSQL2 & ",H0010 =  '" & Refer("HENY09F11", "H0010", "NENDO = '" & dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD") & " And " & "DIV" & " = " & dr("tb1_DIV"), "").Replace("'", "''") & "'"
                     ' H0013 is always recomputed, even for hand-entered rows.
                     strSQL2 = strSQL2 & ",H0013 =  " & (t66N10 - t61A11 - t61F11 - t61C11)
                     strSQL2 = strSQL2 & ",H0017 =  " & cm.Round(t113, 4, 0)

@@ -393,11 +393,11 @@ Partial Public Class ClsSum
                         ' both.
                         strSql3 = strSql3 & "," & DIV1
                         strSql3 = strSql3 & ",'" & strCHKKEY & "'"
-                        strSql3 = strSql3 & ",'" & rd("tb1_H3001") & "'"
-                        strSql3 = strSql3 & ",'" & rd("tb1_H3002") & "'"
-                        strSql3 = strSql3 & ",'" & rd("tb1_H3003") & "'"
-                        strSql3 = strSql3 & ",'" & rd("tb1_H3004") & "'"
-                        strSql3 = strSql3 & ",'" & rd("tb1_H3040") & "'"
+                        strSql3 = strSql3 & ",'" & rd("tb1_H3001").ToString.Replace("'", "''") & "'"
+                        strSql3 = strSql3 & ",'" & rd("tb1_H3002").ToString.Replace("'", "''") & "'"
+                        strSql3 = strSql3 & ",'" & rd("tb1_H3003").ToString.Replace("'", "''") & "'"
+                        strSql3 = strSql3 & ",'" & rd("tb1_H3004").ToString.Replace("'", "''") & "'"
+                        strSql3 = strSql3 & ",'" & rd("tb1_H3040").ToString.Replace("'", "''") & "'"
                         strSql3 = strSql3 & "," & 0
                         strSql3 = strSql3 & "," & 0
                         ' The mapping is shifted: H3043 goes to H0044 and H3047 to H0048, which

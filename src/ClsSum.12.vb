@@ -57,11 +57,11 @@ Partial Public Class ClsSum
                     ' CHKKEY is the first four characters of NENDO, then "000000", then TCD as 2
                     ' digits, HCD as 3 digits and H0002 as 2 digits. For example, TCD 7 and H0002
                     ' 3 give "yyyy000000" & "07" & "999" & "03".
-                    strSQL_e &= ",'" & odrReader("tb1_NENDO").ToString.Substring(0, 4) & "000000" & String.Format("{0:00}", odrReader("tb1_TCD")) & String.Format("{0:000}", HCD) & String.Format("{0:00}", odrReader("tb1_H0002")) & "'"
+                    strSQL_e &= ",'" & odrReader("tb1_NENDO").ToString.Substring(0, 4) & "000000" & String.Format("{0:00}", odrReader("tb1_TCD")) & String.Format("{0:000}", HCD) & String.Format("{0:00}", odrReader("tb1_H0002")).Replace("'", "''") & "'"
                     strSQL_e &= ",''"
-                    strSQL_e &= ",'" & odrReader("tb1_H0002") & "'"
+                    strSQL_e &= ",'" & odrReader("tb1_H0002").ToString.Replace("'", "''") & "'"
                     ' HB0010 gets the 大名称 from 附表大区分 for this NENDO, 区分 1 and 大CD equal to H0002.
-                    strSQL_e &= ",'" & Refer("附表大区分", "大名称", "NENDO = '" & odrReader("tb1_NENDO") & "'" & " And " & "区分" & " = " & "1" & " And " & "大CD" & " = " & "'" & odrReader("tb1_H0002") & "'", "") & "'"
+                    strSQL_e &= ",'" & Refer("附表大区分", "大名称", "NENDO = '" & odrReader("tb1_NENDO") & "'" & " And " & "区分" & " = " & "1" & " And " & "大CD" & " = " & "'" & odrReader("tb1_H0002").ToString.Replace("'", "''") & "'", "") & "'"
                     strSQL_e &= "," & 0
                     strSQL_e &= "," & 0
                     strSQL_e &= "," & 0

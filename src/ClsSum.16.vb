@@ -67,7 +67,7 @@ Partial Public Class ClsSum
 					strsql += "," & Rs("tb1_DIV") 											'補正区分
 					strsql += ",'" & Rs("tb1_CHKKEY") & "'"										'補正前集計元データKEY
 					strsql += ",''"												'補正後集計先データKEY
-					strsql += ",'" & Rs("tb1_H0002") & "'"											'大区分番号
+					strsql += ",'" & Rs("tb1_H0002").ToString().Replace("'", "''") & "'"											'大区分番号
 					strsql += ",''"												'世帯区分(12)
 					strsql += ",''"												'類型コード
 					strsql += ",''"											'都道府県勘案補正ランク
@@ -141,16 +141,16 @@ Partial Public Class ClsSum
 					' The key is the first four characters of NENDO, six zeros, TCD in two digits,
 					' 999, then H0002. E.g. year 2020, TCD 13 and H0002 12 give 20200000001399912.
 					' A NENDO shorter than four characters makes Substring throw.
-					strsql &= ",'" & Rs("tb1_NENDO").ToString().Substring(0, 4) + "000000" & String.Format("{0:00}", Rs("tb1_TCD")) & String.Format("{0:000}", Cnt) & String.Format("{0:00}", Rs("tb1_H0002")) & "'" '補正前集計元データKEY
+					strsql &= ",'" & Rs("tb1_NENDO").ToString().Substring(0, 4) + "000000" & String.Format("{0:00}", Rs("tb1_TCD")) & String.Format("{0:000}", Cnt) & String.Format("{0:00}", Rs("tb1_H0002")).Replace("'", "''") & "'" '補正前集計元データKEY
 
 					strsql += ",''"                  					'補正後集計先データKEY
-					strsql += ",'" & Rs("tb1_H0002") & "'"                  '表側大の番号
+					strsql += ",'" & Rs("tb1_H0002").ToString().Replace("'", "''") & "'"                  '表側大の番号
 
 					'戻り項目名が可変のため動的処理とした
 					strsql += ",'" & Refer("附表大区分", "大名称",
 						   "NENDO = '" & Rs("tb1_NENDO") & "'" &
 						   " And " & "区分" & " = " & "1" &
-						   " And " & "大CD" & " = " & "'" & Rs("tb1_H0002") & "'", "") & "'"		 '表側大
+						   " And " & "大CD" & " = " & "'" & Rs("tb1_H0002").ToString().Replace("'", "''") & "'", "") & "'"		 '表側大
 
 					strsql += "," & 0            							'初期補正ポイント
 					strsql += "," & 0            							'必須補正ポイント

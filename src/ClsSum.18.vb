@@ -73,7 +73,7 @@ Partial Public Class ClsSum
                     strsql += "," & dr.Item("tb1_DIV")
                     strsql += ",'" & dr.Item("tb1_CHKKEY") & "'"
                     strsql += ",''"
-                    strsql += ",'" & dr.Item("tb1_H0002") & "'"
+                    strsql += ",'" & dr.Item("tb1_H0002").ToString.Replace("'", "''") & "'"
                     strsql += ",''"
                     strsql += ",''"
                     strsql += ",''"
@@ -145,11 +145,11 @@ Partial Public Class ClsSum
                     ' The key is the first four characters of NENDO, then "000000", TCD, btai and
                     ' H0002. With TCD 5 and H0002 3 the part after NENDO is "000000" "05" "999"
                     ' "03", 17 characters in all.
-                    strsql += ",'" & dr.Item("tb1_NENDO").ToString.Substring(0, 4) & "000000" & String.Format("{0:00}", dr.Item("tb1_TCD")) & String.Format("{0:000}", btai) & String.Format("{0:00}", dr.Item("tb1_H0002")) & "'"
+                    strsql += ",'" & dr.Item("tb1_NENDO").ToString.Substring(0, 4) & "000000" & String.Format("{0:00}", dr.Item("tb1_TCD")) & String.Format("{0:000}", btai) & String.Format("{0:00}", dr.Item("tb1_H0002")).Replace("'", "''") & "'"
                     strsql += ",''"
-                    strsql += ",'" & dr.Item("tb1_H0002") & "'"
+                    strsql += ",'" & dr.Item("tb1_H0002").ToString.Replace("'", "''") & "'"
                     ' The name is 大名称 from 附表大区分 where 区分 is 1 and 大CD equals H0002.
-                    strsql += ",'" & Refer("附表大区分", "大名称", "NENDO = '" & dr.Item("tb1_NENDO") & "'" & " And " & "区分" & " = " & "1" & " And " & "大CD" & " = " & "'" & dr.Item("tb1_H0002") & "'", "") & "'"
+                    strsql += ",'" & Refer("附表大区分", "大名称", "NENDO = '" & dr.Item("tb1_NENDO") & "'" & " And " & "区分" & " = " & "1" & " And " & "大CD" & " = " & "'" & dr.Item("tb1_H0002").ToString.Replace("'", "''") & "'", "") & "'"
                     ' Count, both sums and the difference start at 0 so HB34集4 can add to them.
                     strsql += "," & 0
                     strsql += "," & 0

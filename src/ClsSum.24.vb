@@ -94,11 +94,11 @@ Partial Public Class ClsSum
                         ' The column names do not line up. H3043xx goes into H0044 and H3047xx
                         ' into H0048, and those two are the columns HB37集2 sums. H0042, H0043 and
                         ' H0047 are always 0 here.
-                        strIns = strIns & ",'" & dr("tb1_H3001") & "'"
-                        strIns = strIns & ",'" & dr("tb1_H3002") & "'"
-                        strIns = strIns & ",'" & dr("tb1_H3003") & "'"
-                        strIns = strIns & ",'" & dr("tb1_H3004") & "'"
-                        strIns = strIns & ",'" & dr("tb1_H3040") & "'"
+                        strIns = strIns & ",'" & dr("tb1_H3001").ToString().Replace("'", "''") & "'"
+                        strIns = strIns & ",'" & dr("tb1_H3002").ToString().Replace("'", "''") & "'"
+                        strIns = strIns & ",'" & dr("tb1_H3003").ToString().Replace("'", "''") & "'"
+                        strIns = strIns & ",'" & dr("tb1_H3004").ToString().Replace("'", "''") & "'"
+                        strIns = strIns & ",'" & dr("tb1_H3040").ToString().Replace("'", "''") & "'"
                         strIns = strIns & "," & 0
                         strIns = strIns & "," & 0
                         strIns = strIns & "," & dr("tb1_H3043")
@@ -194,7 +194,7 @@ Partial Public Class ClsSum
                     strIns = strIns & ",'" & dr("tb1_CHKKEY") & "'"
 
                     strIns = strIns & ",''"
-                    strIns = strIns & ",'" & dr("tb1_H0002") & "'"
+                    strIns = strIns & ",'" & dr("tb1_H0002").ToString().Replace("'", "''") & "'"
                     strIns = strIns & ",''"
                     strIns = strIns & ",''"
                     strIns = strIns & ",''"
@@ -275,12 +275,12 @@ Partial Public Class ClsSum
                     ' The key has the same 17-character layout as the office keys. pkseq 888 takes
                     ' the HCD place and the category takes the place of "71". Substring(0, 4)
                     ' needs NENDO text that starts with the four-digit year.
-                    strIns = strIns & ",'" & dr("tb1_NENDO").ToString().Substring(0, 4) & "000000" & String.Format("{0:00}", dr("tb1_TCD")) & String.Format("{0:000}", pkseq) & String.Format("{0:00}", dr("tb1_H0002")) & "'"
+                    strIns = strIns & ",'" & dr("tb1_NENDO").ToString().Substring(0, 4) & "000000" & String.Format("{0:00}", dr("tb1_TCD")) & String.Format("{0:000}", pkseq) & String.Format("{0:00}", dr("tb1_H0002")).Replace("'", "''") & "'"
 
                     strIns = strIns & ",''"
-                    strIns = strIns & ",'" & dr("tb1_H0002") & "'"
+                    strIns = strIns & ",'" & dr("tb1_H0002").ToString().Replace("'", "''") & "'"
 
-                    sqlstr = "NENDO = '" & dr("tb1_NENDO") & "'" & " And " & "区分" & " = " & "1" & " And " & "大CD" & " = " & "'" & dr("tb1_H0002") & "'"
+                    sqlstr = "NENDO = '" & dr("tb1_NENDO") & "'" & " And " & "区分" & " = " & "1" & " And " & "大CD" & " = " & "'" & dr("tb1_H0002").ToString().Replace("'", "''") & "'"
 
                     strIns = strIns & ",'" & Refer("附表大区分", "大名称", sqlstr, "") & "'"
 

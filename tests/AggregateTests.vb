@@ -132,6 +132,10 @@ Public Class AggregateTests
         TestDb.Exec("INSERT INTO HENY08001 (NENDO, TCD, HCD, DIV, H100201, H104301, H104701) VALUES (?, 20, 1, 0, '01', 100, 30), (?, 20, 2, 0, '01', 200, 50)", NENDO, NENDO)
         TestDb.Exec("DELETE FROM HENY071 WHERE TCD = 20")
         TestDb.Exec("INSERT INTO HENY071 (NENDO, TCD, HCD, DIV, H0011, H0012) VALUES (?, 20, 1, 0, 16, 400), (?, 20, 2, 0, 8, 240)", NENDO, NENDO)
+        TestDb.Exec("DELETE FROM HENY08002 WHERE TCD = 20")
+        TestDb.Exec("INSERT INTO HENY08002 (NENDO, TCD, HCD, DIV, H300201, H304301, H304701) VALUES (?, 20, 1, 0, '01', 70, 7)", NENDO)
+        TestDb.Exec("DELETE FROM 附表大区分 WHERE NENDO = ? AND 区分 = 1 AND 大CD = '01'", NENDO)
+        TestDb.Exec("INSERT INTO 附表大区分 (NENDO, 区分, 大CD, 大名称) VALUES (?, 1, '01', ?)", NENDO, "土木")
         Dim b As New Browser
         b.Enter("pref20", 20, 0, 2021)
         Run(b, "処理2", "一括処理")
@@ -142,6 +146,8 @@ Public Class AggregateTests
         ' 別紙１(1): per 大区分 the number of insurers, Σ H1043, Σ H1047 and their difference.
         Assert.Equal("2,300,80,220", TestDb.Scalar("SELECT concat_ws(',', HB0011::int, HB0012::int, HB0013::int, HB0014::int) FROM HB03011" &
                      " WHERE NENDO = ? AND TCD = 20 AND HB0002 = '01'", NENDO))
+        ' 別紙１(3): the 大区分 row carries its name from 附表大区分.
+        Assert.Equal("土木", TestDb.Scalar("SELECT HB0010 FROM HB03031 WHERE NENDO = ? AND TCD = 20 AND HB0002 = '01'", NENDO))
         ' 様式６(公): the sums and the figure worked from them, 640 / round(24 / 8) = 213.
         Assert.Equal("24,640,213", TestDb.Scalar("SELECT concat_ws(',', H0011::int, H0012::int, H0013::int) FROM HENY071公 WHERE NENDO = ? AND TCD = 20", NENDO))
         Assert.Equal(1D, CDec(TestDb.Scalar("SELECT 集計F FROM 状況県F WHERE NENDO = ? AND TCD = 20 AND DIV = 'H'", NENDO)))

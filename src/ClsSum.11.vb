@@ -119,11 +119,11 @@ Partial Public Class ClsSum
                         strInsert += "," & dataReader("tb1_HCD")
                         strInsert += "," & DIV
                         strInsert += ",'" & strChkkey & "'"
-                        strInsert += ",'" & dataReader("tb1_H1001") & "'"
-                        strInsert += ",'" & dataReader("tb1_H1002") & "'"
-                        strInsert += ",'" & dataReader("tb1_H1003") & "'"
-                        strInsert += ",'" & dataReader("tb1_H1004") & "'"
-                        strInsert += ",'" & dataReader("tb1_H1040") & "'"
+                        strInsert += ",'" & dataReader("tb1_H1001").ToString.Replace("'", "''") & "'"
+                        strInsert += ",'" & dataReader("tb1_H1002").ToString.Replace("'", "''") & "'"
+                        strInsert += ",'" & dataReader("tb1_H1003").ToString.Replace("'", "''") & "'"
+                        strInsert += ",'" & dataReader("tb1_H1004").ToString.Replace("'", "''") & "'"
+                        strInsert += ",'" & dataReader("tb1_H1040").ToString.Replace("'", "''") & "'"
                         strInsert += "," & 0
                         strInsert += "," & 0
                         strInsert += "," & dataReader("tb1_H1043")
@@ -143,7 +143,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB31集1 " & ex.Message, ex)
         Finally
-            dataReader.Dispose()
+            If dataReader IsNot Nothing Then dataReader.Dispose()
         End Try
 
     End Function
@@ -217,11 +217,11 @@ Partial Public Class ClsSum
                         strInsert += "," & dataReader("tb1_HCD")
                         strInsert += "," & DIV
                         strInsert += ",'" & strChkkey & "'"
-                        strInsert += ",'" & dataReader("tb1_H1001") & "'"
-                        strInsert += ",'" & dataReader("tb1_H1002") & "'"
-                        strInsert += ",'" & dataReader("tb1_H1003") & "'"
-                        strInsert += ",'" & dataReader("tb1_H1004") & "'"
-                        strInsert += ",'" & dataReader("tb1_H1040") & "'"
+                        strInsert += ",'" & dataReader("tb1_H1001").ToString.Replace("'", "''") & "'"
+                        strInsert += ",'" & dataReader("tb1_H1002").ToString.Replace("'", "''") & "'"
+                        strInsert += ",'" & dataReader("tb1_H1003").ToString.Replace("'", "''") & "'"
+                        strInsert += ",'" & dataReader("tb1_H1004").ToString.Replace("'", "''") & "'"
+                        strInsert += ",'" & dataReader("tb1_H1040").ToString.Replace("'", "''") & "'"
                         strInsert += "," & 0
                         strInsert += "," & 0
                         strInsert += "," & dataReader("tb1_H1043")
@@ -241,7 +241,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB31集12 " & ex.Message, ex)
         Finally
-            dataReader.Dispose()
+            If dataReader IsNot Nothing Then dataReader.Dispose()
         End Try
 
     End Function
@@ -309,7 +309,7 @@ Partial Public Class ClsSum
                     strInsert += "," & dataReader("tb1_DIV")
                     strInsert += ",'" & dataReader("tb1_CHKKEY") & "'"
                     strInsert += ",''"
-                    strInsert += ",'" & dataReader("tb1_H0002") & "'"
+                    strInsert += ",'" & dataReader("tb1_H0002").ToString.Replace("'", "''") & "'"
                     strInsert += ",''"
                     strInsert += ",''"
                     strInsert += ",''"
@@ -331,7 +331,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB31集2 " & ex.Message, ex)
         Finally
-            dataReader.Dispose()
+            If dataReader IsNot Nothing Then dataReader.Dispose()
         End Try
 
     End Function

@@ -83,7 +83,7 @@ Partial Public Class ClsSum
             Throw New Exception("HB31集7 " & ex.Message, ex)
 
         Finally
-            reader.Dispose()
+            If reader IsNot Nothing Then reader.Dispose()
         End Try
 
 
@@ -198,11 +198,11 @@ Partial Public Class ClsSum
                         sql = sql & "," & reader("tb1_HCD")
                         sql = sql & "," & div
                         sql = sql & ",'" & t & "'"
-                        sql = sql & ",'" & reader("tb1_H2001") & "'"
-                        sql = sql & ",'" & reader("tb1_H2002") & "'"
-                        sql = sql & ",'" & reader("tb1_H2003") & "'"
-                        sql = sql & ",'" & reader("tb1_H2004") & "'"
-                        sql = sql & ",'" & reader("tb1_H2040") & "'"
+                        sql = sql & ",'" & reader("tb1_H2001").ToString.Replace("'", "''") & "'"
+                        sql = sql & ",'" & reader("tb1_H2002").ToString.Replace("'", "''") & "'"
+                        sql = sql & ",'" & reader("tb1_H2003").ToString.Replace("'", "''") & "'"
+                        sql = sql & ",'" & reader("tb1_H2004").ToString.Replace("'", "''") & "'"
+                        sql = sql & ",'" & reader("tb1_H2040").ToString.Replace("'", "''") & "'"
                         sql = sql & "," & 0
                         sql = sql & "," & 0
                         sql = sql & "," & reader("tb1_H2043")
@@ -224,7 +224,7 @@ Partial Public Class ClsSum
             Throw New Exception("HB32集1 " & ex.Message, ex)
 
         Finally
-            reader.Dispose()
+            If reader IsNot Nothing Then reader.Dispose()
         End Try
 
 
@@ -293,11 +293,11 @@ Partial Public Class ClsSum
                         sql = sql & "," & reader("tb1_HCD")
                         sql = sql & "," & div
                         sql = sql & ",'" & t & "'"
-                        sql = sql & ",'" & reader("tb1_H2001") & "'"
-                        sql = sql & ",'" & reader("tb1_H2002") & "'"
-                        sql = sql & ",'" & reader("tb1_H2003") & "'"
-                        sql = sql & ",'" & reader("tb1_H2004") & "'"
-                        sql = sql & ",'" & reader("tb1_H2040") & "'"
+                        sql = sql & ",'" & reader("tb1_H2001").ToString.Replace("'", "''") & "'"
+                        sql = sql & ",'" & reader("tb1_H2002").ToString.Replace("'", "''") & "'"
+                        sql = sql & ",'" & reader("tb1_H2003").ToString.Replace("'", "''") & "'"
+                        sql = sql & ",'" & reader("tb1_H2004").ToString.Replace("'", "''") & "'"
+                        sql = sql & ",'" & reader("tb1_H2040").ToString.Replace("'", "''") & "'"
                         sql = sql & "," & 0
                         sql = sql & "," & 0
                         sql = sql & "," & reader("tb1_H2043")
@@ -319,7 +319,7 @@ Partial Public Class ClsSum
             Throw New Exception("HB32集12 " & ex.Message, ex)
 
         Finally
-            reader.Dispose()
+            If reader IsNot Nothing Then reader.Dispose()
         End Try
 
 

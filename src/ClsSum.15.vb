@@ -101,7 +101,7 @@ Partial Public Class ClsSum
             ' exception.
             Throw New Exception("HB32集6 " & ex.Message, ex)
         Finally
-            rd.Dispose()
+            If rd IsNot Nothing Then rd.Dispose()
         End Try
 
         Return ret
@@ -249,7 +249,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB32集7 " & ex.Message, ex)
         Finally
-            ﾄﾞｳｼﾞ.Dispose()
+            If ﾄﾞｳｼﾞ IsNot Nothing Then ﾄﾞｳｼﾞ.Dispose()
         End Try
 
         Return ret
@@ -393,11 +393,11 @@ Partial Public Class ClsSum
                         ' both.
                         strSql3 = strSql3 & "," & DIV1
                         strSql3 = strSql3 & ",'" & strCHKKEY & "'"
-                        strSql3 = strSql3 & ",'" & rd("tb1_H3001") & "'"
-                        strSql3 = strSql3 & ",'" & rd("tb1_H3002") & "'"
-                        strSql3 = strSql3 & ",'" & rd("tb1_H3003") & "'"
-                        strSql3 = strSql3 & ",'" & rd("tb1_H3004") & "'"
-                        strSql3 = strSql3 & ",'" & rd("tb1_H3040") & "'"
+                        strSql3 = strSql3 & ",'" & rd("tb1_H3001").ToString.Replace("'", "''") & "'"
+                        strSql3 = strSql3 & ",'" & rd("tb1_H3002").ToString.Replace("'", "''") & "'"
+                        strSql3 = strSql3 & ",'" & rd("tb1_H3003").ToString.Replace("'", "''") & "'"
+                        strSql3 = strSql3 & ",'" & rd("tb1_H3004").ToString.Replace("'", "''") & "'"
+                        strSql3 = strSql3 & ",'" & rd("tb1_H3040").ToString.Replace("'", "''") & "'"
                         strSql3 = strSql3 & "," & 0
                         strSql3 = strSql3 & "," & 0
                         ' The mapping is shifted: H3043 goes to H0044 and H3047 to H0048, which
@@ -422,7 +422,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB33集1 " & ex.Message, ex)
         Finally
-            rd.Dispose()
+            If rd IsNot Nothing Then rd.Dispose()
         End Try
 
         Return ret

@@ -79,6 +79,17 @@ Public Class ScreensATests
     End Sub
 
     <Fact>
+    Public Sub Form7A_takes_over_a_business_name_with_an_apostrophe_from_annex_8_3()
+        Prepare(3, 2, "HENY09F31", "HENY08001", "HENY08002", "HENY08003")
+        TestDb.Exec("INSERT INTO HENY09F31 (NENDO, TCD, HCD, DIV, H0001, H0010, H0011) VALUES (?, 3, 2, 1, '330303', ?, 300)", CDate(Nendo), "O'Hara医院")
+
+        Dim b As Browser = OpenForm("sa12", 3, 2, "様070A")
+
+        Assert.Equal("/H07画.aspx", Page(b))
+        Assert.Equal("O'Hara医院", TestDb.Scalar("SELECT H304001 FROM HENY08002 WHERE NENDO = ? AND TCD = 3 AND HCD = 2", CDate(Nendo)))
+    End Sub
+
+    <Fact>
     Public Sub Prefecture_form7B_save_carries_the_total_into_form1_and_back_returns_to_HMENU3()
         Prepare(4, 999, "HENY08002公", "HENY01公")
         TestDb.Exec("INSERT INTO HENY08002公 (NENDO, TCD, HCD, DIV) VALUES (?, 4, 999, 0)", CDate(Nendo))
@@ -126,6 +137,30 @@ Public Class ScreensATests
         Assert.Equal("/H0703画.aspx", Page(b))
         Assert.Equal("110101", TestDb.Scalar("SELECT H100101 FROM HENY08031 WHERE NENDO = ? AND TCD = 4 AND HCD = 303", CDate(Nendo)))
         Assert.Equal("B10", TestDb.Scalar("SELECT H200101 FROM HENY08031A WHERE NENDO = ? AND TCD = 4 AND HCD = 303", CDate(Nendo)))
+    End Sub
+
+    <Fact>
+    Public Sub Form7_1_of_a_kumiai_carries_its_annex_rows_past_the_ninth_into_the_continuation_sheet()
+        Prepare(4, 304, "HENY09F11", "HENY09F21", "HENY092F11", "HENY092F21", "HENY08011", "HENY08012", "HENY08011A")
+        ' 様式８－２附表 (HENY092F21): ten businesses, B01 … B10, of which the form holds nine and its 続紙 (HENY08011A) the tenth.
+        TestDb.Exec("INSERT INTO HENY092F21 (NENDO, TCD, HCD, DIV, CHKKEY, H0001, H0010, H0011) SELECT ?, 4, 304, d, ? || lpad(d::text, 2, '0'), 'B' || lpad(d::text, 2, '0'), ?, 1 FROM generate_series(1, 10) d",
+                    CDate(Nendo), "2020000004304", "事業B")
+
+        Dim b As Browser = OpenForm("sa10", 4, 304, "様0701")
+
+        Assert.Equal("/H0701画.aspx", Page(b))
+        Assert.Equal("B10", TestDb.Scalar("SELECT H200101 FROM HENY08011A WHERE NENDO = ? AND TCD = 4 AND HCD = 304", CDate(Nendo)))
+    End Sub
+
+    <Fact>
+    Public Sub Form7_3_takes_over_a_business_name_with_an_apostrophe()
+        Prepare(4, 305, "HENY09F11", "HENY09F21", "HENY101F11", "HENY08031", "HENY08032", "HENY08031A")
+        TestDb.Exec("INSERT INTO HENY09F11 (NENDO, TCD, HCD, DIV, CHKKEY, H0001, H0010, H0011) VALUES (?, 4, 305, 1, ?, '110101', ?, 50)", CDate(Nendo), "202000000430501", "St. Mary's")
+
+        Dim b As Browser = OpenForm("sa11", 4, 305, "様0703")
+
+        Assert.Equal("/H0703画.aspx", Page(b))
+        Assert.Equal("St. Mary's", TestDb.Scalar("SELECT H104001 FROM HENY08031 WHERE NENDO = ? AND TCD = 4 AND HCD = 305", CDate(Nendo)))
     End Sub
 
     <Fact>

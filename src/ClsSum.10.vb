@@ -561,7 +561,7 @@ Partial Public Class ClsSum
                 'HCD
                 sqlstr += "," + 0.ToString
                 'DIV
-                sqlstr += ",'" + reader.Item("tb1_NENDO").ToString.Substring(0, 4) + "000000" + String.Format("00", reader.Item("tb1_TCD")) + "99900'"
+                sqlstr += ",'" + reader.Item("tb1_NENDO").ToString.Substring(0, 4) + "000000" + String.Format("{0:00}", reader.Item("tb1_TCD")) + "99900'"
                 'CHKKEY
                 sqlstr += "," + (R).ToString
                 'H0001

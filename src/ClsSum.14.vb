@@ -279,6 +279,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB32集4 " & ex.Message, ex)
         Finally
+            If Rs1 IsNot Nothing Then Rs1.Dispose()
             If Rs IsNot Nothing Then Rs.Dispose()
         End Try
         Return result

@@ -242,6 +242,7 @@ Partial Public Class ClsSum
 		Catch ex As Exception
 			Throw New Exception("HB33集4 " & ex.Message, ex)
 		Finally
+			If Rs2 IsNot Nothing Then Rs2.Dispose()
 			If Rs IsNot Nothing Then Rs.Dispose()
 		End Try
 	End Function

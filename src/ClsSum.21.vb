@@ -283,6 +283,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB35集7 " + ex.Message, ex)
         Finally
+            If odr2 IsNot Nothing Then odr2.Dispose()
             If odr IsNot Nothing Then odr.Dispose()
         End Try
     End Function

@@ -374,6 +374,7 @@ Partial Public Class ClsSum
 
         Finally
 
+            If OdbcDRT IsNot Nothing Then OdbcDRT.Dispose()
             If OdbcDR IsNot Nothing Then OdbcDR.Dispose()
 
         End Try

@@ -98,6 +98,7 @@ Partial Public Class ClsSum
 
             Return RefData
         Catch ex As Exception
+            If pOdRd IsNot Nothing Then pOdRd.Dispose()    'リソースの解放
             Throw New Exception("Refer " & ex.Message, ex)    'エラーが発生したら呼び出し元に
         End Try
 
@@ -138,6 +139,7 @@ Partial Public Class ClsSum
 
             Return Refer2
         Catch ex As Exception
+            If pOdRd IsNot Nothing Then pOdRd.Dispose()    'リソースの解放
             Throw New Exception("Refer2 " & ex.Message, ex)    'エラーが発生したら呼び出し元に
         End Try
 
@@ -286,6 +288,7 @@ Partial Public Class ClsSum
             End If
             pOdRd.Dispose()                'リソースの解放
         Catch ex As Exception
+            If pOdRd IsNot Nothing Then pOdRd.Dispose()    'リソースの解放
             Throw New Exception("GetWareki " & ex.Message, ex)    'エラーが発生したら呼び出し元に
         Finally
 
@@ -323,6 +326,7 @@ Partial Public Class ClsSum
             pOdRd.Dispose()                'リソースの解放
 
         Catch ex As Exception
+            If pOdRd IsNot Nothing Then pOdRd.Dispose()    'リソースの解放
             Throw New Exception("GetSeireki " & ex.Message, ex)    'エラーが発生したら呼び出し元に
         Finally
 

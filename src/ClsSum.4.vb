@@ -306,7 +306,7 @@ Partial Public Class ClsSum
                 x = x & "," & rs("tb1_TCD")
                 x = x & "," & 999
                 x = x & "," & 0
-                x = x & ",'" & rs("tb1_NENDO").ToString.Substring(0, 4) & "000000" & String.Format("00", rs("tb1_TCD")) & "99900'"
+                x = x & ",'" & rs("tb1_NENDO").ToString.Substring(0, 4) & "000000" & String.Format("{0:00}", CInt(rs("tb1_TCD"))) & "99900'"
                 x = x & "," & rs("tb1_H0051")
                 x = x & "," & rs("tb1_H0052")
                 x = x & "," & H0053

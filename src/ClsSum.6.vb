@@ -445,7 +445,7 @@ Partial Public Class ClsSum
                 sql &= "," & 0 & ""
                 ' NENDO must be at least four characters long, otherwise Substring throws
                 ' ArgumentOutOfRangeException.
-                sql &= ",'" & dbDataReader("tb1_NENDO").ToString.Substring(0, 4) & "000000" & String.Format("00", dbDataReader("tb1_TCD")) & "99900'"
+                sql &= ",'" & dbDataReader("tb1_NENDO").ToString.Substring(0, 4) & "000000" & String.Format("{0:00}", dbDataReader("tb1_TCD")) & "99900'"
                 sql &= "," & 受診率_分子 & "" '受診率分子
                 sql &= "," & dbDataReader("tb1_H0011") & ""
                 sql &= "," & dbDataReader("tb1_H0012") & ""

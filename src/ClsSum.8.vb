@@ -452,7 +452,7 @@ Partial Public Class ClsSum
                 strSql = strSql & "," & 0                                                'DIV	' 0530 追加
                 ' Substring(0, 4) needs NENDO to hold at least four characters. A shorter value
                 ' throws here, and nothing is inserted.
-                strSql = strSql & ",'" & adoR0("tb1_NENDO").ToString.Substring(0, 4) & "000000" & String.Format("00", adoR0("tb1_TCD")) & "99900'"   'CHKKEY
+                strSql = strSql & ",'" & adoR0("tb1_NENDO").ToString.Substring(0, 4) & "000000" & String.Format("{0:00}", adoR0("tb1_TCD")) & "99900'"   'CHKKEY
                 strSql = strSql & "," & c0096                                            'H0001 2017/05/15 事業報酬率 固定
                 strSql = strSql & "," & adoR0("tb1_H0011")                               'H0011	給水収益	給水収益
                 strSql = strSql & "," & adoR0("tb1_H0012")                               'H0012	受託工事収益	受託工事収益

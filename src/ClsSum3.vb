@@ -195,6 +195,9 @@ Partial Public Class ClsSum
         Catch ex As System.Exception
             Throw New System.Exception("HB34集7 " & ex.Message, ex)
         Finally
+            If dr2 IsNot Nothing Then
+                dr2.Dispose()
+            End If
             If dr IsNot Nothing Then
                 dr.Dispose()
             End If

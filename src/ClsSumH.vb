@@ -411,7 +411,7 @@ Partial Public Class ClsSum
                 txt &= "," & xHCD999.ToString()                     '"HCD				decimal(3,0)	,		報告番号, "
                 ' DIV is written as 0 for the summary row.
                 txt &= "," & 0.ToString()                   '"DIV				decimal(1,0)	,		公立（1）その他 0）, "
-                txt &= ",'" & dr("tb1_NENDO").ToString.Substring(0, 4) & "000000" & String.Format("00", dr("tb1_TCD")) & "99900'"            '"CHKKEY			char(17)	    NOT NULL,		年度(4)+月(2)+登別支庁(2)+報告(3)+確定(1)+連番(5), "
+                txt &= ",'" & dr("tb1_NENDO").ToString.Substring(0, 4) & "000000" & String.Format("{0:00}", dr("tb1_TCD")) & "99900'"            '"CHKKEY			char(17)	    NOT NULL,		年度(4)+月(2)+登別支庁(2)+報告(3)+確定(1)+連番(5), "
                 txt &= "," & x0001.ToString()               '"H0001			Char(200)		,	フオーマット, "
                 txt &= "," & dr("tb1_H0011")                '"H0011			decimal(15,0) ,	NULL	,	01_療養給付（医療給付分）（01）療養給付費の計（01＝61+01.62）, "
                 txt &= "," & dr("tb1_H0012")                '"H0012			decimal(15,0) ,	NULL	,	（02）一部負担金・利用者負担額, "

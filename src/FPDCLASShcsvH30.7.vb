@@ -166,8 +166,8 @@ Partial Public Class FPDCLASShcsvH30
                     strCSV &= "," & myReader("tb1_H0044")
                     ' Text columns are quoted only when non-empty; an empty value leaves an empty
                     ' field.
-                    strCSV &= "," & If(Not IsDBNull(myReader("tb1_H0002")) And myReader("tb1_H0002").Length > 0, """" & myReader("tb1_H0002") & """", "")
-                    strCSV &= "," & If(Not IsDBNull(myReader("tb1_H0003")) And myReader("tb1_H0003").Length > 0, """" & myReader("tb1_H0003") & """", "")
+                    strCSV &= "," & If(Not IsDBNull(myReader("tb1_H0002")) AndAlso myReader("tb1_H0002").Length > 0, """" & myReader("tb1_H0002") & """", "")
+                    strCSV &= "," & If(Not IsDBNull(myReader("tb1_H0003")) AndAlso myReader("tb1_H0003").Length > 0, """" & myReader("tb1_H0003") & """", "")
                     If Not IsDBNull(myReader("tb1_H0004")) Then
                         strCSV &= "," & """" & GetWareki2(CStr(myReader("tb1_H0004")), "ggJJ年ZM月ZD日") & """"
                     Else
@@ -175,10 +175,10 @@ Partial Public Class FPDCLASShcsvH30
                         ' day, keeping the layout of the formatted date.
                         strCSV &= "," & """　　  年  月  日"""
                     End If
-                    strCSV &= "," & If(Not IsDBNull(myReader("tb1_H0151")) And myReader("tb1_H0151").Length > 0, """" & myReader("tb1_H0151") & """", "")
-                    strCSV &= "," & If(Not IsDBNull(myReader("tb1_H0152")) And myReader("tb1_H0152").Length > 0, """" & myReader("tb1_H0152") & """", "")
-                    strCSV &= "," & If(Not IsDBNull(myReader("tb1_H0153")) And myReader("tb1_H0153").Length > 0, """" & myReader("tb1_H0153") & """", "")
-                    strCSV &= "," & If(Not IsDBNull(myReader("tb1_H0154")) And myReader("tb1_H0154").Length > 0, """" & myReader("tb1_H0154") & """", "")
+                    strCSV &= "," & If(Not IsDBNull(myReader("tb1_H0151")) AndAlso myReader("tb1_H0151").Length > 0, """" & myReader("tb1_H0151") & """", "")
+                    strCSV &= "," & If(Not IsDBNull(myReader("tb1_H0152")) AndAlso myReader("tb1_H0152").Length > 0, """" & myReader("tb1_H0152") & """", "")
+                    strCSV &= "," & If(Not IsDBNull(myReader("tb1_H0153")) AndAlso myReader("tb1_H0153").Length > 0, """" & myReader("tb1_H0153") & """", "")
+                    strCSV &= "," & If(Not IsDBNull(myReader("tb1_H0154")) AndAlso myReader("tb1_H0154").Length > 0, """" & myReader("tb1_H0154") & """", "")
                     SR.WriteLine(CNM_CUT(strCSV))
                     bcnt += 1
                 End While

@@ -188,6 +188,8 @@ Public Class H0102画
             Rd.Dispose()
             Data_Set = True
         Catch ex As Exception
+            If Not Rd Is Nothing Then Rd.Dispose()
+            Db.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
 
@@ -477,6 +479,10 @@ Public Class H0102画
         ' and H0171–H0173.
         Dim iErrF As Boolean = False         ''エラーフラグ
         Dim csErrCon As TextBox = Nothing '' Control
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' Converts full-width characters to half-width so digits typed in full width pass
         ' IsNumeric.
@@ -738,7 +744,6 @@ Public Class H0102画
 
             '帳票提出ロジック  
             Call Data_Update(Db)
-            戻るボタン.OnClientClick = ""
 
             'ClsKousinの作成
             Dim k As ClsKousin = New ClsKousin(Db)
@@ -751,6 +756,7 @@ Public Class H0102画
             ' gupdchk(1) then show what will be committed, including the new UPDCHK.
             Call Data_Set(Db)
             Call Db.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             Call JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
@@ -831,10 +837,16 @@ Public Class H0102画
             ' insurer is 0. Otherwise cancel leaves the row in place.
             If cm.Refer2("変更有無表", "FLG32", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
 
-                Db.Connect("kokuho", "kokuho", "kokuho", -1)
-                Db.ExecuteSql5(sql, -1)
-                Db.Disconnect()
-                Db.Dispose()
+                Try
+                    Db.Connect("kokuho", "kokuho", "kokuho", -1)
+                    Db.ExecuteSql5(sql, -1)
+                Catch ex As Exception
+                    JMsgBox("戻るボタン_Click", ex.Message)
+                    Exit Sub
+                Finally
+                    Db.Disconnect()
+                    Db.Dispose()
+                End Try
             End If
 
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式１－２（キャンセル）", "")

@@ -86,15 +86,15 @@ Public Class H0102印
             ' catch below absorbs so it never reaches the alert.
             Response.End()
 
-            da.Disconnect()
-            srDtSet.Dispose()
-            rds = Nothing
-
         Catch ex As System.Threading.ThreadAbortException
         Catch ex As Exception
             ' Any other failure, including connection or rendering errors, is shown as a browser
             ' alert instead of the PDF.
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            da.Disconnect()
+            srDtSet.Dispose()
+            rds = Nothing
         End Try
 
     End Sub
@@ -210,7 +210,7 @@ Public Class H0102印
     Private Sub JMsgBox(pMsg1 As String, pMsg2 As String)
         Dim s As String
         s = "<script language=javascript>"
-        s += "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        s += "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         s += "</script>"
         Response.Write(s)
     End Sub

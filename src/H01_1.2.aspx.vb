@@ -187,11 +187,12 @@ Public Class H01画1
                 '画面表示
                 Gamen_Set(Rd)
             End If
-            dbWK.Disconnect()
-            Rd.Dispose()
             Data_Set = True
         Catch ex As Exception
             JMsgBox("Data_Set", ex.Message)
+        Finally
+            If Rd IsNot Nothing Then Rd.Dispose()
+            dbWK.Disconnect()
         End Try
 
     End Function
@@ -508,6 +509,10 @@ Public Class H01画1
 
         Dim rtn As Boolean = False
         Dim focusobj As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' Full-width digits and symbols are converted to half-width so full-width input passes
         ' IsNumeric.
@@ -675,9 +680,6 @@ Public Class H01画1
             '更新
             Data_Update(dbSQL)
 
-            'キャンセルチェックのOnClientClick解除
-            戻るボタン.OnClientClick = ""
-
             'H01更新処理
 
             Dim objH01Kousin As New ClsKousin(dbSQL)
@@ -693,6 +695,9 @@ Public Class H01画1
             Data_Set(dbSQL)
 
             dbSQL.CommitTransaction()
+
+            'キャンセルチェックのOnClientClick解除
+            戻るボタン.OnClientClick = ""
 
             '更新終了メッセージ
             JMsgBox("データ登録", "入力したデータを登録しました。")

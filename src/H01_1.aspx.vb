@@ -107,9 +107,6 @@ Public Class H01印1
             ' catches it so no alert script is written after the PDF bytes.
             Response.End()
 
-            'DBディスコネクト
-            dbif.Disconnect()
-
             'データセット開放
             DS.Dispose()
 
@@ -121,6 +118,10 @@ Public Class H01印1
         Catch ex As Exception
             ' Errors reach the user as a browser alert instead of a PDF.
             JMsgBox("Page_Load", ex.Message)
+
+        Finally
+            'DBディスコネクト
+            dbif.Disconnect()
 
         End Try
     End Sub

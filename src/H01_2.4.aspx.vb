@@ -536,9 +536,12 @@ Partial Public Class H01画2
             Dim strSQL As String = "Delete From HENY01 Where NENDO ='" & CStr(gﾈﾝﾄﾞ) & "' And TCD = " & CStr(gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ) & " And HCD = " & CStr(gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ) & ";"
             If cm.Refer2("変更有無表", "FLG30", "NENDO ='" & CStr(gﾈﾝﾄﾞ) & "' And TCD = " & CStr(gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ) & " And HCD = " & CStr(gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ), "") = 0 Then
                 objDB.Connect("kokuho", "kokuho", "kokuho", -1)
-                objDB.ExecuteSql5(strSQL, -1)
-                objDB.Disconnect()
-                objDB.Dispose()
+                Try
+                    objDB.ExecuteSql5(strSQL, -1)
+                Finally
+                    objDB.Disconnect()
+                    objDB.Dispose()
+                End Try
             End If
             cm.Log_Put(guserid, CStr(gﾈﾝﾄﾞ), CStr(gﾈﾝﾄﾞ), HNM.Text, "変更申請", "入力処理　様式１（キャンセル）", "")
         End If

@@ -108,12 +108,6 @@ Public Class H01印2
             ' catches it so no alert script follows the PDF bytes.
             Response.End()
 
-            'DBディスコネクト
-            dbif.Disconnect()
-
-            'データセット開放
-            DS.Dispose()
-
             RDS = Nothing
 
         Catch exThread As System.Threading.ThreadAbortException
@@ -122,6 +116,13 @@ Public Class H01印2
         Catch ex As Exception
             ' Errors reach the user as a browser alert instead of a PDF.
             JMsgBox("Page_Load", ex.Message)
+
+        Finally
+            'DBディスコネクト
+            dbif.Disconnect()
+
+            'データセット開放
+            If DS IsNot Nothing Then DS.Dispose()
 
         End Try
     End Sub

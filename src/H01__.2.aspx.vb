@@ -189,12 +189,13 @@ Public Class H01公画
                 dbRead.Read()
                 Call Gamen_Set(dbRead)
             End If
-            db.Disconnect()
-            dbRead.Dispose()
             Data_Set = True
         Catch ex As Exception
             Call JMsgBox("Data_Set", ex.Message)
             Exit Function
+        Finally
+            If dbRead IsNot Nothing Then dbRead.Dispose()
+            db.Disconnect()
         End Try
     End Function
 
@@ -229,7 +230,7 @@ Public Class H01公画
 
     ''' <summary>
     ''' The new UPDCHK is stamped before the SQL is built, because Sql_Update_Set_01 writes
-    ''' gupdchk(0). On failure this logs and returns False rather than throwing.
+    ''' gupdchk(0). On failure this logs and rethrows so the caller rolls back.
     ''' </summary>
     Private Function Data_Update(ByVal db As OdbcDbIf) As Boolean
         Dim sql As String = ""
@@ -257,6 +258,7 @@ Public Class H01公画
             Dim userHostAddress As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim guserid2 As String = Me.Request.Browser.Browser & Me.Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, userHostAddress, guserid2, guserid, "H01公画", methodName, ex.Source, ex.Message))
+            Throw
 
         End Try
 
@@ -560,7 +562,6 @@ Public Class H01公画
             db.Connect("kokuho", "kokuho", "kokuho", -1)
             db.BeginTransaction()
             Call Data_Update(db)
-            戻るボタン.OnClientClick = ""
             Dim wk_Kousin As New ClsKousin(db)
             wk_Kousin.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
             wk_Kousin.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
@@ -572,6 +573,7 @@ Public Class H01公画
             wk_Kousin.HK31B公集2()
             Call Data_Set(db)
             db.CommitTransaction()
+            戻るボタン.OnClientClick = ""
             Call JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
         Catch ex As Exception
@@ -581,6 +583,7 @@ Public Class H01公画
             gupdchk(0) = String.Empty
             Session("UpdChk") = gupdchk
             db.RollbackTransaction()
+            Call JMsgBox(methodName, ex.Message)
             Dim userHostAddress As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim guserid2 As String = Me.Request.Browser.Browser & Me.Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, userHostAddress, guserid2, guserid, "H01公画", methodName, ex.Source, ex.Message))

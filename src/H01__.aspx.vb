@@ -80,7 +80,6 @@ Public Class H01公印
             ' Catch below takes without reporting it as an error.
             Response.End()                              'ブラウザに書き込んだデータを送る
 
-            Con.Disconnect()                             '切断
             ds1.Dispose()                               'ds1の解放
             ReportDataSource = Nothing
 
@@ -91,7 +90,7 @@ Public Class H01公印
             JMsgBox("Page_Load", ex.Message)
             Exit Sub
         Finally
-
+            Con.Disconnect()                             '切断
         End Try
 
     End Sub

@@ -198,6 +198,8 @@ Public Class H02画
 
             blnRes = True
         Catch ex As Exception
+            If Rd IsNot Nothing Then Rd.Dispose()
+            cn.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
         Return blnRes
@@ -442,6 +444,10 @@ Public Class H02画
         Dim blnRet As Boolean
         Dim blnErrFlg As Boolean = False
         Dim txtErrBox As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         '全角英数字を半角に変換
         H0011.Text = StrConv(H0011.Text, vbNarrow)
@@ -844,11 +850,10 @@ Public Class H02画
         Try
             cn.Connect("kokuho", "kokuho", "kokuho", -1)
             cn.BeginTransaction()
-            ' Clearing the back button's OnClientClick after this call marks the data as saved.
+            ' Clearing the back button's OnClientClick after the commit below marks the data as saved.
             ' OnClientClick survives postbacks in ViewState, and 戻るボタン_Click reads it to choose
             ' between finalising and deleting.
             Data_Update(cn)
-            戻るボタン.OnClientClick = ""
 
             '更新累積
             Dim kousin As New ClsKousin(cn)
@@ -863,6 +868,7 @@ Public Class H02画
             Data_Set(cn)
 
             cn.CommitTransaction()
+            戻るボタン.OnClientClick = ""
             JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
 

@@ -102,17 +102,19 @@ Public Class H02印
             'Response Object にBodyにPDFを書き込む
             Response.ContentType = "Application/pdf"
             Response.BinaryWrite(bytes)
-            ' Response.End raises ThreadAbortException, which the first Catch absorbs, so a
-            ' successful render shows no alert.
-            Response.End()
 
             '  DB切断
             objDb.Disconnect()
             myDs.Dispose()
             myDs2 = Nothing
+
+            ' Response.End raises ThreadAbortException, which the first Catch absorbs, so a
+            ' successful render shows no alert.
+            Response.End()
         Catch ex As Threading.ThreadAbortException
         Catch ex As Exception
             Call JMsgBox("Page_Load", ex.Message)
+            objDb.Disconnect()
         End Try
     End Sub
     ''' <summary>
@@ -215,7 +217,7 @@ Public Class H02印
         Dim strScript As String
 
         strScript = "<script language=javascript>"
-        strScript += "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        strScript += "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         strScript += "<" & "/script>"
         Response.Write(strScript)
     End Sub

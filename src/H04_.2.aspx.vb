@@ -500,6 +500,10 @@ Public Class H04画
         Dim rtn As Boolean = False
         Dim objErrorCtrl As TextBox = Nothing 'エラーフォーカス
         Dim fError As Boolean = False   '入力エラーフラグ
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         '全角→半角
         H0011.Text = StrConv(H0011.Text, VbStrConv.Narrow)
@@ -938,8 +942,6 @@ Public Class H04画
 
             '更新
             Call Data_Update(db)
-            '戻るボタンのメッセージを解除
-            戻るボタン.OnClientClick = ""
 
 
             '更新履歴を登録する
@@ -954,6 +956,8 @@ Public Class H04画
 
             'トランザクション終了
             db.CommitTransaction()
+            '戻るボタンのメッセージを解除
+            戻るボタン.OnClientClick = ""
 
             '完了メッセージ
             Call JMsgBox("データ登録", "入力したデータを登録しました。")

@@ -279,6 +279,7 @@ Partial Public Class H05画
         Dim dr As OdbcDataReader = Nothing
         Dim SQL As String = ""
         Dim db1 As New OdbcDbIf   'OdbcDbIf
+        Dim Connected As Boolean = False
         Data_Set = False
 
         '人員のSQL（共済短期分）
@@ -286,6 +287,7 @@ Partial Public Class H05画
 
         Try
             db1.Connect("kokuho", "kokuho", "kokuho", -1)
+            Connected = True
             dr = db1.ExecuteSql2(SQL, -1)
             '取得したデータを予算項目に移送
             If dr.HasRows Then
@@ -299,6 +301,8 @@ Partial Public Class H05画
         Catch ex As Exception
             ' Errors are shown to the user rather than rethrown, and the function returns False.
             Call JMsgBox("Data_Set", ex.Message)
+            If dr IsNot Nothing Then dr.Dispose()
+            If Connected = True Then db1.Disconnect()
         End Try
     End Function
 
@@ -333,6 +337,7 @@ Partial Public Class H05画
             Dim strUsrBrowser As String = Request.Browser.Browser + Request.Browser.Version
             Call cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, strUsrIpAddress, strUsrBrowser,
                                     guserid, "H05画", W_FUNCTION, ex.Source, ex.Message))
+            If dr IsNot Nothing Then dr.Dispose()
             ' After logging, the exception is rethrown so the caller can roll back its own work.
             Throw (ex)
         End Try

@@ -9,6 +9,10 @@ Partial Public Class H05画
 
     '' 入力チェック
     Private Function Gamen_Check() As Boolean
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
         ' Each of the 17 rows nn has the same cells. H0011nn is a whole number and H0015nn is a
         ' whole number with group separators. H0017nn is a number with one decimal place, and
         ' H0012nn to H0014nn and H0016nn are text. Every cell is rewritten even after an error is

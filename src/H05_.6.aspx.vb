@@ -241,10 +241,13 @@ Partial Public Class H05画
             Dim ODB As New OdbcDbIf
             Dim sql As String = "Delete From HENY06 Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
             If cm.Refer2("変更有無表", "FLG03", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
-                ODB.Connect("kokuho", "kokuho", "kokuho", -1)
-                ODB.ExecuteSql5(sql, -1)
-                ODB.Disconnect()
-                ODB.Dispose()
+                Try
+                    ODB.Connect("kokuho", "kokuho", "kokuho", -1)
+                    ODB.ExecuteSql5(sql, -1)
+                Finally
+                    ODB.Disconnect()
+                    ODB.Dispose()
+                End Try
             End If
             '操作ログを記録する
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式５（キャンセル）", "")

@@ -62,8 +62,10 @@ Public Class H05印
         'データベースから取得するデータのsql文の作成
         Dim sql As String = Sql_Select_Set()
 
+        Dim bConnected As Boolean = False
         Try
             OdbcDbIf.Connect("kokuho", "kokuho", "DB_PASSWORD", -1)
+            bConnected = True
             ds = OdbcDbIf.ExecuteSql3(sql, -1)
 
             ' Reset clears the previous report definition and data sources, so DataSet1 is not
@@ -92,6 +94,7 @@ Public Class H05印
 
             'データベース切断
             OdbcDbIf.Disconnect()
+            bConnected = False
 
             'データセットの破棄
             ds.Dispose()
@@ -104,6 +107,8 @@ Public Class H05印
             ' On failure the error is shown as a browser alert instead of a PDF.
             JMsgBox("Page_Load", ex.Message)
             Exit Sub
+        Finally
+            If bConnected Then OdbcDbIf.Disconnect()
         End Try
     End Sub
     ''' <summary>

@@ -568,6 +568,10 @@ Public Class H0601画
             Rd.Dispose()
             flag = True
         Catch ex As Exception
+            If Not Rd Is Nothing Then
+                Rd.Dispose()
+            End If
+            cn.Disconnect()
             Call JMsgBox("Data_Set", ex.Message)
         End Try
         Return flag
@@ -1265,7 +1269,6 @@ Public Class H0601画
             ' it run only when the row was written. Its return value is therefore not checked.
             Call Data_Update(cn)
 
-            戻るボタン.OnClientClick = ""
 
             'ｸﾞﾗﾌへ反映
             Dim clskou As New ClsKousin(cn)
@@ -1283,6 +1286,7 @@ Public Class H0601画
             ' transaction. Through Gamen_Set it also resets gupdchk(1) to the stored UPDCHK, which
             ' at this point is the new stamp.
             cn.CommitTransaction()
+            戻るボタン.OnClientClick = ""
             Call JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
 
@@ -1355,9 +1359,12 @@ Public Class H0601画
             ' FLG55 lookup returns 0. Otherwise the cancel only writes the log entry.
             If cm.Refer2("変更有無表", "FLG55", "NENDO ='" & CStr(gﾈﾝﾄﾞ) & "' And TCD = " & CStr(gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ) & " And HCD = " & CStr(gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ), "") = 0 Then
                 cn.Connect("kokuho", "kokuho", "<db-password>", -1)
-                cn.ExecuteSql5(StrSql, -1)   'SQL実行
-                cn.Disconnect()
-                cn.Dispose()
+                Try
+                    cn.ExecuteSql5(StrSql, -1)   'SQL実行
+                Finally
+                    cn.Disconnect()
+                    cn.Dispose()
+                End Try
             End If
             cm.Log_Put(guserid, CStr(gﾈﾝﾄﾞ), CStr(gﾈﾝﾄﾞ), HNM.Text, "変更申請", "入力処理　様式６－１（キャンセル）", "")
 

@@ -94,9 +94,6 @@ Public Class H0601印
             'PDFファイル出力の実行
             bytes = ReportViewer1.LocalReport.Render("PDF", Nothing, mimeType, encoding, extension, streamids, warnings)
 
-            ' ＤＢ切断
-            odc.Disconnect()
-
             ds.Dispose()
             rds = Nothing
 
@@ -114,6 +111,9 @@ Public Class H0601印
         Catch exp As Exception
             Call JMsgBox("Page_Load", exp.Message)
             Exit Sub
+        Finally
+            ' ＤＢ切断
+            odc.Disconnect()
         End Try
     End Sub
 
@@ -266,7 +266,7 @@ Public Class H0601印
         Dim strScript As String
 
         strScript = "<script language=javascript>"
-        strScript = strScript & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        strScript = strScript & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         strScript = strScript & "<" & "/script>"
         Response.Write(strScript)
     End Sub

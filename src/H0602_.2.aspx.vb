@@ -581,6 +581,10 @@ Public Class H0602画
         ' failing box is reset to "0", and the first failing one in this order gets focus.
         Dim errflg As Boolean
         Dim ctlObj As TextBox
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
         Gamen_Check = False
         errflg = False
         ctlObj = Nothing
@@ -895,7 +899,6 @@ Public Class H0602画
                 cnDB.BeginTransaction()
                 '更新処理
                 Call Data_Update(cnDB)
-                戻るボタン.OnClientClick = ""
 
                 ' The recalculation receives the open connection after the entered values are
                 ' written, before commit.
@@ -912,6 +915,7 @@ Public Class H0602画
 
                 'コミットトランザクション
                 cnDB.CommitTransaction()
+                戻るボタン.OnClientClick = ""
                 JMsgBox("データ登録", "入力したデータを登録しました。")
                 戻るボタン.Focus()
             Catch ex As Exception
@@ -975,8 +979,8 @@ Public Class H0602画
 
         If 戻るボタン.OnClientClick = "" Then
 
-            ' An empty OnClientClick means 登録ボタン_Click cleared the confirmation after Data_Update
-            ' ran without error. OnClientClick is kept in ViewState across postbacks.
+            ' An empty OnClientClick means 登録ボタン_Click cleared the confirmation after the save
+            ' was committed. OnClientClick is kept in ViewState across postbacks.
             Dim cls As New ClsHan
 
             cls.HS画(gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, 0, 300, 887)
@@ -1034,4 +1038,5 @@ Public Class H0602画
         ' The key "Mess1" is fixed, so only the first message registered in a request is shown.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")
     End Sub
+
 End Class

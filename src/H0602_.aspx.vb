@@ -120,6 +120,8 @@ Public Class H0602印
             ' On failure the user gets a browser alert instead of a PDF.
             JMsgBox("Page_Load", ex.Message)
             Exit Sub
+        Finally
+            Conn.Disconnect()
         End Try
 
     End Sub
@@ -261,7 +263,7 @@ Public Class H0602印
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         Dim strMsg As String
         strMsg = "<script language=javascript>"
-        strMsg = strMsg & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        strMsg = strMsg & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         strMsg = strMsg & "</script>"
         Response.Write(strMsg)
     End Sub

@@ -263,12 +263,13 @@ Public Class H06画
                 Call Gamen_Set(adoRs)
             End If
 
-            db.Disconnect()
-            adoRs.Dispose()
             rtn = True
 
         Catch ex As Exception
             Call JMsgBox("Data_Set", ex.Message)
+        Finally
+            db.Disconnect()
+            If Not (adoRs Is Nothing) Then adoRs.Dispose()
         End Try
 
         Return rtn
@@ -986,14 +987,6 @@ Public Class H06画
             Finally
                 db.Disconnect()
             End Try
-
-            ' Runs after the transaction is closed, on its own connection, and its WHERE uses
-            ' whatever gupdchk(1) holds at this point.
-            If Gamen_Check() = True Then
-                '//更新チェック処理
-                Call Data_Update()
-                戻るボタン.OnClientClick = ""
-            End If
 
         End If
 

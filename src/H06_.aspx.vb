@@ -100,6 +100,8 @@ Public Class H06印
 
         Catch ex As Exception
             Call JMsgBox("Page_Load", ex.Message)
+        Finally
+            MainLN.Disconnect()
         End Try
     End Sub
 
@@ -257,7 +259,7 @@ Public Class H06印
     ''' </summary>
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         Dim script As String = "<script language=javascript>"
-        script += "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        script += "alert('" & HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         script += "</script>"
         Response.Write(script)
     End Sub

@@ -102,6 +102,8 @@ Partial Public Class H06公印
 		Catch ex As Exception
 			JMsgBox("Page_Load", ex.Message)
 			Exit Sub
+		Finally
+			cn.Disconnect()
 		End Try
 
 	End Sub
@@ -250,7 +252,7 @@ Partial Public Class H06公印
 		Dim WkStr As String
 
 		WkStr = "<script language=javascript>"
-		WkStr = WkStr & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+		WkStr = WkStr & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
 		WkStr = WkStr & "</script>"
 
 		Response.Write(WkStr)

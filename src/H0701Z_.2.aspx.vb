@@ -270,6 +270,8 @@ Public Class H0701Z画
             Data_Set = True
 
         Catch ex As Exception
+            If Rd IsNot Nothing Then Rd.Dispose()
+            odbc.Disconnect()
             JMsgBox("Data_Set", ex.Message)
             Exit Function
 
@@ -757,9 +759,12 @@ Public Class H0701Z画
             If line = 0 Then
 
                 odbc.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
-                odbc.ExecuteSql5(SQL1, -1)
-                odbc.Disconnect()
-                odbc.Dispose()
+                Try
+                    odbc.ExecuteSql5(SQL1, -1)
+                Finally
+                    odbc.Disconnect()
+                    odbc.Dispose()
+                End Try
 
             End If
 

@@ -79,14 +79,14 @@ Public Class H0701Z印
             ' it, so the general Catch does not append an alert script after the PDF bytes.
             Response.End()
 
-            odb.Disconnect()
-            dtSet.Dispose()
-            rptds = Nothing
-
         Catch ex As System.Threading.ThreadAbortException
             'これでOK
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            odb.Disconnect()
+            dtSet.Dispose()
+            rptds = Nothing
         End Try
 
     End Sub

@@ -110,15 +110,15 @@ Public Class H0701印
             ' below absorbs it, so a successful download never reaches JMsgBox.
             Response.End()
 
-            odbc.Disconnect()
-
-            ds.Dispose()
-            rd = Nothing
-
         Catch ext As System.Threading.ThreadAbortException
         Catch ex As Exception
             '例外が発生した時の処理
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            odbc.Disconnect()
+
+            ds.Dispose()
+            rd = Nothing
         End Try
     End Sub
 
@@ -504,7 +504,7 @@ Public Class H0701印
         Msg = "<script language=javascript>"
         ' The "\n" is written into the script text, so the alert shows pMsg1 and pMsg2 on two
         ' lines.
-        Msg = Msg & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        Msg = Msg & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         Msg = Msg & "<" & "/script>"
         ' This writes directly into the response ahead of the page output during Page_Load.
         Response.Write(Msg)

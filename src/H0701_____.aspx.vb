@@ -18,6 +18,7 @@ Partial Public Class H0701画
         Dim dr As OdbcDataReader = Nothing
         Dim sql As String = ""
         Dim db_reader As New OdbcDbIf
+        Dim wconn As Boolean = False
         Data_Set = False
 
         sql = Sql_Select_Set()
@@ -25,6 +26,7 @@ Partial Public Class H0701画
         Try
 
             db_reader.Connect("kokuho", "kokuho", "kokuho")
+            wconn = True
 
             dr = db_reader.ExecuteSql2(sql)
 
@@ -44,6 +46,8 @@ Partial Public Class H0701画
         Catch ex As Exception
             ' Failures are shown to the user here and not rethrown, so callers see only the False
             ' result.
+            If dr IsNot Nothing Then dr.Dispose()
+            If wconn Then db_reader.Disconnect()
             JMsgBox("Data_Set", ex.Message)
 
         End Try
@@ -80,6 +84,7 @@ Partial Public Class H0701画
             Dim HostIP As String = HttpContext.Current.Request.UserHostAddress
             Dim WebbBrowser As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, HostIP, WebbBrowser, guserid, "H0701画", MethodName, ex.Source, ex.Message))
+            If dr IsNot Nothing Then dr.Dispose()
             Throw ex
         End Try
     End Function
@@ -253,6 +258,11 @@ Partial Public Class H0701画
             H2191MK.Text = ""
             H3191MK.Text = ""
             H4191MK.Text = ""
+
+            H1182MK.Text = ""
+            H2182MK.Text = ""
+            H3182MK.Text = ""
+            H4182MK.Text = ""
 
 
             'HJERR WORK からHJERRに移送

@@ -128,6 +128,7 @@ Partial Public Class H0702Z印
         Catch ex As Exception
             ' Any other failure is sent to the browser as an alert in place of the PDF.
             JMsgBox("Page_Load", ex.Message)
+            odc.Disconnect()
         End Try
 
     End Sub
@@ -276,7 +277,7 @@ Partial Public Class H0702Z印
         Dim wMsg As String
 
         wMsg = "<script language=javascript>"
-        wMsg = wMsg & "alert(" & "'" & pMsg1 & "\n" & pMsg2 & "');"
+        wMsg = wMsg & "alert(" & "'" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         wMsg = wMsg & "</script>"
 
         Response.Write(wMsg)

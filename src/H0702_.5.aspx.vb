@@ -17,9 +17,11 @@ Partial Public Class H0702画
         Dim strSQL As String = ""
         Dim dbIf As New OdbcDbIf
         Dim blnRtn As Boolean = False
+        Dim blnConn As Boolean = False
         strSQL = Sql_Select_Set()
         Try
             dbIf.Connect("kokuho", "kokuho", "kokuho", -1)
+            blnConn = True
             OdbcReader = dbIf.ExecuteSql2(strSQL, -1)
             ' Only the first row is read. The join keys plus the WHERE clause select at most one
             ' record per key.
@@ -27,12 +29,18 @@ Partial Public Class H0702画
                 OdbcReader.Read()
                 Gamen_Set(OdbcReader)
             End If
-            ' Disconnect and Dispose are reached only on success. The handler below only shows the
-            ' message.
+            ' Disconnect and Dispose run here on success. The handler below releases them when an
+            ' error occurs after the connection opened, then shows the message.
             dbIf.Disconnect()
             OdbcReader.Dispose()
             blnRtn = True 'ここまで来て正常終了
         Catch ex As Exception
+            If blnConn Then
+                dbIf.Disconnect()
+                If OdbcReader IsNot Nothing Then
+                    OdbcReader.Dispose()
+                End If
+            End If
             JMsgBox("Data_Set", ex.Message)
         End Try
         Return blnRtn
@@ -210,6 +218,10 @@ Partial Public Class H0702画
             H2191MK.Text = ""
             H3191MK.Text = ""
             H4191MK.Text = ""
+            H1182MK.Text = ""
+            H2182MK.Text = ""
+            H3182MK.Text = ""
+            H4182MK.Text = ""
             myfocus = Nothing
             ClsCheck.HJERR削()
             ClsCheck.HJERRW削()

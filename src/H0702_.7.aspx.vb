@@ -346,7 +346,6 @@ Partial Public Class H0702画
             'レコードロック確認
             Data_Update(cnDB)
 
-            戻るボタン.OnClientClick = ""
 
 
             ' The recalculations get the same connection and transaction and are called after
@@ -364,6 +363,7 @@ Partial Public Class H0702画
 
             Call Data_Set(cnDB)
             cnDB.CommitTransaction()
+            戻るボタン.OnClientClick = ""
             '登録完了
             JMsgBox("データ登録", "入力したデータを登録しました。")
 
@@ -410,7 +410,7 @@ Partial Public Class H0702画
             End If
         End If
 
-        ' An empty OnClientClick is the marker set in 登録ボタン_Click once Data_Update has run. In
+        ' An empty OnClientClick is the marker set in 登録ボタン_Click once the save is committed. In
         ' that case leaving is treated as a normal exit. Otherwise the rows stored for this year,
         ' prefecture and insurer are deleted.
         If 戻るボタン.OnClientClick = "" Then
@@ -446,9 +446,12 @@ Partial Public Class H0702画
             '上位互換フラグが立っていない場合
             If FLG22 = 0 Then
                 cnDB.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
-                cnDB.ExecuteSql5(AllSQL, -1)
-                cnDB.Disconnect()
-                cnDB.Dispose()
+                Try
+                    cnDB.ExecuteSql5(AllSQL, -1)
+                Finally
+                    cnDB.Disconnect()
+                    cnDB.Dispose()
+                End Try
             End If
             '履歴出力
             Call cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式７－２（キャンセル）", "")

@@ -92,8 +92,6 @@ Partial Public Class H0702印
             Response.ContentType = "Application/pdf"
             Response.BinaryWrite(addexcelbytes)
             Response.End()
-            '５．データベース切断
-            odbRepD.Disconnect()
             DS.Dispose()
             rds = Nothing
 
@@ -101,6 +99,9 @@ Partial Public Class H0702印
 
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            '５．データベース切断
+            odbRepD.Disconnect()
         End Try
 
     End Sub

@@ -83,7 +83,7 @@ Partial Public Class H0703Z印
             Response.ContentType = "Application/pdf"
             Response.BinaryWrite(bytes)
             ' Response.End ends the request by raising ThreadAbortException, which the first Catch
-            ' absorbs, so nothing after this line runs in this method.
+            ' absorbs, so nothing after this line in the Try block runs.
             Response.End()
 
             'ﾃﾞｰﾀﾍﾞｰｽｸﾛｰｽﾞ
@@ -99,6 +99,9 @@ Partial Public Class H0703Z印
         Catch ex As Exception
             'ｴﾗｰ出力
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            'ﾃﾞｰﾀﾍﾞｰｽｸﾛｰｽﾞ
+            odbc.Disconnect()
         End Try
     End Sub
     ''' <summary>
@@ -301,7 +304,7 @@ Partial Public Class H0703Z印
     ''' </summary>
     Private Sub JMsgBox(pMsg1 As String, pMsg2 As String)
         Dim script As String = "<script language=javascript>"
-        script += "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        script += "alert('" & HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         script += "</script>"
         Response.Write(script)
     End Sub

@@ -541,10 +541,13 @@ Partial Public Class H0703Z画
             ' The draft rows are deleted only when Refer2 returns 0 for FLG62, so rows that are
             ' already approved survive a cancel.
             If cm.Refer2("変更有無表", "FLG62", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
-                dbItem.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
-                dbItem.ExecuteSql5(wSql, -1)
-                dbItem.Disconnect()
-                dbItem.Dispose()
+                Try
+                    dbItem.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+                    dbItem.ExecuteSql5(wSql, -1)
+                Finally
+                    dbItem.Disconnect()
+                    dbItem.Dispose()
+                End Try
             End If
             ' The cancel is logged whether or not rows were deleted.
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式７－３続紙（キャンセル）", "")

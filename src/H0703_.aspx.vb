@@ -119,6 +119,8 @@ Public Class H0703印
             ' That exception is caught empty above so a delivered PDF is not followed by alert
             ' script.
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            ope.Disconnect()                                        'DB切断
         End Try
 
     End Sub

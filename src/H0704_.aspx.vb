@@ -74,12 +74,14 @@ Public Class H0704印
 
 
         Dim Sql_Select As String
+        Dim lb_Connected As Boolean = False
 
         Sql_Select = Sql_Select_Set()
 
         Try
 
             lio_DB.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            lb_Connected = True
 
             lio_Ds = lio_DB.ExecuteSql3(Sql_Select, -1)
 
@@ -103,7 +105,6 @@ Public Class H0704印
             ' stay ahead of the general Exception catch.
             Response.End()
 
-            lio_DB.Disconnect()
             lio_Ds.Dispose()
             lio_Rds = Nothing
 
@@ -114,6 +115,11 @@ Public Class H0704印
             'データベースアクセスエラーー＞終了
 
             Call JMsgBox("Page_Load", oExcept.Message)
+
+        Finally
+            If lb_Connected Then
+                lio_DB.Disconnect()
+            End If
 
         End Try
 
@@ -295,14 +301,14 @@ Public Class H0704印
         Return w_SQL
     End Function
     ''' <summary>
-    ''' The message is written straight into the response. Both arguments must be free of single
-    ''' quotes and line breaks, since they go unchanged into the alert string.
+    ''' The message is written straight into the response. Backslashes, single quotes and line
+    ''' breaks in both arguments are escaped before they go into the alert string.
     ''' </summary>
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         Dim msg As String
 
         msg = "<script language=javascript>"
-        msg += "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        msg += "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         msg += "<" & "/script>"
         Response.Write(msg)
 

@@ -104,7 +104,6 @@ Public Class H07AZ印
             ' Response.End stops the request by raising ThreadAbortException.
             Response.End()
 
-            odb.Disconnect()
             ds1.Dispose()
 
             reportDataSource = Nothing
@@ -113,6 +112,8 @@ Public Class H07AZ印
         Catch ex As Exception
             ' Any other failure is reported to the browser as a script alert instead of a PDF.
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            odb.Disconnect()
         End Try
 
     End Sub
@@ -528,7 +529,7 @@ Public Class H07AZ印
         sMsg = "<script language=javascript>"
         ' The VB string holds a literal backslash-n, which the JavaScript string reads as a line
         ' break between the two parts.
-        sMsg = sMsg & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        sMsg = sMsg & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         sMsg = sMsg & "<" & "/script>"
         Response.Write(sMsg)
     End Sub

@@ -107,8 +107,6 @@ Public Class H07A印
             ' PDF bytes.
             Response.End()
 
-            'データベースとの切断
-            odbc.Disconnect()
             ds.Dispose()
             rd = Nothing
         Catch ex As Threading.ThreadAbortException
@@ -117,6 +115,9 @@ Public Class H07A印
             ' Any other failure, whether in the connection, the query or the rendering, is shown
             ' to the user as an alert instead of a PDF.
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            'データベースとの切断
+            odbc.Disconnect()
         End Try
 
     End Sub
@@ -761,7 +762,7 @@ Public Class H07A印
     ''' </summary>
     Private Sub JMsgBox(pMsg1 As String, pMsg2 As String)
         Dim script As String = "<script language=javascript>"
-        script += "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        script += "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         script += "</" & "script>"
         Response.Write(script)
     End Sub

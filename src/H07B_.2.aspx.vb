@@ -87,17 +87,17 @@ Public Class H07B印
             ' script is written after the PDF.
             Response.End()
 
-            'データセットの解放
-            odbc.Disconnect()
-            ds.Dispose()
-            rds = Nothing
-
         Catch ex As System.Threading.ThreadAbortException
 
         Catch ex As Exception
 
             JMsgBox("Page_Load", ex.Message)
 
+        Finally
+            'データセットの解放
+            odbc.Disconnect()
+            ds.Dispose()
+            rds = Nothing
 
         End Try
 
@@ -184,7 +184,7 @@ Public Class H07B印
     End Function
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         Dim Msg As String = "<script language=javascript>"
-        Msg += "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        Msg += "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         Msg += "<" & "/script>"
         Response.Write(Msg)
     End Sub

@@ -155,6 +155,8 @@ Public Class H07B公画
             rtn = True
 
         Catch ex As Exception
+            If Rd IsNot Nothing Then Rd.Dispose()
+            OdbcDb.Disconnect()
             JMsgBox("Data_Set", ex.Message)
 
         End Try
@@ -331,6 +333,10 @@ Public Class H07B公画
     End Function
 
     Private Function Gamen_Check() As Boolean
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
         Gamen_Check = False
         Dim flg As Boolean = False
         Dim obj As TextBox = Nothing
@@ -509,7 +515,9 @@ Public Class H07B公画
             db.BeginTransaction()
 
             ' 更新処理実行
-            Call Data_Update(db)
+            If Not Data_Update(db) Then
+                Throw New Exception("更新に失敗しました。")
+            End If
             戻るボタン.OnClientClick = ""
 
 

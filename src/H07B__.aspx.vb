@@ -70,7 +70,6 @@ Public Class H07B公印
             ' swallows it so a normal finish is not shown as an error alert.
             Response.End()
 
-            con.Disconnect()
             ds1.Dispose()
             RprtDataset = Nothing
 
@@ -78,6 +77,8 @@ Public Class H07B公印
 
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            con.Disconnect()
         End Try
 
     End Sub

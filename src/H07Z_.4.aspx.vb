@@ -58,15 +58,19 @@ Partial Public Class H07Z画
 
             End If
 
-            '切断
-            db.Disconnect()
-
-            dbReadOdbc.Dispose()
             Data_Set = True
 
         Catch ex As Exception
             'エラー処理
             JMsgBox("Data_Set", ex.Message)
+
+        Finally
+            If dbReadOdbc IsNot Nothing Then
+                dbReadOdbc.Dispose()
+            End If
+
+            '切断
+            db.Disconnect()
 
         End Try
 

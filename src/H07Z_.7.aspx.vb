@@ -486,13 +486,16 @@ Partial Public Class H07Z画
             ' The delete runs only when Refer2 returns 0 for FLG59 in 変更有無表 for this year,
             ' prefecture and insurer. Otherwise the rows stay and only the cancel is logged.
             If cm.Refer2("変更有無表", "FLG59", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
-                db1.Connect("kokuho", "kokuho", "kokuho", -1)
-                'SQL実行
-                db1.ExecuteSql5(DeleteSQL, -1)
-                db1.Disconnect()
-                ' The connection is opened only inside this branch, so it is also closed and
-                ' disposed here.
-                db1.Dispose()
+                Try
+                    db1.Connect("kokuho", "kokuho", "kokuho", -1)
+                    'SQL実行
+                    db1.ExecuteSql5(DeleteSQL, -1)
+                Finally
+                    db1.Disconnect()
+                    ' The connection is opened only inside this branch, so it is also closed and
+                    ' disposed here.
+                    db1.Dispose()
+                End Try
             End If
 
             '----------------------------------------

@@ -7,7 +7,7 @@ Partial Public Class H07Z画
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         ' Line breaks and quotes would break the single-quoted script string; pMsg2 must not be
         ' Nothing.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The fixed key "Mess1" means only the first alert in a request is shown.
         ClientScript.RegisterClientScriptBlock(Me.GetType, "Mess1", "<script type='text/javascript'>" &
                                "alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")

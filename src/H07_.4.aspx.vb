@@ -15,6 +15,7 @@ Partial Public Class H07画
         Dim Sql As String = ""
         Dim cn As OdbcDbIf = New OdbcDbIf
         Dim rtn As Boolean = False
+        Dim flg1 As Boolean = False
 
         Sql = Sql_Select_Set()
 
@@ -22,6 +23,7 @@ Partial Public Class H07画
 
             ' 接続文字列
             cn.Connect("kokuho", "kokuho", "kokuho", -1)
+            flg1 = True
             dbReader = cn.ExecuteSql2(Sql, -1)
 
             If (dbReader.HasRows) Then
@@ -40,6 +42,9 @@ Partial Public Class H07画
             rtn = True
 
         Catch ex As Exception
+
+            If dbReader IsNot Nothing Then dbReader.Dispose()
+            If flg1 Then cn.Disconnect()
 
             JMsgBox("Data_Set", ex.Message)
 
@@ -78,6 +83,8 @@ Partial Public Class H07画
             rtn = True
 
         Catch exp As Exception
+
+            If dr IsNot Nothing Then dr.Dispose()
 
             ' The client address and browser are recorded with the user and method to help trace
             ' failures.

@@ -15,6 +15,10 @@ Partial Public Class H07画
         ' This is set in the same step that sets ErrFirstFocus to True, so it is never Nothing
         ' while that flag is True. The Focus call at the end relies on this.
         Dim FirstFocusControl As TextBox = Nothing  'エラーのあった最初の項目の名前
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' Full-width characters are converted to half-width before the test, so digits, commas,
         ' points, signs and spaces typed in full-width form are judged and parsed as ordinary

@@ -237,8 +237,6 @@ Partial Public Class H07画
 
             Data_Update(KoshinDB)
 
-            戻るボタン.OnClientClick = ""
-
             ' JUD is given KoshinDB, the connection that holds the open transaction.
             Dim JUD As New ClsKousin(KoshinDB)
             JUD.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
@@ -255,6 +253,7 @@ Partial Public Class H07画
 
             ' The commit is reached only if every step above succeeded.
             KoshinDB.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
@@ -308,7 +307,7 @@ Partial Public Class H07画
             End If
         End If
 
-        ' 登録ボタン_Click empties OnClientClick after Data_Update, so an empty value means data was
+        ' 登録ボタン_Click empties OnClientClick after the commit, so an empty value means data was
         ' saved during this page visit. Otherwise this is a cancel, and the pending change rows
         ' are deleted.
         If 戻るボタン.OnClientClick = "" Then
@@ -329,10 +328,13 @@ Partial Public Class H07画
             ' The three deletes run only when Refer2 on 変更有無表.FLG20 returns 0. Otherwise the rows
             ' stay, but the cancel is still logged.
             If cm.Refer2("変更有無表", "FLG20", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
-                KoshinDB.Connect("kokuho", "kokuho", "kokuho", -1)
-                KoshinDB.ExecuteSql5(Delsql, -1)
-                KoshinDB.Disconnect()
-                KoshinDB.Dispose()
+                Try
+                    KoshinDB.Connect("kokuho", "kokuho", "kokuho", -1)
+                    KoshinDB.ExecuteSql5(Delsql, -1)
+                Finally
+                    KoshinDB.Disconnect()
+                    KoshinDB.Dispose()
+                End Try
             End If
 
             ' The cancel log entry differs from the save entry only by the （キャンセル） suffix.

@@ -166,12 +166,12 @@ Partial Public Class H0801画
             dbsub.BeginTransaction()
 
             Data_Update(dbsub)
-            戻るボタン.OnClientClick = ""
             Dim kou As New ClsKousin(dbsub) With {.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ, .gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, .gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ}
             kou.H0801更(0)
             'データセット
             Data_Set(dbsub)
             dbsub.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
@@ -211,9 +211,12 @@ Partial Public Class H0801画
             Dim delsql As String = "Delete From HENY091 Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
             If cm.Refer2("変更有無表", "FLG10", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 dbsub.Connect("kokuho", "kokuho", "kokuho", -1)
-                dbsub.ExecuteSql5(delsql, -1)
-                dbsub.Disconnect()
-                dbsub.Dispose()
+                Try
+                    dbsub.ExecuteSql5(delsql, -1)
+                Finally
+                    dbsub.Disconnect()
+                    dbsub.Dispose()
+                End Try
             End If
 
             Call cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式８－１（キャンセル）", "")          '2016/06/09 

@@ -22,6 +22,10 @@ Partial Public Class H0801画
         Dim err As Boolean = False
         ' Stays Nothing when every field passes.
         Dim errCTL As WebControls.TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
 #Region "半角変換"
 

@@ -116,9 +116,6 @@ Public Class H0801印
             ' in the Try runs.
             Response.End()
 
-            'DB切断
-            cnw.Disconnect()
-
             dsw.Dispose()
             rdsd = Nothing
 
@@ -127,6 +124,9 @@ Public Class H0801印
         Catch ex As Exception
             ' Errors other than the request abort are shown to the user as a browser alert.
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            'DB切断
+            cnw.Disconnect()
         End Try
 
     End Sub
@@ -372,7 +372,7 @@ Public Class H0801印
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
 
         Dim strScript As String = "<script language=javascript>"
-        strScript += "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        strScript += "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         strScript += "<" & "/script>"
 
         Response.Write(strScript)

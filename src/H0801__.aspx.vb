@@ -117,6 +117,8 @@ Public Class H0801公印
             ' is sent.
             JMsgBox("Page_Load", ex.Message)
             Exit Sub
+        Finally
+            db_Odbc.Disconnect()
         End Try
 
     End Sub

@@ -109,8 +109,6 @@ Public Class H0802印
             Response.[End]()
 
             '終了処理
-            odbc.Disconnect()
-
             ds1.Dispose()
             rd = Nothing
 
@@ -124,6 +122,8 @@ Public Class H0802印
             '     　　'pMsg2')     : Msgbox内容
             '---------------------------------------------------------------------------------------------------
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            odbc.Disconnect()
         End Try
 
     End Sub

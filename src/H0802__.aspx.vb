@@ -97,7 +97,6 @@ Public Class H0802公印
             ' so the PDF bytes are the only body sent.
             Response.End()
 
-            dbif.Disconnect()
             ds1.Dispose()
             rds = Nothing
 
@@ -105,6 +104,8 @@ Public Class H0802公印
             Exit Sub
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            dbif.Disconnect()
         End Try
 
 
@@ -311,7 +312,7 @@ Public Class H0802公印
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         Dim msg As String
         msg = "<script language=javascript>"
-        msg = msg & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        msg = msg & "alert('" & HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         msg = msg & "<" & "/script>"
         Response.Write(msg)
     End Sub

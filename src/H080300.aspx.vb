@@ -280,11 +280,14 @@ Partial Public Class H0803画
             ' the row stays even though the entry was cancelled.
             Dim UpFlg = cm.Refer2("変更有無表", "FLG40", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
             If UpFlg = 0 Then
-                odbc.Connect("kokuho", "kokuho", "kokuho", -1)
-                ' This delete runs on its own connection without a transaction.
-                odbc.ExecuteSql5(wSql, -1)
-                odbc.Disconnect()
-                odbc.Dispose()
+                Try
+                    odbc.Connect("kokuho", "kokuho", "kokuho", -1)
+                    ' This delete runs on its own connection without a transaction.
+                    odbc.ExecuteSql5(wSql, -1)
+                Finally
+                    odbc.Disconnect()
+                    odbc.Dispose()
+                End Try
             End If
 
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式８－３（キャンセル）", "")

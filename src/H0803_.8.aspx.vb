@@ -16,6 +16,10 @@ Partial Public Class H0803画
         ' Stays Nothing unless errorFlg is True, so it is only dereferenced when an error was
         ' recorded.
         Dim errorField As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         '①所管_予算（歳入）
         '  千円単位

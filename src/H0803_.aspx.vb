@@ -97,7 +97,6 @@ Partial Public Class H0803印
             ' also reported through JMsgBox.
             Response.End()
 
-            odbc.Disconnect()
             ds.Dispose()
             rptDs = Nothing
             Exit Sub
@@ -107,6 +106,8 @@ Partial Public Class H0803印
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
             Exit Sub
+        Finally
+            odbc.Disconnect()
         End Try
         Exit Sub
     End Sub
@@ -328,7 +329,7 @@ Partial Public Class H0803印
         Dim strMSG As String = ""
         strMSG = "<script language=javascript>"
         ' The procedure name and the message are shown on two lines of a browser alert.
-        strMSG &= "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        strMSG &= "alert('" & HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         strMSG &= "</script>"
         Response.Write(strMSG)
     End Sub

@@ -91,7 +91,6 @@ Partial Public Class H0803公印
             ' normal end of output is not shown as an error alert.
             Response.End()
 
-            objDbif.Disconnect()
             ds1.Dispose()
             rds = Nothing
 
@@ -100,7 +99,7 @@ Partial Public Class H0803公印
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
         Finally
-
+            objDbif.Disconnect()
         End Try
 
     End Sub
@@ -301,7 +300,7 @@ Partial Public Class H0803公印
         Dim strScript As String
 
         strScript = "<script language=javascript>"
-        strScript += "alert('" + pMsg1 + "\n" + pMsg2 + "');"
+        strScript += "alert('" + System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) + "\n" + System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) + "');"
         strScript += "<" & "/script>"
 
         Response.Write(strScript)

@@ -17,6 +17,10 @@ Partial Public Class H0804画
         Dim bErr As Boolean = False
         ' Stays Nothing when every field passes; it is read only on the error path.
         Dim objFocus As Control = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' The text is narrowed before IsNumeric so that full-width digits and signs typed through
         ' an IME pass the numeric test. The narrowed text is written back to the box, so the user

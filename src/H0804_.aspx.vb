@@ -103,6 +103,7 @@ Partial Public Class H0804印
             '必須(ボタン押下時)
         Catch ex As Exception
             ' Errors are written to the page as a script alert and are not rethrown.
+            hdb.Disconnect()
             JMsgBox("Page_Load", ex.Message)
         End Try
 
@@ -329,7 +330,7 @@ Partial Public Class H0804印
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         Dim p_scrstr As String = ""
         p_scrstr = "<script language=javascript>"
-        p_scrstr += "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        p_scrstr += "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         p_scrstr += "</script>"
         Response.Write(p_scrstr)
     End Sub

@@ -87,6 +87,9 @@ Public Class H0804公印
         Catch ex As System.Threading.ThreadAbortException
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            oDbif.Disconnect()
+            ds.Dispose()
         End Try
     End Sub
     ''' <summary>
@@ -282,9 +285,9 @@ Public Class H0804公印
     ''' </summary>
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         Dim sMsg As String = "<script language=javascript>"
-        ' The messages go inside a single-quoted script string as they are, so a quote or line
-        ' break in them ends the string early.
-        sMsg = sMsg + "alert('" + pMsg1 + "\n" + pMsg2 + "');"
+        ' The messages are encoded so that quotes and line breaks stay inside the single-quoted
+        ' script string.
+        sMsg = sMsg + "alert('" + HttpUtility.JavaScriptStringEncode(pMsg1) + "\n" + HttpUtility.JavaScriptStringEncode(pMsg2) + "');"
         sMsg = sMsg + "</script>"
         Response.Write(sMsg)
     End Sub

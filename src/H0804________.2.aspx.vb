@@ -195,7 +195,6 @@ Partial Public Class H0804画
             '****************************************
             '* 更新チェック機能 更新後に必ずCall
             '****************************************
-            戻るボタン.OnClientClick = ""
             Dim KokNN As New ClsKousin(Okey)
             KokNN.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
             KokNN.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
@@ -208,6 +207,7 @@ Partial Public Class H0804画
             ' Commit comes only after the update, the ClsKousin call and Data_Set have all
             ' returned. An exception in any of them rolls back all three.
             Okey.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
@@ -256,7 +256,7 @@ Partial Public Class H0804画
                 Response.Redirect(gmenu)
             End If
         End If
-        ' An empty OnClientClick is the sign that 登録ボタン_Click reached its save steps in this
+        ' An empty OnClientClick is the sign that 登録ボタン_Click committed its save in this
         ' page's life.
         If 戻るボタン.OnClientClick = "" Then
             Dim X As New ClsHan
@@ -274,9 +274,12 @@ Partial Public Class H0804画
                       "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 ' A connection is opened only when the delete actually runs.
                 Okey.Connect("kokuho", "kokuho", "kokuho", -1)
-                Okey.ExecuteSql5(Sql, -1)
-                Okey.Disconnect()
-                Okey.Dispose()
+                Try
+                    Okey.ExecuteSql5(Sql, -1)
+                Finally
+                    Okey.Disconnect()
+                    Okey.Dispose()
+                End Try
             End If
             ' The cancel log entry is written whether or not the delete ran.
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式８－４（キャンセル）", "")

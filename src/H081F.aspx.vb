@@ -191,10 +191,13 @@ Partial Public Class H081F画
             ' stay and only the cancel is logged.
             If cm.Refer2("変更有無表", "FLG06", "NENDO ='" & CStr(gﾈﾝﾄﾞ) & "'" & " And TCD = " & CStr(gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ) & " And HCD = " & CStr(gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ), "") = 0 Then
                 dbm.Connect("kokuho", "kokuho", "DB_PASSWORD_PLACEHOLDER", -1)
-                ' Both DELETEs go in one batch, without a transaction.
-                dbm.ExecuteSql5(sqlcancel, -1)
-                dbm.Disconnect()
-                dbm.Dispose()
+                Try
+                    ' Both DELETEs go in one batch, without a transaction.
+                    dbm.ExecuteSql5(sqlcancel, -1)
+                Finally
+                    dbm.Disconnect()
+                    dbm.Dispose()
+                End Try
             End If
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式８－１附表（キャンセル）", "")
         End If

@@ -198,10 +198,13 @@ Partial Public Class H081FZ画
             sql_afk = sql_afk & "Delete From HENY092F12 Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
             ' 計劃作成時、キャンセルは表示しない
             If cm.Refer2("変更有無表", "FLG63", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
-                db_afk.Connect("kokuho", "kokuho", "<db-password>", -1)
-                db_afk.ExecuteSql5(sql_afk, -1)
-                db_afk.Disconnect()
-                db_afk.Dispose()
+                Try
+                    db_afk.Connect("kokuho", "kokuho", "<db-password>", -1)
+                    db_afk.ExecuteSql5(sql_afk, -1)
+                Finally
+                    db_afk.Disconnect()
+                    db_afk.Dispose()
+                End Try
             End If
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式８－１附表続紙（キャンセル）", "")
         End If

@@ -18,6 +18,10 @@ Partial Public Class H081F画
         ' not the order on screen. It is assigned in the same step that sets flg, so it is never
         ' Nothing when flg is True; the Focus call at the end depends on that.
         Dim firstObj As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' Every box goes through the same narrow, test, then reset-or-format steps, and this first
         ' block stands for all 300 of them. The narrowed text is written back into the box before

@@ -103,6 +103,9 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB38集8 " & ex.Message, ex)
         Finally
+            If rd2 IsNot Nothing Then
+                rd2.Dispose()
+            End If
             If rd1 IsNot Nothing Then
                 rd1.Dispose()
             End If

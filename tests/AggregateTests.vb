@@ -136,6 +136,11 @@ Public Class AggregateTests
         TestDb.Exec("INSERT INTO HENY08002 (NENDO, TCD, HCD, DIV, H300201, H304301, H304701) VALUES (?, 20, 1, 0, '01', 70, 7)", NENDO)
         TestDb.Exec("DELETE FROM 附表大区分 WHERE NENDO = ? AND 区分 = 1 AND 大CD = '01'", NENDO)
         TestDb.Exec("INSERT INTO 附表大区分 (NENDO, 区分, 大CD, 大名称) VALUES (?, 1, '01', ?)", NENDO, "土木")
+        Dim 公 As String() = {"HENY091", "HENY0912", "HENY0913", "HENY0914", "HENY11"}
+        For Each t As String In 公
+            TestDb.Exec("DELETE FROM " & t & " WHERE TCD = 20")
+            TestDb.Exec("INSERT INTO " & t & " (NENDO, TCD, HCD, DIV) VALUES (?, 20, 1, 0), (?, 20, 2, 0)", NENDO, NENDO)
+        Next
         Dim b As New Browser
         b.Enter("pref20", 20, 0, 2021)
         Run(b, "処理2", "一括処理")
@@ -151,6 +156,10 @@ Public Class AggregateTests
         ' 様式６(公): the sums and the figure worked from them, 640 / round(24 / 8) = 213.
         Assert.Equal("24,640,213", TestDb.Scalar("SELECT concat_ws(',', H0011::int, H0012::int, H0013::int) FROM HENY071公 WHERE NENDO = ? AND TCD = 20", NENDO))
         Assert.Equal(1D, CDec(TestDb.Scalar("SELECT 集計F FROM 状況県F WHERE NENDO = ? AND TCD = 20 AND DIV = 'H'", NENDO)))
+        ' The 公 summary rows (HCD 999) key on year + 000000 + prefecture 20 + 999 + 00.
+        For Each t As String In 公
+            Assert.Equal(t & " 20210000002099900", t & " " & CStr(TestDb.Scalar("SELECT CHKKEY FROM " & t & "公 WHERE NENDO = ? AND TCD = 20 AND HCD = 999", NENDO)))
+        Next
     End Sub
 
     <Fact>

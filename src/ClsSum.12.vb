@@ -162,6 +162,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB31集4 " & ex.Message, ex)
         Finally
+            If odrReader_dt01 IsNot Nothing Then odrReader_dt01.Dispose()
             If odrReader IsNot Nothing Then odrReader.Dispose()
         End Try
         Return blnRet

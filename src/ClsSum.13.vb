@@ -83,6 +83,7 @@ Partial Public Class ClsSum
             Throw New Exception("HB31集7 " & ex.Message, ex)
 
         Finally
+            If reader2 IsNot Nothing Then reader2.Dispose()
             If reader IsNot Nothing Then reader.Dispose()
         End Try
 

@@ -249,6 +249,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB32集7 " & ex.Message, ex)
         Finally
+            If rd IsNot Nothing Then rd.Dispose()
             If ﾄﾞｳｼﾞ IsNot Nothing Then ﾄﾞｳｼﾞ.Dispose()
         End Try
 

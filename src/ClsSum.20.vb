@@ -416,6 +416,7 @@ Partial Public Class ClsSum
             Throw New Exception("HB35集4 " & ex.Message, ex)
         Finally
             '終了処理
+            If myRD IsNot Nothing Then myRD.Dispose()
             If myReader1 IsNot Nothing Then myReader1.Dispose()
         End Try
         Return result

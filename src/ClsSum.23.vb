@@ -86,6 +86,7 @@ Partial Public Class ClsSum
             ' exception names the method and keeps the original as its inner exception.
             Throw New Exception("HB36集4 " & ex.Message, ex)
         Finally
+            If rs2 IsNot Nothing Then rs2.Dispose()
             If rs IsNot Nothing Then rs.Dispose()
         End Try
 
@@ -392,6 +393,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB36集7 " & ex.Message, ex)
         Finally
+            If rs2 IsNot Nothing Then rs2.Dispose()
             If rs IsNot Nothing Then rs.Dispose()
         End Try
 

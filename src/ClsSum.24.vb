@@ -395,6 +395,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB37集4 " + ex.Message(), ex)
         Finally
+            If dr2 IsNot Nothing Then dr2.Dispose()
             If dr1 IsNot Nothing Then dr1.Dispose()
         End Try
 

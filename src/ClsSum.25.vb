@@ -281,6 +281,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB37集7 " & ex.Message, ex)
         Finally
+            If rs2 IsNot Nothing Then rs2.Dispose()
             If rs IsNot Nothing Then rs.Dispose()
         End Try
     End Function

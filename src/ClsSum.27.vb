@@ -275,6 +275,7 @@ Partial Public Class ClsSum
 
             Throw New Exception("HB38集7 " & ex.Message, ex)
         Finally
+            If OdRdB IsNot Nothing Then OdRdB.Dispose()
             If OdRdA IsNot Nothing Then OdRdA.Dispose()
         End Try
     End Function

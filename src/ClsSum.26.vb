@@ -428,6 +428,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB38集4 " & ex.Message, ex)
         Finally
+            If myReader2 IsNot Nothing Then myReader2.Dispose()
             If myReader IsNot Nothing Then myReader.Dispose()
         End Try
 

@@ -59,10 +59,9 @@ Partial Public Class FPDCLASShcsvH30
                 End If
             Next
             '
-            strJYOKEN = Split(FDWFLD(lngHozon, 1), ",")
+            strJYOKEN = Split(FDWFLD(lngHozon, 1).Replace("""", ""), ",")
 
             For R2 = 0 To strKen.GetLength(0) - 1
-                strJYOKEN(R1) = strJYOKEN(R1).Replace("""", "")
                 ' An empty name marks the end of the parsed conditions.
                 If strKen(R2, 0) = "" Then Exit For
 

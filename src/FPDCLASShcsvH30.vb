@@ -360,6 +360,8 @@ Partial Public Class FPDCLASShcsvH30
             myReader.Dispose()
         Catch ex As Exception
             Throw New Exception("Refer", ex)
+        Finally
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
     End Function
 
@@ -385,11 +387,13 @@ Partial Public Class FPDCLASShcsvH30
 
             If myReader.HasRows Then
                 myReader.Read()
-                Refer2 = myReader(0)
+                If Not myReader.IsDBNull(0) Then Refer2 = myReader(0)
             End If
             myReader.Dispose()
         Catch ex As Exception
             Throw New Exception("Refer2 " + ex.Message, ex)
+        Finally
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
     End Function
 

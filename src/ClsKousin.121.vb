@@ -43,6 +43,8 @@ Partial Public Class ClsKousin
 
         Catch ex As Exception
             Throw New Exception("Refer2 " & ex.Message, ex)
+        Finally
+            If reader IsNot Nothing Then reader.Dispose()
         End Try
 
         Return ret
@@ -87,6 +89,8 @@ Partial Public Class ClsKousin
 
         Catch ex As Exception
             Throw New Exception("Refer3 " & ex.Message, ex)
+        Finally
+            If reader IsNot Nothing Then reader.Dispose()
         End Try
 
         Return ret

@@ -411,6 +411,8 @@ Partial Public Class FPDCLASShH30
             myReader.Dispose()
         Catch ex As Exception
             Throw New Exception("Refer2 " + ex.Message, ex)
+        Finally
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
     End Function
 

@@ -588,6 +588,8 @@ Partial Public Class NET読選
         Catch oExcept As Exception
             ' エラー内容をメッセージで返す
             Throw New Exception("Refer " & oExcept.Message, oExcept)
+        Finally
+            If myReader IsNot Nothing Then myReader.Dispose()
         End Try
 
     End Function

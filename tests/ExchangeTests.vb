@@ -181,4 +181,22 @@ Public Class ExchangeTests
         Assert.Equal("11", row(head.IndexOf("""H1011""")))
         Assert.Equal("5.0000", row(head.IndexOf("""H0151""")))
     End Sub
+
+    <Fact>
+    Public Sub Csv_of_grant_form_3_4_writes_a_row_whose_text_fields_are_null()
+        Seed()
+        TestDb.Exec("DELETE FROM HENK03 WHERE TCD = 30")
+        TestDb.Exec("INSERT INTO 保険者マスタ (TCD, HCD, DIV, HNM) VALUES (30, 401, 1, ?)", "四市")
+        TestDb.Exec("INSERT INTO 報告マスタ (TCD, HCD) VALUES (30, 401)")
+        TestDb.Exec("INSERT INTO 状況F (NENDO, TCD, HCD, DIV, ﾌﾛｯﾋﾟｨF) VALUES (?, 30, 401, 'H', 1)", Y2020)
+        TestDb.Exec("INSERT INTO HENK03 (NENDO, TCD, HCD, DIV, H0011, H0002) VALUES (?, 30, 401, 1, 5, NULL)", Y2020)
+        Dim b As New Browser
+        b.Enter("ins30", 30, 401, 2020)
+        b.Post("", Form("処理G", "処理5", "__EVENTTARGET", "処理5"))
+        b.Post("交0304")
+        b.Post("Button3")
+        b.Post("Button3")
+        Dim lines() As String = Encoding.GetEncoding(932).GetString(b.Body).Split(CChar(vbLf))
+        Assert.StartsWith("""令和02年度"",401,""四市"",5,", lines(1))
+    End Sub
 End Class

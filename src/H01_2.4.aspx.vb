@@ -18,6 +18,10 @@ Partial Public Class H01画2
     Private Function Gamen_Check() As Boolean
         Dim Errflg As Boolean = False      '//サブルーチン内の条件によりTrueに（エラーが有った時）
         Dim objErrorControl As TextBox = Nothing ' エラー対象オブジェクト
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ''-------------------------------------------------------
         ''--- 代表者事項（年度）

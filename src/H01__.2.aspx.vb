@@ -376,6 +376,10 @@ Public Class H01公画
 
         Dim chkflg As Boolean = False
         Dim txtBox As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' StrConv Narrow turns full-width digits and commas into half-width ones before IsNumeric.
         H0082.Text = StrConv(H0082.Text, VbStrConv.Narrow)

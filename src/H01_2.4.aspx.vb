@@ -467,8 +467,6 @@ Partial Public Class H01画2
                 ''--- 登録データのセット
                 Data_Update(objDB)
 
-                戻るボタン.OnClientClick = ""
-
                 ''--- 更新 ---
                 Dim objKoushin As ClsKousin = New ClsKousin(objDB)
                 With objKoushin
@@ -483,6 +481,8 @@ Partial Public Class H01画2
 
                 ''--- コミット
                 objDB.CommitTransaction()
+
+                戻るボタン.OnClientClick = ""
 
                 Call JMsgBox("データ登録", "入力したデータを登録しました。")
                 戻るボタン.Focus()

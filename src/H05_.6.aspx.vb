@@ -182,9 +182,6 @@ Partial Public Class H05画
                 'データ更新
                 Data_Update(OraDB)
 
-                '戻るボタンイベント無効(更新ボタンクリック後、戻るボタンで更新できるのをふせぐ)
-                戻るボタン.OnClientClick = ""
-
                 '更新ロジック
                 Dim kousin As New ClsKousin(OraDB) With {.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ, .gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, .gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ}
                 kousin.H05更(0)
@@ -193,6 +190,8 @@ Partial Public Class H05画
                 Data_Set(OraDB)
 
                 OraDB.CommitTransaction()
+                '戻るボタンイベント無効(更新ボタンクリック後、戻るボタンで更新できるのをふせぐ)
+                戻るボタン.OnClientClick = ""
                 JMsgBox("データ登録", "入力したデータを登録しました。")
                 戻るボタン.Focus()
             Catch ex As Exception

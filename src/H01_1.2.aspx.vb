@@ -766,10 +766,13 @@ Public Class H01画1
             ' prefecture and insurer. Any other value keeps the row.
             If cm.Refer2("変更有無表", "FLG30", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
 
-                dbSQL.Connect("kokuho", "kokuho", "kokuho", -1)
-                dbSQL.ExecuteSql5(WStr, -1)
-                dbSQL.Disconnect()
-                dbSQL.Dispose()
+                Try
+                    dbSQL.Connect("kokuho", "kokuho", "kokuho", -1)
+                    dbSQL.ExecuteSql5(WStr, -1)
+                Finally
+                    dbSQL.Disconnect()
+                    dbSQL.Dispose()
+                End Try
             End If
 
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式１（キャンセル）", "")

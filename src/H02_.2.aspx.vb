@@ -940,10 +940,13 @@ Public Class H02画
             ' Otherwise the row stays and only the cancel log is written.
             RcdCnt = cm.Refer2("変更有無表", "FLG01", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
             If RcdCnt = 0 Then
-                cn.Connect("kokuho", "kokuho", "kokuho", -1)         'DBへコネクト
-                cn.ExecuteSql5(s, -1)
-                cn.Disconnect()
-                cn.Dispose()
+                Try
+                    cn.Connect("kokuho", "kokuho", "kokuho", -1)         'DBへコネクト
+                    cn.ExecuteSql5(s, -1)
+                Finally
+                    cn.Disconnect()
+                    cn.Dispose()
+                End Try
             End If
             'Log 書き込み
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式２（キャンセル）", "")

@@ -1026,10 +1026,13 @@ Public Class H04画
             ' The unsaved row is deleted only when FLG02 for the same year, prefecture and insurer
             ' is zero. Any other value keeps the row.
             If val = 0 Then
-                db.Connect("kokuho", "kokuho", "<DB_PASSWORD>", -1)
-                db.ExecuteSql5(StrSql, -1)
-                db.Disconnect()
-                db.Dispose()
+                Try
+                    db.Connect("kokuho", "kokuho", "<DB_PASSWORD>", -1)
+                    db.ExecuteSql5(StrSql, -1)
+                Finally
+                    db.Disconnect()
+                    db.Dispose()
+                End Try
             End If
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式４（キャンセル）", "")
         End If

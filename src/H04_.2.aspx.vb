@@ -207,8 +207,6 @@ Public Class H04画
 
             'データベース切断
             db.Disconnect()
-            ' The reader is disposed only on the success path. An exception skips this and goes
-            ' straight to the message box.
             rd.Dispose()
 
             ' This returns True even when no row was found. False only means an exception was
@@ -216,6 +214,8 @@ Public Class H04画
             Data_Set = True
 
         Catch ex As Exception
+            If rd IsNot Nothing Then rd.Dispose()
+            db.Disconnect()
             Call JMsgBox("Data_Set", ex.Message)
 
         End Try

@@ -268,6 +268,8 @@ Partial Public Class H01画2
             ret = True
 
         Catch ex As Exception
+            If dr IsNot Nothing Then dr.Dispose()
+            db.Disconnect()
             Call JMsgBox("Data_Set", ex.Message)
         End Try
 

@@ -948,7 +948,6 @@ Public Class H06画
 
                 '//登録処理
                 Call Data_Update(db)
-                戻るボタン.OnClientClick = ""
 
                 ' Runs after the update inside the same transaction, so it sees the values just
                 ' written but not yet committed.
@@ -963,6 +962,7 @@ Public Class H06画
                 Call Data_Set(db)
 
                 db.CommitTransaction()
+                戻るボタン.OnClientClick = ""
                 Call JMsgBox("データ登録", "入力したデータを登録しました。")
                 戻るボタン.Focus() '20150729
 
@@ -1011,8 +1011,8 @@ Public Class H06画
             If gmenu = "" Then Response.Redirect("HMENU1.aspx") Else Response.Redirect(gmenu)
         End If
 
-        ' OnClientClick doubles as a server-side flag. It is cleared once a save has run its
-        ' update, and when the screen is locked, and it is kept in view state across postbacks. So
+        ' OnClientClick doubles as a server-side flag. It is cleared once a save has been
+        ' committed, and when the screen is locked, and it is kept in view state across postbacks. So
         ' "" here means there is nothing to discard.
         If 戻るボタン.OnClientClick = "" Then
             Dim clsS As New ClsHan

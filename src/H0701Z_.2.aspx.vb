@@ -691,7 +691,6 @@ Public Class H0701Z画
             odbc.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
             odbc.BeginTransaction()
             Data_Update(odbc)
-            戻るボタン.OnClientClick = ""
             Dim new_data As New ClsKousin(odbc)
             new_data.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
             new_data.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
@@ -706,6 +705,7 @@ Public Class H0701Z画
             ' COMMIT
             '----------------------
             odbc.CommitTransaction()
+            戻るボタン.OnClientClick = ""
             JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
             Return

@@ -405,9 +405,6 @@ Partial Public Class H0701画
             '★データ更新
             Call Data_Update(oDbIf)
 
-            '「戻る」ボタンで#FORMに戻す
-            戻るボタン.OnClientClick = ""
-
             '変更申請フラグオフをセット
             Dim oKousin As ClsKousin
             ' ClsKousin is built on the same oDbIf that holds the open transaction. The argument 0
@@ -427,6 +424,9 @@ Partial Public Class H0701画
 
             ' コミット
             oDbIf.CommitTransaction()
+
+            '「戻る」ボタンで#FORMに戻す
+            戻るボタン.OnClientClick = ""
 
             ' 完了メッセージ出力
             Call JMsgBox("データ登録", "入力したデータを登録しました。")

@@ -994,9 +994,12 @@ Public Class H0602画
             sql = "Delete From HENY072 Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
             If cm.Refer2("変更有無表", "FLG56", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 cnDB.Connect("kokuho", "kokuho", "kokuho", -1)
-                cnDB.ExecuteSql5(sql, -1)       'sql文実行
-                cnDB.Disconnect()
-                cnDB.Dispose()
+                Try
+                    cnDB.ExecuteSql5(sql, -1)       'sql文実行
+                Finally
+                    cnDB.Disconnect()
+                    cnDB.Dispose()
+                End Try
             End If
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式６－２（キャンセル）", "")
         End If

@@ -1034,9 +1034,12 @@ Public Class H06画
             If cm.Refer2("変更有無表", "FLG04", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
 
                 db.Connect("kokuho", "kokuho", "kokuho", -1)
-                db.ExecuteSql5(strsql, -1)
-                db.Disconnect()
-                db.Dispose()
+                Try
+                    db.ExecuteSql5(strsql, -1)
+                Finally
+                    db.Disconnect()
+                    db.Dispose()
+                End Try
 
             End If
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式６（キャンセル）", "")

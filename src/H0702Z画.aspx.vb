@@ -762,9 +762,12 @@ Public Class H0702Z画
             If line = 0 Then
 
                 odbc.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
-                odbc.ExecuteSql5(SQL1, -1)
-                odbc.Disconnect()
-                odbc.Dispose()
+                Try
+                    odbc.ExecuteSql5(SQL1, -1)
+                Finally
+                    odbc.Disconnect()
+                    odbc.Dispose()
+                End Try
 
             End If
 

@@ -524,13 +524,15 @@ Partial Public Class H0701画
                 ' データベース接続
                 oDbIf.Connect("kokuho", "kokuho", "kokuho", -1)
 
-                Call oDbIf.ExecuteSql5(wHenko, -1)
-
-                ' DB切断
-                oDbIf.Disconnect()
-                ' The connection is opened and disposed only inside this branch. When Refer2
-                ' returns non-zero, no connection is made.
-                oDbIf.Dispose()
+                Try
+                    Call oDbIf.ExecuteSql5(wHenko, -1)
+                Finally
+                    ' DB切断
+                    oDbIf.Disconnect()
+                    ' The connection is opened and disposed only inside this branch. When Refer2
+                    ' returns non-zero, no connection is made.
+                    oDbIf.Dispose()
+                End Try
             End If
 
             'ログ用(変更申請)

@@ -259,6 +259,10 @@ Public Class H0602画
             Rd.Dispose()
             Data_Set = True
         Catch ex As Exception
+            If Not Rd Is Nothing Then
+                Rd.Dispose()
+            End If
+            cnDB.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
 

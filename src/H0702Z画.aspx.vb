@@ -275,6 +275,8 @@ Public Class H0702Z画
             Data_Set = True
 
         Catch ex As Exception
+            If Rd IsNot Nothing Then Rd.Dispose()
+            odbc.Disconnect()
             JMsgBox("Data_Set", ex.Message)
             Exit Function
 

@@ -614,6 +614,9 @@ Public Class H0601画
             accessInfo = Request.Browser.Browser & Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, hostaddress, accessInfo, guserid, "H0601画", section,
                                       ex.Source, ex.Message))
+            If Not Rd Is Nothing Then
+                Rd.Dispose()
+            End If
             Throw ex
         End Try
         Return flag

@@ -302,6 +302,9 @@ Public Class H0602画
             Dim ErrorBrowser As String = Request.Browser.Browser & Request.Browser.Version      'ErrorBrowser
             ' ログ出力
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ErrorIP, ErrorBrowser, guserid, "H0602画", Method_Name, ex.Source, ex.Message))
+            If Not Rd Is Nothing Then
+                Rd.Dispose()
+            End If
 
             Throw ex
         End Try

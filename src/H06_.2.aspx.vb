@@ -309,6 +309,7 @@ Public Class H06画
             Dim browserInfo = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, userHostAddress, browserInfo, guserid, "H06画", mName, ex.Source, ex.Message))
             'ADD E N D 2021/11/18
+            If Not (adoRs Is Nothing) Then adoRs.Dispose()
 
             Throw ex
 

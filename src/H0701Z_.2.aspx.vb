@@ -314,6 +314,7 @@ Public Class H0701Z画
                    System.Web.HttpContext.Current.Request.UserHostAddress,
                    Request.Browser.Browser + Request.Browser.Version,
                    guserid, "H0701Z画", sFncName, ex.Source, ex.Message))
+            If Rd IsNot Nothing Then Rd.Dispose()
             Throw ex
         End Try
     End Function

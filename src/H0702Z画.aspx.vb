@@ -319,6 +319,7 @@ Public Class H0702Z画
                    System.Web.HttpContext.Current.Request.UserHostAddress,
                    Request.Browser.Browser + Request.Browser.Version,
                    guserid, "H0702Z画", sFncName, ex.Source, ex.Message))
+            If Rd IsNot Nothing Then Rd.Dispose()
             Throw ex
         End Try
     End Function

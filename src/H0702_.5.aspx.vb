@@ -68,6 +68,9 @@ Partial Public Class H0702画
             Dim browser = Request.Browser.Browser & Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, addr, browser,
                                     guserid, "H0702画", sMethodName, ex.Source, ex.Message))
+            If OdbcReader IsNot Nothing Then
+                OdbcReader.Dispose()
+            End If
             ' The error is logged and then rethrown, so when this overload returns at all it
             ' returns True. Callers must catch the exception rather than test the result.
             Throw ex

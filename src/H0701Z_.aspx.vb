@@ -232,7 +232,7 @@ Public Class H0701Z印
     Private Sub JMsgBox(pMsg1 As String, pMsg2 As String)
 
         Dim msg As String = "<script language=javascript>"
-        msg &= "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        msg &= "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         msg &= "<" & "/script>"
 
         Response.Write(msg)

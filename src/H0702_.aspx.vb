@@ -414,7 +414,7 @@ Partial Public Class H0702印
     Private Sub JMsgBox(pMsg1 As String, pMsg2 As String)
         Dim rtn As String = ""
         rtn = "<script language=javascript>"
-        rtn += "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        rtn += "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         rtn += "</script>"
         Response.Write(rtn)
     End Sub

@@ -914,6 +914,10 @@ Public Class H0601画
         ' reformatted with group separators.
         Dim flag As Boolean = False
         Dim ctl As System.Web.UI.WebControls.TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         H0011.Text = StrConv(H0011.Text, VbStrConv.Narrow)      'ﾃｷｽﾄの値を半角にスﾄﾚｰﾄへｷｬｽﾄ(数値チェック)
         If IsNumeric(H0011.Text) = False Then

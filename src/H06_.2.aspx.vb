@@ -582,6 +582,10 @@ Public Class H06画
         Dim rtn As Boolean = False
         Dim msg As String = ""
         Dim focus As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         '//数値チェック
         H0011.Text = StrConv(H0011.Text, vbNarrow)

@@ -14,6 +14,10 @@ Partial Public Class H0703Z画
         Dim wAns As Boolean
         Dim wFirstErr As Boolean = False
         Dim wFocus As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         '金額
         H204401.text = StrConv(H204401.text, VbStrConv.Narrow, 0)

@@ -13,6 +13,10 @@ Partial Public Class H0703画
 
         'チェックフラグ
         Dim flgOK As Boolean = False              '戻り値(True 処理続行, False 処理中断)
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' Each box goes through the same steps in turn: narrow, check, then either reset to 0 and
         ' note it for focus, or reformat in place. Narrowing comes first so that full-width digits

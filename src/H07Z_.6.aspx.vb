@@ -18,6 +18,10 @@ Partial Public Class H07Z画
         ' ctlErr stays Nothing until the first failure. It is set in the same branch as bErr, so
         ' it is never Nothing while bErr is True.
         Dim ctlErr As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         '********************
         '確認    

@@ -971,12 +971,7 @@ Partial Public Class H0703画
             ' entered figures and the dependent totals are committed together, or rolled back
             ' together if any step throws.
             db.BeginTransaction()
-            ' The return button's OnClientClick is cleared only after this returns. A failure
-            ' after that point rolls back the data, but the Catch block does not restore the
-            ' script.
             Call Data_Update(db)
-
-            戻るボタン.OnClientClick = ""
 
             ' The three keys are set before any total is updated, so ClsKousin works on the same
             ' gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ and gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ that the statement's WHERE uses.
@@ -999,6 +994,7 @@ Partial Public Class H0703画
             Call Data_Set(db)
             ' The success message below is shown only after the commit has returned.
             db.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             Call JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()

@@ -470,8 +470,6 @@ Partial Public Class H0703Z画
 
                 Data_Update(dbItem)
 
-                戻るボタン.OnClientClick = ""
-
 
                 'データセット
                 Dim jclass As New ClsKousin(dbItem)
@@ -485,6 +483,7 @@ Partial Public Class H0703Z画
                 Data_Set(dbItem)
 
                 dbItem.CommitTransaction()
+                戻るボタン.OnClientClick = ""
 
 
                 JMsgBox("データ登録", "入力したデータを登録しました。")

@@ -518,7 +518,6 @@ Public Class H07B公画
             If Not Data_Update(db) Then
                 Throw New Exception("更新に失敗しました。")
             End If
-            戻るボタン.OnClientClick = ""
 
 
             ' エラー処理内でエラーにならなければ、登録完了
@@ -543,6 +542,7 @@ Public Class H07B公画
 
             ' トランザクション終了
             db.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             '
             '完了メッセージ

@@ -374,7 +374,6 @@ Partial Public Class H07Z画
 
             ' データ更新
             Data_Update(db1)
-            戻るボタン.OnClientClick = ""
             ' ClsKousin is handed db1, the connection that holds the open transaction, along with
             ' the same year, prefecture and insurer keys as the save.
             Dim cls1 As New ClsKousin(db1) With {.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ, .gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, .gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ}
@@ -392,6 +391,7 @@ Partial Public Class H07Z画
             ' Data_Set has re-read the rows inside the same transaction, so the screen shows the
             ' rows as written when this commit succeeds.
             db1.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             '--------------------------
             ' 登録完了メッセージ出力

@@ -41,10 +41,13 @@ Partial Public Class H0703画
             ' Rows are deleted only when FLG23 in 変更有無表 is 0. For any other value the cancel path
             ' only writes the log.
             If FLG02 = 0 Then
-                myDB.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
-                myDB.ExecuteSql5(Sql, -1)
-                myDB.Disconnect()
-                myDB.Dispose()
+                Try
+                    myDB.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+                    myDB.ExecuteSql5(Sql, -1)
+                Finally
+                    myDB.Disconnect()
+                    myDB.Dispose()
+                End Try
             End If
 
             Call cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式７－３・４（キャンセル）", "")

@@ -55,6 +55,8 @@ Partial Public Class H0703画
             Flg = True
         Catch ex As Exception
 
+            If dr IsNot Nothing Then dr.Dispose()
+            db.Disconnect()
             JMsgBox("Data_Set", ex.Message)
 
         End Try

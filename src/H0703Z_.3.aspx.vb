@@ -339,6 +339,7 @@ Partial Public Class H0703Z画
             Data_Set = True
 
         Catch ex As Exception
+            If Not dbread Is Nothing Then dbread.Dispose()
             Dim ipAddress As String = HttpContext.Current.Request.UserHostAddress
             Dim brow As String = Request.Browser.Browser & Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ipAddress, brow, guserid, "H0703Z画", sMethodName, ex.Source, ex.Message))

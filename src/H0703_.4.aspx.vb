@@ -91,6 +91,7 @@ Partial Public Class H0703画
             ' instead of returning False.
             Flg = True
         Catch ex As Exception
+            If dr IsNot Nothing Then dr.Dispose()
             Dim HostName As String = HttpContext.Current.Request.UserHostAddress
             Dim Browser As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, HostName, Browser, guserid, "H0703画", procName, ex.Source, ex.Message))

@@ -191,6 +191,7 @@ Public Class H07B公画
             rtn = True
 
         Catch ex As Exception
+            If Rd IsNot Nothing Then Rd.Dispose()
             Dim ip As String = Web.HttpContext.Current.Request.UserHostAddress
             Dim browser As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ip, browser, guserid, "H07B公画", s_meth, ex.Source, ex.Message))

@@ -123,6 +123,9 @@ Partial Public Class H07Z画
 
         Catch ex As Exception
             'エラー処理
+            If dbReadOdbc IsNot Nothing Then
+                dbReadOdbc.Dispose()
+            End If
             Dim strHostName As String = HttpContext.Current.Request.UserHostAddress
             ' Browser name and version are joined with no separator in the log line.
             Dim strBrowser As String = Request.Browser.Browser + Request.Browser.Version

@@ -74,6 +74,7 @@ Partial Public Class H0703画
     ''' the same request is dropped because the key "Mess1" is fixed.
     ''' </summary>
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
+        pMsg2 = pMsg2.Replace("\", "\\")
         pMsg2 = pMsg2.Replace(vbCr, "")
         pMsg2 = pMsg2.Replace(vbLf, "")
         pMsg2 = pMsg2.Replace("'", "")

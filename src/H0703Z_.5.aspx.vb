@@ -586,7 +586,7 @@ Partial Public Class H0703Z画
     '****************************************************
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         'エラーMSG「'」により表示されないことを回避
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace(Chr(34), "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace(Chr(34), "")
 
         Dim wStartupScript As String
         ' The \n is written into the JavaScript literal, so the alert shows pMsg1 and pMsg2 on

@@ -618,7 +618,7 @@ Public Class H07B公画
     End Sub
     Private Sub JMsgBox(pMsg1 As String, pMsg2 As String)
         'スクリプトメッセージ
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key is fixed, so only the first message registered in a response is shown.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")
     End Sub

@@ -375,7 +375,7 @@ Partial Public Class H07画
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         ' CR, LF and both quote kinds are removed so the text fits inside the alert('...')
         ' literal. pMsg1 is inserted as is, so it must contain none of them.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key "Mess1" is fixed. A second call in the same request is ignored, so only the
         ' first message shows.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")

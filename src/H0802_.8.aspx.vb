@@ -191,7 +191,6 @@ Partial Public Class H0802画
 
             Call Data_Update(dbSQL)
 
-            戻るボタン.OnClientClick = ""
             '----------------------------------------------------------------------
             ' 更新処理
             Dim Kouzuku As New ClsKousin(dbSQL)
@@ -203,6 +202,7 @@ Partial Public Class H0802画
             Call Data_Set(dbSQL)
 
             dbSQL.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             Call JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()

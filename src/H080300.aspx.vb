@@ -192,8 +192,6 @@ Partial Public Class H0803画
                 ' transaction, so they are committed or rolled back together.
                 Data_Update(odbc)
 
-                戻るボタン.OnClientClick = ""
-
                 ' ClsKousin is given the open connection rather than its own, which keeps its work
                 ' inside the transaction begun above.
                 Dim cls As New ClsKousin(odbc)
@@ -206,6 +204,7 @@ Partial Public Class H0803画
                 Data_Set(odbc)
 
                 odbc.CommitTransaction()
+                戻るボタン.OnClientClick = ""
 
                 JMsgBox("データ登録", "入力したデータを登録しました。")
 

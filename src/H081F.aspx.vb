@@ -118,7 +118,6 @@ Partial Public Class H081F画
                 dbm.Connect("kokuho", "kokuho", "DB_PASSWORD_PLACEHOLDER", -1)
                 dbm.BeginTransaction()
                 Data_Update(dbm)
-                戻るボタン.OnClientClick = ""                       '戻るボタンｸﾘｯｸ制御
 
                 ' The recalculation runs after the update on the same connection and transaction.
                 ' It therefore works on the new figures and is rolled back with them.
@@ -131,6 +130,7 @@ Partial Public Class H081F画
 
                 Data_Set(dbm)
                 dbm.CommitTransaction()
+                戻るボタン.OnClientClick = ""                       '戻るボタンｸﾘｯｸ制御
 
                 JMsgBox("データ登録", "入力したデータを登録しました。")
                 戻るボタン.Focus()

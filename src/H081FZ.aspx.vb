@@ -119,8 +119,6 @@ Partial Public Class H081FZ画
 
             Data_Update(db_afk)
 
-            戻るボタン.OnClientClick = ""
-
             ' ClsKousin gets the connection that holds the open transaction, and the three keys
             ' are copied in before its calls run.
             Dim ck As New ClsKousin(db_afk)
@@ -134,6 +132,7 @@ Partial Public Class H081FZ画
             Data_Set(db_afk)
 
             db_afk.CommitTransaction()
+            戻るボタン.OnClientClick = ""
             JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
 

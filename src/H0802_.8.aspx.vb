@@ -277,9 +277,12 @@ Partial Public Class H0802画
                 ' This connection is opened only for the delete and is separate from any save
                 ' transaction.
                 dbSQL7.Connect("kokuho", "kokuho", "kokuho", -1)
-                dbSQL7.ExecuteSql5(DELETE7_SQL, -1)
-                dbSQL7.Disconnect()
-                dbSQL7.Dispose()
+                Try
+                    dbSQL7.ExecuteSql5(DELETE7_SQL, -1)
+                Finally
+                    dbSQL7.Disconnect()
+                    dbSQL7.Dispose()
+                End Try
             End If
             ' "キャンセル" in the log marks a leave without saving, apart from the save path's entry.
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式８－２（キャンセル）", "")

@@ -31,6 +31,8 @@ Partial Public Class H081F画
             dbReader.Dispose()
             Data_Set = True
         Catch ex As Exception
+            If dbReader IsNot Nothing Then dbReader.Dispose()
+            db.Disconnect()
             'データ設定に失敗しました。
             Call JMsgBox("Data_Set", ex.Message)
         End Try

@@ -353,6 +353,8 @@ Partial Public Class H0801画
             dr.Dispose()
             Data_Set = True
         Catch ex As Exception
+            If dr IsNot Nothing Then dr.Dispose()
+            Dbcn.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
 

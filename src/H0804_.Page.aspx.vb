@@ -322,6 +322,7 @@ Partial Public Class H0804画
             dbreader.Dispose()
             Data_Set = True
         Catch ex As Exception
+            tdb.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
     End Function

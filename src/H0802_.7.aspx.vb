@@ -16,6 +16,10 @@ Partial Public Class H0802画
         ' error branch at the end uses it.
         Dim ErrFlg As Boolean = False
         Dim ErrPos As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' Full-width digits, commas and signs must become half-width before IsNumeric and
         ' Decimal.Parse see them. The converted text is written back, so the page shows half-width

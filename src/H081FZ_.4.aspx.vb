@@ -15,6 +15,10 @@ Partial Public Class H081FZ画
         ' errObj is read only when errSet is True. Every branch that sets errSet also assigns
         ' errObj, so this Nothing start value never reaches Focus.
         Dim errObj As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' Full-width input such as "１２３，４５６" becomes "123,456" here. The converted text is written
         ' back before the check, so the field shows half-width characters even when it is reset

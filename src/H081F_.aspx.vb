@@ -115,12 +115,11 @@ Public Class H081F印
                 Response.BinaryWrite(ByteArray)
                 ' Response.End ends the request by raising ThreadAbortException, which the first
                 ' Catch below absorbs. It has to follow BinaryWrite so that nothing else is
-                ' appended to the PDF bytes. Because it raises, the Disconnect, Dispose and
-                ' Nothing lines after End With are not reached when the PDF is sent.
+                ' appended to the PDF bytes. Because it raises, the Dispose and Nothing lines
+                ' after End With are not reached when the PDF is sent; Finally disconnects.
                 Response.End()
             End With
 
-            objDbi.Disconnect()
             dsT.Dispose()
             rpds = Nothing
         Catch ex As ThreadAbortException
@@ -131,6 +130,8 @@ Public Class H081F印
             ' before the bytes are written. A failure in connect, query or render therefore leaves
             ' the response as HTML, and the alert shows as a page.
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            objDbi.Disconnect()
         End Try
 
     End Sub

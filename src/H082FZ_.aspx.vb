@@ -135,7 +135,6 @@ Public Class H082FZ印
             Response.End()
 
             '切断
-            objODBC.Disconnect()
 
             objDS.Dispose()
             objReportDS = Nothing
@@ -146,6 +145,8 @@ Public Class H082FZ印
             ' exception message, not a PDF.
             Call JMsgBox("Page_Load", ex.Message)
             Exit Sub
+        Finally
+            objODBC.Disconnect()
         End Try
     End Sub
 

@@ -159,7 +159,6 @@ Public Class H082F印
             Response.End()
 
             '終了処理
-            aDbSKLHEN.Disconnect()
             aDsSELNETIX.Dispose()
             rds = Nothing
 
@@ -171,6 +170,8 @@ Public Class H082F印
             ' Exit Sub returns to normal page processing.
             Call JMsgBox("Page_Load", ex.Message)
             Exit Sub
+        Finally
+            aDbSKLHEN.Disconnect()
         End Try
 
     End Sub

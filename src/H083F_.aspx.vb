@@ -110,7 +110,6 @@ Public Class H083F印
             ' alert script after the PDF bytes.
             Response.End()
 
-            con.Disconnect()
             ds.Dispose()
             RptDS = Nothing
 
@@ -118,6 +117,8 @@ Public Class H083F印
         Catch ex As Exception
             ' The exception text becomes the second line of the alert.
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            con.Disconnect()
         End Try
     End Sub
     ''' <summary>

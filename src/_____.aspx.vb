@@ -125,6 +125,7 @@ Public Class H081FZ印
             '無視
         Catch ex As Exception
             ' After an error the response carries only the alert script, and no PDF is sent.
+            OdbcDb.Disconnect()
             JMsgBox("Page_Load", ex.Message)
             Exit Sub
         End Try

@@ -1015,7 +1015,7 @@ Public Class H081F印
         Dim strScript As String = "<script language=javascript>"
         ' "\n" is a literal backslash and n in VB. JavaScript turns it into a line break between
         ' pMsg1 and pMsg2.
-        strScript += "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        strScript += "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         strScript += "<" & "/script>"
 
         '今回の例では HTML内に直接 JavaScriptを書いてるので

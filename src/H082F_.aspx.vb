@@ -1031,7 +1031,7 @@ Public Class H082F印
         Dim strmsg As String
 
         strmsg = "<script language=javascript>"
-        strmsg = strmsg & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        strmsg = strmsg & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         strmsg = strmsg & "</script>"
 
         'ブラウザのスクリプトタグ内に文字列を登録します

@@ -711,15 +711,15 @@ Public Class H083F印
 
     End Function
     ''' <summary>
-    ''' Writes an alert script straight into the response. Both messages go unescaped inside a
+    ''' Writes an alert script straight into the response. Both messages are encoded for a
     ''' single-quoted JavaScript string, and the "\n" between them becomes a line break in the
-    ''' alert. For the alert to run, neither message may contain a quote or a line break.
+    ''' alert.
     ''' </summary>
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         Dim m_msg As String
 
         m_msg = "<script language=javascript>"
-        m_msg = m_msg & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        m_msg = m_msg & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         m_msg = m_msg & "</script>"
 
         Response.Write(m_msg)

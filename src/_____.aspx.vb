@@ -1018,12 +1018,12 @@ Public Class H081FZ印
     '
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
 
-        ' pMsg1 and pMsg2 are placed inside a single-quoted JavaScript string as they are. An
-        ' apostrophe or line break in either ends the string and the alert does not run.
+        ' pMsg1 and pMsg2 are encoded for a single-quoted JavaScript string, so an apostrophe or
+        ' line break in either cannot end the string.
         Dim Message As String = "<script language=javascript>"
         ' The VB text "\n" is a backslash followed by n, which JavaScript turns into a line break
         ' between the two messages.
-        Message &= "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        Message &= "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         Message &= "</script>"
         Response.Write(Message)
 

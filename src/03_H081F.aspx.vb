@@ -62,6 +62,7 @@ Partial Public Class H081F画
             Dim WW_UserID As String = Web.HttpContext.Current.Request.UserHostAddress
             Dim WW_Browser As String = Page.Request.Browser.Browser & Page.Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, WW_UserID, WW_Browser, guserid, "H081F画", WW_MyName, ex.Source, ex.Message))
+            If dbReader IsNot Nothing Then dbReader.Dispose()
             Throw ex
         Finally
         End Try

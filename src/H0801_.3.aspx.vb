@@ -387,6 +387,7 @@ Partial Public Class H0801画
             Dim client_ip = Web.HttpContext.Current.Request.UserHostAddress
             Dim client_name = Request.Browser.Browser & Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, client_ip, client_name, guserid, "H0801画", usercontrolid, ex.Source, ex.Message))
+            If dr IsNot Nothing Then dr.Dispose()
             Throw ex
         End Try
 

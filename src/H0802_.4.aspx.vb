@@ -367,6 +367,7 @@ Partial Public Class H0802画
             Dim UserIP As String = HttpContext.Current.Request.UserHostAddress   'ログインIPｱﾄﾞﾚｽ
             Dim UserEnv As String = Request.Browser.Browser & Request.Browser.Version                                                      'ブラウザ名
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, UserIP, UserEnv, guserid, "H0802画", MethodName, ex.Source, ex.Message))
+            If dbReader IsNot Nothing Then dbReader.Dispose()
             Throw ex
         End Try
         Return RetBln

@@ -361,6 +361,7 @@ Partial Public Class H0803画
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ErrStr, ErrBrowser, guserid, "H0803画", ErrRoutine, ex.Source, ex.Message))
             ' Throw ex restarts the stack trace at this line. The logged message keeps the source
             ' and the text.
+            If dbreader IsNot Nothing Then dbreader.Dispose()
             Throw ex
 
         End Try

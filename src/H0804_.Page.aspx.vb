@@ -364,6 +364,7 @@ Partial Public Class H0804画
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ErrStr, ErrBrowser, guserid, "H0804画", ErrRoutine, ex.Source, ex.Message))
             ' Throw ex restarts the stack trace at this line. The logged message keeps the source
             ' and the text.
+            If dbreader IsNot Nothing Then dbreader.Dispose()
             Throw ex
 
         End Try

@@ -72,6 +72,7 @@ Partial Class H081FZ画
             Dim host As String = Web.HttpContext.Current.Request.UserHostAddress
             Dim JBrowser As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, host, JBrowser, guserid, "H081FZ画", msg, ex.Source, ex.Message))
+            If dr IsNot Nothing Then dr.Dispose()
             Throw ex
         End Try
 

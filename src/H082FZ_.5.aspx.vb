@@ -86,7 +86,6 @@ Partial Public Class H082FZ画
                 odb.Connect("kokuho", "kokuho", "YOUR_PASSWORD", -1) '接続文字列、ユーザＩＤ、パスワード接続
                 odb.BeginTransaction()                       'ﾄﾗﾝｻﾞｸｼｮﾝの開始
                 Data_Update(odb) 'データ更新
-                戻るボタン.OnClientClick = "" '画面の変更を反映
 
                 Dim ksb As New ClsKousin(odb)                '合計データ
                 ksb.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
@@ -99,6 +98,7 @@ Partial Public Class H082FZ画
                 Data_Set(odb)                            '再表示
 
                 odb.CommitTransaction()
+                戻るボタン.OnClientClick = "" '画面の変更を反映
                 JMsgBox("データ登録", "入力したデータを登録しました。")
                 戻るボタン.Focus()
             Catch ex As Exception

@@ -100,8 +100,6 @@ Partial Public Class H082F画
             '入力情報更新
             Data_Update(dbn)
 
-            戻るボタン.OnClientClick = ""
-
             ' The recalculation uses the same connection, so it runs inside this transaction and a
             ' failure in it or in Data_Set rolls back the input update too.
             Dim kn As New ClsKousin(dbn)
@@ -115,6 +113,7 @@ Partial Public Class H082F画
             Data_Set(dbn)
 
             dbn.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
@@ -160,7 +159,7 @@ Partial Public Class H082F画
             End If
         End If
 
-        ' Registration clears OnClientClick after the input update. Because the button keeps this
+        ' Registration clears OnClientClick after the commit. Because the button keeps this
         ' setting across postbacks, an empty value here means a save ran and the entries are kept;
         ' otherwise they are discarded.
         If 戻るボタン.OnClientClick = "" Then

@@ -112,7 +112,6 @@ Partial Public Class H083F画
             odbObj.BeginTransaction()
 
             Data_Update(odbObj)
-            戻るボタン.OnClientClick = ""
             Dim ks As New ClsKousin(odbObj)
             ks.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
             ks.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
@@ -126,6 +125,7 @@ Partial Public Class H083F画
 
             'コミット
             odbObj.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             ' This message is registered only after the commit succeeds.
             JMsgBox("データ登録", "入力したデータを登録しました。")

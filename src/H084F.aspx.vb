@@ -103,8 +103,6 @@ Partial Public Class H084F画
                 ' so a failure in any of them rolls all of them back.
                 Call Data_Update(dbsub)
 
-                戻るボタン.OnClientClick = ""
-
                 Dim kc As New ClsKousin(dbsub)
                 kc.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
                 kc.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
@@ -117,6 +115,7 @@ Partial Public Class H084F画
 
                 ' Commits only after Data_Set has re-read the recalculated values.
                 dbsub.CommitTransaction()
+                戻るボタン.OnClientClick = ""
 
                 '更新完了後に処理を実行する 
                 Call JMsgBox("データ登録", "入力したデータを登録しました。")

@@ -165,10 +165,12 @@ Partial Public Class H082FZ画
 
                 odb.Connect("kokuho", "kokuho", "YOUR_PASSWORD", -1)
 
-                odb.ExecuteSql5(updsql, -1)
-
-                odb.Disconnect()
-                odb.Dispose()
+                Try
+                    odb.ExecuteSql5(updsql, -1)
+                Finally
+                    odb.Disconnect()
+                    odb.Dispose()
+                End Try
 
             End If
 

@@ -189,9 +189,12 @@ Partial Public Class H082F画
             If cm.Refer2("変更有無表", "FLG07", "NENDO ='" & _
                 gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 dbn.Connect("kokuho", "kokuho", "kokuho", -1)
-                dbn.ExecuteSql5(cmd, -1)
-                dbn.Disconnect()
-                dbn.Dispose()
+                Try
+                    dbn.ExecuteSql5(cmd, -1)
+                Finally
+                    dbn.Disconnect()
+                    dbn.Dispose()
+                End Try
             End If
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式８－２附表（キャンセル）", "")
         End If

@@ -208,9 +208,12 @@ Partial Public Class H083F画
                 cndObj.Connect()
                 ' Both DELETE statements are sent as one batch on a separate connection, outside
                 ' any transaction.
-                cndObj.ExecuteSql5(LsCnd, -1)
-                cndObj.Disconnect()
-                cndObj.Dispose()
+                Try
+                    cndObj.ExecuteSql5(LsCnd, -1)
+                Finally
+                    cndObj.Disconnect()
+                    cndObj.Dispose()
+                End Try
             End If
 
             'ログ出力

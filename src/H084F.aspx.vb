@@ -206,9 +206,12 @@ Partial Public Class H084F画
                 ' 削除
                 dbsub.Connect("kokuho", "kokuho", "<db-password>", -1)
                 ' Draft rows are deleted only when the FLG09 lookup returns 0.
-                Call dbsub.ExecuteSql5(sql, -1)
-                dbsub.Disconnect()
-                dbsub.Dispose()
+                Try
+                    Call dbsub.ExecuteSql5(sql, -1)
+                Finally
+                    dbsub.Disconnect()
+                    dbsub.Dispose()
+                End Try
             End If
 
             ' ログ出力

@@ -36,6 +36,8 @@ Partial Public Class H082F画
             dr.Dispose()
             rtnVal = True
         Catch ex As Exception
+            If dr IsNot Nothing Then dr.Dispose()
+            odbcDB.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         Finally
         End Try
@@ -70,6 +72,7 @@ Partial Public Class H082F画
             Dim rAddr As String = HttpContext.Current.Request.UserHostAddress
             Dim rBrows As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, rAddr, rBrows, GUserID, "H082F画", nowMethod, ex.Source, ex.Message))
+            If dr IsNot Nothing Then dr.Dispose()
             Throw ex
         Finally
         End Try

@@ -36,12 +36,15 @@ Partial Public Class H082FZ画
 
             cn.Disconnect()
 
-            ' The reader is disposed only on the success path, after the connection is closed.
+            ' On success the reader is disposed after the connection is closed; the Catch does both
+            ' after an exception.
             reader.Dispose()
 
             Data_Set = True
 
         Catch oExcept As Exception
+            If reader IsNot Nothing Then reader.Dispose()
+            cn.Disconnect()
             JMsgBox("Data_Set", oExcept.Message)
 
         End Try
@@ -72,7 +75,8 @@ Partial Public Class H082FZ画
                 End While
             End If
 
-            ' Dispose is reached only when every row was read without an exception.
+            ' Reached when every row was read without an exception; otherwise the Catch disposes the
+            ' reader before rethrowing.
             reader.Dispose()
 
             rtn = True
@@ -89,6 +93,7 @@ Partial Public Class H082FZ画
                    userhostaddress,
                    browserInfo,
                    guserid, "H082FZ画", Mname, oExcept.Source, oExcept.Message))
+            If reader IsNot Nothing Then reader.Dispose()
             Throw oExcept
         End Try
 

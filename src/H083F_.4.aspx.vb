@@ -68,6 +68,7 @@ Partial Public Class H083F画
             '---------------------------------------------
             ' 例外が発生したときの処理
             '---------------------------------------------
+            cn.Disconnect()
             JMsgBox("Data_Set", ex.Message)
 
         End Try

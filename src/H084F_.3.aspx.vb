@@ -50,6 +50,8 @@ Partial Public Class H084F画
         Catch ex As Exception
             ' On any failure the message is shown and the function returns False, because Data_Set
             ' is set to True only after a full read.
+            If dbReader IsNot Nothing Then dbReader.Dispose()
+            cn.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
 
@@ -85,6 +87,7 @@ Partial Public Class H084F画
             Dim strIpAdd As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim strBrowser As String = Request.Browser.Browser & Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, strIpAdd, strBrowser, guserid, "H084F画", Method, ex.Source, ex.Message))
+            If dbReader IsNot Nothing Then dbReader.Dispose()
             Throw ex
         End Try
 

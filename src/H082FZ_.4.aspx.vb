@@ -21,6 +21,10 @@ Partial Public Class H082FZ画
         ' Stays Nothing while every field passes. It is assigned only in the same step that sets
         ' inputCheck to True, so the two always agree.
         Dim focusCtrl As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' Fields ending 01 come first, so a bad value in any of them takes the focus ahead of all
         ' other fields. Each block converts first, then checks, then either zeroes or reformats.

@@ -20,6 +20,10 @@ Partial Public Class H082F画
         ' First field that failed, in check order. It stays Nothing when every field is numeric,
         ' and it is set at the same moment BolSyuCd turns True.
         Dim TxtSyuCd As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' StrConv with Narrow turns full-width characters into half-width ones before any check.
         ' For example, "１２３４" typed through a Japanese input method becomes "1234" and is checked

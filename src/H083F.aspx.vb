@@ -26,6 +26,10 @@ Partial Public Class H083F画
         ' branch that sets Err_Flag, so it is never Nothing while Err_Flag is True, and the Focus
         ' call at the end depends on that pairing.
         Focus_Obj = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
         '-----画面入力チェック-----
         H001101.Text = StrConv(H001101.Text, VbStrConv.Narrow)
         ' Every block below does the same four steps for one field: narrow, test, then either zero

@@ -16,6 +16,10 @@ Partial Public Class H084F画
         ' Holds the first box that failed, in the order the blocks below run. It is set in the
         ' same statement as Check_Flg, so it is never Nothing once Check_Flg is True.
         Dim Selected_Txt As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' The text is narrowed before the numeric test, so full-width input such as "１２，３４５"
         ' reaches IsNumeric and Decimal.Parse as "12,345".

@@ -194,7 +194,6 @@ Partial Public Class H0901画
             odbc.BeginTransaction()
             Data_Update(odbc) '変更データ更新
             '更新前の状態
-            戻るボタン.OnClientClick = ""
             ' ClsKousin is given the same odbc object, so its work joins the open transaction.
             Dim cK As New ClsKousin(odbc) With {.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ, .gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, .gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ}
             cK.H0901更(0) '前更新
@@ -202,6 +201,7 @@ Partial Public Class H0901画
             Data_Set(odbc)
             ' Reached only if all three steps above complete without throwing.
             odbc.CommitTransaction()  'トラン･コミット
+            戻るボタン.OnClientClick = ""
             JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus() : Exit Sub
         Catch ex As Exception

@@ -186,7 +186,6 @@ Partial Public Class H0902画
                 'データの更新
                 Data_Update(pCn)
 
-                戻るボタン.OnClientClick = ""
                 '更新関数に変更
                 Dim kousin As ClsKousin = New ClsKousin(pCn)
                 kousin.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
@@ -199,6 +198,7 @@ Partial Public Class H0902画
                 Data_Set(pCn)
                 'コミット
                 pCn.CommitTransaction()
+                戻るボタン.OnClientClick = ""
                 '完了
                 Call JMsgBox("データ登録", "入力したデータを登録しました。")
 

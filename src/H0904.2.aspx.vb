@@ -199,11 +199,11 @@ Partial Public Class H0904画
 
             'クリックしたら消しておく
             Data_Update(db_access)
-            戻るボタン.OnClientClick = ""
             Dim cKousin As New ClsKousin(db_access) With {.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ, .gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, .gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ}
             cKousin.H0904更(0)
             Data_Set(db_access)
             db_access.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
 
             JMsgBox("データ登録", "入力したデータを登録しました。")

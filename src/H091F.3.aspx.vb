@@ -94,7 +94,6 @@ Partial Public Class H091F画
                 Data_Update(Db)
 
                 'ﾀｰｹﾞｯﾄ削除
-                戻るボタン.OnClientClick = ""
 
                 '更新処理
                 Dim bn As New ClsKousin(Db) _
@@ -106,6 +105,7 @@ Partial Public Class H091F画
 
                 Call Data_Set(Db)
                 Db.CommitTransaction()
+                戻るボタン.OnClientClick = ""
 
                 Call JMsgBox("データ登録", "入力したデータを登録しました。")
                 戻るボタン.Focus()

@@ -94,8 +94,6 @@ Partial Public Class H092FZ画
 
             Data_Update(dbl)                '登録処理
 
-            戻るボタン.OnClientClick = ""
-
             ' The follow-up updates get the same connection object that Data_Update used, inside
             ' the open transaction.
             Dim ﾁｪｯｸ As New ClsKousin(dbl) With {.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ, .gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, .gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ}
@@ -109,6 +107,7 @@ Partial Public Class H092FZ画
             ' stored.
             Data_Set(dbl)                   '再セット
             dbl.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             JMsgBox("データ登録", "入力したデータを登録しました。")
 

@@ -103,8 +103,6 @@ Partial Public Class H092F画
             '情報更新
             Data_Update(MyDB)
 
-            戻るボタン.OnClientClick = ""
-
             '更新処理
             Dim KousinDB As New ClsKousin(MyDB) With {
                 .gﾈﾝﾄﾞ = gﾈﾝﾄﾞ,
@@ -118,6 +116,7 @@ Partial Public Class H092F画
             Data_Set(MyDB)
             'コミット
             MyDB.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             ' This message is registered only after the commit succeeds.
             JMsgBox("データ登録", "入力したデータを登録しました。")

@@ -85,7 +85,6 @@ Partial Public Class H093F画
                 '       データ更新処理
                 '
                 Call Data_Update(odbc)
-                戻るボタン.OnClientClick = ""
                 ' The recalculation uses the same connection, so it commits or rolls back together
                 ' with the figures.
                 Dim cls As ClsKousin = New ClsKousin(odbc)
@@ -102,6 +101,7 @@ Partial Public Class H093F画
                 '   コミット
                 '
                 odbc.CommitTransaction()
+                戻るボタン.OnClientClick = ""
                 Call JMsgBox("データ登録", "入力したデータを登録しました。")
                 戻るボタン.Focus()
             Catch ex As Exception

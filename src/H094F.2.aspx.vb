@@ -101,7 +101,6 @@ Partial Public Class H094F画
             dbAccess.BeginTransaction()
 
             Data_Update(dbAccess)
-            戻るボタン.OnClientClick = ""
 
             ' Recalculation runs after Data_Update on the same connection and transaction, H094F更1
             ' before H094F更2.
@@ -116,6 +115,7 @@ Partial Public Class H094F画
             Data_Set(dbAccess)
 
             dbAccess.CommitTransaction()
+            戻るボタン.OnClientClick = ""
             JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
 

@@ -259,15 +259,15 @@ Partial Public Class H1001画
                 ' transaction. None of them is kept unless all succeed.
                 Call db_main.BeginTransaction()     'トランザクション開始 
                 Data_Update(db_main)
-                ' Clearing OnClientClick marks the data as saved. The return handler then logs the
-                ' change request instead of deleting the row. The property lives in ViewState, so
-                ' the mark survives later postbacks.
-                Me.戻るボタン.OnClientClick = ""
                 '更新管理データの更新
                 cls = New ClsKousin(db_main) With {.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ, .gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, .gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ}
                 Call cls.H1001更(0)
                 Data_Set(db_main)
                 Call db_main.CommitTransaction()   'トランザクション終了(コミット) 
+                ' Clearing OnClientClick marks the data as saved. The return handler then logs the
+                ' change request instead of deleting the row. The property lives in ViewState, so
+                ' the mark survives later postbacks.
+                Me.戻るボタン.OnClientClick = ""
                 Call JMsgBox("データ登録", "入力したデータを登録しました。")
                 戻るボタン.Focus()
             Catch ex As Exception

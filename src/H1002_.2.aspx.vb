@@ -875,7 +875,6 @@ Public Class H1002画
 
             '全ＤＢ登録処理
             Call Data_Update(db)        '更新時のユーザチェックは中でやっている
-            戻るボタン.OnClientClick = ""
 
             Dim cp As New ClsKousin(db)
             cp.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
@@ -890,6 +889,7 @@ Public Class H1002画
             Call Data_Set(db)           'データセット処理からDB処理を行う
 
             db.CommitTransaction()
+            戻るボタン.OnClientClick = ""
             Call JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
 

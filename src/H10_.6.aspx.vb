@@ -259,8 +259,6 @@ Partial Public Class H10画
 
             Data_Update(dbKoushin)
 
-            戻るボタン.OnClientClick = ""
-
             Dim ckDb As New ClsKousin(dbKoushin)
             With ckDb
                 .gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
@@ -272,6 +270,7 @@ Partial Public Class H10画
             Data_Set(dbKoushin)
 
             dbKoushin.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             Me.JMsgBox("データ登録", "入力したデータを登録しました。") '入力内容メッセージ
             戻るボタン.Focus()

@@ -159,8 +159,6 @@ Partial Public Class H10公画
             ' transaction. The commit keeps all of them, and the rollback keeps none.
             Data_Update(cn)
 
-            戻るボタン.OnClientClick = ""
-
             Dim clskousin As New ClsKousin(cn)
             clskousin.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
             clskousin.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
@@ -174,6 +172,7 @@ Partial Public Class H10公画
             Data_Set(cn)
 
             cn.CommitTransaction()
+            戻るボタン.OnClientClick = ""
             JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
         Catch ex As Exception

@@ -603,7 +603,7 @@ Public Class H11画
         backup_updchk(2) = gupdchk(2)
         ' The row is updated, the totals are rebuilt by ClsKousin, and the row is re-read, all on
         ' one connection in one transaction. A failure at any step rolls back all three. Clearing
-        ' 戻るボタン.OnClientClick after the update marks the entry as saved; the back button reads
+        ' 戻るボタン.OnClientClick after the commit marks the entry as saved; the back button reads
         ' that mark.
         Try
             ' ODBC接続
@@ -614,7 +614,6 @@ Public Class H11画
 
             ''オープン中のデータがあった場合にロールバックする為、タイトル部品の設定より先に行います
             Data_Update(db)
-            戻るボタン.OnClientClick = ""
 
             '手引き表には「入力作成区分」の項目がないので、データの更新は行わない
 
@@ -632,6 +631,7 @@ Public Class H11画
 
             ' コミット処理
             db.CommitTransaction()
+            戻るボタン.OnClientClick = ""
             JMsgBox("データ登録", "入力したデータを登録しました。")
 
             戻るボタン.Focus()

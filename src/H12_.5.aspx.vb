@@ -298,9 +298,6 @@ Partial Public Class H12画
             '更新処理
             Call Data_Update(db_access)
 
-            '戻るボタンを有効にする
-            戻るボタン.OnClientClick = ""
-
             ' 更新一覧表へ登録
             Dim ck As New ClsKousin(db_access)
 
@@ -318,6 +315,8 @@ Partial Public Class H12画
 
             'ＤＢのトランザクション演算完了
             db_access.CommitTransaction()
+            '戻るボタンを有効にする
+            戻るボタン.OnClientClick = ""
 
             ' The success message is only registered once the commit has returned.
             JMsgBox("データ登録", "入力したデータを登録しました。")

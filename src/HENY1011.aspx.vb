@@ -200,7 +200,6 @@ Partial Public Class H0903画
                 Data_Update(cn)
 
                 '画面遷移を有効にする
-                戻るボタン.OnClientClick = ""
 
                 ' ClsKousin is given the same connection, so its update-date write joins the open
                 ' transaction.
@@ -216,6 +215,7 @@ Partial Public Class H0903画
                 ' Commit only after Data_Set has re-read the rows, so the screen shows the values
                 ' as written in this transaction.
                 cn.CommitTransaction()
+                戻るボタン.OnClientClick = ""
 
                 'メッセージ表示
                 JMsgBox("データ登録", "入力したデータを登録しました。")

@@ -470,8 +470,6 @@ Public Class HK31公画
                 ' totals are recalculated.
                 Data_Update(con)
 
-                戻るボタン.OnClientClick = ""
-
                 ' Recalculation runs in the same transaction and commits or rolls back together
                 ' with the field update.
                 Dim HK As ClsKousin = New ClsKousin(con)
@@ -487,6 +485,7 @@ Public Class HK31公画
                 Data_Set(con)
 
                 con.CommitTransaction()
+                戻るボタン.OnClientClick = ""
                 JMsgBox("データ登録", "入力したデータを登録しました。")
                 戻るボタン.Focus()
             Catch exp As Exception

@@ -458,8 +458,6 @@ Public Class HK34B画
             ' When no row matches the stored UPDCHK, this throws. Control then goes to the Catch
             ' below, which rolls back.
             Data_Update(db) 'ヘッダ更新
-            ' db登録の場合、キャンセル処理はできないので、登録完了後にキャンセルボタンを不可にする
-            戻るボタン.OnClientClick = ""
 
 
             ' 再表示
@@ -477,6 +475,8 @@ Public Class HK34B画
 
 
             db.CommitTransaction()
+            ' db登録の場合、キャンセル処理はできないので、登録完了後にキャンセルボタンを不可にする
+            戻るボタン.OnClientClick = ""
 
 
                 JMsgBox("データ登録", "入力したデータを登録しました。")

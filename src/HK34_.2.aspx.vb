@@ -562,9 +562,6 @@ Public Class HK34画
             'データ更新
             Data_Update(db)
 
-            '戻るボタン時のメッセージ
-            戻るボタン.OnClientClick = ""
-
             '更新時チェックデータ用クラス作成　インスタンス作成
             Dim cm As New ClsKousin(db) With {
                 .gﾈﾝﾄﾞ = gﾈﾝﾄﾞ,
@@ -578,6 +575,8 @@ Public Class HK34画
             Data_Set(db)
 
             db.CommitTransaction()
+            '戻るボタン時のメッセージ
+            戻るボタン.OnClientClick = ""
 
             JMsgBox("データ登録", "入力したデータを登録しました。")
 

@@ -447,7 +447,6 @@ Public Class HK35B画
                 db.Connect("kokuho", "kokuho", "<db-password>", -1)
                 db.BeginTransaction()
                 Data_Update(db)
-                戻るボタン.OnClientClick = ""
 
                 '------------------
                 'チェックリスト更新
@@ -463,6 +462,7 @@ Public Class HK35B画
                 ' token.
                 Data_Set(db)
                 db.CommitTransaction()
+                戻るボタン.OnClientClick = ""
                 JMsgBox("データ登録", "入力したデータを登録しました。")
                 戻るボタン.Focus()
             Catch ex As Exception

@@ -1058,9 +1058,6 @@ Public Class HK35画
 
             Data_Update(db)
 
-            '戻るボタンのアラートメッセージを消す
-            戻るボタン.OnClientClick = ""
-
             ' Given the transaction's connection, so it runs before the commit below.
             Dim ClsKousin As ClsKousin = New ClsKousin(db)
             ClsKousin.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
@@ -1072,6 +1069,8 @@ Public Class HK35画
             Data_Set(db)
 
             db.CommitTransaction()
+            '戻るボタンのアラートメッセージを消す
+            戻るボタン.OnClientClick = ""
 
             JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()

@@ -341,7 +341,7 @@ Public Class H0901印
         Dim wScript As String
 
         wScript = "<script language=javascript>"
-        wScript += "alert('" + pMsg1 + "\n" + pMsg2 + "');"
+        wScript += "alert('" + System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) + "\n" + System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) + "');"
         wScript += "</script>"
         Response.Write(wScript)
     End Sub

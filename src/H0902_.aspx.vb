@@ -337,7 +337,7 @@ Public Class H0902印
         ' break in the alert.
         Dim buf As String
         buf = "<script language=javascript>"
-        buf &= "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        buf &= "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         buf &= "</script>"
         Response.Write(buf)
     End Sub

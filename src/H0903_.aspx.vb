@@ -313,7 +313,7 @@ Public Class H0903印
 
         Msg = "<script language=javascript>"
         ' The JavaScript escape \n puts the two texts on separate lines of the alert.
-        Msg = Msg & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        Msg = Msg & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         Msg = Msg & "<" & "/script>"
 
         Response.Write(Msg)

@@ -656,7 +656,7 @@ Public Class H092FZ印
 
         Dim wstring As String
         wstring = "<script language=javascript>"
-        wstring = wstring & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        wstring = wstring & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         wstring = wstring & "</script>"
         Response.Write(wstring)
 

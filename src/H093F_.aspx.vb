@@ -515,7 +515,7 @@ Public Class H093F印
         Dim s As New System.Text.StringBuilder
 
         s.Append("<script language=javascript>")
-        s.Append("alert('" & pMsg1 & "\n" & pMsg2 & "');")
+        s.Append("alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');")
         s.Append("<" & "/script>")
 
         Response.Write(s.ToString)

@@ -536,7 +536,7 @@ Partial Public Class H094F印
         wMsg = "<script language=javascript>"
         ' The \n stays as backslash-n in the VB string, and the browser reads it inside the
         ' JavaScript literal as a line break between the two parts.
-        wMsg = wMsg & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        wMsg = wMsg & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         wMsg = wMsg & "</script>"
         Response.Write(wMsg)
 

@@ -301,7 +301,7 @@ Public Class H1001印
         Dim oMsg As String
 
         oMsg = "<script language=javascript>"
-        oMsg = oMsg & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        oMsg = oMsg & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         oMsg = oMsg & "</script>"
 
         ' The script is written straight to the output, ahead of the page markup. pMsg2 is

@@ -232,7 +232,7 @@ Public Class H1002印
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         Dim jsstr As String = ""
         jsstr = "<script language=javascript>"
-        jsstr += "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        jsstr += "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         jsstr += "</script>"
         Response.Write(jsstr)
     End Sub

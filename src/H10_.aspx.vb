@@ -269,7 +269,7 @@ Partial Public Class H10印
 
         Dim strMsg As String = "<script language=javascript>"
 
-        strMsg += "alert('" + pMsg1 + "\n" + pMsg2 + "');"
+        strMsg += "alert('" + System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) + "\n" + System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) + "');"
         strMsg += "<" + "/script>"
         Response.Write(strMsg)
     End Sub

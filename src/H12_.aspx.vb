@@ -259,7 +259,7 @@ Public Class H12印
         Dim pMsg As String
 
         pMsg = "<script language=javascript>"
-        pMsg = pMsg & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        pMsg = pMsg & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         pMsg = pMsg & "<" & "/script>"
         Response.Write(pMsg)
     End Sub

@@ -169,7 +169,7 @@ Public Class HB38印
     ''' </summary>
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         Dim ViewStr As String = "<script language=javascript>"
-        ViewStr += "alert('" + pMsg1 + "\n" + pMsg2 + "');"
+        ViewStr += "alert('" + System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) + "\n" + System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) + "');"
         ViewStr += "</" + "script>"
         Response.Write(ViewStr)
     End Sub

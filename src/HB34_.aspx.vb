@@ -206,7 +206,7 @@ Public Class HB34印
         Dim msg As String
         msg = ""
         msg = "<script language=javascript>"
-        msg = msg & "alert('" & pMsg1 & "\n" + pMsg2 + "');"
+        msg = msg & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" + System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) + "');"
         msg = msg & "</script>"
         Response.Write(msg)
     End Sub

@@ -181,7 +181,7 @@ Public Class HB34印2
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         Dim buf As String
         buf = "<script language=javascript>"
-        buf = buf & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        buf = buf & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         buf = buf & "<" & "/script>"
         Response.Write(buf)
     End Sub

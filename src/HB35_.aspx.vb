@@ -187,7 +187,7 @@ Public Class HB35印
         buf = "<script language=javascript>"
         ' VB has no escape sequences, so "\n" reaches the script as-is and splits the alert into
         ' two lines.
-        buf = buf & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        buf = buf & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         buf = buf & "<" & "/script>"
         Response.Write(buf)
     End Sub

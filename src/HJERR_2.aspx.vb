@@ -164,7 +164,7 @@ Public Class HJERR印2
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)                                                          '2/23
 
         Dim sTmp = "<script language=javascript>"
-        sTmp = sTmp & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        sTmp = sTmp & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         sTmp = sTmp & "</script>"
         Response.Write(sTmp)
 

@@ -181,7 +181,7 @@ Public Class HK34B印
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         Dim js As String
         js = "<script language=javascript>"
-        js &= "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        js &= "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         js &= "<" & "/script>"
         Response.Write(js)
     End Sub

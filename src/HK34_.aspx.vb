@@ -280,7 +280,7 @@ Public Class HK34印
         Dim sMsg As String
 
         sMsg = "<script language=javascript>"
-        sMsg = sMsg & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        sMsg = sMsg & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         sMsg = sMsg & "</script>"
         Response.Write(sMsg)
 

@@ -197,7 +197,7 @@ Partial Public Class HK35B印
         Dim script As String
 
         script = "<script language=javascript>"
-        script += "alert('" + pMsg1 + "\n" + pMsg2 + "');"
+        script += "alert('" + System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) + "\n" + System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) + "');"
         script += "</script>"
         Response.Write(script)
 

@@ -255,7 +255,7 @@ Public Class HK35印
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         Dim wkstr As String
         wkstr = "<script language=javascript>"
-        wkstr = wkstr & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        wkstr = wkstr & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         wkstr = wkstr & "</script>"
         Response.Write(wkstr)
     End Sub

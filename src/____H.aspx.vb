@@ -184,7 +184,7 @@ Public Class 進行状況H
 
         Dim ja As String
         ja = "<script language=javascript>"
-        ja = ja & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        ja = ja & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         ja = ja & "</script>"
         Response.Write(ja)
     End Sub

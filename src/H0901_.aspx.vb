@@ -97,14 +97,15 @@ Public Class H0901印
             ' Catch takes so that it is not shown as an error.
             Response.End()
 
-            objDb.Disconnect()
-            ds.Dispose()
-            rds = Nothing
         Catch ex As Threading.ThreadAbortException
             'なにもしない
         Catch ex As Exception
             ' Other errors are shown to the user as a browser alert instead of a PDF.
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            objDb.Disconnect()
+            ds.Dispose()
+            rds = Nothing
         End Try
     End Sub
 

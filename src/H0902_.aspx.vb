@@ -95,15 +95,16 @@ Public Class H0902印
             Response.BinaryWrite(bytes)
             Response.End()
 
+        Catch ex As System.Threading.ThreadAbortException
+            Exit Try
+        Catch ex As Exception
+            JMsgBox("Page_Load", ex.Message)
+        Finally
             ' Disconnect to the Database
             cDB.Disconnect()
             'データリーダー・データセットを解放
             myDataset.Dispose()
             rDataSet = Nothing
-        Catch ex As System.Threading.ThreadAbortException
-            Exit Try
-        Catch ex As Exception
-            JMsgBox("Page_Load", ex.Message)
         End Try
 
     End Sub

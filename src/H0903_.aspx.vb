@@ -86,16 +86,16 @@ Public Class H0903印
             ' absorbs, so the PDF bytes are the whole response.
             Response.End()
 
-            'DBクローズ
-            odbcDB.Disconnect()
-            oDs.Dispose()
-            oRDS = Nothing
-
         Catch threx As System.Threading.ThreadAbortException
             'Response.Endが実行されたときに発生
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
             Exit Sub
+        Finally
+            'DBクローズ
+            odbcDB.Disconnect()
+            oDs.Dispose()
+            oRDS = Nothing
         End Try
     End Sub
 

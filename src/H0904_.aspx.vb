@@ -122,13 +122,6 @@ Partial Public Class H0904印
             ' Response.End ends the request by raising ThreadAbortException. The empty Catch below
             ' lets this normal exit pass without an alert.
             Response.End()
-            '_____________________________________________________
-
-            OdbcDbIf.Disconnect()
-            ds.Dispose()
-            'でたーテーブル解放 
-            rptDataSource = Nothing
-
         Catch ex As System.Threading.ThreadAbortException
         Catch ex As Exception
             ' Connect, query and render failures end here, and the method name and message are
@@ -137,6 +130,13 @@ Partial Public Class H0904印
 
             'Application Exit
             Exit Sub
+        Finally
+            '_____________________________________________________
+
+            OdbcDbIf.Disconnect()
+            ds.Dispose()
+            'でたーテーブル解放 
+            rptDataSource = Nothing
         End Try
 
     End Sub

@@ -117,14 +117,15 @@ Public Class H091F印
             ' Response.End raises ThreadAbortException. The empty Catch for that type keeps a
             ' normal finish from reaching the general handler and being shown as an error.
             Response.End()
-            dba.Disconnect()
-            dts.Dispose()
-            rds = Nothing
         Catch thre As System.Threading.ThreadAbortException
         Catch oExcept As Exception
             ' Any other failure, such as the connection, the SQL, a missing .rdlc or the render,
             ' reaches the browser as an alert with the method name and message instead of a PDF.
             JMsgBox("Page_Load", oExcept.Message)
+        Finally
+            dba.Disconnect()
+            dts.Dispose()
+            rds = Nothing
         End Try
 
     End Sub

@@ -120,15 +120,15 @@ Public Class H092FZ印
             ' has its own empty catch so that it is not reported through JMsgBox.
             Response.End()
 
-            db.Disconnect()
-            ds.Dispose()
-            rds = Nothing
-
         Catch ex As Threading.ThreadAbortException
         Catch ex As Exception
             ' Any other failure, including a database or rendering error, sends a script alert
             ' instead of a PDF.
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            db.Disconnect()
+            ds.Dispose()
+            rds = Nothing
         End Try
 
     End Sub

@@ -98,8 +98,6 @@ Public Class H092F印
             '★以下印刷⇒ＰＤF出力
             Dim pdfBytes As Byte() = ReportViewer1.LocalReport.Render("PDF")
 
-            odbc.Disconnect()
-
             ds.Dispose()
             rds = Nothing
 
@@ -119,6 +117,8 @@ Public Class H092F印
             ' instead.
             JMsgBox("Page_Load", ex.Message)
             Exit Sub
+        Finally
+            odbc.Disconnect()
         End Try
 
     End Sub

@@ -99,19 +99,19 @@ Public Class H093F印
             ' below takes it, so a successful render is not reported as an error.
             Response.End()
 
-            '7) RS終了
-            ObjOdbc.Disconnect()
-
-            '8) ADO終了
-            ds.Dispose()
-            rptds = Nothing
-
         Catch ex As Threading.ThreadAbortException
             '何もしない
 
         Catch ex As Exception
             ' Any other failure is shown as a browser alert naming Page_Load, and no PDF is sent.
             Call JMsgBox("Page_Load", ex.Message)
+        Finally
+            '7) RS終了
+            ObjOdbc.Disconnect()
+
+            '8) ADO終了
+            ds.Dispose()
+            rptds = Nothing
         End Try
     End Sub
 

@@ -110,17 +110,17 @@ Partial Public Class H094F印
             ' it silently, so a normal finish is never reported through JMsgBox.
             Response.End()
 
-            odbc.Disconnect()
-
-            ds.Dispose()
-            dsRpt = Nothing
-
         Catch ex As System.Threading.ThreadAbortException
 
         Catch ex As System.Exception
             ' The alert carries the exception text, and the response then ends without a PDF.
             Call JMsgBox("Page_Load", ex.Message)
 
+        Finally
+            odbc.Disconnect()
+
+            ds.Dispose()
+            dsRpt = Nothing
         End Try
     End Sub
 

@@ -283,15 +283,15 @@ Public Class H1001印
             ' swallows it, so no alert is appended to the PDF.
             Response.End()
 
-            dbAccess.Disconnect()
-            ds.Dispose()
-            rds = Nothing
-
         Catch ex As Threading.ThreadAbortException
         Catch ex As Exception
 
             ' Any other failure writes an alert script instead of the PDF.
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            dbAccess.Disconnect()
+            ds.Dispose()
+            rds = Nothing
         End Try
 
     End Sub

@@ -84,14 +84,15 @@ Public Class H1002印
             ' below takes it so that a normal finish is not shown as an error alert.
             Response.End()
 
-            '//DB切断
-            db1.Disconnect()
-            ds1.Dispose()
-            rds1 = Nothing
         Catch oExcept As Threading.ThreadAbortException
         Catch oExcept As Exception
             '### EXCEPTION
             JMsgBox("Page_Load", oExcept.Message)
+        Finally
+            '//DB切断
+            db1.Disconnect()
+            ds1.Dispose()
+            rds1 = Nothing
         End Try
 
 

@@ -95,14 +95,14 @@ Partial Public Class H10印
             ' absorbs it, so a finished PDF is not reported as an error.
             Response.End()
 
-            cn.Disconnect()
-            ds.Dispose()
-            rds = Nothing
-
         Catch ex As Threading.ThreadAbortException
 
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            cn.Disconnect()
+            ds.Dispose()
+            rds = Nothing
         End Try
     End Sub
 

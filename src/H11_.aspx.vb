@@ -90,14 +90,14 @@ Public Class H11印
             ' Response.End raises ThreadAbortException, which the empty Catch keeps out of the
             ' alert handler.
             Response.End()
-            headerTable.Disconnect()
-            dsSagaku.Dispose()
-            headerdatasource = Nothing
-
         Catch ex As System.Threading.ThreadAbortException
         Catch ex As Exception
             Call JMsgBox("Page_Load", ex.Message)
 
+        Finally
+            headerTable.Disconnect()
+            dsSagaku.Dispose()
+            headerdatasource = Nothing
         End Try
 
 

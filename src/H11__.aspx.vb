@@ -91,15 +91,15 @@ Public Class H11公印
             ' Response.End raises ThreadAbortException. The empty Catch below keeps it out of the
             ' general handler, so no alert script follows the PDF bytes.
             Response.End()
-            headerTable.Disconnect()
-            dsSagaku.Dispose()
-            headerdatasource = Nothing
-
         Catch ex As System.Threading.ThreadAbortException
         Catch ex As Exception
             ' Any other failure reaches the browser as a script alert instead of a report.
             Call JMsgBox("Page_Load", ex.Message)
 
+        Finally
+            headerTable.Disconnect()
+            dsSagaku.Dispose()
+            headerdatasource = Nothing
         End Try
 
 

@@ -103,15 +103,15 @@ Public Class H12印
             ''出力終了
             Response.End()
 
-            dg.Disconnect()
-            DS.Dispose()
-            rptDs = Nothing
-
         Catch thread_ As System.Threading.ThreadAbortException
         Catch ex As Exception
 
             JMsgBox("Page_Load", ex.Message)
 
+        Finally
+            dg.Disconnect()
+            DS.Dispose()
+            rptDs = Nothing
         End Try
 
     End Sub

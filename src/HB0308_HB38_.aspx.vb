@@ -79,13 +79,13 @@ Public Class HB38印
             ' Response.End ends the request by throwing ThreadAbortException.
             Response.End()
 
-            db.Disconnect()
-            ds.Dispose()
-            ds1 = Nothing
-
         Catch ex As System.Threading.ThreadAbortException
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            db.Disconnect()
+            ds.Dispose()
+            ds1 = Nothing
         End Try
 
     End Sub

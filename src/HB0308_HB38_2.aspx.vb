@@ -78,13 +78,13 @@ Public Class HB38印2
             Response.BinaryWrite(byte1)
             Response.End()
 
-            db.Disconnect()
-            ds.Dispose()
-            ds1 = Nothing
-
         Catch ex As System.Threading.ThreadAbortException
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            db.Disconnect()
+            ds.Dispose()
+            ds1 = Nothing
         End Try
 
     End Sub

@@ -85,12 +85,13 @@ Public Class HB32印
             Me.Response.BinaryWrite(bytes)
             Me.Response.End()
 
-            wDB.Disconnect()
-            odrTable.Dispose()
-            dsReport = Nothing
         Catch ex As System.Threading.ThreadAbortException
         Catch ex As Exception
             Call JMsgBox("Page_Load", ex.Message)
+        Finally
+            wDB.Disconnect()
+            odrTable.Dispose()
+            dsReport = Nothing
         End Try
     End Sub
     '/// 帳票データ格納用SQL文

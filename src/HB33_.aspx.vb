@@ -93,16 +93,15 @@ Public Class HB33印
             ' as an error alert.
             Response.End()
 
-            db01.Disconnect()
-
-            ds.Dispose()
-            rptds = Nothing
-
-
         Catch ex As System.Threading.ThreadAbortException      'スレッドでの例外をキャチ
 
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            db01.Disconnect()
+
+            ds.Dispose()
+            rptds = Nothing
         End Try
     End Sub
     ''' <summary>

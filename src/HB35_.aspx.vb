@@ -92,16 +92,15 @@ Public Class HB35印
             ' The ThreadAbortException raised here is caught and ignored below.
             Response.End()
 
-            cn_odbc.Disconnect()
-            ds_data.Dispose()
-            vDatasource = Nothing
-
-
         Catch evThred As System.Threading.ThreadAbortException
             '何もしない
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
             Exit Sub
+        Finally
+            cn_odbc.Disconnect()
+            ds_data.Dispose()
+            vDatasource = Nothing
         End Try
 
 #Disable Warning BC42105 ' 関数はすべてのコード パスで値を返さない

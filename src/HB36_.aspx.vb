@@ -99,18 +99,19 @@ Public Class HB36印
             Response.ContentType = "Application/pdf"
             Response.BinaryWrite(bytes)
 
-            db2.Disconnect()
             ds.Dispose()
             rds = Nothing
 
-            ' Response.End throws ThreadAbortException, which the first Catch takes; disconnect
-            ' and dispose come first because nothing after this runs.
+            ' Response.End throws ThreadAbortException, which the first Catch takes; dispose
+            ' comes first because nothing after this runs.
             Response.End()
 
         Catch ex As System.Threading.ThreadAbortException
             'PDFを表示した場合、このExceptionがスローされる。無視。
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            db2.Disconnect()
         End Try
 
 

@@ -82,14 +82,14 @@ Public Class HJERR印
             ' Catch below absorbs it.
             Response.End()                                                                                                      '7/4
 
-            dbDif.Disconnect()
-            dsReport.Dispose()
-            rdsReport = Nothing
-
         Catch exTh As Threading.ThreadAbortException
 
         Catch ex As Exception
             MsgBox(ex.Message, , "Page_Load ")
+        Finally
+            dbDif.Disconnect()
+            dsReport.Dispose()
+            rdsReport = Nothing
         End Try
 
     End Sub

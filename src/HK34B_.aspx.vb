@@ -81,13 +81,14 @@ Public Class HK34B印
             ' swallows it so that a normal finish is not shown to the user as an error.
             Response.End()
 
-            cn.Disconnect()
-            ds.Dispose()
-            datasource = Nothing
         Catch thread_EX As System.Threading.ThreadAbortException
             ''放置
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            cn.Disconnect()
+            ds.Dispose()
+            datasource = Nothing
         End Try
 
     End Sub

@@ -103,16 +103,16 @@ Public Class HK34印
             ' followed by an error alert.
             Response.End()
 
-            odbc.Disconnect()
-
-            ds.Dispose()
-            ds1 = Nothing
-
         Catch ex As System.Threading.ThreadAbortException
             'RESPONSE.ENDをコールしたときにスロー
         Catch ex As Exception
             'データベース処理中にエラーが発生しました。
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            odbc.Disconnect()
+
+            ds.Dispose()
+            ds1 = Nothing
         End Try
     End Sub
 

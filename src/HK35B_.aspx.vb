@@ -77,12 +77,13 @@ Partial Public Class HK35B印
             ' it, so it is not shown as an error.
             Response.End()
 
-            db_帳票.Disconnect()
-            ds1.Dispose()
-            rds = Nothing
         Catch exT As System.Threading.ThreadAbortException
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            db_帳票.Disconnect()
+            ds1.Dispose()
+            rds = Nothing
         End Try
 
     End Sub

@@ -80,11 +80,6 @@ Public Class HK35印
             ' Response.End raises ThreadAbortException, which the first Catch below absorbs.
             Response.End()
 
-            '後始末
-            odbc.Disconnect()
-            ds.Dispose()
-            RSDS = Nothing
-
         Catch tx As System.Threading.ThreadAbortException
             '単にResponse.End()で発生するエラーなので無視
         Catch ex As Exception
@@ -92,6 +87,11 @@ Public Class HK35印
             JMsgBox("Page_Load", ex.Message)
             Exit Sub
 
+        Finally
+            '後始末
+            odbc.Disconnect()
+            ds.Dispose()
+            RSDS = Nothing
         End Try
 
 

@@ -268,9 +268,12 @@ Partial Public Class H0901画
             If cSL = 0 Then
                 odbc.Connect("kokuho", "kokuho", "PASSWORD_PLACEHOLDER", -1)
                 ' Runs on its own, outside any transaction.
-                odbc.ExecuteSql5(Sql_Delstr, -1)
-                ' Closed and disposed only on the path that opened the connection.
-                odbc.Disconnect() : odbc.Dispose()
+                Try
+                    odbc.ExecuteSql5(Sql_Delstr, -1)
+                Finally
+                    ' Closed and disposed only on the path that opened the connection.
+                    odbc.Disconnect() : odbc.Dispose()
+                End Try
             End If
             ' The cancellation is logged whether or not a row was deleted.
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－１（キャンセル）", "")

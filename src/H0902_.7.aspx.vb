@@ -271,11 +271,13 @@ Partial Public Class H0902画
                 'ODBCに接続
                 pCn.Connect("kokuho", "kokuho", "kokuho", -1)
 
-                'SQLを実行します。
-                pCn.ExecuteSql5(SqlCmd, -1)
-
-                pCn.Disconnect()
-                pCn.Dispose()
+                Try
+                    'SQLを実行します。
+                    pCn.ExecuteSql5(SqlCmd, -1)
+                Finally
+                    pCn.Disconnect()
+                    pCn.Dispose()
+                End Try
             End If
 
             Call cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－２（キャンセル）", "")

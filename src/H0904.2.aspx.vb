@@ -266,9 +266,12 @@ Partial Public Class H0904画
                 ' This delete runs on its own connection with no transaction, separate from the
                 ' save path.
                 db_access.Connect("kokuho", "kokuho", "kokuho", -1)
-                db_access.ExecuteSql5(SQLstring, -1)
-                db_access.Disconnect()
-                db_access.Dispose()
+                Try
+                    db_access.ExecuteSql5(SQLstring, -1)
+                Finally
+                    db_access.Disconnect()
+                    db_access.Dispose()
+                End Try
             End If
             ' The cancel path is logged whether or not the row was deleted.
             Call cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－４（キャンセル）", "")

@@ -180,9 +180,12 @@ Partial Public Class H091F画
                 ' Rows are deleted only when FLG13 in 変更有無表 is 0 for this year, prefecture and
                 ' insurer.
                 db.Connect("kokuho", "kokuho", "kokuho", -1)
-                db.ExecuteSql5(strDel, -1)
-                db.Disconnect()
-                db.Dispose()
+                Try
+                    db.ExecuteSql5(strDel, -1)
+                Finally
+                    db.Disconnect()
+                    db.Dispose()
+                End Try
             End If
             'ログの書込み
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－１附表（キャンセル）", "")

@@ -174,9 +174,12 @@ Partial Public Class H092FZ画
             ' either way.
             If cm.Refer2("変更有無表", "FLG58", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 dbl.Connect("kokuho", "kokuho", "<DB_PASSWORD>", -1)
-                dbl.ExecuteSql5(sSql, -1)
-                dbl.Disconnect()
-                dbl.Dispose()
+                Try
+                    dbl.ExecuteSql5(sSql, -1)
+                Finally
+                    dbl.Disconnect()
+                    dbl.Dispose()
+                End Try
             End If
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－２附表続紙（キャンセル）", "")
         End If

@@ -192,9 +192,12 @@ Partial Public Class H092F画
             '確定している場合は削除しない
             If cm.Refer2("変更有無表", "FLG14", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 MyDB.Connect("kokuho", "kokuho", "<password>", -1)
-                MyDB.ExecuteSql5(pSQL, -1)
-                MyDB.Disconnect()
-                MyDB.Dispose()
+                Try
+                    MyDB.ExecuteSql5(pSQL, -1)
+                Finally
+                    MyDB.Disconnect()
+                    MyDB.Dispose()
+                End Try
             End If
 
             cm.Log_Put(guserid, CStr(gﾈﾝﾄﾞ), CStr(gﾈﾝﾄﾞ), HNM.Text, "変更申請", "入力処理　様式９－２附表（キャンセル）", "")

@@ -164,9 +164,12 @@ Partial Public Class H093F画
             ' Rows are deleted only when FLG15 is 0.
             If ans = 0 Then
                 odbc.Connect("kokuho", "kokuho", "kokuho", -1)
-                odbc.ExecuteSql5(sql, -1)
-                odbc.Disconnect()
-                odbc.Dispose()
+                Try
+                    odbc.ExecuteSql5(sql, -1)
+                Finally
+                    odbc.Disconnect()
+                    odbc.Dispose()
+                End Try
             End If
             Call cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－３附表（キャンセル）", "")
         End If

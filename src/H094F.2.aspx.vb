@@ -193,9 +193,12 @@ Partial Public Class H094F画
             ' kept, but the cancel entry below is still logged.
             If cm.Refer2("変更有無表", "FLG16", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 dbAccess.Connect("kokuho", "<db-user>", "<db-password>", -1)
-                dbAccess.ExecuteSql5(sSql, -1)
-                dbAccess.Disconnect()
-                dbAccess.Dispose()
+                Try
+                    dbAccess.ExecuteSql5(sSql, -1)
+                Finally
+                    dbAccess.Disconnect()
+                    dbAccess.Dispose()
+                End Try
             End If
 
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－４附表（キャンセル）", "")

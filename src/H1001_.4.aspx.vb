@@ -323,9 +323,12 @@ Partial Public Class H1001画
             ' the row stays.
             If cm.Refer2("変更有無表", "FLG25", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then   '変更申請済の場合実行しない
                 db_main.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
-                db_main.ExecuteSql5(sql, -1)
-                db_main.Disconnect()
-                db_main.Dispose()
+                Try
+                    db_main.ExecuteSql5(sql, -1)
+                Finally
+                    db_main.Disconnect()
+                    db_main.Dispose()
+                End Try
             End If
             'ログ  キャンセル時はログを取って戻る
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式１０－１（キャンセル）", "")

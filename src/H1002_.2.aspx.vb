@@ -961,9 +961,12 @@ Public Class H1002画
             If fg = 0 Then
                 ' 処理フラグ(ミオコモ未処理、データなし)
                 DB.Connect("kokuho", "kokuho", "<db-password>", -1)
-                DB.ExecuteSql5(strSQL, -1)
-                DB.Disconnect()
-                DB.Dispose()
+                Try
+                    DB.ExecuteSql5(strSQL, -1)
+                Finally
+                    DB.Disconnect()
+                    DB.Dispose()
+                End Try
 
             End If
 

@@ -331,9 +331,12 @@ Partial Public Class H10画
                             & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
 
                 dbHenY11.Connect("kokuho", "kokuho", "kokuho", -1) '一つ上の階層
-                dbHenY11.ExecuteSql5(sql, -1)
-                dbHenY11.Disconnect()
-                dbHenY11.Dispose()
+                Try
+                    dbHenY11.ExecuteSql5(sql, -1)
+                Finally
+                    dbHenY11.Disconnect()
+                    dbHenY11.Dispose()
+                End Try
             End If
 
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式１０（キャンセル）", "")

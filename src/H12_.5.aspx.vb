@@ -416,12 +416,14 @@ Partial Public Class H12画
 
                 'DBオープン
                 DB.Connect("kokuho", "kokuho", "kokuho", -1)
-                DB.ExecuteSql5(sqlstr, -1)
-
-                ' DBクローズ
-                DB.Disconnect()
-                ' The connection is both disconnected and disposed before the cancel is logged.
-                DB.Dispose()
+                Try
+                    DB.ExecuteSql5(sqlstr, -1)
+                Finally
+                    ' DBクローズ
+                    DB.Disconnect()
+                    ' The connection is both disconnected and disposed before the cancel is logged.
+                    DB.Dispose()
+                End Try
 
             End If
             ' The cancel is logged whether or not a row was deleted.

@@ -293,9 +293,12 @@ Partial Public Class H0903画
                 cn.Connect("kokuho", "kokuho", "kokuho", -1)
                 ' Runs outside any transaction. It only runs when FLG49 in 変更有無表 is 0 for this
                 ' key.
-                cn.ExecuteSql5(sql, -1)
-                cn.Disconnect()
-                cn.Dispose()
+                Try
+                    cn.ExecuteSql5(sql, -1)
+                Finally
+                    cn.Disconnect()
+                    cn.Dispose()
+                End Try
             End If
             ' The cancel is logged whether or not rows were deleted.
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－３（キャンセル）", "")

@@ -534,9 +534,12 @@ Public Class HK34B画
             ' current change.
             If cm.Refer2("変更有無表", "FLG34", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 db.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
-                db.ExecuteSql5(sql, -1) ' 変更中のみのもの
-                db.Disconnect()
-                db.Dispose()
+                Try
+                    db.ExecuteSql5(sql, -1) ' 変更中のみのもの
+                Finally
+                    db.Disconnect()
+                    db.Dispose()
+                End Try
             End If
             Call cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　交付３－４別紙（キャンセル）", "")
         End If

@@ -640,9 +640,12 @@ Public Class HK34画
             Dim msg1 = cm.Refer2("変更有無表", "FLG31", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
             If msg1 = 0 Then
                 db.Connect("kokuho", "kokuho", "kokuho", -1)          'DBとの接続
-                db.ExecuteSql5(sql, -1)
-                db.Disconnect()
-                db.Dispose()                                      'DBとの切断
+                Try
+                    db.ExecuteSql5(sql, -1)
+                Finally
+                    db.Disconnect()
+                    db.Dispose()                                      'DBとの切断
+                End Try
             End If
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　交付３－４（キャンセル）", "")
         End If

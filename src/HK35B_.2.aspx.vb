@@ -525,9 +525,12 @@ Public Class HK35B画
                          & " And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ _
                          & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 db.Connect("kokuho", "kokuho", "<db-password>", -1)
-                db.ExecuteSql5(sqltext, -1)
-                db.Disconnect()
-                db.Dispose()
+                Try
+                    db.ExecuteSql5(sqltext, -1)
+                Finally
+                    db.Disconnect()
+                    db.Dispose()
+                End Try
             End If
             cm.Log_Put(guserid _
                 , gﾈﾝﾄﾞ, gﾈﾝﾄﾞ _

@@ -331,6 +331,8 @@ Partial Class H0901画
             dr.Dispose()
             Data_Set = True
         Catch ex As Exception
+            If dr IsNot Nothing Then dr.Dispose()
+            db_h.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
 

@@ -330,6 +330,8 @@ Partial Public Class H0902画
             ' This is reached only when no step above threw.
             ResultBln = True
         Catch ex As Exception
+            If Odr IsNot Nothing Then Odr.Dispose()
+            OdbcDB1.Disconnect()
             ' The error is shown to the user instead of being raised, so the page still renders
             ' with the heading and names already filled in.
             JMsgBox("Data_Set", ex.Message)

@@ -333,6 +333,8 @@ Partial Public Class H0904画
             ' still True.
             Data_Set = True
         Catch ex As Exception
+            If dr IsNot Nothing Then dr.Dispose()
+            CN.Disconnect()
             ' The exception is not rethrown. The page still renders, and the message is shown
             ' under the name "Data_Set".
             Call JMsgBox("Data_Set", ex.Message)

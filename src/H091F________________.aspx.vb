@@ -56,6 +56,8 @@ Partial Public Class H091F画
             ret = True
 
         Catch ex As Exception
+            If dr IsNot Nothing Then dr.Dispose()
+            odbc.Disconnect()
             '共通例外処理
             JMsgBox("Data_Set", ex.Message)
         End Try

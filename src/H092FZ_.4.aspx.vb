@@ -55,6 +55,8 @@ Partial Public Class H092FZ画
 
 
         Catch ex As Exception
+            If objR IsNot Nothing Then objR.Dispose()
+            db.Disconnect()
             ' On failure the user sees the message and False is returned.
             JMsgBox("Data_Set", ex.Message)
         End Try

@@ -44,12 +44,14 @@ Partial Public Class H092F画
                 End While
             End If
 
-            ' Disconnect and Dispose run only on success. After an exception, the reader and
-            ' connection are not closed here.
+            ' Disconnect and Dispose run here on success. After an exception, the Catch closes the
+            ' reader and the connection.
             db.Disconnect()
             dr.Dispose()
             Data_Set = True
         Catch ex As Exception
+            If dr IsNot Nothing Then dr.Dispose()
+            db.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
 

@@ -59,6 +59,8 @@ Partial Public Class H093F画
             Data_Set = True
 
         Catch ex As Exception
+            If rd IsNot Nothing Then rd.Dispose()
+            odbcDB.Disconnect()
             ' On failure the message is shown and False is returned.
             JMsgBox("Data_Set", ex.Message)                                ' ADD 20131111
 

@@ -263,6 +263,8 @@ Partial Public Class H1001画
             rtn = True
 
         Catch ex As Exception
+            If dr IsNot Nothing Then dr.Dispose()
+            odbc.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
 

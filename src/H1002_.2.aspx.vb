@@ -267,6 +267,8 @@ Public Class H1002画
 
             Data_Set = True
         Catch ex As Exception
+            If Rd IsNot Nothing Then Rd.Dispose()
+            DB.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
 

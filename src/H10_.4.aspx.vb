@@ -277,6 +277,8 @@ Partial Public Class H10画
 
             Data_Set = True
         Catch ex As Exception
+            If odbReader IsNot Nothing Then odbReader.Dispose()
+            MyOdbcDbIf.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
     End Function

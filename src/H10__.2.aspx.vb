@@ -318,6 +318,8 @@ Partial Public Class H10公画
             objdr.Dispose()
             Ret = True
         Catch ex As Exception
+            If objdr IsNot Nothing Then objdr.Dispose()
+            odbcDB.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
         Return Ret

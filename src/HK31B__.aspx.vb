@@ -196,6 +196,8 @@ Public Class HK31公画
             Data_Set = True
 
         Catch ex As Exception
+            If Rd IsNot Nothing Then Rd.Dispose()
+            con.Disconnect()
 
             JMsgBox("Data_Set", ex.Message)
         End Try

@@ -172,6 +172,8 @@ Public Class HK34B画
             ret = True
 
         Catch ex As Exception
+            If dataRd IsNot Nothing Then dataRd.Dispose()
+            db.Disconnect()
 
             ' The error is shown in the browser rather than rethrown, and the function returns
             ' False.

@@ -202,6 +202,8 @@ Public Class HK34画
             blnRtn = True
 
         Catch ex As Exception
+            If Rd IsNot Nothing Then Rd.Dispose()
+            db.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
 

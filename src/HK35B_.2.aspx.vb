@@ -145,6 +145,8 @@ Public Class HK35B画
             cn.Dispose()
             Data_Set = True
         Catch oExcept As Exception
+            If cn IsNot Nothing Then cn.Dispose()
+            db.Disconnect()
             JMsgBox("Data_Set", oExcept.Message)
         End Try
     End Function

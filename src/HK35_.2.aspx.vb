@@ -228,6 +228,8 @@ Public Class HK35画
             dr.Dispose()
             Data_Set = True
         Catch ex As Exception
+            If dr IsNot Nothing Then dr.Dispose()
+            db.Disconnect()
             ' Errors here only produce an alert. The page still renders, with default values.
             JMsgBox("Data_Set", ex.Message)
         End Try

@@ -219,6 +219,7 @@ Public Class H0102画
             Dim ipAddress As String = System.Web.HttpContext.Current.Request.UserHostAddress 'ユーザIPアドレス
             Dim browserInfo As String = Me.Request.Browser.Browser + Me.Request.Browser.Version 'ブラウザ情報
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ipAddress, browserInfo, guserid, "H0102画", preMethodName, ex.Source, ex.Message))
+            If Rd IsNot Nothing Then Rd.Dispose()
             ' Rethrown so the caller's transaction is rolled back and the caller shows the
             ' message.
             Throw ex

@@ -223,6 +223,7 @@ Public Class H01画1
             Dim ClientIP As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim ClientBrowser As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ClientIP, ClientBrowser, guserid, "H01画1", ProcName, ex.Source, ex.Message))
+            If Rd IsNot Nothing Then Rd.Dispose()
             ' The error is logged and rethrown so the caller rolls its transaction back. This
             ' overload never opens or closes the connection.
             Throw ex

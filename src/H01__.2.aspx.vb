@@ -223,6 +223,7 @@ Public Class H01公画
             Dim userHostAddress As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim guserid2 As String = Me.Request.Browser.Browser & Me.Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, userHostAddress, guserid2, guserid, "H01公画", methodName, ex.Source, ex.Message))
+            If dbRead IsNot Nothing Then dbRead.Dispose()
             Throw ex
 
         End Try

@@ -235,6 +235,7 @@ Public Class H02画
             Dim strErrorUserAgent As String = Request.Browser.Browser & Request.Browser.Version
             '  Log 書き込み
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, strErrorClientIP, strErrorUserAgent, guserid, "H02画", strPMName, ex.Source, ex.Message))
+            If Rd IsNot Nothing Then Rd.Dispose()
             Throw ex
         End Try
         Return blnRes

@@ -253,6 +253,7 @@ Public Class H04画
             Dim IPAddress As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim BrowserInfo As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, IPAddress, BrowserInfo, guserid, "H04画", FncName, ex.Source, ex.Message))
+            If rd IsNot Nothing Then rd.Dispose()
             ' Rethrowing hands the error to 登録ボタン_Click, which rolls back the shared transaction.
             Throw ex
         End Try

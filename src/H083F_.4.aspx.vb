@@ -109,6 +109,7 @@ Partial Public Class H083F画
             Dim sBrowser As String
             sBrowser = Request.Browser.Browser & Request.Browser.Version
             Call cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, sIp, sBrowser, guserid, "H083F画", mName, ex.Source, ex.Message))
+            If drdata IsNot Nothing Then drdata.Dispose()
             ' Rethrown after logging so the caller can decide what to do with its connection;
             ' Data_Set() without arguments shows a message instead.
             Throw ex

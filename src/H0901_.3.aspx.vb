@@ -372,6 +372,7 @@ Partial Class H0901画
             Dim User_Ip As String = Web.HttpContext.Current.Request.UserHostAddress
             Dim User_Browser As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, User_Ip, User_Browser, guserid, "H0901画", StrMethodName, ex.Source, ex.Message))
+            If dr IsNot Nothing Then dr.Dispose()
             Throw ex
         End Try
 

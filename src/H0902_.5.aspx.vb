@@ -43,6 +43,7 @@ Partial Public Class H0902画
             ' The logged name is the current method's name. The exception is rethrown after
             ' logging, so the caller's handler decides what the user sees.
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ipaddr, useragent, guserid, "H0902画", thisClassName, ex.Source, ex.Message))
+            If dr IsNot Nothing Then dr.Dispose()
             Throw ex
         End Try
     End Function

@@ -46,6 +46,7 @@ Partial Public Class H0903画
             Dim ip As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim brs As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ip, brs, guserid, "H0903画", subname, ex.Source, ex.Message))
+            If DR IsNot Nothing Then DR.Dispose()
             Throw ex
         Finally
         End Try

@@ -71,6 +71,7 @@ Partial Public Class H0904画
             Dim IpAdd As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim BrowserVer As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, IpAdd, BrowserVer, guserid, "H0904画", strMethodName, ex.Source, ex.Message))
+            If dr IsNot Nothing Then dr.Dispose()
             Throw ex
         Finally
 

@@ -99,6 +99,7 @@ Partial Public Class H091F画
             Dim userip As String = HttpContext.Current.Request.UserHostAddress
             Dim useragent As String = Request.Browser.Browser & Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, userip, useragent, guserid, "H091F画", methodname, ex.Source, ex.Message))
+            If dr IsNot Nothing Then dr.Dispose()
             Throw ex
         End Try
         Return ret

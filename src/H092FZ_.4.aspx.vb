@@ -102,6 +102,7 @@ Partial Public Class H092FZ画
                     System.Web.HttpContext.Current.Request.UserHostAddress, _
                     Request.Browser.Browser + Request.Browser.Version, _
                     guserid, "H092FZ画", strerr, ex.Source, ex.Message))
+            If objR IsNot Nothing Then objR.Dispose()
             Throw ex
 
         End Try

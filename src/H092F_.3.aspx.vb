@@ -92,6 +92,7 @@ Partial Public Class H092F画
             Dim browser As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ipaddress, browser, guserid, "H092F画", strFunc, ex.Source, ex.Message))
 
+            If dr IsNot Nothing Then dr.Dispose()
             ' The exception is rethrown after logging, so a caller sharing the connection can roll
             ' back.
             Throw ex

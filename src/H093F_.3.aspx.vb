@@ -105,6 +105,7 @@ Partial Public Class H093F画
             Dim browsername As String = Request.Browser.Browser & Request.Browser.Version
 
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ipaddress, browsername, guserid, "H093F画", mn, ex.Source, ex.Message))
+            If rd IsNot Nothing Then rd.Dispose()
             '------ ADD E N D 2019/06/17
             Throw ex
         End Try

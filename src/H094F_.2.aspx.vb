@@ -85,6 +85,7 @@ Partial Public Class H094F画
             Dim errip As String = HttpContext.Current.Request.UserHostAddress
             Dim errbrow As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, errip, errbrow, guserid, "H094F画", MethodName, ex.Source, ex.Message))
+            If dr IsNot Nothing Then dr.Dispose()
             Throw ex
         End Try
 

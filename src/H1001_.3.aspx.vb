@@ -306,6 +306,7 @@ Partial Public Class H1001画
             Dim nowaddress As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim nowbrowser As String = Request.Browser.Browser & Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, nowaddress, nowbrowser, guserid, "H1001画", method, ex.Source, ex.Message))
+            If dr IsNot Nothing Then dr.Dispose()
             Throw ex
         End Try
 

@@ -306,6 +306,7 @@ Public Class H1002画
 
             'ログ出力
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ws_Addr, ws_Browser, guserid, "H1002画", strMTD, ex.Source, ex.Message))
+            If Rd IsNot Nothing Then Rd.Dispose()
             'エラーメッセージ
             Throw ex
         End Try

@@ -316,6 +316,7 @@ Partial Public Class H10画
             ' Logging happens before the rethrow, so the entry is written even if the caller
             ' discards the exception.
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, userHostAddress, userAgent, guserid, "H10画", strMethod, ex.Source, myExceptn.Message))
+            If odbReader IsNot Nothing Then odbReader.Dispose()
             Throw ex
         End Try
     End Function

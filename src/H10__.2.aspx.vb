@@ -363,6 +363,7 @@ Partial Public Class H10公画
             Dim strHostAddress As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim strBrowser As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, strHostAddress, strBrowser, guserid, "H10公画", method, ex.Source, ex.Message))
+            If objdr IsNot Nothing Then objdr.Dispose()
             ' Unlike the parameterless overload, this one logs and rethrows instead of showing a
             ' message and returning False.
             Throw ex

@@ -226,6 +226,7 @@ Public Class H11画
             Dim host = System.Web.HttpContext.Current.Request.UserHostAddress  'エラーログ用
             Dim brwsr As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, host, brwsr, guserid, "H11画", mBase, ex.Source, ex.Message))
+            If Rd IsNot Nothing Then Rd.Dispose()
             Throw ex
         End Try
 

@@ -193,6 +193,7 @@ Partial Public Class H12画
             Dim host = System.Web.HttpContext.Current.Request.UserHostAddress  'エラーログ用
             Dim brwsr As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, host, brwsr, guserid, "H12画", mBase, ex.Source, ex.Message))
+            If Rd IsNot Nothing Then Rd.Dispose()
             Throw ex
         End Try
 

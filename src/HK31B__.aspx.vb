@@ -236,6 +236,7 @@ Public Class HK31公画
             Dim ipadress As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim browserInfo = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ipadress, browserInfo, guserid, "HK31公画", methodName, ex.Source, ex.Message))
+            If Rd IsNot Nothing Then Rd.Dispose()
             Throw ex
         End Try
 

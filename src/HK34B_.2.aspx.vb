@@ -213,6 +213,7 @@ Public Class HK34B画
             Dim UserAgent As String = Request.Browser.Browser & Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, UserHostAddress, UserAgent, guserid, "HK34B画", MethodName, ex.Source, ex.Message))
 
+            If dataRd IsNot Nothing Then dataRd.Dispose()
             ' The error is rethrown so that the caller, which owns the transaction, can roll back.
             Throw ex
         End Try

@@ -244,6 +244,7 @@ Public Class HK34画
             Dim IPADDR As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim Browser As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, IPADDR, Browser, guserid, "HK34画", StrMessage, ex.Source, ex.Message))
+            If Rd IsNot Nothing Then Rd.Dispose()
             Throw ex
 
         End Try

@@ -176,6 +176,7 @@ Public Class HK35B画
             Dim clentBW As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, clentIP, _
                                            clentBW, guserid, "HK35B画", c_mname, oExcept.Source, oExcept.Message))
+            If cn IsNot Nothing Then cn.Dispose()
             Throw oExcept
         End Try
     End Function

@@ -261,6 +261,7 @@ Public Class HK35画
             Dim UserHostAddress As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim UserAgent As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, UserHostAddress, UserAgent, guserid, "HK35画", strMethodName, ex.Source, ex.Message))
+            If dr IsNot Nothing Then dr.Dispose()
             ' Rethrown after logging so the caller's Catch rolls back the whole transaction.
             Throw ex
         End Try

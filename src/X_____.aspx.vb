@@ -309,6 +309,7 @@ Partial Public Class H01画2
             Dim useragent As String = Request.Browser.Browser + Request.Browser.Version
 
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, userhost, useragent, guserid, "H01画2", method, ex.Source, ex.Message))
+            If dr IsNot Nothing Then dr.Dispose()
             Throw ex
         End Try
 

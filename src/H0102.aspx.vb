@@ -883,7 +883,7 @@ Public Class H0102画
                         ByVal pMsg2 As String)
         ' Quotes and line breaks are removed so the text cannot end the JavaScript string early.
         ' The fixed key "Mess1" means only the first message registered in a request is shown.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ClientScript.RegisterClientScriptBlock(Me.GetType(), _
                                                "Mess1", _
                                                "<script type='text/javascript'>" _

@@ -800,7 +800,7 @@ Public Class H01画1
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         ' Line breaks and quotes are stripped so the text cannot end the single-quoted JavaScript
         ' string.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key "Mess1" is fixed, so only the first message registered in a request is shown.
         ClientScript.RegisterClientScriptBlock(Page.GetType(), "Mess1", "<script type='text/javascript'>alert('" + pMsg1 + "\n" + pMsg2 + "'); </script>")
     End Sub

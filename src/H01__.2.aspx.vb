@@ -652,7 +652,7 @@ Public Class H01公画
 
         ' The message goes inside a single-quoted JavaScript literal, so line breaks and quotes
         ' are removed. pMsg1 is inserted as it is.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
 
         ' The fixed key "Mess1" means only the first alert registered in a request is emitted.
         ClientScript.RegisterClientScriptBlock(Me.GetType(),

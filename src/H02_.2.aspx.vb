@@ -977,7 +977,7 @@ Public Class H02画
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         ' The message is placed inside a single-quoted JavaScript string. Line breaks and quotes
         ' are removed so the string cannot end early.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The fixed key "Mess1" means only the first registration in a response takes effect, and
         ' any later JMsgBox call in the same response is dropped.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")

@@ -1060,7 +1060,7 @@ Public Class H04画
 
         ' CR, LF and both quote characters are removed so the text fits inside the single-quoted
         ' JavaScript alert string.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key is fixed, so only the first message box registered in a request is emitted.
         ClientScript.RegisterClientScriptBlock(Me.GetType, "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")
 

@@ -3,7 +3,7 @@ Partial Public Class H05画
 
 
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")
     End Sub
     ''' <summary>

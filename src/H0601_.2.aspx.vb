@@ -1419,7 +1419,7 @@ Public Class H0601画
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         ' CR, LF and both quote characters are removed from the second part because the text is
         ' placed inside a single-quoted JavaScript string.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")            '特殊文字を排除
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")            '特殊文字を排除
         ' The script key is fixed. Only the first JMsgBox call in a request is rendered, and later
         ' calls in the same request are ignored.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")

@@ -1044,7 +1044,7 @@ Public Class H0602画
 
         ' Line breaks and both quote characters are removed so the text cannot close the
         ' single-quoted JavaScript string. pMsg1 is inserted as is.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace(Chr(34), "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace(Chr(34), "")
         ' The key "Mess1" is fixed, so only the first message registered in a request is shown.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")
     End Sub

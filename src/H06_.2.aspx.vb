@@ -1065,7 +1065,7 @@ Public Class H06画
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         ' Line breaks and quotes are removed so the text cannot end the single-quoted JavaScript
         ' string.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key is fixed, so only the first message registered in one response is shown.
         ClientScript.RegisterClientScriptBlock(Me.GetType, "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")
     End Sub

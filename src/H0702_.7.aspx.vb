@@ -488,7 +488,7 @@ Partial Public Class H0702画
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         ' pMsg2 is stripped of line breaks and both quote kinds so it cannot end the single-quoted
         ' JavaScript string. pMsg1 is not stripped and must already be free of them.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace(ControlChars.Quote, "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace(ControlChars.Quote, "")
         ' With the fixed key Mess1, only the first message of a request is shown, and later calls
         ' in the same request are ignored. The "\n" stays literal in VB and becomes a line break
         ' inside the alert.

@@ -338,7 +338,7 @@ Partial Public Class H0801画
     End Sub
 
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace(Chr(34), "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace(Chr(34), "")
         Call ClientScript.RegisterClientScriptBlock(Me.GetType(), _
                                                     "Mess1", _
                                                     "<script type='text/javascript'>" & _

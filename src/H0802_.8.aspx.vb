@@ -473,7 +473,7 @@ Partial Public Class H0802画
         ' CR, LF and both quote characters are removed because pMsg2 is placed in a single-quoted
         ' JavaScript string, where they would end or break the literal. pMsg1 is not cleaned, so
         ' callers pass fixed text or a method name.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key "Mess1" is fixed, so only the first message registered in a request is shown.
         ClientScript.RegisterClientScriptBlock( _
             Me.GetType(), "Mess1", _

@@ -473,7 +473,7 @@ Partial Public Class H0803画
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
 
         ' 改行コードを取り除く
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key is fixed, so only the first message registered in a response is shown; later
         ' calls in the same request are dropped. The \n stays literal in the VB string, and
         ' JavaScript turns it into the line break.

@@ -247,7 +247,7 @@ Partial Public Class H081FZ画
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)       'Java ｸﾞﾛｰﾊﾞﾙﾒｿｯﾄﾞ
         ' Line breaks and quotes would break the single-quoted JavaScript literal, so they are
         ' removed. pMsg1 is inserted as is and must contain none of them.
-        pMsg2 = pMsg2.Replace(vbCrLf, "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCrLf, "")
         pMsg2 = pMsg2.Replace(vbCr, "")
         pMsg2 = pMsg2.Replace(vbLf, "")
         pMsg2 = pMsg2.Replace("'", "")

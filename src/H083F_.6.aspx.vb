@@ -282,7 +282,7 @@ Partial Public Class H083F画
     Private Sub JMsgBox(pMsg1 As String, pMsg2 As String)
         ' The message is placed inside a single-quoted JavaScript string. Line breaks and quotes
         ' are removed so they cannot end the string or the statement.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key "Mess1" is fixed, so only the first JMsgBox in a request is shown. Later calls
         ' in the same request are ignored.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")

@@ -273,7 +273,7 @@ Partial Public Class H084F画
         pMsg2 = pMsg2.Replace(Chr(13), "")
         pMsg2 = pMsg2.Replace(Chr(10), "")
         pMsg2 = pMsg2.Replace(Chr(39), "")
-        pMsg2 = pMsg2.Replace(Chr(34), "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(Chr(34), "")
         ' The key is fixed as Mess1, so only the first message in a response is shown.
         ClientScript.RegisterClientScriptBlock(Me.GetType, "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "');" & " " & "</script>")
     End Sub

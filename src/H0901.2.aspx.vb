@@ -420,7 +420,7 @@ Partial Public Class H0901画
         ' The message is placed inside a single-quoted JavaScript string. A quote would end the
         ' literal, and a raw line break would split the statement, so both are removed. For
         ' example, "can't" + CR + LF + "save" becomes "cantsave".
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key is fixed as "Mess1", so only the first JMsgBox in a request is shown and later
         ' calls in the same request are ignored. The "\n" in the script puts the heading and the
         ' message on separate lines of the alert.

@@ -415,7 +415,7 @@ Partial Public Class H0902画
         ClientScript.RegisterStartupScript(typ, "Key" + num.ToString("00000"), objJS.ToString())
     End Sub
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "")
         pMsg2 = pMsg2.Replace("'", "")
         pMsg2 = pMsg2.Replace("""", "")
 

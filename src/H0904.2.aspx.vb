@@ -445,7 +445,7 @@ Partial Public Class H0904画
     Private Sub JMsgBox(pMsg1 As String, pMsg2 As String)
         ' Carriage returns, line feeds and both quote characters are removed so the message cannot
         ' end the JavaScript string literal. pMsg1 is passed through as given.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace(ControlChars.Quote, "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace(ControlChars.Quote, "")
         ' The key is always Mess1, so only the first alert registered in a request is emitted.
         ' Later calls in the same request are dropped.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")

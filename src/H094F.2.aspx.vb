@@ -263,7 +263,7 @@ Partial Public Class H094F画
 
         ' Line breaks and quotes are removed because they would end the JavaScript string literal.
         ' pMsg1 is not filtered and must be free of them.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
 
         oMsg = "<script type='text/javascript'>"
         oMsg = oMsg & "alert('" & pMsg1 & "\n" & pMsg2 & "'); "

@@ -358,7 +358,7 @@ Partial Public Class H1001画
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         ' pMsg2 sits inside a single-quoted JavaScript string, so line breaks and quotes are
         ' removed to keep the alert script well-formed.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key is fixed as "Mess1", so only the first message registered in a request is shown.
         ' Later calls in the same request are ignored.
         ClientScript.RegisterClientScriptBlock(Me.GetType, "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")

@@ -730,7 +730,7 @@ Public Class H11画
 
         ' Line breaks and quotes are removed so the text cannot end the single-quoted JavaScript
         ' string.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key is fixed. If several messages are raised in one response, only the first is
         ' shown.
         ClientScript.RegisterClientScriptBlock(Me.GetType, "Mess1", _

@@ -467,7 +467,7 @@ Partial Public Class H12画
 
         ' Carriage returns, line feeds and both quote characters are removed from pMsg2 because it
         ' is placed inside a single-quoted JavaScript string.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
 
         ' The key "Mess1" is fixed, so only the first message registered in a response is emitted.
         ' The "\n" becomes a line break inside the alert.

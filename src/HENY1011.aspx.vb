@@ -489,7 +489,7 @@ Partial Public Class H0903画
     Private Sub JMsgBox(pMsg1 As String, pMsg2 As String)
         ' Quotes and line breaks are removed from the detail text so it cannot end the JavaScript
         ' string literal. pMsg1 is inserted unchanged.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" + pMsg1 + "\n" + pMsg2 + "'); </script>")
     End Sub
 

@@ -581,7 +581,7 @@ Public Class HK31公画
 
         ' Line breaks and quotes are removed so the text cannot end the single-quoted JavaScript
         ' string.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key is fixed, so only the first message registered in a response is shown.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1",
                                                "<script type='text/javascript'>" +

@@ -576,7 +576,7 @@ Public Class HK34B画
 
         ' CR, LF and quote characters are removed so the message fits inside a single-quoted
         ' JavaScript string.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
 
         ' The key "Mess1" is fixed, so if this is called again in the same request, the later
         ' calls are ignored and only the first alert appears.

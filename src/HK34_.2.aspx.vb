@@ -695,7 +695,7 @@ Public Class HK34画
         '---< 2016/12 個別対応 >-----
         'メッセージ内に直接改行を行うとスクリプトエラーとなるため
         '改行コード、シングルクォートを削除する。
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
 
         'JavaScript のソースを生成
         ret = "<script type='text/javascript'>"

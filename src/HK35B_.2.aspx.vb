@@ -557,7 +557,7 @@ Public Class HK35B画
     End Sub
 
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
-        pMsg2 = pMsg2.Replace(vbCr, "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "")
         pMsg2 = pMsg2.Replace(vbLf, "")
         pMsg2 = pMsg2.Replace("'", "")
         pMsg2 = pMsg2.Replace("""", "")

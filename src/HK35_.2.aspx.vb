@@ -1190,7 +1190,7 @@ Public Class HK35画
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
 
         'スクリプトで特別な意味のある文字
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key "Mess1" is fixed and repeated registrations with the same key are ignored, so
         ' only the first message in a response is shown.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")

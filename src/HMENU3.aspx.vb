@@ -1392,7 +1392,7 @@ Public Class HMENU3
 
     '   Msg表示処理
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String) 'メッセージボックス
-        Dim msgtext = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace(Chr(34), "")
+        Dim msgtext = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace(Chr(34), "")
         ScriptManager.RegisterStartupScript(Me, Me.GetType(), pMsg1, "alert('" & pMsg1 & "\n" & msgtext & "');", True)
     End Sub
 

@@ -1281,7 +1281,7 @@ Public Class HPRINT
     Private Sub JMsgBox2(ByVal pMsg1 As String, ByVal pMsg2 As String)
         ' Carriage returns, line feeds and both quote marks are removed so the text stays inside
         ' the single-quoted alert literal on one line. pMsg1 is inserted unchanged.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The alert shows the title and the message on two lines, then closes the window.
         Dim msg As String = "alert('" & pMsg1 & "\n" & pMsg2 & "');window.close();"
         ' The key "Error" is fixed, so only the first message registered in a request is emitted.

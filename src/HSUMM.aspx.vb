@@ -509,7 +509,7 @@ Public Class HSUMM
 
         ' CR, LF and both quote characters are removed so the text cannot end the single-quoted
         ' alert string or break the script line.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
 
         wMsg = "alert('" & pMsg1 & "\n" & pMsg2 & "');window.close();"
 

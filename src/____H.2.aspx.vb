@@ -1087,7 +1087,7 @@ Public Class 附表設定H
 
         '20190805140000 add st
         'メッセージ内の改行・シングルコーテーション・ダブルコーテーションを消去する
-        pMsg2 = pMsg2.Replace(vbCr, "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "")
         ' The message is placed inside a single-quoted script string, so line breaks and quotes
         ' are removed to keep the alert valid.
         pMsg2 = pMsg2.Replace(vbLf, "")

@@ -572,7 +572,7 @@ Partial Public Class H0701画
     Private Sub JMsgBox(pMsg1 As String, pMsg2 As String)
         ' Carriage returns, line feeds and both quote characters are removed so the text cannot
         ' end the single-quoted alert string.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key "Mess1" is fixed, so only the first JMsgBox call in a request reaches the page.
         ' Later calls in the same request are dropped.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")

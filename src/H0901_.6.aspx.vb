@@ -7,6 +7,10 @@ Partial Public Class H0901画
     '入力チェック（表示時）
     '********************************************************************************
     Private Function Gamen_Check() As Boolean
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         '戻り値
         Gamen_Check = False

@@ -14,6 +14,10 @@ Partial Public Class H0903画
         ' True.
         Dim err As Boolean = False
         Dim errObj As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' Converting to narrow characters first lets full-width digits, commas and signs pass the
         ' numeric test. For example, "１，２００" becomes "1,200".

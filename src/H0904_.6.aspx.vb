@@ -21,6 +21,10 @@ Partial Public Class H0904画
     ''' the first bad box and returns False.
     ''' </summary>
     Private Function Gamen_Check() As Boolean
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
         ' The result starts as False and is set to True only on the last line, so any early exit
         ' reports failure.
         Gamen_Check = False

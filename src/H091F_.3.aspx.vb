@@ -20,6 +20,10 @@ Partial Public Class H091F画
         ' Holds the first failing box in check order, not the last. It is Nothing only while
         ' firstErrPos is False, so the Focus call at the end always has a box when it runs.
         Dim firsterrBox As TextBox = Nothing        ' 初ｴﾗｰ位置Box
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         '数値以外が入った場合のエラー処理（半角に変換してから）
         H001101.Text = StrConv(H001101.Text, VbStrConv.Narrow, 0)

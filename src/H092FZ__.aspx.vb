@@ -14,6 +14,10 @@ Partial Public Class H092FZ画
     ''' 画面チェック
     ''' </summary>
     Private Function Gamen_Check() As Boolean
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' Returns True only when every field in the grid holds a number. Every field is rewritten
         ' on each call, whether the check passes or fails. Numbers come back half-width and

@@ -19,6 +19,10 @@ Partial Public Class H092F画
         ' kekka and obj are set together on the first failure, and obj is read only when kekka is
         ' True. So obj is never Nothing when Focus is called.
         Dim obj As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' MOD START 2020/08/03 要望番号1564
         H001101.Text = StrConv(H001101.Text, VbStrConv.Narrow)

@@ -16,6 +16,10 @@ Partial Public Class H094F画
         ' same step, so obj is Nothing exactly while Flg is False.
         Dim Flg As Boolean = False
         Dim obj As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
         ' The half-width conversion has to run before IsNumeric, so that text typed in full width,
         ' such as "１，２３４", is checked as "1,234". The result is stored back in the field first, so
         ' both branches below work on the converted text.

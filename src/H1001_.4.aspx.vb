@@ -14,6 +14,10 @@ Partial Public Class H1001画
     Private Function Gamen_Check() As Boolean
         Dim blnFocus As Boolean = False
         Dim Focus As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
         Me.H0112.Text = StrConv(Me.H0112.Text, VbStrConv.Narrow)
         If IsNumeric(Me.H0112.Text) = False Then
             Me.H0112.Text = 0

@@ -679,6 +679,10 @@ Public Class H1002画
         Dim blnErrFlg As Boolean = False
 
         Dim objErrTextBox As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' Narrowing converts full-width digits and commas to half-width before IsNumeric. For
         ' example, "１２３４" becomes "1234", which is then shown as "1,234".

@@ -13,6 +13,10 @@ Partial Public Class H10公画
     ''' whole number with group separators, so 1234567 becomes "1,234,567".
     ''' </summary>
     Private Function Gamen_Check() As Boolean
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
         Gamen_Check = True
         Dim bln As Boolean = False
         Dim ctl As System.Web.UI.WebControls.TextBox = Nothing

@@ -8,6 +8,10 @@ Partial Public Class H12画
     ' 処理概要：画面チェック処理を行う
     '------------------------------------------------------------------------------------------------------------------------------------------------------
     Private Function Gamen_Check() As Boolean
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' False is the default, so the Exit Function on an input error reports failure to the
         ' caller.

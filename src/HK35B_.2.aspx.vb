@@ -337,6 +337,10 @@ Public Class HK35B画
     Private Function Gamen_Check() As Boolean
         Dim erflg As Boolean = False
         Dim errCtrl As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' 基準日時点の被保険者のうち、２号被保険者の数
         H0032.Text = Microsoft.VisualBasic.StrConv(H0032.Text, VbStrConv.Narrow)

@@ -515,6 +515,10 @@ Public Class HK35画
 
     ' 入力項目のチェック
     Private Function Gamen_Check() As Boolean
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
         ' Returns True unless some editable numeric field failed. Read-only fields and text fields
         ' never cause False.
         Gamen_Check = True

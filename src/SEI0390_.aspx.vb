@@ -16,6 +16,10 @@ Partial Public Class H0902画
         ' value.
         Dim session_error As Boolean = False
         Dim errControl As Global.System.Web.UI.WebControls.TextBox = Nothing    'エラー起因＆フォーカス設定用コントロール
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' Narrowing must run before IsNumeric. Full-width digits and signs typed through a
         ' Japanese IME become half-width, so "１２３" turns into "123" and passes. Without this step

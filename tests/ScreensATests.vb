@@ -192,4 +192,85 @@ Public Class ScreensATests
         Assert.Contains("window.open('HPRINT.aspx?P=ERR1'", b.Html)
         Assert.Equal("×", TestDb.Scalar("SELECT 正誤 FROM HJERR WHERE TCD = 1 AND HCD = 2 AND ERRCD = 'EH01001'"))
     End Sub
+
+    <Fact>
+    Public Sub An_amount_in_exponent_form_asks_for_a_correction_on_forms_1_2_6_6_2_and_7A()
+        For Each c As Object() In {New Object() {1, 310, "様0102", "H0081", New String() {"HENY012"}}, New Object() {2, 216, "様0600", "H0011", New String() {"HENY071"}},
+                                   New Object() {2, 616, "様0602", "H0051", New String() {"HENY072"}}, New Object() {3, 3, "様070A", "H104401", New String() {"HENY08001", "HENY08002", "HENY08003"}}}
+            Prepare(CInt(c(0)), CInt(c(1)), CType(c(4), String()))
+            Dim b As Browser = OpenForm("sa13", CInt(c(0)), CInt(c(1)), CStr(c(2)))
+
+            b.Post("登録ボタン", New Dictionary(Of String, String) From {{CStr(c(3)), "1e3"}})
+
+            Assert.Contains("入力内容を確認して下さい。", b.Html)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Prefecture_form1_save_with_a_stale_stamp_reports_the_conflict()
+        Prepare(3, 999, "HENY01公")
+        TestDb.Exec("INSERT INTO HENY01公 (NENDO, TCD, HCD, DIV) VALUES (?, 3, 999, 0)", CDate(Nendo))
+        Dim open = Function(user As String)
+                       Dim b As New Browser
+                       b.Enter(user, 3, 0, Year)
+                       b.Post("", New Dictionary(Of String, String) From {{"__EVENTTARGET", "処理3"}, {"処理G", "処理3"}})
+                       b.Post("様01")
+                       Return b
+                   End Function
+        Dim first As Browser = open("sa14")
+        Dim second As Browser = open("sa15")
+        Assert.Equal("/H01公画.aspx", Page(second))
+
+        first.Post("登録ボタン", New Dictionary(Of String, String) From {{"H0082", "5"}})
+        second.Post("登録ボタン", New Dictionary(Of String, String) From {{"H0082", "9"}})
+
+        Assert.Contains("他のユーザが処理しました。メニューに戻ってください。", second.Html)
+        Assert.Equal(5D, Val("SELECT H0082 FROM HENY01公", 3, 999))
+    End Sub
+
+    ''' <summary>Check flags the ratios of category 1 (H1022 + H1032 + H1042 not 1), they are put right, check again.</summary>
+    Private Shared Sub Check_again_clears_the_ratio_mark(ByVal user As String, ByVal hcd As Integer, ByVal button As String, ByVal table As String, ByVal errcd As String)
+        Prepare(4, hcd, "HENY08011", "HENY08012", "HENY08011A", "HENY08021", "HENY08022", "HENY08021A", "HENY09F11", "HENY09F21", "HENY092F11", "HENY092F21")
+        TestDb.Exec("INSERT INTO HJERRMST (NENDO, ERRCD, LEVEL, 対象項目, ﾁｪｯｸ内容) SELECT ?, ?, 1, '割合', '合計が１' " &
+                    "WHERE NOT EXISTS (SELECT 1 FROM HJERRMST WHERE NENDO = ? AND ERRCD = ?)", CDate(Nendo), errcd, CDate(Nendo), errcd)
+        Dim b As Browser = OpenForm(user, 4, hcd, button)
+        TestDb.Exec("UPDATE " & table & " SET H1181 = 5, H1022 = 0.5, H1032 = 0.3, H104201 = 0.1 WHERE TCD = 4 AND HCD = ?", hcd)
+        b.Post("ﾁｪｯｸボタン")
+        Assert.Contains("<span id=""H1182MK"">ERR</span>", b.Html)
+
+        TestDb.Exec("UPDATE " & table & " SET H104201 = 0.2 WHERE TCD = 4 AND HCD = ?", hcd)
+        b.Post("ﾁｪｯｸボタン")
+
+        Assert.Contains("<span id=""H1182MK""></span>", b.Html)
+    End Sub
+
+    <Fact>
+    Public Sub Form7_1_check_again_clears_the_ratio_mark_once_the_ratios_add_up()
+        Check_again_clears_the_ratio_mark("sa19", 617, "様0701", "HENY08011", "EH07104")
+    End Sub
+
+    <Fact>
+    Public Sub Form7_2_check_again_clears_the_ratio_mark_once_the_ratios_add_up()
+        Check_again_clears_the_ratio_mark("sa20", 627, "様0702", "HENY08021", "EH07204")
+    End Sub
+
+    <Fact>
+    Public Sub Form7B_save_refused_for_a_stale_stamp_stays_refused_on_retry()
+        Prepare(3, 999, "HENY08002公", "HENY01公")
+        TestDb.Exec("INSERT INTO HENY08002公 (NENDO, TCD, HCD, DIV) VALUES (?, 3, 999, 0)", CDate(Nendo))
+        TestDb.Exec("INSERT INTO HENY01公 (NENDO, TCD, HCD, DIV) VALUES (?, 3, 999, 0)", CDate(Nendo))
+        Dim first As New Browser, second As New Browser
+        For Each b As Browser In {first, second}
+            b.Enter("sa22", 3, 0, Year)
+            b.Post("", New Dictionary(Of String, String) From {{"__EVENTTARGET", "処理3"}, {"処理G", "処理3"}})
+            b.Post("様070B")
+        Next
+
+        first.Post("登録ボタン", New Dictionary(Of String, String) From {{"H5241", "10"}})
+        second.Post("登録ボタン", New Dictionary(Of String, String) From {{"H5241", "50"}})
+        second.Post("登録ボタン", New Dictionary(Of String, String) From {{"H5241", "50"}})
+
+        Assert.Contains("他のユーザが処理しました。メニューに戻ってください。", second.Html)
+        Assert.Equal(10D, Val("SELECT H5241 FROM HENY08002公", 3, 999))
+    End Sub
 End Class

@@ -197,4 +197,16 @@ Public Class ScreensBTests
         Assert.Equal(1D, CDec(TestDb.Scalar("SELECT 画面F FROM 状況F WHERE TCD = 5 AND HCD = 300 AND DIV = 'H'")))
         Assert.Equal(0D, CDec(TestDb.Scalar("SELECT 印刷F FROM 状況F WHERE TCD = 5 AND HCD = 300 AND DIV = 'H'")))
     End Sub
+
+    <Fact>
+    Public Sub An_amount_in_exponent_form_asks_for_a_correction_on_form_8_4_and_annex_8_1()
+        TestDb.Exec("DELETE FROM HENY0914 WHERE TCD = 5")
+        TestDb.Exec("DELETE FROM HENY09F11 WHERE TCD = 5")
+        TestDb.Exec("DELETE FROM HENY09F12 WHERE TCD = 5")
+        For Each c As String() In {New String() {"様0804", "H0011"}, New String() {"様0801F", "H001101"}}
+            Dim b As Browser = OpenForm(1, c(0))
+            Save(b, c(1), "1e3")                                    ' IsNumeric passes it, Decimal.Parse does not
+            Assert.Contains("入力内容を確認して下さい。", b.Html)
+        Next
+    End Sub
 End Class

@@ -188,6 +188,8 @@ Public Class H0102画
             Rd.Dispose()
             Data_Set = True
         Catch ex As Exception
+            If Not Rd Is Nothing Then Rd.Dispose()
+            Db.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
 
@@ -217,6 +219,7 @@ Public Class H0102画
             Dim ipAddress As String = System.Web.HttpContext.Current.Request.UserHostAddress 'ユーザIPアドレス
             Dim browserInfo As String = Me.Request.Browser.Browser + Me.Request.Browser.Version 'ブラウザ情報
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ipAddress, browserInfo, guserid, "H0102画", preMethodName, ex.Source, ex.Message))
+            If Rd IsNot Nothing Then Rd.Dispose()
             ' Rethrown so the caller's transaction is rolled back and the caller shows the
             ' message.
             Throw ex
@@ -477,6 +480,10 @@ Public Class H0102画
         ' and H0171–H0173.
         Dim iErrF As Boolean = False         ''エラーフラグ
         Dim csErrCon As TextBox = Nothing '' Control
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' Converts full-width characters to half-width so digits typed in full width pass
         ' IsNumeric.
@@ -738,7 +745,6 @@ Public Class H0102画
 
             '帳票提出ロジック  
             Call Data_Update(Db)
-            戻るボタン.OnClientClick = ""
 
             'ClsKousinの作成
             Dim k As ClsKousin = New ClsKousin(Db)
@@ -751,6 +757,7 @@ Public Class H0102画
             ' gupdchk(1) then show what will be committed, including the new UPDCHK.
             Call Data_Set(Db)
             Call Db.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             Call JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
@@ -831,10 +838,16 @@ Public Class H0102画
             ' insurer is 0. Otherwise cancel leaves the row in place.
             If cm.Refer2("変更有無表", "FLG32", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
 
-                Db.Connect("kokuho", "kokuho", "kokuho", -1)
-                Db.ExecuteSql5(sql, -1)
-                Db.Disconnect()
-                Db.Dispose()
+                Try
+                    Db.Connect("kokuho", "kokuho", "kokuho", -1)
+                    Db.ExecuteSql5(sql, -1)
+                Catch ex As Exception
+                    JMsgBox("戻るボタン_Click", ex.Message)
+                    Exit Sub
+                Finally
+                    Db.Disconnect()
+                    Db.Dispose()
+                End Try
             End If
 
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式１－２（キャンセル）", "")
@@ -870,7 +883,7 @@ Public Class H0102画
                         ByVal pMsg2 As String)
         ' Quotes and line breaks are removed so the text cannot end the JavaScript string early.
         ' The fixed key "Mess1" means only the first message registered in a request is shown.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ClientScript.RegisterClientScriptBlock(Me.GetType(), _
                                                "Mess1", _
                                                "<script type='text/javascript'>" _

@@ -187,11 +187,12 @@ Public Class H01画1
                 '画面表示
                 Gamen_Set(Rd)
             End If
-            dbWK.Disconnect()
-            Rd.Dispose()
             Data_Set = True
         Catch ex As Exception
             JMsgBox("Data_Set", ex.Message)
+        Finally
+            If Rd IsNot Nothing Then Rd.Dispose()
+            dbWK.Disconnect()
         End Try
 
     End Function
@@ -222,6 +223,7 @@ Public Class H01画1
             Dim ClientIP As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim ClientBrowser As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ClientIP, ClientBrowser, guserid, "H01画1", ProcName, ex.Source, ex.Message))
+            If Rd IsNot Nothing Then Rd.Dispose()
             ' The error is logged and rethrown so the caller rolls its transaction back. This
             ' overload never opens or closes the connection.
             Throw ex
@@ -508,6 +510,10 @@ Public Class H01画1
 
         Dim rtn As Boolean = False
         Dim focusobj As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' Full-width digits and symbols are converted to half-width so full-width input passes
         ' IsNumeric.
@@ -675,9 +681,6 @@ Public Class H01画1
             '更新
             Data_Update(dbSQL)
 
-            'キャンセルチェックのOnClientClick解除
-            戻るボタン.OnClientClick = ""
-
             'H01更新処理
 
             Dim objH01Kousin As New ClsKousin(dbSQL)
@@ -693,6 +696,9 @@ Public Class H01画1
             Data_Set(dbSQL)
 
             dbSQL.CommitTransaction()
+
+            'キャンセルチェックのOnClientClick解除
+            戻るボタン.OnClientClick = ""
 
             '更新終了メッセージ
             JMsgBox("データ登録", "入力したデータを登録しました。")
@@ -761,10 +767,13 @@ Public Class H01画1
             ' prefecture and insurer. Any other value keeps the row.
             If cm.Refer2("変更有無表", "FLG30", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
 
-                dbSQL.Connect("kokuho", "kokuho", "kokuho", -1)
-                dbSQL.ExecuteSql5(WStr, -1)
-                dbSQL.Disconnect()
-                dbSQL.Dispose()
+                Try
+                    dbSQL.Connect("kokuho", "kokuho", "kokuho", -1)
+                    dbSQL.ExecuteSql5(WStr, -1)
+                Finally
+                    dbSQL.Disconnect()
+                    dbSQL.Dispose()
+                End Try
             End If
 
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式１（キャンセル）", "")
@@ -791,7 +800,7 @@ Public Class H01画1
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         ' Line breaks and quotes are stripped so the text cannot end the single-quoted JavaScript
         ' string.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key "Mess1" is fixed, so only the first message registered in a request is shown.
         ClientScript.RegisterClientScriptBlock(Page.GetType(), "Mess1", "<script type='text/javascript'>alert('" + pMsg1 + "\n" + pMsg2 + "'); </script>")
     End Sub

@@ -18,6 +18,10 @@ Partial Public Class H01画2
     Private Function Gamen_Check() As Boolean
         Dim Errflg As Boolean = False      '//サブルーチン内の条件によりTrueに（エラーが有った時）
         Dim objErrorControl As TextBox = Nothing ' エラー対象オブジェクト
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ''-------------------------------------------------------
         ''--- 代表者事項（年度）
@@ -463,8 +467,6 @@ Partial Public Class H01画2
                 ''--- 登録データのセット
                 Data_Update(objDB)
 
-                戻るボタン.OnClientClick = ""
-
                 ''--- 更新 ---
                 Dim objKoushin As ClsKousin = New ClsKousin(objDB)
                 With objKoushin
@@ -479,6 +481,8 @@ Partial Public Class H01画2
 
                 ''--- コミット
                 objDB.CommitTransaction()
+
+                戻るボタン.OnClientClick = ""
 
                 Call JMsgBox("データ登録", "入力したデータを登録しました。")
                 戻るボタン.Focus()
@@ -536,9 +540,12 @@ Partial Public Class H01画2
             Dim strSQL As String = "Delete From HENY01 Where NENDO ='" & CStr(gﾈﾝﾄﾞ) & "' And TCD = " & CStr(gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ) & " And HCD = " & CStr(gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ) & ";"
             If cm.Refer2("変更有無表", "FLG30", "NENDO ='" & CStr(gﾈﾝﾄﾞ) & "' And TCD = " & CStr(gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ) & " And HCD = " & CStr(gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ), "") = 0 Then
                 objDB.Connect("kokuho", "kokuho", "kokuho", -1)
-                objDB.ExecuteSql5(strSQL, -1)
-                objDB.Disconnect()
-                objDB.Dispose()
+                Try
+                    objDB.ExecuteSql5(strSQL, -1)
+                Finally
+                    objDB.Disconnect()
+                    objDB.Dispose()
+                End Try
             End If
             cm.Log_Put(guserid, CStr(gﾈﾝﾄﾞ), CStr(gﾈﾝﾄﾞ), HNM.Text, "変更申請", "入力処理　様式１（キャンセル）", "")
         End If

@@ -198,6 +198,8 @@ Public Class H02画
 
             blnRes = True
         Catch ex As Exception
+            If Rd IsNot Nothing Then Rd.Dispose()
+            cn.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
         Return blnRes
@@ -233,6 +235,7 @@ Public Class H02画
             Dim strErrorUserAgent As String = Request.Browser.Browser & Request.Browser.Version
             '  Log 書き込み
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, strErrorClientIP, strErrorUserAgent, guserid, "H02画", strPMName, ex.Source, ex.Message))
+            If Rd IsNot Nothing Then Rd.Dispose()
             Throw ex
         End Try
         Return blnRes
@@ -442,6 +445,10 @@ Public Class H02画
         Dim blnRet As Boolean
         Dim blnErrFlg As Boolean = False
         Dim txtErrBox As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         '全角英数字を半角に変換
         H0011.Text = StrConv(H0011.Text, vbNarrow)
@@ -844,11 +851,10 @@ Public Class H02画
         Try
             cn.Connect("kokuho", "kokuho", "kokuho", -1)
             cn.BeginTransaction()
-            ' Clearing the back button's OnClientClick after this call marks the data as saved.
+            ' Clearing the back button's OnClientClick after the commit below marks the data as saved.
             ' OnClientClick survives postbacks in ViewState, and 戻るボタン_Click reads it to choose
             ' between finalising and deleting.
             Data_Update(cn)
-            戻るボタン.OnClientClick = ""
 
             '更新累積
             Dim kousin As New ClsKousin(cn)
@@ -863,6 +869,7 @@ Public Class H02画
             Data_Set(cn)
 
             cn.CommitTransaction()
+            戻るボタン.OnClientClick = ""
             JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
 
@@ -934,10 +941,13 @@ Public Class H02画
             ' Otherwise the row stays and only the cancel log is written.
             RcdCnt = cm.Refer2("変更有無表", "FLG01", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
             If RcdCnt = 0 Then
-                cn.Connect("kokuho", "kokuho", "kokuho", -1)         'DBへコネクト
-                cn.ExecuteSql5(s, -1)
-                cn.Disconnect()
-                cn.Dispose()
+                Try
+                    cn.Connect("kokuho", "kokuho", "kokuho", -1)         'DBへコネクト
+                    cn.ExecuteSql5(s, -1)
+                Finally
+                    cn.Disconnect()
+                    cn.Dispose()
+                End Try
             End If
             'Log 書き込み
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式２（キャンセル）", "")
@@ -967,7 +977,7 @@ Public Class H02画
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         ' The message is placed inside a single-quoted JavaScript string. Line breaks and quotes
         ' are removed so the string cannot end early.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The fixed key "Mess1" means only the first registration in a response takes effect, and
         ' any later JMsgBox call in the same response is dropped.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")

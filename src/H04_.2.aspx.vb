@@ -207,8 +207,6 @@ Public Class H04画
 
             'データベース切断
             db.Disconnect()
-            ' The reader is disposed only on the success path. An exception skips this and goes
-            ' straight to the message box.
             rd.Dispose()
 
             ' This returns True even when no row was found. False only means an exception was
@@ -216,6 +214,8 @@ Public Class H04画
             Data_Set = True
 
         Catch ex As Exception
+            If rd IsNot Nothing Then rd.Dispose()
+            db.Disconnect()
             Call JMsgBox("Data_Set", ex.Message)
 
         End Try
@@ -253,6 +253,7 @@ Public Class H04画
             Dim IPAddress As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim BrowserInfo As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, IPAddress, BrowserInfo, guserid, "H04画", FncName, ex.Source, ex.Message))
+            If rd IsNot Nothing Then rd.Dispose()
             ' Rethrowing hands the error to 登録ボタン_Click, which rolls back the shared transaction.
             Throw ex
         End Try
@@ -500,6 +501,10 @@ Public Class H04画
         Dim rtn As Boolean = False
         Dim objErrorCtrl As TextBox = Nothing 'エラーフォーカス
         Dim fError As Boolean = False   '入力エラーフラグ
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         '全角→半角
         H0011.Text = StrConv(H0011.Text, VbStrConv.Narrow)
@@ -938,8 +943,6 @@ Public Class H04画
 
             '更新
             Call Data_Update(db)
-            '戻るボタンのメッセージを解除
-            戻るボタン.OnClientClick = ""
 
 
             '更新履歴を登録する
@@ -954,6 +957,8 @@ Public Class H04画
 
             'トランザクション終了
             db.CommitTransaction()
+            '戻るボタンのメッセージを解除
+            戻るボタン.OnClientClick = ""
 
             '完了メッセージ
             Call JMsgBox("データ登録", "入力したデータを登録しました。")
@@ -1022,10 +1027,13 @@ Public Class H04画
             ' The unsaved row is deleted only when FLG02 for the same year, prefecture and insurer
             ' is zero. Any other value keeps the row.
             If val = 0 Then
-                db.Connect("kokuho", "kokuho", "<DB_PASSWORD>", -1)
-                db.ExecuteSql5(StrSql, -1)
-                db.Disconnect()
-                db.Dispose()
+                Try
+                    db.Connect("kokuho", "kokuho", "<DB_PASSWORD>", -1)
+                    db.ExecuteSql5(StrSql, -1)
+                Finally
+                    db.Disconnect()
+                    db.Dispose()
+                End Try
             End If
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式４（キャンセル）", "")
         End If
@@ -1052,7 +1060,7 @@ Public Class H04画
 
         ' CR, LF and both quote characters are removed so the text fits inside the single-quoted
         ' JavaScript alert string.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key is fixed, so only the first message box registered in a request is emitted.
         ClientScript.RegisterClientScriptBlock(Me.GetType, "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")
 

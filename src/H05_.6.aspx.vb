@@ -3,7 +3,7 @@ Partial Public Class H05画
 
 
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")
     End Sub
     ''' <summary>
@@ -182,9 +182,6 @@ Partial Public Class H05画
                 'データ更新
                 Data_Update(OraDB)
 
-                '戻るボタンイベント無効(更新ボタンクリック後、戻るボタンで更新できるのをふせぐ)
-                戻るボタン.OnClientClick = ""
-
                 '更新ロジック
                 Dim kousin As New ClsKousin(OraDB) With {.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ, .gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, .gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ}
                 kousin.H05更(0)
@@ -193,6 +190,8 @@ Partial Public Class H05画
                 Data_Set(OraDB)
 
                 OraDB.CommitTransaction()
+                '戻るボタンイベント無効(更新ボタンクリック後、戻るボタンで更新できるのをふせぐ)
+                戻るボタン.OnClientClick = ""
                 JMsgBox("データ登録", "入力したデータを登録しました。")
                 戻るボタン.Focus()
             Catch ex As Exception
@@ -241,10 +240,13 @@ Partial Public Class H05画
             Dim ODB As New OdbcDbIf
             Dim sql As String = "Delete From HENY06 Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
             If cm.Refer2("変更有無表", "FLG03", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
-                ODB.Connect("kokuho", "kokuho", "kokuho", -1)
-                ODB.ExecuteSql5(sql, -1)
-                ODB.Disconnect()
-                ODB.Dispose()
+                Try
+                    ODB.Connect("kokuho", "kokuho", "kokuho", -1)
+                    ODB.ExecuteSql5(sql, -1)
+                Finally
+                    ODB.Disconnect()
+                    ODB.Dispose()
+                End Try
             End If
             '操作ログを記録する
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式５（キャンセル）", "")

@@ -568,6 +568,10 @@ Public Class H0601画
             Rd.Dispose()
             flag = True
         Catch ex As Exception
+            If Not Rd Is Nothing Then
+                Rd.Dispose()
+            End If
+            cn.Disconnect()
             Call JMsgBox("Data_Set", ex.Message)
         End Try
         Return flag
@@ -610,6 +614,9 @@ Public Class H0601画
             accessInfo = Request.Browser.Browser & Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, hostaddress, accessInfo, guserid, "H0601画", section,
                                       ex.Source, ex.Message))
+            If Not Rd Is Nothing Then
+                Rd.Dispose()
+            End If
             Throw ex
         End Try
         Return flag
@@ -907,6 +914,10 @@ Public Class H0601画
         ' reformatted with group separators.
         Dim flag As Boolean = False
         Dim ctl As System.Web.UI.WebControls.TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         H0011.Text = StrConv(H0011.Text, VbStrConv.Narrow)      'ﾃｷｽﾄの値を半角にスﾄﾚｰﾄへｷｬｽﾄ(数値チェック)
         If IsNumeric(H0011.Text) = False Then
@@ -1265,7 +1276,6 @@ Public Class H0601画
             ' it run only when the row was written. Its return value is therefore not checked.
             Call Data_Update(cn)
 
-            戻るボタン.OnClientClick = ""
 
             'ｸﾞﾗﾌへ反映
             Dim clskou As New ClsKousin(cn)
@@ -1283,6 +1293,7 @@ Public Class H0601画
             ' transaction. Through Gamen_Set it also resets gupdchk(1) to the stored UPDCHK, which
             ' at this point is the new stamp.
             cn.CommitTransaction()
+            戻るボタン.OnClientClick = ""
             Call JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
 
@@ -1355,9 +1366,12 @@ Public Class H0601画
             ' FLG55 lookup returns 0. Otherwise the cancel only writes the log entry.
             If cm.Refer2("変更有無表", "FLG55", "NENDO ='" & CStr(gﾈﾝﾄﾞ) & "' And TCD = " & CStr(gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ) & " And HCD = " & CStr(gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ), "") = 0 Then
                 cn.Connect("kokuho", "kokuho", "<db-password>", -1)
-                cn.ExecuteSql5(StrSql, -1)   'SQL実行
-                cn.Disconnect()
-                cn.Dispose()
+                Try
+                    cn.ExecuteSql5(StrSql, -1)   'SQL実行
+                Finally
+                    cn.Disconnect()
+                    cn.Dispose()
+                End Try
             End If
             cm.Log_Put(guserid, CStr(gﾈﾝﾄﾞ), CStr(gﾈﾝﾄﾞ), HNM.Text, "変更申請", "入力処理　様式６－１（キャンセル）", "")
 
@@ -1405,7 +1419,7 @@ Public Class H0601画
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         ' CR, LF and both quote characters are removed from the second part because the text is
         ' placed inside a single-quoted JavaScript string.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")            '特殊文字を排除
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")            '特殊文字を排除
         ' The script key is fixed. Only the first JMsgBox call in a request is rendered, and later
         ' calls in the same request are ignored.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")

@@ -259,6 +259,10 @@ Public Class H0602画
             Rd.Dispose()
             Data_Set = True
         Catch ex As Exception
+            If Not Rd Is Nothing Then
+                Rd.Dispose()
+            End If
+            cnDB.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
 
@@ -298,6 +302,9 @@ Public Class H0602画
             Dim ErrorBrowser As String = Request.Browser.Browser & Request.Browser.Version      'ErrorBrowser
             ' ログ出力
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ErrorIP, ErrorBrowser, guserid, "H0602画", Method_Name, ex.Source, ex.Message))
+            If Not Rd Is Nothing Then
+                Rd.Dispose()
+            End If
 
             Throw ex
         End Try
@@ -581,6 +588,10 @@ Public Class H0602画
         ' failing box is reset to "0", and the first failing one in this order gets focus.
         Dim errflg As Boolean
         Dim ctlObj As TextBox
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
         Gamen_Check = False
         errflg = False
         ctlObj = Nothing
@@ -895,7 +906,6 @@ Public Class H0602画
                 cnDB.BeginTransaction()
                 '更新処理
                 Call Data_Update(cnDB)
-                戻るボタン.OnClientClick = ""
 
                 ' The recalculation receives the open connection after the entered values are
                 ' written, before commit.
@@ -912,6 +922,7 @@ Public Class H0602画
 
                 'コミットトランザクション
                 cnDB.CommitTransaction()
+                戻るボタン.OnClientClick = ""
                 JMsgBox("データ登録", "入力したデータを登録しました。")
                 戻るボタン.Focus()
             Catch ex As Exception
@@ -975,8 +986,8 @@ Public Class H0602画
 
         If 戻るボタン.OnClientClick = "" Then
 
-            ' An empty OnClientClick means 登録ボタン_Click cleared the confirmation after Data_Update
-            ' ran without error. OnClientClick is kept in ViewState across postbacks.
+            ' An empty OnClientClick means 登録ボタン_Click cleared the confirmation after the save
+            ' was committed. OnClientClick is kept in ViewState across postbacks.
             Dim cls As New ClsHan
 
             cls.HS画(gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, 0, 300, 887)
@@ -990,9 +1001,12 @@ Public Class H0602画
             sql = "Delete From HENY072 Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
             If cm.Refer2("変更有無表", "FLG56", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 cnDB.Connect("kokuho", "kokuho", "kokuho", -1)
-                cnDB.ExecuteSql5(sql, -1)       'sql文実行
-                cnDB.Disconnect()
-                cnDB.Dispose()
+                Try
+                    cnDB.ExecuteSql5(sql, -1)       'sql文実行
+                Finally
+                    cnDB.Disconnect()
+                    cnDB.Dispose()
+                End Try
             End If
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式６－２（キャンセル）", "")
         End If
@@ -1030,8 +1044,9 @@ Public Class H0602画
 
         ' Line breaks and both quote characters are removed so the text cannot close the
         ' single-quoted JavaScript string. pMsg1 is inserted as is.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace(Chr(34), "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace(Chr(34), "")
         ' The key "Mess1" is fixed, so only the first message registered in a request is shown.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")
     End Sub
+
 End Class

@@ -263,12 +263,13 @@ Public Class H06画
                 Call Gamen_Set(adoRs)
             End If
 
-            db.Disconnect()
-            adoRs.Dispose()
             rtn = True
 
         Catch ex As Exception
             Call JMsgBox("Data_Set", ex.Message)
+        Finally
+            db.Disconnect()
+            If Not (adoRs Is Nothing) Then adoRs.Dispose()
         End Try
 
         Return rtn
@@ -308,6 +309,7 @@ Public Class H06画
             Dim browserInfo = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, userHostAddress, browserInfo, guserid, "H06画", mName, ex.Source, ex.Message))
             'ADD E N D 2021/11/18
+            If Not (adoRs Is Nothing) Then adoRs.Dispose()
 
             Throw ex
 
@@ -580,6 +582,10 @@ Public Class H06画
         Dim rtn As Boolean = False
         Dim msg As String = ""
         Dim focus As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         '//数値チェック
         H0011.Text = StrConv(H0011.Text, vbNarrow)
@@ -947,7 +953,6 @@ Public Class H06画
 
                 '//登録処理
                 Call Data_Update(db)
-                戻るボタン.OnClientClick = ""
 
                 ' Runs after the update inside the same transaction, so it sees the values just
                 ' written but not yet committed.
@@ -962,6 +967,7 @@ Public Class H06画
                 Call Data_Set(db)
 
                 db.CommitTransaction()
+                戻るボタン.OnClientClick = ""
                 Call JMsgBox("データ登録", "入力したデータを登録しました。")
                 戻るボタン.Focus() '20150729
 
@@ -987,14 +993,6 @@ Public Class H06画
                 db.Disconnect()
             End Try
 
-            ' Runs after the transaction is closed, on its own connection, and its WHERE uses
-            ' whatever gupdchk(1) holds at this point.
-            If Gamen_Check() = True Then
-                '//更新チェック処理
-                Call Data_Update()
-                戻るボタン.OnClientClick = ""
-            End If
-
         End If
 
     End Sub
@@ -1018,8 +1016,8 @@ Public Class H06画
             If gmenu = "" Then Response.Redirect("HMENU1.aspx") Else Response.Redirect(gmenu)
         End If
 
-        ' OnClientClick doubles as a server-side flag. It is cleared once a save has run its
-        ' update, and when the screen is locked, and it is kept in view state across postbacks. So
+        ' OnClientClick doubles as a server-side flag. It is cleared once a save has been
+        ' committed, and when the screen is locked, and it is kept in view state across postbacks. So
         ' "" here means there is nothing to discard.
         If 戻るボタン.OnClientClick = "" Then
             Dim clsS As New ClsHan
@@ -1041,9 +1039,12 @@ Public Class H06画
             If cm.Refer2("変更有無表", "FLG04", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
 
                 db.Connect("kokuho", "kokuho", "kokuho", -1)
-                db.ExecuteSql5(strsql, -1)
-                db.Disconnect()
-                db.Dispose()
+                Try
+                    db.ExecuteSql5(strsql, -1)
+                Finally
+                    db.Disconnect()
+                    db.Dispose()
+                End Try
 
             End If
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式６（キャンセル）", "")
@@ -1064,7 +1065,7 @@ Public Class H06画
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         ' Line breaks and quotes are removed so the text cannot end the single-quoted JavaScript
         ' string.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key is fixed, so only the first message registered in one response is shown.
         ClientScript.RegisterClientScriptBlock(Me.GetType, "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")
     End Sub

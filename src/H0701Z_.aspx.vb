@@ -79,14 +79,14 @@ Public Class H0701Z印
             ' it, so the general Catch does not append an alert script after the PDF bytes.
             Response.End()
 
-            odb.Disconnect()
-            dtSet.Dispose()
-            rptds = Nothing
-
         Catch ex As System.Threading.ThreadAbortException
             'これでOK
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            odb.Disconnect()
+            dtSet.Dispose()
+            rptds = Nothing
         End Try
 
     End Sub
@@ -232,7 +232,7 @@ Public Class H0701Z印
     Private Sub JMsgBox(pMsg1 As String, pMsg2 As String)
 
         Dim msg As String = "<script language=javascript>"
-        msg &= "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        msg &= "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         msg &= "<" & "/script>"
 
         Response.Write(msg)

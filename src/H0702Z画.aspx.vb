@@ -275,6 +275,8 @@ Public Class H0702Z画
             Data_Set = True
 
         Catch ex As Exception
+            If Rd IsNot Nothing Then Rd.Dispose()
+            odbc.Disconnect()
             JMsgBox("Data_Set", ex.Message)
             Exit Function
 
@@ -317,6 +319,7 @@ Public Class H0702Z画
                    System.Web.HttpContext.Current.Request.UserHostAddress,
                    Request.Browser.Browser + Request.Browser.Version,
                    guserid, "H0702Z画", sFncName, ex.Source, ex.Message))
+            If Rd IsNot Nothing Then Rd.Dispose()
             Throw ex
         End Try
     End Function
@@ -694,7 +697,6 @@ Public Class H0702Z画
             odbc.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
             odbc.BeginTransaction()
             Data_Update(odbc)
-            戻るボタン.OnClientClick = ""
             Dim new_data As New ClsKousin(odbc)
             new_data.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
             new_data.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
@@ -709,6 +711,7 @@ Public Class H0702Z画
             ' COMMIT
             '----------------------
             odbc.CommitTransaction()
+            戻るボタン.OnClientClick = ""
             JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
             Return
@@ -762,9 +765,12 @@ Public Class H0702Z画
             If line = 0 Then
 
                 odbc.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
-                odbc.ExecuteSql5(SQL1, -1)
-                odbc.Disconnect()
-                odbc.Dispose()
+                Try
+                    odbc.ExecuteSql5(SQL1, -1)
+                Finally
+                    odbc.Disconnect()
+                    odbc.Dispose()
+                End Try
 
             End If
 
@@ -788,7 +794,7 @@ Public Class H0702Z画
     End Sub
 
     Private Sub JMsgBox(pMsg1 As String, pMsg2 As String)
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")
     End Sub
 

@@ -92,8 +92,6 @@ Partial Public Class H0702印
             Response.ContentType = "Application/pdf"
             Response.BinaryWrite(addexcelbytes)
             Response.End()
-            '５．データベース切断
-            odbRepD.Disconnect()
             DS.Dispose()
             rds = Nothing
 
@@ -101,6 +99,9 @@ Partial Public Class H0702印
 
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            '５．データベース切断
+            odbRepD.Disconnect()
         End Try
 
     End Sub
@@ -413,7 +414,7 @@ Partial Public Class H0702印
     Private Sub JMsgBox(pMsg1 As String, pMsg2 As String)
         Dim rtn As String = ""
         rtn = "<script language=javascript>"
-        rtn += "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        rtn += "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         rtn += "</script>"
         Response.Write(rtn)
     End Sub

@@ -14,6 +14,10 @@ Partial Public Class H0703Z画
         Dim wAns As Boolean
         Dim wFirstErr As Boolean = False
         Dim wFocus As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         '金額
         H204401.text = StrConv(H204401.text, VbStrConv.Narrow, 0)
@@ -466,8 +470,6 @@ Partial Public Class H0703Z画
 
                 Data_Update(dbItem)
 
-                戻るボタン.OnClientClick = ""
-
 
                 'データセット
                 Dim jclass As New ClsKousin(dbItem)
@@ -481,6 +483,7 @@ Partial Public Class H0703Z画
                 Data_Set(dbItem)
 
                 dbItem.CommitTransaction()
+                戻るボタン.OnClientClick = ""
 
 
                 JMsgBox("データ登録", "入力したデータを登録しました。")
@@ -541,10 +544,13 @@ Partial Public Class H0703Z画
             ' The draft rows are deleted only when Refer2 returns 0 for FLG62, so rows that are
             ' already approved survive a cancel.
             If cm.Refer2("変更有無表", "FLG62", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
-                dbItem.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
-                dbItem.ExecuteSql5(wSql, -1)
-                dbItem.Disconnect()
-                dbItem.Dispose()
+                Try
+                    dbItem.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+                    dbItem.ExecuteSql5(wSql, -1)
+                Finally
+                    dbItem.Disconnect()
+                    dbItem.Dispose()
+                End Try
             End If
             ' The cancel is logged whether or not rows were deleted.
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式７－３続紙（キャンセル）", "")
@@ -580,7 +586,7 @@ Partial Public Class H0703Z画
     '****************************************************
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         'エラーMSG「'」により表示されないことを回避
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace(Chr(34), "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace(Chr(34), "")
 
         Dim wStartupScript As String
         ' The \n is written into the JavaScript literal, so the alert shows pMsg1 and pMsg2 on

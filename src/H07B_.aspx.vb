@@ -155,6 +155,8 @@ Public Class H07B公画
             rtn = True
 
         Catch ex As Exception
+            If Rd IsNot Nothing Then Rd.Dispose()
+            OdbcDb.Disconnect()
             JMsgBox("Data_Set", ex.Message)
 
         End Try
@@ -189,6 +191,7 @@ Public Class H07B公画
             rtn = True
 
         Catch ex As Exception
+            If Rd IsNot Nothing Then Rd.Dispose()
             Dim ip As String = Web.HttpContext.Current.Request.UserHostAddress
             Dim browser As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ip, browser, guserid, "H07B公画", s_meth, ex.Source, ex.Message))
@@ -331,6 +334,10 @@ Public Class H07B公画
     End Function
 
     Private Function Gamen_Check() As Boolean
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
         Gamen_Check = False
         Dim flg As Boolean = False
         Dim obj As TextBox = Nothing
@@ -509,8 +516,9 @@ Public Class H07B公画
             db.BeginTransaction()
 
             ' 更新処理実行
-            Call Data_Update(db)
-            戻るボタン.OnClientClick = ""
+            If Not Data_Update(db) Then
+                Throw New Exception("更新に失敗しました。")
+            End If
 
 
             ' エラー処理内でエラーにならなければ、登録完了
@@ -535,6 +543,7 @@ Public Class H07B公画
 
             ' トランザクション終了
             db.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             '
             '完了メッセージ
@@ -609,7 +618,7 @@ Public Class H07B公画
     End Sub
     Private Sub JMsgBox(pMsg1 As String, pMsg2 As String)
         'スクリプトメッセージ
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key is fixed, so only the first message registered in a response is shown.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")
     End Sub

@@ -58,15 +58,19 @@ Partial Public Class H07Z画
 
             End If
 
-            '切断
-            db.Disconnect()
-
-            dbReadOdbc.Dispose()
             Data_Set = True
 
         Catch ex As Exception
             'エラー処理
             JMsgBox("Data_Set", ex.Message)
+
+        Finally
+            If dbReadOdbc IsNot Nothing Then
+                dbReadOdbc.Dispose()
+            End If
+
+            '切断
+            db.Disconnect()
 
         End Try
 
@@ -119,6 +123,9 @@ Partial Public Class H07Z画
 
         Catch ex As Exception
             'エラー処理
+            If dbReadOdbc IsNot Nothing Then
+                dbReadOdbc.Dispose()
+            End If
             Dim strHostName As String = HttpContext.Current.Request.UserHostAddress
             ' Browser name and version are joined with no separator in the log line.
             Dim strBrowser As String = Request.Browser.Browser + Request.Browser.Version

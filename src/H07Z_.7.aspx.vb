@@ -374,7 +374,6 @@ Partial Public Class H07Z画
 
             ' データ更新
             Data_Update(db1)
-            戻るボタン.OnClientClick = ""
             ' ClsKousin is handed db1, the connection that holds the open transaction, along with
             ' the same year, prefecture and insurer keys as the save.
             Dim cls1 As New ClsKousin(db1) With {.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ, .gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, .gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ}
@@ -392,6 +391,7 @@ Partial Public Class H07Z画
             ' Data_Set has re-read the rows inside the same transaction, so the screen shows the
             ' rows as written when this commit succeeds.
             db1.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             '--------------------------
             ' 登録完了メッセージ出力
@@ -486,13 +486,16 @@ Partial Public Class H07Z画
             ' The delete runs only when Refer2 returns 0 for FLG59 in 変更有無表 for this year,
             ' prefecture and insurer. Otherwise the rows stay and only the cancel is logged.
             If cm.Refer2("変更有無表", "FLG59", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
-                db1.Connect("kokuho", "kokuho", "kokuho", -1)
-                'SQL実行
-                db1.ExecuteSql5(DeleteSQL, -1)
-                db1.Disconnect()
-                ' The connection is opened only inside this branch, so it is also closed and
-                ' disposed here.
-                db1.Dispose()
+                Try
+                    db1.Connect("kokuho", "kokuho", "kokuho", -1)
+                    'SQL実行
+                    db1.ExecuteSql5(DeleteSQL, -1)
+                Finally
+                    db1.Disconnect()
+                    ' The connection is opened only inside this branch, so it is also closed and
+                    ' disposed here.
+                    db1.Dispose()
+                End Try
             End If
 
             '----------------------------------------

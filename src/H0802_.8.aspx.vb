@@ -191,7 +191,6 @@ Partial Public Class H0802画
 
             Call Data_Update(dbSQL)
 
-            戻るボタン.OnClientClick = ""
             '----------------------------------------------------------------------
             ' 更新処理
             Dim Kouzuku As New ClsKousin(dbSQL)
@@ -203,6 +202,7 @@ Partial Public Class H0802画
             Call Data_Set(dbSQL)
 
             dbSQL.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             Call JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
@@ -277,9 +277,12 @@ Partial Public Class H0802画
                 ' This connection is opened only for the delete and is separate from any save
                 ' transaction.
                 dbSQL7.Connect("kokuho", "kokuho", "kokuho", -1)
-                dbSQL7.ExecuteSql5(DELETE7_SQL, -1)
-                dbSQL7.Disconnect()
-                dbSQL7.Dispose()
+                Try
+                    dbSQL7.ExecuteSql5(DELETE7_SQL, -1)
+                Finally
+                    dbSQL7.Disconnect()
+                    dbSQL7.Dispose()
+                End Try
             End If
             ' "キャンセル" in the log marks a leave without saving, apart from the save path's entry.
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式８－２（キャンセル）", "")
@@ -470,7 +473,7 @@ Partial Public Class H0802画
         ' CR, LF and both quote characters are removed because pMsg2 is placed in a single-quoted
         ' JavaScript string, where they would end or break the literal. pMsg1 is not cleaned, so
         ' callers pass fixed text or a method name.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key "Mess1" is fixed, so only the first message registered in a request is shown.
         ClientScript.RegisterClientScriptBlock( _
             Me.GetType(), "Mess1", _

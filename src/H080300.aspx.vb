@@ -192,8 +192,6 @@ Partial Public Class H0803画
                 ' transaction, so they are committed or rolled back together.
                 Data_Update(odbc)
 
-                戻るボタン.OnClientClick = ""
-
                 ' ClsKousin is given the open connection rather than its own, which keeps its work
                 ' inside the transaction begun above.
                 Dim cls As New ClsKousin(odbc)
@@ -206,6 +204,7 @@ Partial Public Class H0803画
                 Data_Set(odbc)
 
                 odbc.CommitTransaction()
+                戻るボタン.OnClientClick = ""
 
                 JMsgBox("データ登録", "入力したデータを登録しました。")
 
@@ -280,11 +279,14 @@ Partial Public Class H0803画
             ' the row stays even though the entry was cancelled.
             Dim UpFlg = cm.Refer2("変更有無表", "FLG40", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
             If UpFlg = 0 Then
-                odbc.Connect("kokuho", "kokuho", "kokuho", -1)
-                ' This delete runs on its own connection without a transaction.
-                odbc.ExecuteSql5(wSql, -1)
-                odbc.Disconnect()
-                odbc.Dispose()
+                Try
+                    odbc.Connect("kokuho", "kokuho", "kokuho", -1)
+                    ' This delete runs on its own connection without a transaction.
+                    odbc.ExecuteSql5(wSql, -1)
+                Finally
+                    odbc.Disconnect()
+                    odbc.Dispose()
+                End Try
             End If
 
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式８－３（キャンセル）", "")
@@ -471,7 +473,7 @@ Partial Public Class H0803画
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
 
         ' 改行コードを取り除く
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key is fixed, so only the first message registered in a response is shown; later
         ' calls in the same request are dropped. The \n stays literal in the VB string, and
         ' JavaScript turns it into the line break.

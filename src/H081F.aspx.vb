@@ -118,7 +118,6 @@ Partial Public Class H081F画
                 dbm.Connect("kokuho", "kokuho", "DB_PASSWORD_PLACEHOLDER", -1)
                 dbm.BeginTransaction()
                 Data_Update(dbm)
-                戻るボタン.OnClientClick = ""                       '戻るボタンｸﾘｯｸ制御
 
                 ' The recalculation runs after the update on the same connection and transaction.
                 ' It therefore works on the new figures and is rolled back with them.
@@ -131,6 +130,7 @@ Partial Public Class H081F画
 
                 Data_Set(dbm)
                 dbm.CommitTransaction()
+                戻るボタン.OnClientClick = ""                       '戻るボタンｸﾘｯｸ制御
 
                 JMsgBox("データ登録", "入力したデータを登録しました。")
                 戻るボタン.Focus()
@@ -191,10 +191,13 @@ Partial Public Class H081F画
             ' stay and only the cancel is logged.
             If cm.Refer2("変更有無表", "FLG06", "NENDO ='" & CStr(gﾈﾝﾄﾞ) & "'" & " And TCD = " & CStr(gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ) & " And HCD = " & CStr(gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ), "") = 0 Then
                 dbm.Connect("kokuho", "kokuho", "DB_PASSWORD_PLACEHOLDER", -1)
-                ' Both DELETEs go in one batch, without a transaction.
-                dbm.ExecuteSql5(sqlcancel, -1)
-                dbm.Disconnect()
-                dbm.Dispose()
+                Try
+                    ' Both DELETEs go in one batch, without a transaction.
+                    dbm.ExecuteSql5(sqlcancel, -1)
+                Finally
+                    dbm.Disconnect()
+                    dbm.Dispose()
+                End Try
             End If
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式８－１附表（キャンセル）", "")
         End If
@@ -255,7 +258,7 @@ Partial Public Class H081F画
 
         ' Line breaks and quotes are removed so the message cannot end the JavaScript string
         ' early.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key is fixed, so only the first message registered in a request is shown.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")
 

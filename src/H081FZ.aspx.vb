@@ -119,8 +119,6 @@ Partial Public Class H081FZ画
 
             Data_Update(db_afk)
 
-            戻るボタン.OnClientClick = ""
-
             ' ClsKousin gets the connection that holds the open transaction, and the three keys
             ' are copied in before its calls run.
             Dim ck As New ClsKousin(db_afk)
@@ -134,6 +132,7 @@ Partial Public Class H081FZ画
             Data_Set(db_afk)
 
             db_afk.CommitTransaction()
+            戻るボタン.OnClientClick = ""
             JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
 
@@ -198,10 +197,13 @@ Partial Public Class H081FZ画
             sql_afk = sql_afk & "Delete From HENY092F12 Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
             ' 計劃作成時、キャンセルは表示しない
             If cm.Refer2("変更有無表", "FLG63", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
-                db_afk.Connect("kokuho", "kokuho", "<db-password>", -1)
-                db_afk.ExecuteSql5(sql_afk, -1)
-                db_afk.Disconnect()
-                db_afk.Dispose()
+                Try
+                    db_afk.Connect("kokuho", "kokuho", "<db-password>", -1)
+                    db_afk.ExecuteSql5(sql_afk, -1)
+                Finally
+                    db_afk.Disconnect()
+                    db_afk.Dispose()
+                End Try
             End If
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式８－１附表続紙（キャンセル）", "")
         End If
@@ -245,7 +247,7 @@ Partial Public Class H081FZ画
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)       'Java ｸﾞﾛｰﾊﾞﾙﾒｿｯﾄﾞ
         ' Line breaks and quotes would break the single-quoted JavaScript literal, so they are
         ' removed. pMsg1 is inserted as is and must contain none of them.
-        pMsg2 = pMsg2.Replace(vbCrLf, "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCrLf, "")
         pMsg2 = pMsg2.Replace(vbCr, "")
         pMsg2 = pMsg2.Replace(vbLf, "")
         pMsg2 = pMsg2.Replace("'", "")

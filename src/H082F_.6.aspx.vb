@@ -100,8 +100,6 @@ Partial Public Class H082F画
             '入力情報更新
             Data_Update(dbn)
 
-            戻るボタン.OnClientClick = ""
-
             ' The recalculation uses the same connection, so it runs inside this transaction and a
             ' failure in it or in Data_Set rolls back the input update too.
             Dim kn As New ClsKousin(dbn)
@@ -115,6 +113,7 @@ Partial Public Class H082F画
             Data_Set(dbn)
 
             dbn.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
@@ -160,7 +159,7 @@ Partial Public Class H082F画
             End If
         End If
 
-        ' Registration clears OnClientClick after the input update. Because the button keeps this
+        ' Registration clears OnClientClick after the commit. Because the button keeps this
         ' setting across postbacks, an empty value here means a save ran and the entries are kept;
         ' otherwise they are discarded.
         If 戻るボタン.OnClientClick = "" Then
@@ -190,9 +189,12 @@ Partial Public Class H082F画
             If cm.Refer2("変更有無表", "FLG07", "NENDO ='" & _
                 gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 dbn.Connect("kokuho", "kokuho", "kokuho", -1)
-                dbn.ExecuteSql5(cmd, -1)
-                dbn.Disconnect()
-                dbn.Dispose()
+                Try
+                    dbn.ExecuteSql5(cmd, -1)
+                Finally
+                    dbn.Disconnect()
+                    dbn.Dispose()
+                End Try
             End If
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式８－２附表（キャンセル）", "")
         End If

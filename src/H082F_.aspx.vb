@@ -159,7 +159,6 @@ Public Class H082F印
             Response.End()
 
             '終了処理
-            aDbSKLHEN.Disconnect()
             aDsSELNETIX.Dispose()
             rds = Nothing
 
@@ -171,6 +170,8 @@ Public Class H082F印
             ' Exit Sub returns to normal page processing.
             Call JMsgBox("Page_Load", ex.Message)
             Exit Sub
+        Finally
+            aDbSKLHEN.Disconnect()
         End Try
 
     End Sub
@@ -1030,7 +1031,7 @@ Public Class H082F印
         Dim strmsg As String
 
         strmsg = "<script language=javascript>"
-        strmsg = strmsg & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        strmsg = strmsg & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         strmsg = strmsg & "</script>"
 
         'ブラウザのスクリプトタグ内に文字列を登録します

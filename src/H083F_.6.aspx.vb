@@ -112,7 +112,6 @@ Partial Public Class H083F画
             odbObj.BeginTransaction()
 
             Data_Update(odbObj)
-            戻るボタン.OnClientClick = ""
             Dim ks As New ClsKousin(odbObj)
             ks.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
             ks.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
@@ -126,6 +125,7 @@ Partial Public Class H083F画
 
             'コミット
             odbObj.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             ' This message is registered only after the commit succeeds.
             JMsgBox("データ登録", "入力したデータを登録しました。")
@@ -208,9 +208,12 @@ Partial Public Class H083F画
                 cndObj.Connect()
                 ' Both DELETE statements are sent as one batch on a separate connection, outside
                 ' any transaction.
-                cndObj.ExecuteSql5(LsCnd, -1)
-                cndObj.Disconnect()
-                cndObj.Dispose()
+                Try
+                    cndObj.ExecuteSql5(LsCnd, -1)
+                Finally
+                    cndObj.Disconnect()
+                    cndObj.Dispose()
+                End Try
             End If
 
             'ログ出力
@@ -279,7 +282,7 @@ Partial Public Class H083F画
     Private Sub JMsgBox(pMsg1 As String, pMsg2 As String)
         ' The message is placed inside a single-quoted JavaScript string. Line breaks and quotes
         ' are removed so they cannot end the string or the statement.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key "Mess1" is fixed, so only the first JMsgBox in a request is shown. Later calls
         ' in the same request are ignored.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")

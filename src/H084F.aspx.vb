@@ -103,8 +103,6 @@ Partial Public Class H084F画
                 ' so a failure in any of them rolls all of them back.
                 Call Data_Update(dbsub)
 
-                戻るボタン.OnClientClick = ""
-
                 Dim kc As New ClsKousin(dbsub)
                 kc.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
                 kc.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
@@ -117,6 +115,7 @@ Partial Public Class H084F画
 
                 ' Commits only after Data_Set has re-read the recalculated values.
                 dbsub.CommitTransaction()
+                戻るボタン.OnClientClick = ""
 
                 '更新完了後に処理を実行する 
                 Call JMsgBox("データ登録", "入力したデータを登録しました。")
@@ -207,9 +206,12 @@ Partial Public Class H084F画
                 ' 削除
                 dbsub.Connect("kokuho", "kokuho", "<db-password>", -1)
                 ' Draft rows are deleted only when the FLG09 lookup returns 0.
-                Call dbsub.ExecuteSql5(sql, -1)
-                dbsub.Disconnect()
-                dbsub.Dispose()
+                Try
+                    Call dbsub.ExecuteSql5(sql, -1)
+                Finally
+                    dbsub.Disconnect()
+                    dbsub.Dispose()
+                End Try
             End If
 
             ' ログ出力
@@ -271,7 +273,7 @@ Partial Public Class H084F画
         pMsg2 = pMsg2.Replace(Chr(13), "")
         pMsg2 = pMsg2.Replace(Chr(10), "")
         pMsg2 = pMsg2.Replace(Chr(39), "")
-        pMsg2 = pMsg2.Replace(Chr(34), "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(Chr(34), "")
         ' The key is fixed as Mess1, so only the first message in a response is shown.
         ClientScript.RegisterClientScriptBlock(Me.GetType, "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "');" & " " & "</script>")
     End Sub

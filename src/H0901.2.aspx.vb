@@ -194,7 +194,6 @@ Partial Public Class H0901画
             odbc.BeginTransaction()
             Data_Update(odbc) '変更データ更新
             '更新前の状態
-            戻るボタン.OnClientClick = ""
             ' ClsKousin is given the same odbc object, so its work joins the open transaction.
             Dim cK As New ClsKousin(odbc) With {.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ, .gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, .gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ}
             cK.H0901更(0) '前更新
@@ -202,6 +201,7 @@ Partial Public Class H0901画
             Data_Set(odbc)
             ' Reached only if all three steps above complete without throwing.
             odbc.CommitTransaction()  'トラン･コミット
+            戻るボタン.OnClientClick = ""
             JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus() : Exit Sub
         Catch ex As Exception
@@ -268,9 +268,12 @@ Partial Public Class H0901画
             If cSL = 0 Then
                 odbc.Connect("kokuho", "kokuho", "PASSWORD_PLACEHOLDER", -1)
                 ' Runs on its own, outside any transaction.
-                odbc.ExecuteSql5(Sql_Delstr, -1)
-                ' Closed and disposed only on the path that opened the connection.
-                odbc.Disconnect() : odbc.Dispose()
+                Try
+                    odbc.ExecuteSql5(Sql_Delstr, -1)
+                Finally
+                    ' Closed and disposed only on the path that opened the connection.
+                    odbc.Disconnect() : odbc.Dispose()
+                End Try
             End If
             ' The cancellation is logged whether or not a row was deleted.
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－１（キャンセル）", "")
@@ -417,7 +420,7 @@ Partial Public Class H0901画
         ' The message is placed inside a single-quoted JavaScript string. A quote would end the
         ' literal, and a raw line break would split the statement, so both are removed. For
         ' example, "can't" + CR + LF + "save" becomes "cantsave".
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key is fixed as "Mess1", so only the first JMsgBox in a request is shown and later
         ' calls in the same request are ignored. The "\n" in the script puts the heading and the
         ' message on separate lines of the alert.

@@ -186,7 +186,6 @@ Partial Public Class H0902画
                 'データの更新
                 Data_Update(pCn)
 
-                戻るボタン.OnClientClick = ""
                 '更新関数に変更
                 Dim kousin As ClsKousin = New ClsKousin(pCn)
                 kousin.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
@@ -199,6 +198,7 @@ Partial Public Class H0902画
                 Data_Set(pCn)
                 'コミット
                 pCn.CommitTransaction()
+                戻るボタン.OnClientClick = ""
                 '完了
                 Call JMsgBox("データ登録", "入力したデータを登録しました。")
 
@@ -271,11 +271,13 @@ Partial Public Class H0902画
                 'ODBCに接続
                 pCn.Connect("kokuho", "kokuho", "kokuho", -1)
 
-                'SQLを実行します。
-                pCn.ExecuteSql5(SqlCmd, -1)
-
-                pCn.Disconnect()
-                pCn.Dispose()
+                Try
+                    'SQLを実行します。
+                    pCn.ExecuteSql5(SqlCmd, -1)
+                Finally
+                    pCn.Disconnect()
+                    pCn.Dispose()
+                End Try
             End If
 
             Call cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－２（キャンセル）", "")
@@ -413,7 +415,7 @@ Partial Public Class H0902画
         ClientScript.RegisterStartupScript(typ, "Key" + num.ToString("00000"), objJS.ToString())
     End Sub
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "")
         pMsg2 = pMsg2.Replace("'", "")
         pMsg2 = pMsg2.Replace("""", "")
 

@@ -95,15 +95,16 @@ Public Class H0902印
             Response.BinaryWrite(bytes)
             Response.End()
 
+        Catch ex As System.Threading.ThreadAbortException
+            Exit Try
+        Catch ex As Exception
+            JMsgBox("Page_Load", ex.Message)
+        Finally
             ' Disconnect to the Database
             cDB.Disconnect()
             'データリーダー・データセットを解放
             myDataset.Dispose()
             rDataSet = Nothing
-        Catch ex As System.Threading.ThreadAbortException
-            Exit Try
-        Catch ex As Exception
-            JMsgBox("Page_Load", ex.Message)
         End Try
 
     End Sub
@@ -337,7 +338,7 @@ Public Class H0902印
         ' break in the alert.
         Dim buf As String
         buf = "<script language=javascript>"
-        buf &= "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        buf &= "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         buf &= "</script>"
         Response.Write(buf)
     End Sub

@@ -86,16 +86,16 @@ Public Class H0903印
             ' absorbs, so the PDF bytes are the whole response.
             Response.End()
 
-            'DBクローズ
-            odbcDB.Disconnect()
-            oDs.Dispose()
-            oRDS = Nothing
-
         Catch threx As System.Threading.ThreadAbortException
             'Response.Endが実行されたときに発生
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
             Exit Sub
+        Finally
+            'DBクローズ
+            odbcDB.Disconnect()
+            oDs.Dispose()
+            oRDS = Nothing
         End Try
     End Sub
 
@@ -313,7 +313,7 @@ Public Class H0903印
 
         Msg = "<script language=javascript>"
         ' The JavaScript escape \n puts the two texts on separate lines of the alert.
-        Msg = Msg & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        Msg = Msg & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         Msg = Msg & "<" & "/script>"
 
         Response.Write(Msg)

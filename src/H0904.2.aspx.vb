@@ -199,11 +199,11 @@ Partial Public Class H0904画
 
             'クリックしたら消しておく
             Data_Update(db_access)
-            戻るボタン.OnClientClick = ""
             Dim cKousin As New ClsKousin(db_access) With {.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ, .gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, .gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ}
             cKousin.H0904更(0)
             Data_Set(db_access)
             db_access.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
 
             JMsgBox("データ登録", "入力したデータを登録しました。")
@@ -266,9 +266,12 @@ Partial Public Class H0904画
                 ' This delete runs on its own connection with no transaction, separate from the
                 ' save path.
                 db_access.Connect("kokuho", "kokuho", "kokuho", -1)
-                db_access.ExecuteSql5(SQLstring, -1)
-                db_access.Disconnect()
-                db_access.Dispose()
+                Try
+                    db_access.ExecuteSql5(SQLstring, -1)
+                Finally
+                    db_access.Disconnect()
+                    db_access.Dispose()
+                End Try
             End If
             ' The cancel path is logged whether or not the row was deleted.
             Call cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－４（キャンセル）", "")
@@ -442,7 +445,7 @@ Partial Public Class H0904画
     Private Sub JMsgBox(pMsg1 As String, pMsg2 As String)
         ' Carriage returns, line feeds and both quote characters are removed so the message cannot
         ' end the JavaScript string literal. pMsg1 is passed through as given.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace(ControlChars.Quote, "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace(ControlChars.Quote, "")
         ' The key is always Mess1, so only the first alert registered in a request is emitted.
         ' Later calls in the same request are dropped.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")

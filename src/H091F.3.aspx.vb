@@ -94,7 +94,6 @@ Partial Public Class H091F画
                 Data_Update(Db)
 
                 'ﾀｰｹﾞｯﾄ削除
-                戻るボタン.OnClientClick = ""
 
                 '更新処理
                 Dim bn As New ClsKousin(Db) _
@@ -106,6 +105,7 @@ Partial Public Class H091F画
 
                 Call Data_Set(Db)
                 Db.CommitTransaction()
+                戻るボタン.OnClientClick = ""
 
                 Call JMsgBox("データ登録", "入力したデータを登録しました。")
                 戻るボタン.Focus()
@@ -180,9 +180,12 @@ Partial Public Class H091F画
                 ' Rows are deleted only when FLG13 in 変更有無表 is 0 for this year, prefecture and
                 ' insurer.
                 db.Connect("kokuho", "kokuho", "kokuho", -1)
-                db.ExecuteSql5(strDel, -1)
-                db.Disconnect()
-                db.Dispose()
+                Try
+                    db.ExecuteSql5(strDel, -1)
+                Finally
+                    db.Disconnect()
+                    db.Dispose()
+                End Try
             End If
             'ログの書込み
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－１附表（キャンセル）", "")
@@ -236,7 +239,7 @@ Partial Public Class H091F画
 
         ' Strips CR, LF and both quote kinds, so the text cannot break the alert('...') string
         ' literal below.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
 
         ' The key "Mess1" is fixed, so only the first message registered in a request is shown.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")

@@ -94,8 +94,6 @@ Partial Public Class H092FZ画
 
             Data_Update(dbl)                '登録処理
 
-            戻るボタン.OnClientClick = ""
-
             ' The follow-up updates get the same connection object that Data_Update used, inside
             ' the open transaction.
             Dim ﾁｪｯｸ As New ClsKousin(dbl) With {.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ, .gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, .gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ}
@@ -109,6 +107,7 @@ Partial Public Class H092FZ画
             ' stored.
             Data_Set(dbl)                   '再セット
             dbl.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             JMsgBox("データ登録", "入力したデータを登録しました。")
 
@@ -175,9 +174,12 @@ Partial Public Class H092FZ画
             ' either way.
             If cm.Refer2("変更有無表", "FLG58", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 dbl.Connect("kokuho", "kokuho", "<DB_PASSWORD>", -1)
-                dbl.ExecuteSql5(sSql, -1)
-                dbl.Disconnect()
-                dbl.Dispose()
+                Try
+                    dbl.ExecuteSql5(sSql, -1)
+                Finally
+                    dbl.Disconnect()
+                    dbl.Dispose()
+                End Try
             End If
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－２附表続紙（キャンセル）", "")
         End If
@@ -230,7 +232,7 @@ Partial Public Class H092FZ画
 
         ' Line breaks and quotes are removed so the text stays inside the single-quoted script
         ' string.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
 
         ' The key is fixed, so only the first message registered in a request is shown.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")

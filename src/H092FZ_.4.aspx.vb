@@ -55,6 +55,8 @@ Partial Public Class H092FZ画
 
 
         Catch ex As Exception
+            If objR IsNot Nothing Then objR.Dispose()
+            db.Disconnect()
             ' On failure the user sees the message and False is returned.
             JMsgBox("Data_Set", ex.Message)
         End Try
@@ -100,6 +102,7 @@ Partial Public Class H092FZ画
                     System.Web.HttpContext.Current.Request.UserHostAddress, _
                     Request.Browser.Browser + Request.Browser.Version, _
                     guserid, "H092FZ画", strerr, ex.Source, ex.Message))
+            If objR IsNot Nothing Then objR.Dispose()
             Throw ex
 
         End Try

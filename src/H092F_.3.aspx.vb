@@ -44,12 +44,14 @@ Partial Public Class H092F画
                 End While
             End If
 
-            ' Disconnect and Dispose run only on success. After an exception, the reader and
-            ' connection are not closed here.
+            ' Disconnect and Dispose run here on success. After an exception, the Catch closes the
+            ' reader and the connection.
             db.Disconnect()
             dr.Dispose()
             Data_Set = True
         Catch ex As Exception
+            If dr IsNot Nothing Then dr.Dispose()
+            db.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
 
@@ -90,6 +92,7 @@ Partial Public Class H092F画
             Dim browser As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ipaddress, browser, guserid, "H092F画", strFunc, ex.Source, ex.Message))
 
+            If dr IsNot Nothing Then dr.Dispose()
             ' The exception is rethrown after logging, so a caller sharing the connection can roll
             ' back.
             Throw ex

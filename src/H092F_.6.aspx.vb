@@ -103,8 +103,6 @@ Partial Public Class H092F画
             '情報更新
             Data_Update(MyDB)
 
-            戻るボタン.OnClientClick = ""
-
             '更新処理
             Dim KousinDB As New ClsKousin(MyDB) With {
                 .gﾈﾝﾄﾞ = gﾈﾝﾄﾞ,
@@ -118,6 +116,7 @@ Partial Public Class H092F画
             Data_Set(MyDB)
             'コミット
             MyDB.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             ' This message is registered only after the commit succeeds.
             JMsgBox("データ登録", "入力したデータを登録しました。")
@@ -193,9 +192,12 @@ Partial Public Class H092F画
             '確定している場合は削除しない
             If cm.Refer2("変更有無表", "FLG14", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 MyDB.Connect("kokuho", "kokuho", "<password>", -1)
-                MyDB.ExecuteSql5(pSQL, -1)
-                MyDB.Disconnect()
-                MyDB.Dispose()
+                Try
+                    MyDB.ExecuteSql5(pSQL, -1)
+                Finally
+                    MyDB.Disconnect()
+                    MyDB.Dispose()
+                End Try
             End If
 
             cm.Log_Put(guserid, CStr(gﾈﾝﾄﾞ), CStr(gﾈﾝﾄﾞ), HNM.Text, "変更申請", "入力処理　様式９－２附表（キャンセル）", "")
@@ -224,7 +226,7 @@ Partial Public Class H092F画
     Private Sub JMsgBox(pMsg1 As String, pMsg2 As String)
         ' CR, LF and both quote kinds are removed so pMsg2 cannot end the single-quoted JavaScript
         ' string.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key is always "Mess1", so only the first alert registered in a request is shown.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")
     End Sub

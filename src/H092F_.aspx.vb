@@ -98,8 +98,6 @@ Public Class H092F印
             '★以下印刷⇒ＰＤF出力
             Dim pdfBytes As Byte() = ReportViewer1.LocalReport.Render("PDF")
 
-            odbc.Disconnect()
-
             ds.Dispose()
             rds = Nothing
 
@@ -119,6 +117,8 @@ Public Class H092F印
             ' instead.
             JMsgBox("Page_Load", ex.Message)
             Exit Sub
+        Finally
+            odbc.Disconnect()
         End Try
 
     End Sub
@@ -615,7 +615,7 @@ Public Class H092F印
         Dim msg As String
 
         msg = "<script language=javascript>"
-        msg &= "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        msg &= "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         msg &= "</script>"
 
         Response.Write(msg)

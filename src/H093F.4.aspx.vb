@@ -85,7 +85,6 @@ Partial Public Class H093F画
                 '       データ更新処理
                 '
                 Call Data_Update(odbc)
-                戻るボタン.OnClientClick = ""
                 ' The recalculation uses the same connection, so it commits or rolls back together
                 ' with the figures.
                 Dim cls As ClsKousin = New ClsKousin(odbc)
@@ -102,6 +101,7 @@ Partial Public Class H093F画
                 '   コミット
                 '
                 odbc.CommitTransaction()
+                戻るボタン.OnClientClick = ""
                 Call JMsgBox("データ登録", "入力したデータを登録しました。")
                 戻るボタン.Focus()
             Catch ex As Exception
@@ -164,9 +164,12 @@ Partial Public Class H093F画
             ' Rows are deleted only when FLG15 is 0.
             If ans = 0 Then
                 odbc.Connect("kokuho", "kokuho", "kokuho", -1)
-                odbc.ExecuteSql5(sql, -1)
-                odbc.Disconnect()
-                odbc.Dispose()
+                Try
+                    odbc.ExecuteSql5(sql, -1)
+                Finally
+                    odbc.Disconnect()
+                    odbc.Dispose()
+                End Try
             End If
             Call cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－３附表（キャンセル）", "")
         End If
@@ -213,7 +216,7 @@ Partial Public Class H093F画
 
         ' Line breaks and quotes are removed so the text cannot end the JavaScript string literal
         ' in alert().
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key is fixed, so only the first message registered in a response is shown. Later
         ' ones with "Mess1" are ignored.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")

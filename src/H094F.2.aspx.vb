@@ -101,7 +101,6 @@ Partial Public Class H094F画
             dbAccess.BeginTransaction()
 
             Data_Update(dbAccess)
-            戻るボタン.OnClientClick = ""
 
             ' Recalculation runs after Data_Update on the same connection and transaction, H094F更1
             ' before H094F更2.
@@ -116,6 +115,7 @@ Partial Public Class H094F画
             Data_Set(dbAccess)
 
             dbAccess.CommitTransaction()
+            戻るボタン.OnClientClick = ""
             JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
 
@@ -193,9 +193,12 @@ Partial Public Class H094F画
             ' kept, but the cancel entry below is still logged.
             If cm.Refer2("変更有無表", "FLG16", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 dbAccess.Connect("kokuho", "<db-user>", "<db-password>", -1)
-                dbAccess.ExecuteSql5(sSql, -1)
-                dbAccess.Disconnect()
-                dbAccess.Dispose()
+                Try
+                    dbAccess.ExecuteSql5(sSql, -1)
+                Finally
+                    dbAccess.Disconnect()
+                    dbAccess.Dispose()
+                End Try
             End If
 
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－４附表（キャンセル）", "")
@@ -260,7 +263,7 @@ Partial Public Class H094F画
 
         ' Line breaks and quotes are removed because they would end the JavaScript string literal.
         ' pMsg1 is not filtered and must be free of them.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
 
         oMsg = "<script type='text/javascript'>"
         oMsg = oMsg & "alert('" & pMsg1 & "\n" & pMsg2 & "'); "

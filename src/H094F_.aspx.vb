@@ -110,17 +110,17 @@ Partial Public Class H094F印
             ' it silently, so a normal finish is never reported through JMsgBox.
             Response.End()
 
-            odbc.Disconnect()
-
-            ds.Dispose()
-            dsRpt = Nothing
-
         Catch ex As System.Threading.ThreadAbortException
 
         Catch ex As System.Exception
             ' The alert carries the exception text, and the response then ends without a PDF.
             Call JMsgBox("Page_Load", ex.Message)
 
+        Finally
+            odbc.Disconnect()
+
+            ds.Dispose()
+            dsRpt = Nothing
         End Try
     End Sub
 
@@ -536,7 +536,7 @@ Partial Public Class H094F印
         wMsg = "<script language=javascript>"
         ' The \n stays as backslash-n in the VB string, and the browser reads it inside the
         ' JavaScript literal as a line break between the two parts.
-        wMsg = wMsg & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        wMsg = wMsg & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         wMsg = wMsg & "</script>"
         Response.Write(wMsg)
 

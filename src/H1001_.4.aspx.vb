@@ -14,6 +14,10 @@ Partial Public Class H1001画
     Private Function Gamen_Check() As Boolean
         Dim blnFocus As Boolean = False
         Dim Focus As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
         Me.H0112.Text = StrConv(Me.H0112.Text, VbStrConv.Narrow)
         If IsNumeric(Me.H0112.Text) = False Then
             Me.H0112.Text = 0
@@ -259,15 +263,15 @@ Partial Public Class H1001画
                 ' transaction. None of them is kept unless all succeed.
                 Call db_main.BeginTransaction()     'トランザクション開始 
                 Data_Update(db_main)
-                ' Clearing OnClientClick marks the data as saved. The return handler then logs the
-                ' change request instead of deleting the row. The property lives in ViewState, so
-                ' the mark survives later postbacks.
-                Me.戻るボタン.OnClientClick = ""
                 '更新管理データの更新
                 cls = New ClsKousin(db_main) With {.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ, .gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, .gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ}
                 Call cls.H1001更(0)
                 Data_Set(db_main)
                 Call db_main.CommitTransaction()   'トランザクション終了(コミット) 
+                ' Clearing OnClientClick marks the data as saved. The return handler then logs the
+                ' change request instead of deleting the row. The property lives in ViewState, so
+                ' the mark survives later postbacks.
+                Me.戻るボタン.OnClientClick = ""
                 Call JMsgBox("データ登録", "入力したデータを登録しました。")
                 戻るボタン.Focus()
             Catch ex As Exception
@@ -323,9 +327,12 @@ Partial Public Class H1001画
             ' the row stays.
             If cm.Refer2("変更有無表", "FLG25", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then   '変更申請済の場合実行しない
                 db_main.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
-                db_main.ExecuteSql5(sql, -1)
-                db_main.Disconnect()
-                db_main.Dispose()
+                Try
+                    db_main.ExecuteSql5(sql, -1)
+                Finally
+                    db_main.Disconnect()
+                    db_main.Dispose()
+                End Try
             End If
             'ログ  キャンセル時はログを取って戻る
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式１０－１（キャンセル）", "")
@@ -355,7 +362,7 @@ Partial Public Class H1001画
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         ' pMsg2 sits inside a single-quoted JavaScript string, so line breaks and quotes are
         ' removed to keep the alert script well-formed.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key is fixed as "Mess1", so only the first message registered in a request is shown.
         ' Later calls in the same request are ignored.
         ClientScript.RegisterClientScriptBlock(Me.GetType, "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")

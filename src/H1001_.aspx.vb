@@ -283,15 +283,15 @@ Public Class H1001印
             ' swallows it, so no alert is appended to the PDF.
             Response.End()
 
-            dbAccess.Disconnect()
-            ds.Dispose()
-            rds = Nothing
-
         Catch ex As Threading.ThreadAbortException
         Catch ex As Exception
 
             ' Any other failure writes an alert script instead of the PDF.
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            dbAccess.Disconnect()
+            ds.Dispose()
+            rds = Nothing
         End Try
 
     End Sub
@@ -301,7 +301,7 @@ Public Class H1001印
         Dim oMsg As String
 
         oMsg = "<script language=javascript>"
-        oMsg = oMsg & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        oMsg = oMsg & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         oMsg = oMsg & "</script>"
 
         ' The script is written straight to the output, ahead of the page markup. pMsg2 is

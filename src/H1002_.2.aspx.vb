@@ -267,6 +267,8 @@ Public Class H1002画
 
             Data_Set = True
         Catch ex As Exception
+            If Rd IsNot Nothing Then Rd.Dispose()
+            DB.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
 
@@ -304,6 +306,7 @@ Public Class H1002画
 
             'ログ出力
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ws_Addr, ws_Browser, guserid, "H1002画", strMTD, ex.Source, ex.Message))
+            If Rd IsNot Nothing Then Rd.Dispose()
             'エラーメッセージ
             Throw ex
         End Try
@@ -676,6 +679,10 @@ Public Class H1002画
         Dim blnErrFlg As Boolean = False
 
         Dim objErrTextBox As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' Narrowing converts full-width digits and commas to half-width before IsNumeric. For
         ' example, "１２３４" becomes "1234", which is then shown as "1,234".
@@ -875,7 +882,6 @@ Public Class H1002画
 
             '全ＤＢ登録処理
             Call Data_Update(db)        '更新時のユーザチェックは中でやっている
-            戻るボタン.OnClientClick = ""
 
             Dim cp As New ClsKousin(db)
             cp.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
@@ -890,6 +896,7 @@ Public Class H1002画
             Call Data_Set(db)           'データセット処理からDB処理を行う
 
             db.CommitTransaction()
+            戻るボタン.OnClientClick = ""
             Call JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
 
@@ -961,9 +968,12 @@ Public Class H1002画
             If fg = 0 Then
                 ' 処理フラグ(ミオコモ未処理、データなし)
                 DB.Connect("kokuho", "kokuho", "<db-password>", -1)
-                DB.ExecuteSql5(strSQL, -1)
-                DB.Disconnect()
-                DB.Dispose()
+                Try
+                    DB.ExecuteSql5(strSQL, -1)
+                Finally
+                    DB.Disconnect()
+                    DB.Dispose()
+                End Try
 
             End If
 
@@ -1000,7 +1010,7 @@ Public Class H1002画
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         ' Line breaks and quotes are stripped from the message so it cannot end the JavaScript
         ' string literal early.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The fixed key "Mess1" means only the first message registered in a response reaches the
         ' browser.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")

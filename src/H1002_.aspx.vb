@@ -84,14 +84,15 @@ Public Class H1002印
             ' below takes it so that a normal finish is not shown as an error alert.
             Response.End()
 
-            '//DB切断
-            db1.Disconnect()
-            ds1.Dispose()
-            rds1 = Nothing
         Catch oExcept As Threading.ThreadAbortException
         Catch oExcept As Exception
             '### EXCEPTION
             JMsgBox("Page_Load", oExcept.Message)
+        Finally
+            '//DB切断
+            db1.Disconnect()
+            ds1.Dispose()
+            rds1 = Nothing
         End Try
 
 
@@ -232,7 +233,7 @@ Public Class H1002印
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         Dim jsstr As String = ""
         jsstr = "<script language=javascript>"
-        jsstr += "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        jsstr += "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         jsstr += "</script>"
         Response.Write(jsstr)
     End Sub

@@ -277,6 +277,8 @@ Partial Public Class H10画
 
             Data_Set = True
         Catch ex As Exception
+            If odbReader IsNot Nothing Then odbReader.Dispose()
+            MyOdbcDbIf.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
     End Function
@@ -314,6 +316,7 @@ Partial Public Class H10画
             ' Logging happens before the rethrow, so the entry is written even if the caller
             ' discards the exception.
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, userHostAddress, userAgent, guserid, "H10画", strMethod, ex.Source, myExceptn.Message))
+            If odbReader IsNot Nothing Then odbReader.Dispose()
             Throw ex
         End Try
     End Function

@@ -6,6 +6,10 @@ Partial Public Class H10画
 
 
     Private Function Gamen_Check() As Boolean
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
         Gamen_Check = False
 
         Dim fError As Boolean = False
@@ -259,8 +263,6 @@ Partial Public Class H10画
 
             Data_Update(dbKoushin)
 
-            戻るボタン.OnClientClick = ""
-
             Dim ckDb As New ClsKousin(dbKoushin)
             With ckDb
                 .gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
@@ -272,6 +274,7 @@ Partial Public Class H10画
             Data_Set(dbKoushin)
 
             dbKoushin.CommitTransaction()
+            戻るボタン.OnClientClick = ""
 
             Me.JMsgBox("データ登録", "入力したデータを登録しました。") '入力内容メッセージ
             戻るボタン.Focus()
@@ -332,9 +335,12 @@ Partial Public Class H10画
                             & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
 
                 dbHenY11.Connect("kokuho", "kokuho", "kokuho", -1) '一つ上の階層
-                dbHenY11.ExecuteSql5(sql, -1)
-                dbHenY11.Disconnect()
-                dbHenY11.Dispose()
+                Try
+                    dbHenY11.ExecuteSql5(sql, -1)
+                Finally
+                    dbHenY11.Disconnect()
+                    dbHenY11.Dispose()
+                End Try
             End If
 
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式１０（キャンセル）", "")
@@ -364,7 +370,7 @@ Partial Public Class H10画
     '<param name="pMsg1">表示メッセージ内容1</param>
     '<param name="pMsg2">表示メッセージ内容2</param>
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")
     End Sub
 End Class

@@ -13,6 +13,10 @@ Partial Public Class H10公画
     ''' whole number with group separators, so 1234567 becomes "1,234,567".
     ''' </summary>
     Private Function Gamen_Check() As Boolean
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
         Gamen_Check = True
         Dim bln As Boolean = False
         Dim ctl As System.Web.UI.WebControls.TextBox = Nothing
@@ -159,8 +163,6 @@ Partial Public Class H10公画
             ' transaction. The commit keeps all of them, and the rollback keeps none.
             Data_Update(cn)
 
-            戻るボタン.OnClientClick = ""
-
             Dim clskousin As New ClsKousin(cn)
             clskousin.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
             clskousin.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
@@ -174,6 +176,7 @@ Partial Public Class H10公画
             Data_Set(cn)
 
             cn.CommitTransaction()
+            戻るボタン.OnClientClick = ""
             JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
         Catch ex As Exception

@@ -190,6 +190,8 @@ Public Class H11画
             Data_Set = True
 
         Catch ex As Exception
+            If Rd IsNot Nothing Then Rd.Dispose()
+            db.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
 
@@ -224,6 +226,7 @@ Public Class H11画
             Dim host = System.Web.HttpContext.Current.Request.UserHostAddress  'エラーログ用
             Dim brwsr As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, host, brwsr, guserid, "H11画", mBase, ex.Source, ex.Message))
+            If Rd IsNot Nothing Then Rd.Dispose()
             Throw ex
         End Try
 
@@ -603,7 +606,7 @@ Public Class H11画
         backup_updchk(2) = gupdchk(2)
         ' The row is updated, the totals are rebuilt by ClsKousin, and the row is re-read, all on
         ' one connection in one transaction. A failure at any step rolls back all three. Clearing
-        ' 戻るボタン.OnClientClick after the update marks the entry as saved; the back button reads
+        ' 戻るボタン.OnClientClick after the commit marks the entry as saved; the back button reads
         ' that mark.
         Try
             ' ODBC接続
@@ -614,7 +617,6 @@ Public Class H11画
 
             ''オープン中のデータがあった場合にロールバックする為、タイトル部品の設定より先に行います
             Data_Update(db)
-            戻るボタン.OnClientClick = ""
 
             '手引き表には「入力作成区分」の項目がないので、データの更新は行わない
 
@@ -632,6 +634,7 @@ Public Class H11画
 
             ' コミット処理
             db.CommitTransaction()
+            戻るボタン.OnClientClick = ""
             JMsgBox("データ登録", "入力したデータを登録しました。")
 
             戻るボタン.Focus()
@@ -695,9 +698,12 @@ Public Class H11画
 
             If flg27 = 0 Then
                 db.Connect("kokuho", "kokuho", "kokuho", -1)
-                db.ExecuteSql5(sql, -1)
-                db.Disconnect()
-                db.Dispose()
+                Try
+                    db.ExecuteSql5(sql, -1)
+                Finally
+                    db.Disconnect()
+                    db.Dispose()
+                End Try
             End If
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式１１（キャンセル）", "")
         End If
@@ -724,7 +730,7 @@ Public Class H11画
 
         ' Line breaks and quotes are removed so the text cannot end the single-quoted JavaScript
         ' string.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key is fixed. If several messages are raised in one response, only the first is
         ' shown.
         ClientScript.RegisterClientScriptBlock(Me.GetType, "Mess1", _

@@ -91,15 +91,15 @@ Public Class H11公印
             ' Response.End raises ThreadAbortException. The empty Catch below keeps it out of the
             ' general handler, so no alert script follows the PDF bytes.
             Response.End()
-            headerTable.Disconnect()
-            dsSagaku.Dispose()
-            headerdatasource = Nothing
-
         Catch ex As System.Threading.ThreadAbortException
         Catch ex As Exception
             ' Any other failure reaches the browser as a script alert instead of a report.
             Call JMsgBox("Page_Load", ex.Message)
 
+        Finally
+            headerTable.Disconnect()
+            dsSagaku.Dispose()
+            headerdatasource = Nothing
         End Try
 
 
@@ -222,7 +222,7 @@ Public Class H11公印
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         Dim Msg As String
         Msg = "<script language=javascript>"
-        Msg = Msg & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        Msg = Msg & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         Msg = Msg & "</script>"
 
         Response.Write(Msg)

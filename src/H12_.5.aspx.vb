@@ -8,6 +8,10 @@ Partial Public Class H12画
     ' 処理概要：画面チェック処理を行う
     '------------------------------------------------------------------------------------------------------------------------------------------------------
     Private Function Gamen_Check() As Boolean
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' False is the default, so the Exit Function on an input error reports failure to the
         ' caller.
@@ -298,9 +302,6 @@ Partial Public Class H12画
             '更新処理
             Call Data_Update(db_access)
 
-            '戻るボタンを有効にする
-            戻るボタン.OnClientClick = ""
-
             ' 更新一覧表へ登録
             Dim ck As New ClsKousin(db_access)
 
@@ -318,6 +319,8 @@ Partial Public Class H12画
 
             'ＤＢのトランザクション演算完了
             db_access.CommitTransaction()
+            '戻るボタンを有効にする
+            戻るボタン.OnClientClick = ""
 
             ' The success message is only registered once the commit has returned.
             JMsgBox("データ登録", "入力したデータを登録しました。")
@@ -417,12 +420,14 @@ Partial Public Class H12画
 
                 'DBオープン
                 DB.Connect("kokuho", "kokuho", "kokuho", -1)
-                DB.ExecuteSql5(sqlstr, -1)
-
-                ' DBクローズ
-                DB.Disconnect()
-                ' The connection is both disconnected and disposed before the cancel is logged.
-                DB.Dispose()
+                Try
+                    DB.ExecuteSql5(sqlstr, -1)
+                Finally
+                    ' DBクローズ
+                    DB.Disconnect()
+                    ' The connection is both disconnected and disposed before the cancel is logged.
+                    DB.Dispose()
+                End Try
 
             End If
             ' The cancel is logged whether or not a row was deleted.
@@ -466,7 +471,7 @@ Partial Public Class H12画
 
         ' Carriage returns, line feeds and both quote characters are removed from pMsg2 because it
         ' is placed inside a single-quoted JavaScript string.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
 
         ' The key "Mess1" is fixed, so only the first message registered in a response is emitted.
         ' The "\n" becomes a line break inside the alert.

@@ -103,15 +103,15 @@ Public Class H12印
             ''出力終了
             Response.End()
 
-            dg.Disconnect()
-            DS.Dispose()
-            rptDs = Nothing
-
         Catch thread_ As System.Threading.ThreadAbortException
         Catch ex As Exception
 
             JMsgBox("Page_Load", ex.Message)
 
+        Finally
+            dg.Disconnect()
+            DS.Dispose()
+            rptDs = Nothing
         End Try
 
     End Sub
@@ -259,7 +259,7 @@ Public Class H12印
         Dim pMsg As String
 
         pMsg = "<script language=javascript>"
-        pMsg = pMsg & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        pMsg = pMsg & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         pMsg = pMsg & "<" & "/script>"
         Response.Write(pMsg)
     End Sub

@@ -93,16 +93,15 @@ Public Class HB34印
             ' as an error alert.
             Response.End()
 
-            db01.Disconnect()
-
-            ds.Dispose()
-            rptds = Nothing
-
-
         Catch ex As System.Threading.ThreadAbortException      'スレッドでの例外をキャチ
 
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            db01.Disconnect()
+
+            ds.Dispose()
+            rptds = Nothing
         End Try
     End Sub
     ''' <summary>
@@ -206,7 +205,7 @@ Public Class HB34印
         Dim msg As String
         msg = ""
         msg = "<script language=javascript>"
-        msg = msg & "alert('" & pMsg1 & "\n" + pMsg2 + "');"
+        msg = msg & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" + System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) + "');"
         msg = msg & "</script>"
         Response.Write(msg)
     End Sub

@@ -94,16 +94,15 @@ Public Class HB34印2
             ' absorbs it so it is not shown as an error.
             Response.End()
 
-            cn_odbc.Disconnect()
-            ds_data.Dispose()
-            vDatasource = Nothing
-
-
         Catch evThred As System.Threading.ThreadAbortException
             '何もしない
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
             Exit Sub
+        Finally
+            cn_odbc.Disconnect()
+            ds_data.Dispose()
+            vDatasource = Nothing
         End Try
 
 #Disable Warning BC42105 ' 関数はすべてのコード パスで値を返さない
@@ -181,7 +180,7 @@ Public Class HB34印2
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         Dim buf As String
         buf = "<script language=javascript>"
-        buf = buf & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        buf = buf & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         buf = buf & "<" & "/script>"
         Response.Write(buf)
     End Sub

@@ -92,16 +92,15 @@ Public Class HB35印
             ' The ThreadAbortException raised here is caught and ignored below.
             Response.End()
 
-            cn_odbc.Disconnect()
-            ds_data.Dispose()
-            vDatasource = Nothing
-
-
         Catch evThred As System.Threading.ThreadAbortException
             '何もしない
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
             Exit Sub
+        Finally
+            cn_odbc.Disconnect()
+            ds_data.Dispose()
+            vDatasource = Nothing
         End Try
 
 #Disable Warning BC42105 ' 関数はすべてのコード パスで値を返さない
@@ -187,7 +186,7 @@ Public Class HB35印
         buf = "<script language=javascript>"
         ' VB has no escape sequences, so "\n" reaches the script as-is and splits the alert into
         ' two lines.
-        buf = buf & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        buf = buf & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         buf = buf & "<" & "/script>"
         Response.Write(buf)
     End Sub

@@ -200,7 +200,6 @@ Partial Public Class H0903画
                 Data_Update(cn)
 
                 '画面遷移を有効にする
-                戻るボタン.OnClientClick = ""
 
                 ' ClsKousin is given the same connection, so its update-date write joins the open
                 ' transaction.
@@ -216,6 +215,7 @@ Partial Public Class H0903画
                 ' Commit only after Data_Set has re-read the rows, so the screen shows the values
                 ' as written in this transaction.
                 cn.CommitTransaction()
+                戻るボタン.OnClientClick = ""
 
                 'メッセージ表示
                 JMsgBox("データ登録", "入力したデータを登録しました。")
@@ -293,9 +293,12 @@ Partial Public Class H0903画
                 cn.Connect("kokuho", "kokuho", "kokuho", -1)
                 ' Runs outside any transaction. It only runs when FLG49 in 変更有無表 is 0 for this
                 ' key.
-                cn.ExecuteSql5(sql, -1)
-                cn.Disconnect()
-                cn.Dispose()
+                Try
+                    cn.ExecuteSql5(sql, -1)
+                Finally
+                    cn.Disconnect()
+                    cn.Dispose()
+                End Try
             End If
             ' The cancel is logged whether or not rows were deleted.
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－３（キャンセル）", "")
@@ -486,7 +489,7 @@ Partial Public Class H0903画
     Private Sub JMsgBox(pMsg1 As String, pMsg2 As String)
         ' Quotes and line breaks are removed from the detail text so it cannot end the JavaScript
         ' string literal. pMsg1 is inserted unchanged.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" + pMsg1 + "\n" + pMsg2 + "'); </script>")
     End Sub
 

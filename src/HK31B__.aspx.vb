@@ -196,6 +196,8 @@ Public Class HK31公画
             Data_Set = True
 
         Catch ex As Exception
+            If Rd IsNot Nothing Then Rd.Dispose()
+            con.Disconnect()
 
             JMsgBox("Data_Set", ex.Message)
         End Try
@@ -234,6 +236,7 @@ Public Class HK31公画
             Dim ipadress As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim browserInfo = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ipadress, browserInfo, guserid, "HK31公画", methodName, ex.Source, ex.Message))
+            If Rd IsNot Nothing Then Rd.Dispose()
             Throw ex
         End Try
 
@@ -470,8 +473,6 @@ Public Class HK31公画
                 ' totals are recalculated.
                 Data_Update(con)
 
-                戻るボタン.OnClientClick = ""
-
                 ' Recalculation runs in the same transaction and commits or rolls back together
                 ' with the field update.
                 Dim HK As ClsKousin = New ClsKousin(con)
@@ -487,6 +488,7 @@ Public Class HK31公画
                 Data_Set(con)
 
                 con.CommitTransaction()
+                戻るボタン.OnClientClick = ""
                 JMsgBox("データ登録", "入力したデータを登録しました。")
                 戻るボタン.Focus()
             Catch exp As Exception
@@ -579,7 +581,7 @@ Public Class HK31公画
 
         ' Line breaks and quotes are removed so the text cannot end the single-quoted JavaScript
         ' string.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key is fixed, so only the first message registered in a response is shown.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1",
                                                "<script type='text/javascript'>" +

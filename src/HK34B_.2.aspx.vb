@@ -172,6 +172,8 @@ Public Class HK34B画
             ret = True
 
         Catch ex As Exception
+            If dataRd IsNot Nothing Then dataRd.Dispose()
+            db.Disconnect()
 
             ' The error is shown in the browser rather than rethrown, and the function returns
             ' False.
@@ -211,6 +213,7 @@ Public Class HK34B画
             Dim UserAgent As String = Request.Browser.Browser & Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, UserHostAddress, UserAgent, guserid, "HK34B画", MethodName, ex.Source, ex.Message))
 
+            If dataRd IsNot Nothing Then dataRd.Dispose()
             ' The error is rethrown so that the caller, which owns the transaction, can roll back.
             Throw ex
         End Try
@@ -458,8 +461,6 @@ Public Class HK34B画
             ' When no row matches the stored UPDCHK, this throws. Control then goes to the Catch
             ' below, which rolls back.
             Data_Update(db) 'ヘッダ更新
-            ' db登録の場合、キャンセル処理はできないので、登録完了後にキャンセルボタンを不可にする
-            戻るボタン.OnClientClick = ""
 
 
             ' 再表示
@@ -477,6 +478,8 @@ Public Class HK34B画
 
 
             db.CommitTransaction()
+            ' db登録の場合、キャンセル処理はできないので、登録完了後にキャンセルボタンを不可にする
+            戻るボタン.OnClientClick = ""
 
 
                 JMsgBox("データ登録", "入力したデータを登録しました。")
@@ -534,9 +537,12 @@ Public Class HK34B画
             ' current change.
             If cm.Refer2("変更有無表", "FLG34", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 db.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
-                db.ExecuteSql5(sql, -1) ' 変更中のみのもの
-                db.Disconnect()
-                db.Dispose()
+                Try
+                    db.ExecuteSql5(sql, -1) ' 変更中のみのもの
+                Finally
+                    db.Disconnect()
+                    db.Dispose()
+                End Try
             End If
             Call cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　交付３－４別紙（キャンセル）", "")
         End If
@@ -570,7 +576,7 @@ Public Class HK34B画
 
         ' CR, LF and quote characters are removed so the message fits inside a single-quoted
         ' JavaScript string.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
 
         ' The key "Mess1" is fixed, so if this is called again in the same request, the later
         ' calls are ignored and only the first alert appears.

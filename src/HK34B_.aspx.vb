@@ -81,13 +81,14 @@ Public Class HK34B印
             ' swallows it so that a normal finish is not shown to the user as an error.
             Response.End()
 
-            cn.Disconnect()
-            ds.Dispose()
-            datasource = Nothing
         Catch thread_EX As System.Threading.ThreadAbortException
             ''放置
         Catch ex As Exception
             JMsgBox("Page_Load", ex.Message)
+        Finally
+            cn.Disconnect()
+            ds.Dispose()
+            datasource = Nothing
         End Try
 
     End Sub
@@ -181,7 +182,7 @@ Public Class HK34B印
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         Dim js As String
         js = "<script language=javascript>"
-        js &= "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        js &= "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         js &= "<" & "/script>"
         Response.Write(js)
     End Sub

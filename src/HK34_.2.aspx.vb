@@ -202,6 +202,8 @@ Public Class HK34画
             blnRtn = True
 
         Catch ex As Exception
+            If Rd IsNot Nothing Then Rd.Dispose()
+            db.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
 
@@ -242,6 +244,7 @@ Public Class HK34画
             Dim IPADDR As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim Browser As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, IPADDR, Browser, guserid, "HK34画", StrMessage, ex.Source, ex.Message))
+            If Rd IsNot Nothing Then Rd.Dispose()
             Throw ex
 
         End Try
@@ -562,9 +565,6 @@ Public Class HK34画
             'データ更新
             Data_Update(db)
 
-            '戻るボタン時のメッセージ
-            戻るボタン.OnClientClick = ""
-
             '更新時チェックデータ用クラス作成　インスタンス作成
             Dim cm As New ClsKousin(db) With {
                 .gﾈﾝﾄﾞ = gﾈﾝﾄﾞ,
@@ -578,6 +578,8 @@ Public Class HK34画
             Data_Set(db)
 
             db.CommitTransaction()
+            '戻るボタン時のメッセージ
+            戻るボタン.OnClientClick = ""
 
             JMsgBox("データ登録", "入力したデータを登録しました。")
 
@@ -641,9 +643,12 @@ Public Class HK34画
             Dim msg1 = cm.Refer2("変更有無表", "FLG31", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
             If msg1 = 0 Then
                 db.Connect("kokuho", "kokuho", "kokuho", -1)          'DBとの接続
-                db.ExecuteSql5(sql, -1)
-                db.Disconnect()
-                db.Dispose()                                      'DBとの切断
+                Try
+                    db.ExecuteSql5(sql, -1)
+                Finally
+                    db.Disconnect()
+                    db.Dispose()                                      'DBとの切断
+                End Try
             End If
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　交付３－４（キャンセル）", "")
         End If
@@ -690,7 +695,7 @@ Public Class HK34画
         '---< 2016/12 個別対応 >-----
         'メッセージ内に直接改行を行うとスクリプトエラーとなるため
         '改行コード、シングルクォートを削除する。
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
 
         'JavaScript のソースを生成
         ret = "<script type='text/javascript'>"

@@ -145,6 +145,8 @@ Public Class HK35B画
             cn.Dispose()
             Data_Set = True
         Catch oExcept As Exception
+            If cn IsNot Nothing Then cn.Dispose()
+            db.Disconnect()
             JMsgBox("Data_Set", oExcept.Message)
         End Try
     End Function
@@ -174,6 +176,7 @@ Public Class HK35B画
             Dim clentBW As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, clentIP, _
                                            clentBW, guserid, "HK35B画", c_mname, oExcept.Source, oExcept.Message))
+            If cn IsNot Nothing Then cn.Dispose()
             Throw oExcept
         End Try
     End Function
@@ -334,6 +337,10 @@ Public Class HK35B画
     Private Function Gamen_Check() As Boolean
         Dim erflg As Boolean = False
         Dim errCtrl As TextBox = Nothing
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' 基準日時点の被保険者のうち、２号被保険者の数
         H0032.Text = Microsoft.VisualBasic.StrConv(H0032.Text, VbStrConv.Narrow)
@@ -447,7 +454,6 @@ Public Class HK35B画
                 db.Connect("kokuho", "kokuho", "<db-password>", -1)
                 db.BeginTransaction()
                 Data_Update(db)
-                戻るボタン.OnClientClick = ""
 
                 '------------------
                 'チェックリスト更新
@@ -463,6 +469,7 @@ Public Class HK35B画
                 ' token.
                 Data_Set(db)
                 db.CommitTransaction()
+                戻るボタン.OnClientClick = ""
                 JMsgBox("データ登録", "入力したデータを登録しました。")
                 戻るボタン.Focus()
             Catch ex As Exception
@@ -525,9 +532,12 @@ Public Class HK35B画
                          & " And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ _
                          & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 db.Connect("kokuho", "kokuho", "<db-password>", -1)
-                db.ExecuteSql5(sqltext, -1)
-                db.Disconnect()
-                db.Dispose()
+                Try
+                    db.ExecuteSql5(sqltext, -1)
+                Finally
+                    db.Disconnect()
+                    db.Dispose()
+                End Try
             End If
             cm.Log_Put(guserid _
                 , gﾈﾝﾄﾞ, gﾈﾝﾄﾞ _
@@ -551,7 +561,7 @@ Public Class HK35B画
     End Sub
 
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
-        pMsg2 = pMsg2.Replace(vbCr, "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "")
         pMsg2 = pMsg2.Replace(vbLf, "")
         pMsg2 = pMsg2.Replace("'", "")
         pMsg2 = pMsg2.Replace("""", "")

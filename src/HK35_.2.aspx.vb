@@ -228,6 +228,8 @@ Public Class HK35画
             dr.Dispose()
             Data_Set = True
         Catch ex As Exception
+            If dr IsNot Nothing Then dr.Dispose()
+            db.Disconnect()
             ' Errors here only produce an alert. The page still renders, with default values.
             JMsgBox("Data_Set", ex.Message)
         End Try
@@ -259,6 +261,7 @@ Public Class HK35画
             Dim UserHostAddress As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim UserAgent As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, UserHostAddress, UserAgent, guserid, "HK35画", strMethodName, ex.Source, ex.Message))
+            If dr IsNot Nothing Then dr.Dispose()
             ' Rethrown after logging so the caller's Catch rolls back the whole transaction.
             Throw ex
         End Try
@@ -512,6 +515,10 @@ Public Class HK35画
 
     ' 入力項目のチェック
     Private Function Gamen_Check() As Boolean
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
         ' Returns True unless some editable numeric field failed. Read-only fields and text fields
         ' never cause False.
         Gamen_Check = True
@@ -1058,9 +1065,6 @@ Public Class HK35画
 
             Data_Update(db)
 
-            '戻るボタンのアラートメッセージを消す
-            戻るボタン.OnClientClick = ""
-
             ' Given the transaction's connection, so it runs before the commit below.
             Dim ClsKousin As ClsKousin = New ClsKousin(db)
             ClsKousin.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
@@ -1072,6 +1076,8 @@ Public Class HK35画
             Data_Set(db)
 
             db.CommitTransaction()
+            '戻るボタンのアラートメッセージを消す
+            戻るボタン.OnClientClick = ""
 
             JMsgBox("データ登録", "入力したデータを登録しました。")
             戻るボタン.Focus()
@@ -1138,9 +1144,12 @@ Public Class HK35画
             '届出状況リスト(変更有無)がゼロならＨＥＮＫＯ32削除
             If cm.Refer2("変更有無表", "FLG33", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 db.Connect("kokuho", "kokuho", "kokuho", -1)
-                db.ExecuteSql5(sql, -1)
-                db.Disconnect()
-                db.Dispose()
+                Try
+                    db.ExecuteSql5(sql, -1)
+                Finally
+                    db.Disconnect()
+                    db.Dispose()
+                End Try
             End If
 
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　交付３－５（キャンセル）", "")
@@ -1185,7 +1194,7 @@ Public Class HK35画
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
 
         'スクリプトで特別な意味のある文字
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key "Mess1" is fixed and repeated registrations with the same key are ignored, so
         ' only the first message in a response is shown.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")

@@ -80,11 +80,6 @@ Public Class HK35印
             ' Response.End raises ThreadAbortException, which the first Catch below absorbs.
             Response.End()
 
-            '後始末
-            odbc.Disconnect()
-            ds.Dispose()
-            RSDS = Nothing
-
         Catch tx As System.Threading.ThreadAbortException
             '単にResponse.End()で発生するエラーなので無視
         Catch ex As Exception
@@ -92,6 +87,11 @@ Public Class HK35印
             JMsgBox("Page_Load", ex.Message)
             Exit Sub
 
+        Finally
+            '後始末
+            odbc.Disconnect()
+            ds.Dispose()
+            RSDS = Nothing
         End Try
 
 
@@ -255,7 +255,7 @@ Public Class HK35印
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         Dim wkstr As String
         wkstr = "<script language=javascript>"
-        wkstr = wkstr & "alert('" & pMsg1 & "\n" & pMsg2 & "');"
+        wkstr = wkstr & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         wkstr = wkstr & "</script>"
         Response.Write(wkstr)
     End Sub

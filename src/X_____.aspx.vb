@@ -268,6 +268,8 @@ Partial Public Class H01画2
             ret = True
 
         Catch ex As Exception
+            If dr IsNot Nothing Then dr.Dispose()
+            db.Disconnect()
             Call JMsgBox("Data_Set", ex.Message)
         End Try
 
@@ -307,6 +309,7 @@ Partial Public Class H01画2
             Dim useragent As String = Request.Browser.Browser + Request.Browser.Version
 
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, userhost, useragent, guserid, "H01画2", method, ex.Source, ex.Message))
+            If dr IsNot Nothing Then dr.Dispose()
             Throw ex
         End Try
 

@@ -405,9 +405,6 @@ Partial Public Class H0701画
             '★データ更新
             Call Data_Update(oDbIf)
 
-            '「戻る」ボタンで#FORMに戻す
-            戻るボタン.OnClientClick = ""
-
             '変更申請フラグオフをセット
             Dim oKousin As ClsKousin
             ' ClsKousin is built on the same oDbIf that holds the open transaction. The argument 0
@@ -427,6 +424,9 @@ Partial Public Class H0701画
 
             ' コミット
             oDbIf.CommitTransaction()
+
+            '「戻る」ボタンで#FORMに戻す
+            戻るボタン.OnClientClick = ""
 
             ' 完了メッセージ出力
             Call JMsgBox("データ登録", "入力したデータを登録しました。")
@@ -524,13 +524,15 @@ Partial Public Class H0701画
                 ' データベース接続
                 oDbIf.Connect("kokuho", "kokuho", "kokuho", -1)
 
-                Call oDbIf.ExecuteSql5(wHenko, -1)
-
-                ' DB切断
-                oDbIf.Disconnect()
-                ' The connection is opened and disposed only inside this branch. When Refer2
-                ' returns non-zero, no connection is made.
-                oDbIf.Dispose()
+                Try
+                    Call oDbIf.ExecuteSql5(wHenko, -1)
+                Finally
+                    ' DB切断
+                    oDbIf.Disconnect()
+                    ' The connection is opened and disposed only inside this branch. When Refer2
+                    ' returns non-zero, no connection is made.
+                    oDbIf.Dispose()
+                End Try
             End If
 
             'ログ用(変更申請)
@@ -570,7 +572,7 @@ Partial Public Class H0701画
     Private Sub JMsgBox(pMsg1 As String, pMsg2 As String)
         ' Carriage returns, line feeds and both quote characters are removed so the text cannot
         ' end the single-quoted alert string.
-        pMsg2 = pMsg2.Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
         ' The key "Mess1" is fixed, so only the first JMsgBox call in a request reaches the page.
         ' Later calls in the same request are dropped.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")

@@ -64,7 +64,6 @@ Public Class H04印
         Dim dset As New DataSet("DataSet1")
         Dim dsReport As New ReportDataSource
         Dim sSelect As String
-        Dim connected As Boolean = False
 
 
         Dim Output() As Byte = Nothing 'PDF作成用
@@ -74,7 +73,6 @@ Public Class H04印
         Try
             'データベースに接続
             Call odbc.Connect("kokuho", "kokuho", "kokuho", -1)
-            connected = True
 
             'データテーブル作成
             dset = odbc.ExecuteSql3(sSelect, -1)
@@ -104,7 +102,6 @@ Public Class H04印
 
             'DBから切断       
             Call odbc.Disconnect()
-            connected = False
             Call dset.Dispose()
             dsReport = Nothing
 
@@ -115,7 +112,7 @@ Public Class H04印
             Call JMsgBox("Page_Load", ex.Message)
             Exit Sub
         Finally
-            If connected Then Call odbc.Disconnect()
+            Call odbc.Disconnect()
             Call dset.Dispose()
         End Try
 

@@ -279,7 +279,6 @@ Partial Public Class H05画
         Dim dr As OdbcDataReader = Nothing
         Dim SQL As String = ""
         Dim db1 As New OdbcDbIf   'OdbcDbIf
-        Dim Connected As Boolean = False
         Data_Set = False
 
         '人員のSQL（共済短期分）
@@ -287,7 +286,6 @@ Partial Public Class H05画
 
         Try
             db1.Connect("kokuho", "kokuho", "kokuho", -1)
-            Connected = True
             dr = db1.ExecuteSql2(SQL, -1)
             '取得したデータを予算項目に移送
             If dr.HasRows Then
@@ -302,7 +300,7 @@ Partial Public Class H05画
             ' Errors are shown to the user rather than rethrown, and the function returns False.
             Call JMsgBox("Data_Set", ex.Message)
             If dr IsNot Nothing Then dr.Dispose()
-            If Connected = True Then db1.Disconnect()
+            db1.Disconnect()
         End Try
     End Function
 

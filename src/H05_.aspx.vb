@@ -62,10 +62,8 @@ Public Class H05印
         'データベースから取得するデータのsql文の作成
         Dim sql As String = Sql_Select_Set()
 
-        Dim bConnected As Boolean = False
         Try
             OdbcDbIf.Connect("kokuho", "kokuho", "DB_PASSWORD", -1)
-            bConnected = True
             ds = OdbcDbIf.ExecuteSql3(sql, -1)
 
             ' Reset clears the previous report definition and data sources, so DataSet1 is not
@@ -94,7 +92,6 @@ Public Class H05印
 
             'データベース切断
             OdbcDbIf.Disconnect()
-            bConnected = False
 
             'データセットの破棄
             ds.Dispose()
@@ -108,7 +105,7 @@ Public Class H05印
             JMsgBox("Page_Load", ex.Message)
             Exit Sub
         Finally
-            If bConnected Then OdbcDbIf.Disconnect()
+            OdbcDbIf.Disconnect()
         End Try
     End Sub
     ''' <summary>

@@ -18,7 +18,6 @@ Partial Public Class H0701画
         Dim dr As OdbcDataReader = Nothing
         Dim sql As String = ""
         Dim db_reader As New OdbcDbIf
-        Dim wconn As Boolean = False
         Data_Set = False
 
         sql = Sql_Select_Set()
@@ -26,7 +25,6 @@ Partial Public Class H0701画
         Try
 
             db_reader.Connect("kokuho", "kokuho", "kokuho")
-            wconn = True
 
             dr = db_reader.ExecuteSql2(sql)
 
@@ -47,7 +45,7 @@ Partial Public Class H0701画
             ' Failures are shown to the user here and not rethrown, so callers see only the False
             ' result.
             If dr IsNot Nothing Then dr.Dispose()
-            If wconn Then db_reader.Disconnect()
+            db_reader.Disconnect()
             JMsgBox("Data_Set", ex.Message)
 
         End Try

@@ -17,11 +17,9 @@ Partial Public Class H0702画
         Dim strSQL As String = ""
         Dim dbIf As New OdbcDbIf
         Dim blnRtn As Boolean = False
-        Dim blnConn As Boolean = False
         strSQL = Sql_Select_Set()
         Try
             dbIf.Connect("kokuho", "kokuho", "kokuho", -1)
-            blnConn = True
             OdbcReader = dbIf.ExecuteSql2(strSQL, -1)
             ' Only the first row is read. The join keys plus the WHERE clause select at most one
             ' record per key.
@@ -35,11 +33,9 @@ Partial Public Class H0702画
             OdbcReader.Dispose()
             blnRtn = True 'ここまで来て正常終了
         Catch ex As Exception
-            If blnConn Then
-                dbIf.Disconnect()
-                If OdbcReader IsNot Nothing Then
-                    OdbcReader.Dispose()
-                End If
+            dbIf.Disconnect()
+            If OdbcReader IsNot Nothing Then
+                OdbcReader.Dispose()
             End If
             JMsgBox("Data_Set", ex.Message)
         End Try

@@ -281,7 +281,6 @@ Partial Public Class H0703Z画
         Dim sel_cmd As String = ""
 
         Dim db As New OdbcDbIf
-        Dim conn As Boolean = False
         Data_Set = False
 
         sel_cmd = Sql_Select_Set()              '検索文作成
@@ -289,7 +288,6 @@ Partial Public Class H0703Z画
         Try
             'OPEN
             db.Connect("kokuho", "kokuho", "kokuho", -1)
-            conn = True
 
             '排他制御型
             dbread = db.ExecuteSql2(sel_cmd, -1)
@@ -308,7 +306,7 @@ Partial Public Class H0703Z画
         Catch ex As Exception
             ' Returns False after showing the message.
             If Not dbread Is Nothing Then dbread.Dispose()
-            If conn = True Then db.Disconnect()
+            db.Disconnect()
             JMsgBox("Data_Set", ex.Message)
             Exit Function
         End Try

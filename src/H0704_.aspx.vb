@@ -74,14 +74,12 @@ Public Class H0704印
 
 
         Dim Sql_Select As String
-        Dim lb_Connected As Boolean = False
 
         Sql_Select = Sql_Select_Set()
 
         Try
 
             lio_DB.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
-            lb_Connected = True
 
             lio_Ds = lio_DB.ExecuteSql3(Sql_Select, -1)
 
@@ -117,9 +115,7 @@ Public Class H0704印
             Call JMsgBox("Page_Load", oExcept.Message)
 
         Finally
-            If lb_Connected Then
-                lio_DB.Disconnect()
-            End If
+            lio_DB.Disconnect()
 
         End Try
 

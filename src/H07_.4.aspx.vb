@@ -15,7 +15,6 @@ Partial Public Class H07画
         Dim Sql As String = ""
         Dim cn As OdbcDbIf = New OdbcDbIf
         Dim rtn As Boolean = False
-        Dim flg1 As Boolean = False
 
         Sql = Sql_Select_Set()
 
@@ -23,7 +22,6 @@ Partial Public Class H07画
 
             ' 接続文字列
             cn.Connect("kokuho", "kokuho", "kokuho", -1)
-            flg1 = True
             dbReader = cn.ExecuteSql2(Sql, -1)
 
             If (dbReader.HasRows) Then
@@ -44,7 +42,7 @@ Partial Public Class H07画
         Catch ex As Exception
 
             If dbReader IsNot Nothing Then dbReader.Dispose()
-            If flg1 Then cn.Disconnect()
+            cn.Disconnect()
 
             JMsgBox("Data_Set", ex.Message)
 

@@ -315,12 +315,10 @@ Partial Public Class H0802画
         Dim strSQL As String = ""
         Dim DB As OdbcDbIf = New OdbcDbIf
         Dim RetBln As Boolean = False
-        Dim ConnFlg As Boolean = False
 
         strSQL = Sql_Select_Set()
         Try
             DB.Connect("kokuho", "kokuho", "kokuho", -1)
-            ConnFlg = True
             dbReader = DB.ExecuteSql2(strSQL, -1)
             ' Only the first row of the result is shown.
             If dbReader.HasRows = True Then
@@ -328,16 +326,13 @@ Partial Public Class H0802画
                 Call Gamen_Set(dbReader)
             End If
             DB.Disconnect()
-            ConnFlg = False
             dbReader.Dispose()
             RetBln = True
         Catch ex As Exception
             If dbReader IsNot Nothing Then
                 dbReader.Dispose()
             End If
-            If ConnFlg Then
-                DB.Disconnect()
-            End If
+            DB.Disconnect()
             Call JMsgBox("Data_Set", ex.Message)
         End Try
         Return RetBln

@@ -16,12 +16,10 @@ Partial Class H081FZ画
         Dim SQLcmd As String = ""                               ' SQLコマンド文字列用
         Dim dbcls As New OdbcDbIf
         Dim flag As Boolean = False
-        Dim conn As Boolean = False
 
         SQLcmd = Sql_Select_Set()
         Try
             dbcls.Connect("kokuho", "kokuho", "kokuho")
-            conn = True
             dr = dbcls.ExecuteSql2(SQLcmd)
 
             If dr.HasRows Then
@@ -31,16 +29,13 @@ Partial Class H081FZ画
             End If
 
             dbcls.Disconnect()
-            conn = False
             dr.Dispose()
 
             flag = True
 
         Catch ex As Exception
             If dr IsNot Nothing Then dr.Dispose()
-            If conn = True Then
-                dbcls.Disconnect()
-            End If
+            dbcls.Disconnect()
             JMsgBox("Data_Set", ex.Message)
         End Try
 

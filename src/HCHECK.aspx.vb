@@ -85,8 +85,8 @@ Public Class HCHECK
 
             If ctl IsNot Nothing Then
                 Dim ctlFields() As String = ctl.Split(","c)
-                If ctlFields.Length > 2 Then
-                    ctl = ctlFields(0) & "," & ctlFields(1)
+                If ctlFields.Length <> 2 Then
+                    ctl = ctlFields(0) & "," & If(ctlFields.Length > 1, ctlFields(1), "")
                 End If
             End If
 
@@ -179,6 +179,8 @@ Public Class HCHECK
                 Check01(pPara)
             Case "H3"
                 Check02(pPara)
+            Case Else
+                Call cm2.TaskWrite(stReturn, pPara(3))
         End Select
         Return stReturn
 
@@ -1305,7 +1307,9 @@ Public Class HCHECK
             Exit Sub
 
         Catch ex As Exception   '
-            Call JMsgBox2("有無Set", ex.Message)
+            If rdrP IsNot Nothing Then rdrP.Dispose()
+            dbIFP.Disconnect()
+            Throw New Exception("有無Set " + ex.Message, ex)
         End Try
 
     End Sub
@@ -1375,7 +1379,9 @@ Public Class HCHECK
 
 
         Catch ex As Exception   '
-            Call JMsgBox2("Prs_HSKCK", ex.Message)
+            If rdrP IsNot Nothing Then rdrP.Dispose()
+            dbIFP.Disconnect()
+            Throw New Exception("Prs_HSKCK " + ex.Message, ex)
         End Try
     End Sub
 
@@ -1390,7 +1396,7 @@ Public Class HCHECK
         Dim pOdbcDb As New OdbcDbIf2
         Dim wCSTR As String
         Dim strSQL As String
-        Dim pOdbcRdr As OdbcDataReader
+        Dim pOdbcRdr As OdbcDataReader = Nothing
         strSQL = ""
         wCSTR = pPara(2)
 
@@ -1419,6 +1425,8 @@ Public Class HCHECK
 
         Catch ex As Exception
 
+            If pOdbcRdr IsNot Nothing Then pOdbcRdr.Dispose()
+            pOdbcDb.Disconnect()
             Throw New Exception("Exist " + ex.Message, ex)
 
 

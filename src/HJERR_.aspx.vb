@@ -85,7 +85,8 @@ Public Class HJERR印
         Catch exTh As Threading.ThreadAbortException
 
         Catch ex As Exception
-            MsgBox(ex.Message, , "Page_Load ")
+            cm.LogWrite(String.Format("{0}  {1} ({2})", "Page_Load", "例外が発生しました", ex.Message))
+            ClientScript.RegisterStartupScript(Me.GetType, "ExceptionClose", "alert('Page_Load \n印刷画面起動時にエラーが発生しました。'); window.close();", True)
         Finally
             dbDif.Disconnect()
             dsReport.Dispose()

@@ -136,9 +136,9 @@ Public Class HK実行中
                     Response.Redirect(rtn(2), True)
 
                 Case "9"    '異常終了
-                    ' Logs the failure text from the result file and sends the user to the menu
-                    ' with the message.
-                    Err_Rtn("実行処理,変更申請実行処理エラー", rtn(1))
+                    ' Logs the failure text from the result file, keeps the code and message in
+                    ' the session and sends the user to the page in field 3.
+                    cm.LogWrite("USERIP=" + Request.UserHostAddress + " BROWSER=" + Request.Browser.Browser + Request.Browser.Version + " USER=" + guserid + "  実行処理  変更申請実行処理エラー" & ":" & rtn(1))
 
                     If Session("変FMENU1R") IsNot Nothing Then
                         Dim fm1r As New cls共有.tag_FMENU1R
@@ -295,15 +295,14 @@ Public Class HK実行中
         pFile = pPara(6)
         読込処理 = False
 
-        ' Open and BeginTransaction run before the Try. An exception from either skips the
-        ' Finally, so this method then writes no result line.
-        FD.Open(pDSN)
-
-        ST = True
-        FD.dbj.BeginTransaction()
-        BT = True
-
+        ' Open and BeginTransaction run inside the Try, so an exception from either is reported
+        ' through the Catch as a code 9 result line.
         Try
+            FD.Open(pDSN)
+
+            ST = True
+            FD.dbj.BeginTransaction()
+            BT = True
 
             '--データ読込処理 
 
@@ -387,15 +386,15 @@ Public Class HK実行中
 
                 '---CSV読込
                 cm2.TaskWrite("M,10,270", pFile)
-                ' The shared forms are loaded for every batch. The Boolean results of the three
-                ' loaders are not checked here, so only an exception stops the batch.
-                Call ワーク読込共通(FD, NENDO, pPath + "\" + pFold1, pFile)
+                ' The shared forms are loaded for every batch. A False result from any of the three
+                ' loaders is counted in ErrCnt, and only an exception stops the batch.
+                If Not ワーク読込共通(FD, NENDO, pPath + "\" + pFold1, pFile) Then ErrCnt += 1
                 For Ccnt = 0 To line_Array.Length - 1
                     If Not line_Array(Ccnt).Length < 7 Then
                         ' Only trailer lines for this year count here. Any insurer code below 300
                         ' triggers the 市町村 loader once, and the Exit For stops a second call.
                         If line_Array(Ccnt).Substring(0, 2) = DFFY And Val(line_Array(Ccnt).Substring(4, 3)) < 300 Then
-                            ワーク読込市町村(FD, NENDO, pPath + "\" + pFold1, pFile)
+                            If Not ワーク読込市町村(FD, NENDO, pPath + "\" + pFold1, pFile) Then ErrCnt += 1
                             Exit For
                         End If
                     End If
@@ -406,7 +405,7 @@ Public Class HK実行中
                         ' Any insurer code of 300 or more triggers the 組合 loader once. A trailer
                         ' holding both kinds of code runs both loaders.
                         If line_Array(Ccnt).Substring(0, 2) = DFFY And Val(line_Array(Ccnt).Substring(4, 3)) > 299 Then
-                            ワーク読込組合(FD, NENDO, pPath + "\" + pFold1, pFile)
+                            If Not ワーク読込組合(FD, NENDO, pPath + "\" + pFold1, pFile) Then ErrCnt += 1
                             Exit For
                         End If
                     End If

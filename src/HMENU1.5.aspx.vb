@@ -413,12 +413,14 @@ Partial Public Class HMENU1
 
     End Sub
     ''' <summary>
-    ''' Non-numeric input falls back to the last accepted insurer number, so the CInt below receives
-    ''' digits.
+    ''' Input that is not a whole number in Integer range falls back to the last accepted insurer
+    ''' number, so the CInt below receives digits. Full-width digits are narrowed first.
     ''' </summary>
     Protected Sub HCD_TextChanged(sender As Object, e As EventArgs) Handles HCD.TextChanged
 
-        If IsNumeric(HCD.Text) = False Then
+        HCD.Text = StrConv(HCD.Text, VbStrConv.Narrow, 0)
+        Dim hcdValue As Integer
+        If Integer.TryParse(HCD.Text, hcdValue) = False Then
             HCD.Text = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
         End If
         ' The number is stored both in the page field and in the session parameter, so later

@@ -140,6 +140,7 @@ Partial Public Class HMENU1
                 pt.H081FS8()
             Catch ex As Exception
                 JMsgBox("準備処理　様式８－１附表", ex.Message)
+                Exit Sub
             Finally
                 ' Close is in Finally, so pt is released on success and on failure alike.
                 pt.Close()

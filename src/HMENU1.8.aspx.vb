@@ -15,21 +15,24 @@ Partial Public Class HMENU1
         If 処理2.Checked = True Then
             If gLock = 0 Then
                 mae.Open()
-                ' Only i in 1–7, 10–16, 19–25 and 28–34 reach HEN前, which is 28 calls; 8, 9, 17,
-                ' 18, 26, 27 and 35 to 54 are skipped.
-                For i = 1 To 54
-                    If (i >= 1 And i <= 7) Or
-                    (i >= 10 And i <= 16) Or
-                    (i >= 19 And i <= 25) Or
-                    (i >= 28 And i <= 34) Then
-                        ' The last two arguments must match the pair passed to han.HS印 for the
-                        ' same form: StHcd組 and 887 here, and 1 and EdHcd市 for the 7-A forms.
-                        mae.HEN前("HENY101F41", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, i, Mn.複保F, StHcd組, 887)
-                    End If
-                Next i
-                ' Called once with index 0 after the loop, as every other form does.
-                mae.HEN前("HENY101F42", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    ' Only i in 1–7, 10–16, 19–25 and 28–34 reach HEN前, which is 28 calls; 8, 9, 17,
+                    ' 18, 26, 27 and 35 to 54 are skipped.
+                    For i = 1 To 54
+                        If (i >= 1 And i <= 7) Or
+                        (i >= 10 And i <= 16) Or
+                        (i >= 19 And i <= 25) Or
+                        (i >= 28 And i <= 34) Then
+                            ' The last two arguments must match the pair passed to han.HS印 for the
+                            ' same form: StHcd組 and 887 here, and 1 and EdHcd市 for the 7-A forms.
+                            mae.HEN前("HENY101F41", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, i, Mn.複保F, StHcd組, 887)
+                        End If
+                    Next i
+                    ' Called once with index 0 after the loop, as every other form does.
+                    mae.HEN前("HENY101F42", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 ' The year, prefecture and insurer are copied onto kou after Open and before the
                 ' update calls, because those calls take only the 0 argument.
@@ -163,44 +166,47 @@ Partial Public Class HMENU1
                 kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
                 kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
                 kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H07更CL1(0)
-                kou.H07更CL2(0)
-                kou.H07更CL3(0)
-                kou.H07Z更CL1(0)
-                kou.H07Z更CL2(0)
-                kou.H07更11(0)
-                kou.H07Z更11(0)
-                ' The update order is kept as written. H07更ST() runs between groups, and
-                ' H07更13/H07更23 run a second time after H07Z更55, so moving or dropping a repeat
-                ' changes what the later steps work from.
-                kou.H07更ST()
-                kou.H07更12(0)
-                kou.H07Z更12(0)
-                kou.H07更13(0)
-                kou.H07Z更13(0)
-                kou.H07Z更14(0)
-                kou.H07更21(0)
-                kou.H07Z更21(0)
-                kou.H07更ST()
-                kou.H07更22(0)
-                kou.H07Z更22(0)
-                kou.H07更23(0)
-                kou.H07Z更23(0)
-                kou.H07Z更24(0)
-                kou.H07Z更55()
-                kou.H07更13(0)
-                kou.H07更23(0)
-                kou.H07更31(0)
-                kou.H07更ST()
-                kou.H07更32(0)
-                kou.H07更33(0)
-                kou.H07更41(0)
-                kou.H07更ST()
-                kou.H07更42(0)
-                kou.H07更43(0)
-                kou.H07更5(0)
-                kou.H07更6(0)
-                kou.Close()
+                Try
+                    kou.H07更CL1(0)
+                    kou.H07更CL2(0)
+                    kou.H07更CL3(0)
+                    kou.H07Z更CL1(0)
+                    kou.H07Z更CL2(0)
+                    kou.H07更11(0)
+                    kou.H07Z更11(0)
+                    ' The update order is kept as written. H07更ST() runs between groups, and
+                    ' H07更13/H07更23 run a second time after H07Z更55, so moving or dropping a repeat
+                    ' changes what the later steps work from.
+                    kou.H07更ST()
+                    kou.H07更12(0)
+                    kou.H07Z更12(0)
+                    kou.H07更13(0)
+                    kou.H07Z更13(0)
+                    kou.H07Z更14(0)
+                    kou.H07更21(0)
+                    kou.H07Z更21(0)
+                    kou.H07更ST()
+                    kou.H07更22(0)
+                    kou.H07Z更22(0)
+                    kou.H07更23(0)
+                    kou.H07Z更23(0)
+                    kou.H07Z更24(0)
+                    kou.H07Z更55()
+                    kou.H07更13(0)
+                    kou.H07更23(0)
+                    kou.H07更31(0)
+                    kou.H07更ST()
+                    kou.H07更32(0)
+                    kou.H07更33(0)
+                    kou.H07更41(0)
+                    kou.H07更ST()
+                    kou.H07更42(0)
+                    kou.H07更43(0)
+                    kou.H07更5(0)
+                    kou.H07更6(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
             ' This redirect is reached even when gLock is nonzero.
             Response.Redirect("H07画.aspx")

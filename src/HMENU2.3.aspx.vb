@@ -114,7 +114,7 @@ Partial Public Class HMENU2
                 g有無f1(41) = CInt(Wrec("FLG41"))
                 g有無f1(42) = CInt(Wrec("FLG42"))
                 g有無f1(43) = CInt(Wrec("FLG43"))
-                g有無f1(選択数) = CInt(Wrec("FLG44"))
+                g有無f1(44) = CInt(Wrec("FLG44"))
                 g有無f1(45) = CInt(Wrec("FLG45"))
                 g有無f1(46) = CInt(Wrec("FLG46"))
                 g有無f1(47) = CInt(Wrec("FLG47"))

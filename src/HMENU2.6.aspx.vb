@@ -42,8 +42,8 @@ Partial Public Class HMENU2
             Response.Redirect("H084F画.aspx")
         End If
         ' The pt preparation feeds both print and CSV, and only the attachment-sheet forms have
-        ' it. A failure is shown by JMsgBox and pt is still closed in Finally, but the print and
-        ' CSV steps below still run.
+        ' it. A failure is shown by JMsgBox, pt is still closed in Finally, and the print and
+        ' CSV steps below are skipped.
         If 処理4.Checked Or 処理5.Checked Then      '####0103
             pt.Open()
             pt.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
@@ -59,6 +59,7 @@ Partial Public Class HMENU2
 
             Catch ex As Exception
                 JMsgBox("準備処理　様式８－４附表", ex.Message)
+                Exit Sub
 
             Finally
                 pt.Close()

@@ -318,8 +318,8 @@ Partial Public Class HMENU2
 
     ''' <summary>
     ''' Returns 1 when the year is locked, otherwise 0, and mirrors the result into pm.gLock. Any
-    ''' exception is swallowed. The result then keeps whatever value was set last, starting from 0,
-    ''' and Session("Param") is not rewritten.
+    ''' exception is swallowed. The result is then 1 (locked), and Session("Param") is not
+    ''' rewritten.
     ''' </summary>
     Protected Function SysLock_Get() As Integer
         Dim objDBL As New OdbcDbIf
@@ -379,6 +379,8 @@ Partial Public Class HMENU2
             Session("Param") = pm
 
         Catch ex As Exception
+            SysLock_Get = 1
+            pm.gLock = 1
 
         Finally
             If drDBL IsNot Nothing Then drDBL.Dispose()

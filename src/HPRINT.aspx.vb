@@ -844,8 +844,9 @@ Public Class HPRINT
             ' and only the part before the first comma reaches the message.
             fileurl = "9," & ex.Message
         Finally
-            ' Runs on success, failure and exception alike, so pr1 is closed in every path.
+            ' Runs on success, failure and exception alike, so pr1 and pt are closed in every path.
             pr1.Close()
+            pt.Close()
         End Try
 
         Return fileurl

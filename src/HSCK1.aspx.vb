@@ -124,7 +124,7 @@ Public Class HSCK1
                 SQLtxt = SQLtxt & ";"
                 ShjouDr = cn.ExecuteSql2(SQLtxt, -1)
                 'データが存在した場合更新に入る
-                If ShjouDr.HasRows Then
+                If ShjouDr.Read Then
                     SQLtxt = ""
                     SQLtxt = SQLtxt & " Update 状況F"
                     SQLtxt = SQLtxt & "    Set 印刷F    = 1"

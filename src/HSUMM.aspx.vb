@@ -180,11 +180,13 @@ Public Class HSUMM
     Private Function Tenki_Main(ByVal pPara() As String) As String
         Dim sRtn As String = "9,パラメーターエラー"
 
-        ' Only "H" runs the aggregation. Any other code writes nothing to the status file, so the
-        ' page keeps showing "開始".
+        ' Only "H" runs the aggregation. Any other code writes the parameter error record to the
+        ' status file, so the next tick returns to the menu with it.
         Select Case pPara(0)
             Case "H"                                                                   '集計
                 Call Sum01(pPara)
+            Case Else
+                cm2.TaskWrite(sRtn, pPara(2))
 
         End Select
 
@@ -338,8 +340,8 @@ Public Class HSUMM
     ''' <summary>
     ''' For every insurer with the given prefecture code and HCD 0, this sets the 状況県F row of the
     ''' year with DIV 'H' to "aggregated, not completed". If no row exists, it inserts one.
-    ''' Exceptions are caught here, so Sum01 still writes its completion record after a failure in
-    ''' this step.
+    ''' Exceptions are passed on to Sum01, so it writes a failure record instead of its completion
+    ''' record after a failure in this step.
     ''' </summary>
     Private Sub Prs_HSK集(ByVal pPara() As String, ByVal gTCD As Integer, ByVal gNENDO As Date)
 
@@ -433,12 +435,13 @@ Public Class HSUMM
                 End While
             End If
 
-            'データベースから切断
-            Wdb.Disconnect()
-            Wrd.Dispose()
         Catch ex As Exception
             JMsgBox2("Prs_HSK集", ex.Message)
+            Throw
         Finally
+            'データベースから切断
+            Wdb.Disconnect()
+            If Wrd IsNot Nothing Then Wrd.Dispose()
         End Try
     End Sub
 
@@ -450,7 +453,7 @@ Public Class HSUMM
     Public Function Exist(ByVal pPara() As String, ByVal pKbn As Integer, ByVal pTable As String, ByVal pData As String, Optional pCond As String = "") As Boolean
         Dim ret As Boolean = False
         Dim wDB As New OdbcDbIf2
-        Dim wRD As OdbcDataReader
+        Dim wRD As OdbcDataReader = Nothing
         Dim wDB_NAME As String = pPara(2)
 
         Dim strSQL As String = ""
@@ -478,11 +481,11 @@ Public Class HSUMM
                     ret = True
                 End If
             End If
-            wDB.Disconnect()
-            wRD.Dispose()
-
         Catch ex As Exception
             Throw New Exception("Exist " & ex.Message, ex)
+        Finally
+            wDB.Disconnect()
+            If wRD IsNot Nothing Then wRD.Dispose()
         End Try
         Return ret
     End Function

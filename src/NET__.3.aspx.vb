@@ -186,6 +186,8 @@ Partial Public Class NET読選
         ' first load and are empty on postbacks.
         tcdNo = CType(Session("Param"), ClsCommon.Param_Struct).gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
         Dim lastHcdNo As Integer = Val(LAST_HCD.Value)
+        Dim prevPage As String = NOW_PAGE.Value
+        Dim prevLastHcd As String = LAST_HCD.Value
 
         Try
             db.Connect("kokuho", "kokuho", "<password>", -1)
@@ -313,7 +315,11 @@ Partial Public Class NET読選
 
                 ' Saves the ticks of the page still on screen before its slots are overwritten.
                 ' The previous-page path also comes through here when it finds a full 40 rows.
-                Call GAMEN_UPDATE()
+                If Not GAMEN_UPDATE() Then
+                    NOW_PAGE.Value = prevPage
+                    LAST_HCD.Value = prevLastHcd
+                    Return False
+                End If
 
                 Dim rd As OdbcDataReader = Nothing
                 sql = ""

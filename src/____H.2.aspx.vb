@@ -206,6 +206,7 @@ Public Class 附表設定H
             ' reselected by index and its stored rows are reloaded.
             If gikbn1 = 1 Then
                 様式名.SelectedIndex = gikbn2
+                転記ボタン.OnClientClick = "return confirm('＜" & 様式名.SelectedItem.Text & "＞\n前年度の事業名を転記します。よろしいですか？');"
                 ChgYoshikiList()
             End If
 
@@ -502,7 +503,7 @@ Public Class 附表設定H
                     If reader("DIV") >= 1 And reader("DIV") <= 15 Then
                         ' H0001 holds the programme code in characters 1-4 and the rate 小CD in
                         ' characters 5-6. An empty value leaves the row blank.
-                        If reader("H0001") = "" Or IsDBNull(reader("H0001")) = True Then
+                        If IsDBNull(reader("H0001")) OrElse reader("H0001") = "" Then
                             CType(Page.FindControl("事業名CD1_" & Format(reader("DIV"), "00")), TextBox).Text = ""
                             CType(Page.FindControl("事業名1_" & Format(reader("DIV"), "00")), DropDownList).SelectedValue = "0000"
                             CType(Page.FindControl("調整率CD1_" & Format(reader("DIV"), "00")), TextBox).Text = ""
@@ -516,11 +517,13 @@ Public Class 附表設定H
                             CType(Page.FindControl("事業名CD1_" & Format(reader("DIV"), "00")), TextBox).Text = reader("H0001").Substring(0, 4)
                             CType(Page.FindControl("事業名1_" & Format(reader("DIV"), "00")), DropDownList).SelectedValue = reader("H0001").Substring(0, 4)
                             CType(Page.FindControl("調整率CD1_" & Format(reader("DIV"), "00")), TextBox).Text = reader("H0001").Substring(4, 2)
-                            CType(Page.FindControl("調整率1_" & Format(reader("DIV"), "00")), DropDownList).SelectedValue = reader("H0001").Substring(4, 2)
+                            If CType(Page.FindControl("調整率1_" & Format(reader("DIV"), "00")), DropDownList).Items.FindByValue(reader("H0001").Substring(4, 2)) IsNot Nothing Then
+                                CType(Page.FindControl("調整率1_" & Format(reader("DIV"), "00")), DropDownList).SelectedValue = reader("H0001").Substring(4, 2)
+                            End If
                         End If
                     End If
                     If reader("DIV") >= 16 And reader("DIV") <= 30 Then
-                        If reader("H0001") = "" Or IsDBNull(reader("H0001")) = True Then
+                        If IsDBNull(reader("H0001")) OrElse reader("H0001") = "" Then
                             CType(Page.FindControl("事業名CD2_" & Format(reader("DIV") - 15, "00")), TextBox).Text = ""
                             CType(Page.FindControl("事業名2_" & Format(reader("DIV") - 15, "00")), DropDownList).SelectedValue = "0000"
                             CType(Page.FindControl("調整率CD2_" & Format(reader("DIV") - 15, "00")), TextBox).Text = ""
@@ -534,7 +537,9 @@ Public Class 附表設定H
                             CType(Page.FindControl("事業名CD2_" & Format(reader("DIV") - 15, "00")), TextBox).Text = reader("H0001").Substring(0, 4)
                             CType(Page.FindControl("事業名2_" & Format(reader("DIV") - 15, "00")), DropDownList).SelectedValue = reader("H0001").Substring(0, 4)
                             CType(Page.FindControl("調整率CD2_" & Format(reader("DIV") - 15, "00")), TextBox).Text = reader("H0001").Substring(4, 2)
-                            CType(Page.FindControl("調整率2_" & Format(reader("DIV") - 15, "00")), DropDownList).SelectedValue = reader("H0001").Substring(4, 2)
+                            If CType(Page.FindControl("調整率2_" & Format(reader("DIV") - 15, "00")), DropDownList).Items.FindByValue(reader("H0001").Substring(4, 2)) IsNot Nothing Then
+                                CType(Page.FindControl("調整率2_" & Format(reader("DIV") - 15, "00")), DropDownList).SelectedValue = reader("H0001").Substring(4, 2)
+                            End If
                         End If
                     End If
                 End While
@@ -589,7 +594,7 @@ Public Class 附表設定H
                     ' The 9-row layout maps DIV 1-9 to column 1 and DIV 10-18 to column 2 at row
                     ' DIV-9. For example, DIV 10 fills row 01 of column 2.
                     If reader("DIV") >= 1 And reader("DIV") <= 9 Then
-                        If reader("H0001") = "" Or IsDBNull(reader("H0001")) = True Then
+                        If IsDBNull(reader("H0001")) OrElse reader("H0001") = "" Then
                             CType(Page.FindControl("事業名CD1_" & Format(reader("DIV"), "00")), TextBox).Text = ""
                             CType(Page.FindControl("事業名1_" & Format(reader("DIV"), "00")), DropDownList).SelectedValue = "0000"
                             CType(Page.FindControl("調整率CD1_" & Format(reader("DIV"), "00")), TextBox).Text = ""
@@ -603,11 +608,13 @@ Public Class 附表設定H
                             CType(Page.FindControl("事業名CD1_" & Format(reader("DIV"), "00")), TextBox).Text = reader("H0001").Substring(0, 4)
                             CType(Page.FindControl("事業名1_" & Format(reader("DIV"), "00")), DropDownList).SelectedValue = reader("H0001").Substring(0, 4)
                             CType(Page.FindControl("調整率CD1_" & Format(reader("DIV"), "00")), TextBox).Text = reader("H0001").Substring(4, 2)
-                            CType(Page.FindControl("調整率1_" & Format(reader("DIV"), "00")), DropDownList).SelectedValue = reader("H0001").Substring(4, 2)
+                            If CType(Page.FindControl("調整率1_" & Format(reader("DIV"), "00")), DropDownList).Items.FindByValue(reader("H0001").Substring(4, 2)) IsNot Nothing Then
+                                CType(Page.FindControl("調整率1_" & Format(reader("DIV"), "00")), DropDownList).SelectedValue = reader("H0001").Substring(4, 2)
+                            End If
                         End If
                     End If
                     If reader("DIV") >= 10 And reader("DIV") <= 18 Then
-                        If reader("H0001") = "" Or IsDBNull(reader("H0001")) = True Then
+                        If IsDBNull(reader("H0001")) OrElse reader("H0001") = "" Then
                             CType(Page.FindControl("事業名CD2_" & Format(reader("DIV") - 9, "00")), TextBox).Text = ""
                             CType(Page.FindControl("事業名2_" & Format(reader("DIV") - 9, "00")), DropDownList).SelectedValue = "0000"
                             CType(Page.FindControl("調整率CD2_" & Format(reader("DIV") - 9, "00")), TextBox).Text = ""
@@ -621,7 +628,9 @@ Public Class 附表設定H
                             CType(Page.FindControl("事業名CD2_" & Format(reader("DIV") - 9, "00")), TextBox).Text = reader("H0001").Substring(0, 4)
                             CType(Page.FindControl("事業名2_" & Format(reader("DIV") - 9, "00")), DropDownList).SelectedValue = reader("H0001").Substring(0, 4)
                             CType(Page.FindControl("調整率CD2_" & Format(reader("DIV") - 9, "00")), TextBox).Text = reader("H0001").Substring(4, 2)
-                            CType(Page.FindControl("調整率2_" & Format(reader("DIV") - 9, "00")), DropDownList).SelectedValue = reader("H0001").Substring(4, 2)
+                            If CType(Page.FindControl("調整率2_" & Format(reader("DIV") - 9, "00")), DropDownList).Items.FindByValue(reader("H0001").Substring(4, 2)) IsNot Nothing Then
+                                CType(Page.FindControl("調整率2_" & Format(reader("DIV") - 9, "00")), DropDownList).SelectedValue = reader("H0001").Substring(4, 2)
+                            End If
                         End If
                     End If
                 End While
@@ -801,6 +810,7 @@ Public Class 附表設定H
         Catch ex As Exception
             Call LogWrite("附表設定H", System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
             Call JMsgBox(System.Reflection.MethodBase.GetCurrentMethod().Name, ex.Message)
+            Return False
         Finally
             dbClass.Dispose()
         End Try
@@ -958,6 +968,7 @@ Public Class 附表設定H
         Catch ex As Exception
             Call LogWrite("附表設定H", System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
             Call JMsgBox(System.Reflection.MethodBase.GetCurrentMethod().Name, ex.Message)
+            Return False
         Finally
             dbClass.Dispose()
         End Try
@@ -967,8 +978,6 @@ Public Class 附表設定H
     End Function
 
     Protected Sub 実行_Click(sender As Object, e As EventArgs) Handles 実行.Click
-
-        終了.OnClientClick = String.Empty
 
         ' 実行 is enabled only after a non-blank form is chosen, so Find is expected to match.
         ' YoshikiNameInfo is a structure, so a miss would return an empty value whose TargetTables
@@ -980,11 +989,13 @@ Public Class 附表設定H
         ' The first table receives the row updates. The second table is passed only to HEN前 with
         ' DIV 0.
         If itm.YoshikiCd.Equals("0803F") Or itm.YoshikiCd.Equals("0804F") Then
-            Jigyo_Upd09(tgtTables(0), tgtTables(1))
+            If Not Jigyo_Upd09(tgtTables(0), tgtTables(1)) Then Exit Sub
         Else
-            Jigyo_Upd15(tgtTables(0), tgtTables(1))
+            If Not Jigyo_Upd15(tgtTables(0), tgtTables(1)) Then Exit Sub
 
         End If
+
+        終了.OnClientClick = String.Empty
 
         ' The chosen form index is kept in the session so that the reloaded page can restore it.
         pm.gikbn1 = 1

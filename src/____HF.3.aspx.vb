@@ -91,8 +91,8 @@ Partial Public Class 報告選択HF
         Dim blnConnect As Boolean = False
 
         ' Server.Transfer runs HFDMENU2.aspx and then ends this request by aborting the thread.
-        ' That abort passes through the Catch and is raised again, so the Finally closes the
-        ' connection only after the next page has run.
+        ' The Catch lets that abort pass, so the Finally closes the connection only after the
+        ' next page has run.
         Try
             ''サーバーに接続
             db.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
@@ -108,9 +108,12 @@ Partial Public Class 報告選択HF
             'セッションへ格納してから遷移
             Server.Transfer("HFDMENU2.aspx")
 
-        Catch ex As Exception
+        Catch ex As Exception When Not TypeOf ex Is System.Threading.ThreadAbortException
 
             '異常終了
+            ' GAMEN_UPDATE sets the same message; a failed Connect did not reach it.
+            MSG_STR.Value = "入力情報の更新に失敗しました。"
+            MSG_KBN.Value = "1"
 
         Finally
 

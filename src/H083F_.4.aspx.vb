@@ -68,6 +68,7 @@ Partial Public Class H083F画
             '---------------------------------------------
             ' 例外が発生したときの処理
             '---------------------------------------------
+            If drdata IsNot Nothing Then drdata.Dispose()
             cn.Disconnect()
             JMsgBox("Data_Set", ex.Message)
 

@@ -134,8 +134,6 @@ Public Class H082FZ印
             ' followed by an error alert.
             Response.End()
 
-            '切断
-
             objDS.Dispose()
             objReportDS = Nothing
 
@@ -146,6 +144,7 @@ Public Class H082FZ印
             Call JMsgBox("Page_Load", ex.Message)
             Exit Sub
         Finally
+            '切断
             objODBC.Disconnect()
         End Try
     End Sub

@@ -505,6 +505,8 @@ Partial Public Class H0903画
             rBln = True
 
         Catch ex As Exception
+            If OdbcReader IsNot Nothing Then OdbcReader.Dispose()
+            odbc.Disconnect()
             ' The method name and the exception text are reported, and the function then returns
             ' False.
             JMsgBox("Data_Set", ex.Message)

@@ -69,13 +69,13 @@ Partial Public Class H0903画
 
         Dim wkDatetime As DateTime = DateTime.Now                       ' 現在日時
 
-        ' The stamp is the "yyyy/MM/dd HH:mm:ss" text followed by the millisecond count with no
-        ' zero padding. The formatted part is 19 characters and the millisecond adds at least one
-        ' digit, so the cut below to 20 always has enough characters.
-        gupdchk(0) = wkDatetime.ToString("yyyy/MM/dd HH:mm:ss") & wkDatetime.Millisecond
+        ' The stamp is the "yyyy/MM/dd HH:mm:ss" text followed by the millisecond count padded to
+        ' three digits. The formatted part is 19 characters and the millisecond adds three
+        ' digits, so the cut below to 20 always has enough characters.
+        gupdchk(0) = wkDatetime.ToString("yyyy/MM/dd HH:mm:ss") & wkDatetime.Millisecond.ToString("000")
 
-        ' Only the first millisecond digit is kept. At 123 ms the tail is "1"; at 7 ms it is "7",
-        ' and at 700 ms it is also "7".
+        ' Only the first millisecond digit is kept. At 123 ms the tail is "1"; at 7 ms it is "0",
+        ' and at 700 ms it is "7".
         gupdchk(0) = gupdchk(0).Substring(0, 20)                        ' YYYY/MM/DD hh:mm:ss.1
 
         Try
@@ -143,7 +143,7 @@ Partial Public Class H0903画
         ' The stamp is built with the same rule as the overload without arguments: 19 characters
         ' of date and time plus the first millisecond digit.
         Dim wkDatetime As DateTime = DateTime.Now
-        gupdchk(0) = wkDatetime.ToString("yyyy/MM/dd HH:mm:ss") & wkDatetime.Millisecond
+        gupdchk(0) = wkDatetime.ToString("yyyy/MM/dd HH:mm:ss") & wkDatetime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try

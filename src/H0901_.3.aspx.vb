@@ -395,11 +395,10 @@ Partial Class H0901画
         Dim Existflag As Boolean = False
 
         Dim NowTime = DateTime.Now
-        ' Millisecond is not zero-padded, so cutting to 20 characters keeps the 19-character
-        ' seconds part plus the first digit of the millisecond value. For example, 10:20:30 with
-        ' 45 ms gives "…10:20:304". The cut never fails, because Millisecond always adds at least
-        ' one digit.
-        gupdchk(0) = NowTime.ToString("yyyy/MM/dd HH:mm:ss") & NowTime.Millisecond
+        ' Millisecond is zero-padded to three digits, so cutting to 20 characters keeps the
+        ' 19-character seconds part plus the tenths digit. For example, 10:20:30 with 45 ms gives
+        ' "…10:20:300". The cut never fails, because Millisecond always adds three digits.
+        gupdchk(0) = NowTime.ToString("yyyy/MM/dd HH:mm:ss") & NowTime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -453,7 +452,7 @@ Partial Class H0901画
         Data_Update = False
 
         Dim NowTime = DateTime.Now
-        gupdchk(0) = NowTime.ToString("yyyy/MM/dd HH:mm:ss") & NowTime.Millisecond
+        gupdchk(0) = NowTime.ToString("yyyy/MM/dd HH:mm:ss") & NowTime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try

@@ -73,11 +73,11 @@ Partial Public Class H0902画
         ' A single DateTime.Now value supplies both the seconds and the millisecond part, so they
         ' describe the same instant. The "/" and ":" in the format are replaced by the current
         ' culture's separators.
-        gupdchk(0) = dtNow.ToString("yyyy/MM/dd HH:mm:ss") & CType(dtNow.Millisecond, String)
-        ' The formatted date and time are 19 characters, and the millisecond is appended without
-        ' zero padding, so cutting to 20 keeps only its first digit. For example, 789 ms leaves
-        ' "7", and both 5 ms and 567 ms leave "5". The string is always at least 20 characters
-        ' long, so Substring cannot fail.
+        gupdchk(0) = dtNow.ToString("yyyy/MM/dd HH:mm:ss") & dtNow.Millisecond.ToString("000")
+        ' The formatted date and time are 19 characters, and the millisecond is appended padded
+        ' to three digits, so cutting to 20 keeps its tenths digit. For example, 789 ms leaves
+        ' "7" and 5 ms leaves "0". The string is always 22 characters long, so Substring cannot
+        ' fail.
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -135,9 +135,9 @@ Partial Public Class H0902画
         'HJMSTのキー情報に排他情報設定
         '----------------------------
         Dim dtNow As DateTime = DateTime.Now   'Nowは更新チェックテーブル登録用に使用
-        gupdchk(0) = dtNow.ToString("yyyy/MM/dd HH:mm:ss") & CType(dtNow.Millisecond, String)
-        ' The same 20-character cut as in the standalone version applies here. Only the first
-        ' digit of the unpadded millisecond is kept, so 5 ms and 567 ms give the same stamp.
+        gupdchk(0) = dtNow.ToString("yyyy/MM/dd HH:mm:ss") & dtNow.Millisecond.ToString("000")
+        ' The same 20-character cut as in the standalone version applies here. Only the tenths
+        ' digit of the padded millisecond is kept.
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try

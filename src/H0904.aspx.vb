@@ -91,7 +91,7 @@ Partial Public Class H0904画
         Dim nowDate As Date = DateTime.Now
 
         '20200608
-        gupdchk(0) = nowDate.ToString("yyyy/MM/dd HH:mm:ss") & CStr(nowDate.Millisecond)
+        gupdchk(0) = nowDate.ToString("yyyy/MM/dd HH:mm:ss") & nowDate.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -141,7 +141,7 @@ Partial Public Class H0904画
         Dim strSQL As String = ""
         Dim nowDate As Date = DateTime.Now
         '20200608 S
-        gupdchk(0) = nowDate.ToString("yyyy/MM/dd HH:mm:ss") & CStr(nowDate.Millisecond)
+        gupdchk(0) = nowDate.ToString("yyyy/MM/dd HH:mm:ss") & nowDate.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try

@@ -10,6 +10,10 @@ Partial Public Class H093F画
     ''' never stops at the first failure, so boxes after a bad one are normalized too.
     ''' </summary>
     Private Function Gamen_Check() As Boolean
+        ' Numeric test used by every box below. It accepts the same text that Decimal.Parse reads
+        ' (Number style, current culture), so the formatting step only ever sees text it can parse.
+        Dim parsedValue As Decimal
+        Dim IsNumeric As Func(Of String, Boolean) = Function(s As String) Decimal.TryParse(s, parsedValue)
 
         ' Starts as False and becomes True only in the branch where no box failed, so any other
         ' path reports failure.

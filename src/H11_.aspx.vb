@@ -156,7 +156,11 @@ Public Class H11印
             txt = txt & ",'" & cm.GetWareki(gﾈﾝﾄﾞ).Replace(" ", "") & "' as Wareki"
         End If
 
-        txt = txt & ",'" & cm.GetWareki(DateAdd("yyyy", +1, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki1"
+        If gﾈﾝﾄﾞ = "2018/01/01" Then
+            txt = txt & ",'令和1' as Wareki1"
+        Else
+            txt = txt & ",'" & cm.GetWareki(DateAdd("yyyy", +1, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki1"
+        End If
 
 
         txt = txt & ", hm1.TNM as hm1_TNM"

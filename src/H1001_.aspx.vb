@@ -304,8 +304,7 @@ Public Class H1001印
         oMsg = oMsg & "alert('" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg1) & "\n" & System.Web.HttpUtility.JavaScriptStringEncode(pMsg2) & "');"
         oMsg = oMsg & "</script>"
 
-        ' The script is written straight to the output, ahead of the page markup. pMsg2 is
-        ' inserted as is, so it must hold no quote or line break.
+        ' The script is written straight to the output, ahead of the page markup.
         Response.Write(oMsg)
 
     End Sub

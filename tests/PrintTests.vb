@@ -99,6 +99,18 @@ Public Class PrintTests
     End Sub
 
     <Fact>
+    Public Sub A_print_page_for_2018_labels_the_next_year_reiwa_1_like_the_other_era_columns()
+        Prepare(46, 999, "HENY12公")
+        TestDb.Exec("INSERT INTO HENY12公 (NENDO, TCD, HCD, DIV) VALUES (?, 46, 999, 0)", New Date(2018, 1, 1))
+        Dim b As New Browser
+        b.Enter("pr46", 46, 0, 2018)
+
+        b.Open("H11公印.aspx")
+
+        Assert.Contains("wareki=平成30 wareki1=令和1 ", PdfText(b))
+    End Sub
+
+    <Fact>
     Public Sub A_screens_check_opens_the_error_list_with_its_errors()
         Prepare(15, 11, "HENY12", "HJERR")
         TestDb.Exec("INSERT INTO HJERRMST (NENDO, ERRCD, LEVEL, 対象項目, ﾁｪｯｸ内容) SELECT ?, 'EH11001', 1, ?, ? WHERE NOT EXISTS" &

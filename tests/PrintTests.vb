@@ -111,6 +111,24 @@ Public Class PrintTests
     End Sub
 
     <Fact>
+    Public Sub A_prefecture_print_page_closes_its_database_connection()
+        Prepare(13, 1)
+        TestDb.Exec("DELETE FROM HB03011 WHERE TCD = 13")
+        TestDb.Exec("DELETE FROM HB03012 WHERE TCD = 13")
+        TestDb.Exec("INSERT INTO HB03011 (NENDO, TCD, HCD, DIV, HB0002) VALUES (?, 13, 1, 1, '01')", NENDO)
+        TestDb.Exec("INSERT INTO HB03012 (NENDO, TCD, DIV01, HB011101) VALUES (?, 13, 1, 31)", NENDO)
+        Dim b As New Browser
+        b.Enter("pr13", 13, 0, 2020)
+        Dim since As String = CStr(TestDb.Scalar("SELECT clock_timestamp()::text"))
+
+        b.Open("HB31印.aspx")
+
+        Assert.Contains("HB31印 DataSet1 (1) 1: tb1_nendo=2020/01/01 0:00:00 tb1_tcd=13 ", PdfText(b))
+        Assert.Equal(0, CInt(TestDb.Scalar("SELECT count(*) FROM pg_stat_activity WHERE datname = current_database()" &
+                                          " AND pid <> pg_backend_pid() AND backend_start > ?::timestamptz", since)))
+    End Sub
+
+    <Fact>
     Public Sub A_screens_check_opens_the_error_list_with_its_errors()
         Prepare(15, 11, "HENY12", "HJERR")
         TestDb.Exec("INSERT INTO HJERRMST (NENDO, ERRCD, LEVEL, 対象項目, ﾁｪｯｸ内容) SELECT ?, 'EH11001', 1, ?, ? WHERE NOT EXISTS" &

@@ -505,6 +505,7 @@ Public Class HK31公画
                 Dim ipadress As String = System.Web.HttpContext.Current.Request.UserHostAddress
                 Dim browserInfo = Request.Browser.Browser + Request.Browser.Version
                 cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ipadress, browserInfo, guserid, "HK31公画", methodName, exp.Source, exp.Message))
+                JMsgBox(methodName, exp.Message)
             Finally
                 con.Disconnect()
             End Try

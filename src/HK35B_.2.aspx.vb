@@ -354,6 +354,18 @@ Public Class HK35B画
             H0032.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0032.Text))
         End If
 
+        ' 当年度に実際に収納した額（1号被保険者の保険料）
+        H0091.Text = Microsoft.VisualBasic.StrConv(H0091.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0091.Text) Then
+            H0091.Text = 0
+            If Not erflg Then
+                erflg = True
+                errCtrl = H0091
+            End If
+        Else
+            H0091.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0091.Text))
+        End If
+
         ' 所得割額・均等割額の額の100分の20に相当す・・・
         H0092.Text = Microsoft.VisualBasic.StrConv(H0092.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0092.Text) Then
@@ -364,6 +376,18 @@ Public Class HK35B画
             End If
         Else
             H0092.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0092.Text))
+        End If
+
+        ' 当年度に実際に収納する予定の額（・・・
+        H0061.Text = Microsoft.VisualBasic.StrConv(H0061.Text, VbStrConv.Narrow)
+        If Not IsNumeric(H0061.Text) Then
+            H0061.Text = 0
+            If Not erflg Then
+                erflg = True
+                errCtrl = H0061
+            End If
+        Else
+            H0061.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0061.Text))
         End If
 
         ' 前年度の保険料（税）の収納額

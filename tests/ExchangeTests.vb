@@ -104,6 +104,38 @@ Public Class ExchangeTests
     End Sub
 
     <Fact>
+    Public Sub Import_of_a_report_file_with_a_damaged_line_says_so()
+        Seed()
+        Export("出力先1")
+        ' The report's form 10 file gets a line that is no record; the archive is packed again.
+        Dim arc As String = UpPath & "/dh300012020.lzh"
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath, "dh30damaged")
+        If IO.Directory.Exists(dir) Then IO.Directory.Delete(dir, True)
+        IO.Directory.CreateDirectory(dir)
+        Process.Start(New ProcessStartInfo("lha", "xqiw=" & dir & " " & arc) With {.UseShellExecute = False}).WaitForExit()
+        IO.File.AppendAllText(dir & "/HNK0100", "damaged" & vbCrLf)
+        IO.File.Delete(arc)
+        Process.Start(New ProcessStartInfo("lha", "aq " & arc & " " & String.Join(" ", IO.Directory.GetFiles(dir).Select(Function(f) IO.Path.GetFileName(f)))) With {
+            .UseShellExecute = False, .WorkingDirectory = dir}).WaitForExit()
+        IO.Directory.Delete(dir, True)
+        TestDb.Exec("DELETE FROM HENY11 WHERE TCD = 30")
+
+        Dim p As New Browser
+        p.Enter("pref30", 30, 0, 2020)
+        p.Post("保険者処理")
+        p.Post("データ入出力")
+        p.Post("事業月報保険者")
+        p.Post("Button4")
+        p.Post("実行ボタン", Form("読込Ｆ101", "on"))
+        p.Post("Button3")
+        p.Post("Button3")
+        RunImport(p)
+
+        Assert.StartsWith("読込に失敗した報告データがあります。", Field(p, "MSG_STR"))
+        Assert.Equal("123|456", TestDb.Scalar("SELECT H0111 || '|' || H0121 FROM HENY11 WHERE NENDO = ? AND TCD = 30 AND HCD = 1", Y2020))
+    End Sub
+
+    <Fact>
     Public Sub Import_refuses_an_archive_of_another_year_by_its_name_and_by_its_contents()
         Seed()
         Dim b As Browser = Export("出力先2")

@@ -165,6 +165,25 @@ Public Class ScreensBTests
     End Sub
 
     <Fact>
+    Public Sub Prefecture_grant_3_1_save_that_fails_tells_the_user()
+        TestDb.Exec("DELETE FROM HENK03公 WHERE TCD = 5")
+        TestDb.Exec("INSERT INTO HENK03公 (NENDO, TCD, HCD, DIV) VALUES (?, 5, 999, 0)", Nendo)
+        Dim pages As New List(Of Browser)
+        For i As Integer = 0 To 1
+            Dim b As New Browser
+            b.Enter("screensB", 5, 0, 2020)
+            b.Post("", New Dictionary(Of String, String) From {{"__EVENTTARGET", "処理3"}, {"処理G", "処理3"}})
+            b.Post("交0301")
+            Assert.Equal("/HK31公画.aspx", PagePath(b))
+            pages.Add(b)
+        Next
+        Save(pages(0), "H0002", "first")
+        Save(pages(1), "H0002", "second")                      ' stale stamp: rolled back
+        Assert.Contains("他のユーザが処理しました。メニューに戻ってください。", pages(1).Html)
+        Assert.Equal("first", TestDb.Scalar("SELECT H0002 FROM HENK03公 WHERE NENDO = ? AND TCD = 5 AND HCD = 999", Nendo))
+    End Sub
+
+    <Fact>
     Public Sub Check_marks_an_amount_without_a_business_name_and_opens_the_error_list()
         TestDb.Exec("DELETE FROM HENY09F11 WHERE TCD = 5")
         TestDb.Exec("DELETE FROM HENY09F12 WHERE TCD = 5")

@@ -218,7 +218,9 @@ Partial Public Class HMENU2
     End Sub
     Protected Sub HCD_TextChanged(sender As Object, e As EventArgs) Handles HCD.TextChanged
 
-        If IsNumeric(HCD.Text) = False Then
+        HCD.Text = StrConv(HCD.Text, VbStrConv.Narrow, 0)
+        Dim hcdValue As Integer
+        If Integer.TryParse(HCD.Text, hcdValue) = False Then
             HCD.Text = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
         End If
         gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = CInt(HCD.Text)

@@ -222,6 +222,7 @@ Partial Public Class HMENU1
                 pt.H081FZS8()
             Catch ex As Exception
                 JMsgBox("準備処理　様式８－１附表続紙", ex.Message)
+                Exit Sub
             Finally
                 pt.Close()
             End Try
@@ -345,6 +346,7 @@ Partial Public Class HMENU1
                 pt.H082FS8()
             Catch ex As Exception
                 JMsgBox("準備処理　様式８－２附表", ex.Message)
+                Exit Sub
             Finally
                 pt.Close()
             End Try
@@ -425,6 +427,7 @@ Partial Public Class HMENU1
                 pt.H082FZS8()
             Catch ex As Exception
                 JMsgBox("準備処理　様式８－２附表続紙", ex.Message)
+                Exit Sub
             Finally
                 pt.Close()
             End Try
@@ -545,6 +548,7 @@ Partial Public Class HMENU1
                 pt.H083FS4()
             Catch ex As Exception
                 JMsgBox("準備処理　様式８－３附表", ex.Message)
+                Exit Sub
             Finally
                 pt.Close()
             End Try

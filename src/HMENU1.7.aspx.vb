@@ -66,8 +66,8 @@ Partial Public Class HMENU1
             pt.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
             pt.gdiv = gdiv
 
-            ' A failure is only shown through JMsgBox and is not rethrown, so the print or CSV
-            ' steps below still run after it.
+            ' A failure is shown through JMsgBox and ends the handler, so the print and CSV steps
+            ' below do not run on incomplete data.
             Try
                 pt.H084FS1(Mn.複保F)
                 pt.H084FS2(Mn.複保F)
@@ -75,6 +75,7 @@ Partial Public Class HMENU1
                 pt.H084FS4()
             Catch ex As Exception
                 JMsgBox("準備処理　様式８－４附表", ex.Message)
+                Exit Sub
             Finally
                 ' Closes pt on both success and failure.
                 pt.Close()
@@ -206,6 +207,7 @@ Partial Public Class HMENU1
                 pt.H091FS4()
             Catch ex As Exception
                 JMsgBox("準備処理　様式９－１附表", ex.Message)
+                Exit Sub
             Finally
                 pt.Close()
             End Try
@@ -322,6 +324,7 @@ Partial Public Class HMENU1
                 pt.H092FS4()
             Catch ex As Exception
                 JMsgBox("準備処理　様式９－２附表", ex.Message)
+                Exit Sub
             Finally
                 pt.Close()
             End Try
@@ -396,6 +399,7 @@ Partial Public Class HMENU1
                 pt.H092FZS4()
             Catch ex As Exception
                 JMsgBox("準備処理　様式９－２附表続紙", ex.Message)
+                Exit Sub
             Finally
                 pt.Close()
             End Try
@@ -515,6 +519,7 @@ Partial Public Class HMENU1
                 pt.H093FS4()
             Catch ex As Exception
                 JMsgBox("準備処理　様式９－３附表", ex.Message)
+                Exit Sub
             Finally
                 pt.Close()
             End Try

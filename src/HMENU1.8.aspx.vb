@@ -66,9 +66,10 @@ Partial Public Class HMENU1
                 pt.H094FS4()
 
             Catch ex As Exception
-                ' The exception is only reported here, so the print and CSV branches below still
-                ' run on whatever data was built.
+                ' The exception is reported here and ends the handler, so the print and CSV
+                ' branches below do not run on whatever data was built.
                 JMsgBox("準備処理　様式９－４附表", ex.Message)
+                Exit Sub
 
             Finally
                 ' pt is closed whether the steps succeed or fail.

@@ -127,7 +127,7 @@ Partial Public Class HMENU2
             pt.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
             pt.gdiv = gdiv
             ' If any preparation step throws, the later steps are skipped and the message is
-            ' shown. pt is still closed, and the handler then goes on to the print and CSV
+            ' shown. pt is still closed, and the handler then ends before the print and CSV
             ' branches below.
             Try
                 pt.H081FS1(Mn.複保F)
@@ -140,6 +140,7 @@ Partial Public Class HMENU2
                 pt.H081FS8()
             Catch ex As Exception
                 JMsgBox("準備処理　様式８－１附表", ex.Message)
+                Exit Sub
             Finally
                 pt.Close()
             End Try
@@ -207,6 +208,7 @@ Partial Public Class HMENU2
                 pt.H081FZS8()
             Catch ex As Exception
                 JMsgBox("準備処理　様式８－１附表続紙", ex.Message)
+                Exit Sub
             Finally
                 pt.Close()
             End Try
@@ -311,6 +313,7 @@ Partial Public Class HMENU2
                 pt.H082FS8()
             Catch ex As Exception
                 JMsgBox("準備処理　様式８－２附表", ex.Message)
+                Exit Sub
             Finally
                 pt.Close()
             End Try
@@ -378,6 +381,7 @@ Partial Public Class HMENU2
                 pt.H082FZS8()
             Catch ex As Exception
                 JMsgBox("準備処理　様式８－２附表続紙", ex.Message)
+                Exit Sub
             Finally
                 pt.Close()
             End Try
@@ -481,6 +485,7 @@ Partial Public Class HMENU2
                 pt.H083FS4()
             Catch ex As Exception
                 JMsgBox("準備処理　様式８－３附表", ex.Message)
+                Exit Sub
             Finally
                 pt.Close()
             End Try

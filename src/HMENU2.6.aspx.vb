@@ -180,6 +180,7 @@ Partial Public Class HMENU2
 
             Catch ex As Exception
                 JMsgBox("準備処理　様式９－１附表", ex.Message)
+                Exit Sub
 
             Finally
                 pt.Close()
@@ -287,6 +288,7 @@ Partial Public Class HMENU2
 
             Catch ex As Exception
                 JMsgBox("準備処理　様式９－２附表", ex.Message)
+                Exit Sub
 
             Finally
                 pt.Close()
@@ -361,6 +363,7 @@ Partial Public Class HMENU2
 
             Catch ex As Exception
                 JMsgBox("準備処理　様式９－２附表続紙", ex.Message)
+                Exit Sub
 
             Finally
                 pt.Close()
@@ -471,6 +474,7 @@ Partial Public Class HMENU2
 
             Catch ex As Exception
                 JMsgBox("準備処理　様式９－３附表", ex.Message)
+                Exit Sub
 
             Finally
                 pt.Close()

@@ -56,9 +56,10 @@ Partial Public Class HMENU2
                 pt.H094FS3()            '17/06/08 ここから
                 pt.H094FS4()
             Catch ex As Exception
-                ' The error is only shown through JMsgBox and not rethrown, so the print or CSV
-                ' branch below still runs after a failed preparation.
+                ' The error is shown through JMsgBox and ends the handler, so the print and CSV
+                ' branches below do not run after a failed preparation.
                 JMsgBox("準備処理　様式９－４附表", ex.Message)
+                Exit Sub
             Finally
                 ' Close runs even when a step throws. An exception from Open or the field settings
                 ' above the Try is not caught here.

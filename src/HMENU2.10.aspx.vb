@@ -828,6 +828,11 @@ Partial Public Class HMENU2
                 Response.SuppressContent = True
 
             Catch ex As Exception
+                Response.ClearHeaders()
+                Response.ClearContent()
+                Response.ContentType = "text/html"
+                Response.ContentEncoding = System.Text.Encoding.UTF8
+                Call JMsgBox("ダウンロードエラー", "ファイルをダウンロードできませんでした。")
 
             End Try
 

@@ -158,6 +158,22 @@ Public Class MenuTests
     End Sub
 
     <Fact>
+    Public Sub Csv_download_of_a_file_gone_from_the_work_folder_tells_the_user()
+        Insurer(42, 342, "試験県42", "試験組合42")
+        TestDb.Exec("DELETE FROM HENY051 WHERE TCD = 42")
+        TestDb.Exec("INSERT INTO HENY051 (NENDO, TCD, HCD, DIV) VALUES ('2020/01/01', 42, 342, 0)")
+        Dim b As New Browser
+        b.Enter("ins42", 42, 342, 2020)
+        Mode(b, 5)
+        b.Post("様04")
+        b.Post("Button3")                                       ' writes the file
+        IO.File.Delete(Value(b, "DWPATH").Replace("\", "/"))   ' the work folder was cleared meanwhile
+        b.Post("Button3")
+        Assert.Equal("text/html", b.ContentType)
+        Assert.Contains("ファイルをダウンロードできませんでした。", b.Html)
+    End Sub
+
+    <Fact>
     Public Sub Business_names_are_saved_for_the_chosen_annex_form()
         Insurer(43, 43, "試験県43", "試験市43")
         TestDb.Exec("DELETE FROM HENY09F11 WHERE TCD = 43")

@@ -410,11 +410,13 @@ Partial Class HMENU1
                 pm.gLock = 0
             End If
             ' The result is mirrored into pm.gLock and saved to Session("Param") only when no
-            ' exception occurs. Any exception is swallowed, so the function returns 0 and the
-            ' session copy is not rewritten.
+            ' exception occurs. Any exception is swallowed, so the function returns 1 (locked) and
+            ' the session copy is not rewritten.
             Session("Param") = pm
 
         Catch ex As Exception
+            SysLock_Get = 1
+            pm.gLock = 1
         Finally
             If OdbcAdapter IsNot Nothing Then
                 OdbcAdapter.Dispose()

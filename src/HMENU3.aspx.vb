@@ -1513,6 +1513,8 @@ Public Class HMENU3
             End If
             Session("Param") = pm
         Catch ex As Exception
+            SysLock_Get = 1
+            pm.gLock = 1
         Finally
             If dr IsNot Nothing Then dr.Dispose()
             db1.Dispose()

@@ -75,7 +75,7 @@ Public Class HMENU3
                         gken = wK(6)
                         ggap = wK(7)
                         dkey = CInt(wK(8))                                          'ＤＢ接続先Key
-                        gopt3 = wK(12)
+                        If wK.Length > 12 Then gopt3 = wK(12)
                     End If
                     pm.gklpara = wCook
                     pm.guserid = guserid

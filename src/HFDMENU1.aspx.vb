@@ -383,6 +383,11 @@ Public Class HFDMENU1
         End If
 
         If IsPostBack Then
+            If Session("Param") IsNot Nothing Then
+                pm = CType(Session("Param"), ClsCommon.Param_Struct)
+                guserid = pm.guserid
+                gﾈﾝﾄﾞ = pm.gﾈﾝﾄﾞ
+            End If
         End If
     End Sub
 #End Region
@@ -840,6 +845,7 @@ Public Class HFDMENU1
                 Dim sv_hcd As Integer
                 Dim sDWNAME As String    'ダウンロード用
                 Dim sDWPATH As String    '同上
+                Dim bFlush As Boolean = False
 
                 sv_nendo = 年度_SV.Value
                 sv_tcd = Val(TCD_SV.Value) '都道府県
@@ -871,6 +877,7 @@ Public Class HFDMENU1
                     FRes.TransmitFile(sDWPATH)
 
                     FRes.Flush()
+                    bFlush = True
                     FRes.SuppressContent = True
 
                     '組合の場合
@@ -890,6 +897,13 @@ Public Class HFDMENU1
 
                     '履歴情報の書き込み
                     cm.Log_Put(userid.Value, sv_nendo, sv_nendo, HNAME.Text, "変更申請", "データ出力処理（失敗）", "")
+
+                    If bFlush = False Then
+                        Response.ClearHeaders()
+                        Response.ContentEncoding = System.Text.Encoding.UTF8
+                        MSG_STR.Value = "データの出力に失敗しました。" & vbCrLf & ex.Message
+                        MSG_KBN.Value = "1"
+                    End If
 
                 End Try
             End If
@@ -1064,6 +1078,7 @@ Public Class HFDMENU1
             lhaPS.WaitForExit()
 
             Dim ReturnCode As Long = lhaPS.ExitCode
+            lhaPS.Dispose()
 
             If ReturnCode <> 0 Then
                 MSG_STR.Value = "ファイルの圧縮に失敗しました。ERR:" & ErrorMessage_Unlha32(ReturnCode)
@@ -1210,16 +1225,17 @@ Public Class HFDMENU1
 
             For iFLIE As Integer = 0 To upfilecnt - 1
                 postedFile = Request.Files(iFLIE)
+                Dim WW_NAME As String = System.IO.Path.GetFileName(postedFile.FileName)
 
-                If FileUp県.FileName.Length < 4 Then
+                If WW_NAME.Length < 4 Then
                     MSG_STR.Value = "正しい入力ファイルを選択して下さい。"
                     MSG_KBN.Value = "1"
                     Return False
-                ElseIf (FileUp県.FileName.Substring(FileUp県.FileName.Length - 4, 4).ToLower = ".lzh" Or FileUp県.FileName.Substring(FileUp県.FileName.Length - 4, 4).ToLower = ".zip") = False Then
+                ElseIf (WW_NAME.Substring(WW_NAME.Length - 4, 4).ToLower = ".lzh" Or WW_NAME.Substring(WW_NAME.Length - 4, 4).ToLower = ".zip") = False Then
                     MSG_STR.Value = "圧縮ファイルを選択して下さい。"
                     MSG_KBN.Value = "1"
                     Return False
-                ElseIf FileUp県.FileName.Substring(0, 2).ToLower <> "dh" Then
+                ElseIf WW_NAME.Substring(0, 2).ToLower <> "dh" Then
                     MSG_STR.Value = "正しいファイルを選択して下さい。"
                     MSG_KBN.Value = "1"
                     Return False
@@ -1380,8 +1396,10 @@ Check:
 
                         Dim lhaPS As Process = System.Diagnostics.Process.Start(System.Web.HttpContext.Current.Server.MapPath("./") + "/bin/LHA32.EXE", lzhKouhyou1 & " " & lzhKouhyou2 & " " & lzhKouhyou3 & " " & lzhKouhyou4)
                         lhaPS.WaitForExit()
+                        Dim lhaRC As Integer = lhaPS.ExitCode
+                        lhaPS.Dispose()
 
-                        If lhaPS.ExitCode <> 0 Then
+                        If lhaRC <> 0 Then
                             gIN_CNT = gIN_CNT + 1
                             cm.Log_Put(userid.Value, 年度_SV.Value, 年度_SV.Value, TNAME.Text, "変更申請", "データ入力：LHA解凍エラー:" & SKFILE, "")
                             Continue Do
@@ -1390,7 +1408,7 @@ Check:
                     End If
 
                     If ZIPFILE.Substring(ZIPFILE.Length - 4, 4).ToLower.Equals(".zip") Then
-                        Dim strPathSrc As String = WorkPath & "\" & ZIPFILE
+                        Dim strPathSrc As String = UpLoadPath & "\" & ZIPFILE
                         Dim strPathDst As String = WorkPath & "\" & Temp
                         System.IO.Compression.ZipFile.ExtractToDirectory(strPathSrc, strPathDst, System.Text.Encoding.GetEncoding("shift_jis"))
                     End If
@@ -1816,6 +1834,12 @@ Check:
         Dim WW_NENDO As String = WW_FileName.Substring(7, 4) & "/01/01"
         Dim WW_TCD As String = WW_FileName.Substring(2, 2)
         Dim WW_HCD As String = WW_FileName.Substring(4, 3)
+
+        If Val(WW_TCD) <> Val(TCD_SV.Value) OrElse Val(WW_HCD) <> Val(HCD_SV.Value) Then
+            MSG_STR.Value = "正しい報告ファイルを選択して下さい。"
+            MSG_KBN.Value = "1"
+            Exit Sub
+        End If
 
         '変更申請が完了していない場合の処理
         If cm.Refer("状況F", "ﾌﾛｯﾋﾟｨF", "NENDO=" & "'" & WW_NENDO & "' AND TCD=" & Val(WW_TCD) & " AND HCD=" & Val(WW_HCD) & " AND DIV='H'", "") = "0" Then

@@ -1953,7 +1953,7 @@ Check:
             SQL += " from KLSYSLOCK"
             SQL += " where SELNETIX = 1"
             SQL += "   and TCD = " & Val(TCD_SV.Value)
-            SQL += "   and HCD = (select HCD from KLUSER where ID = '" & guserid & "')"
+            SQL += "   and HCD = (select HCD from KLUSER where ID = '" & Replace(guserid, "'", "''") & "')"
             SQL += ";"
 
             dr = FD.ExecuteSql2(SQL, -1)
@@ -1981,6 +1981,7 @@ Check:
             End If
 
         Catch ex As Exception
+            SysLock_Get = 1
 
         Finally
             If dr IsNot Nothing Then dr.Dispose()

@@ -136,6 +136,56 @@ Public Class ExchangeTests
     End Sub
 
     <Fact>
+    Public Sub Prefecture_imports_an_insurers_data_uploaded_as_a_zip()
+        Seed()
+        Dim b As New Browser
+        b.Enter("ins30", 30, 1, 2020)
+        OpenDataIO(b)
+        b.Post("事業月報保険者", Form("出力先G", "出力先2"))
+        b.Post("Button4")
+        b.Post("Button3")                                     ' the insurer's data files, and their archive
+        Dim folder As String = IO.Path.GetDirectoryName(Field(b, "DWPATH").Replace("\", "/"))
+        Dim zip As New IO.MemoryStream
+        Using archive As New IO.Compression.ZipArchive(zip, IO.Compression.ZipArchiveMode.Create, True)
+            For Each f As String In IO.Directory.GetFiles(folder, "HNK*")
+                Using w As IO.Stream = archive.CreateEntry(IO.Path.GetFileName(f)).Open()
+                    Dim data As Byte() = IO.File.ReadAllBytes(f)
+                    w.Write(data, 0, data.Length)
+                End Using
+            Next
+        End Using
+        TestDb.Exec("DELETE FROM HENY11 WHERE TCD = 30")
+
+        Dim p As New Browser
+        p.Enter("pref30", 30, 0, 2020)
+        p.Post("保険者処理")
+        p.Post("データ入出力")
+        p.Post("事業月報保険者", Nothing, "FileUp県", "dh300012020.zip", zip.ToArray)
+        p.Post("Button4")                                     ' はい → NET読選H
+        Assert.Equal("有", Field(p, "圧縮有無101"))
+        p.Post("実行ボタン", Form("読込Ｆ101", "on"))
+        p.Post("Button3")                                     ' unpack from the upload folder and check
+        p.Post("Button3")
+        RunImport(p)
+        Assert.Equal("123|456", TestDb.Scalar("SELECT H0111 || '|' || H0121 FROM HENY11 WHERE NENDO = ? AND TCD = 30 AND HCD = 1", Y2020))
+    End Sub
+
+    <Fact>
+    Public Sub Network_report_refuses_the_file_of_another_insurer()
+        Seed()
+        Dim b As Browser = Export("出力先2")
+        Dim lzh As Byte() = b.Body
+        TestDb.Exec("INSERT INTO 状況F (NENDO, TCD, HCD, DIV, ﾌﾛｯﾋﾟｨF) VALUES (?, 30, 2, 'H', 1)", Y2020)   ' 002 has its own data done
+
+        Dim c As New Browser
+        c.Enter("ins30", 30, 1, 2020)
+        OpenDataIO(c)
+        c.Post("報告ボタン", Nothing, "FileUp市", "dh300022020.lzh", lzh)
+        Assert.Equal("正しい報告ファイルを選択して下さい。", Field(c, "MSG_STR"))
+        Assert.False(IO.File.Exists(UpPath & "/dh300022020.lzh"))
+    End Sub
+
+    <Fact>
     Public Sub Import_refuses_an_archive_of_another_year_by_its_name_and_by_its_contents()
         Seed()
         Dim b As Browser = Export("出力先2")

@@ -454,18 +454,24 @@ Partial Public Class HMENU1
             ' Aggregation order: prepare with HEN前, then on kou transfer (転) before update (更),
             ' then han.HS画. Form 2 covers the range from StHcd組 to 887.
             mae.Open()
-            mae.HEN前("HENY02", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-            mae.Close()
+            Try
+                mae.HEN前("HENY02", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+            Finally
+                mae.Close()
+            End Try
 
             ' The year, prefecture and insurer are set after Open and before the transfer and
             ' update calls.
             kou.Open()
-            kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-            kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-            kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-            kou.H02転(Mn.複保F)
-            kou.H02更(Mn.複保F)
-            kou.Close()
+            Try
+                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                kou.H02転(Mn.複保F)
+                kou.H02更(Mn.複保F)
+            Finally
+                kou.Close()
+            End Try
 
             ' Uses the same range as the HEN前 call above.
             han.HS画(gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
@@ -484,14 +490,20 @@ Partial Public Class HMENU1
             ' is already stored.
             If gLock = 0 Then
                 mae.Open()
-                mae.HEN前("HENY02", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY02", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H02更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H02更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
             ' Response.Redirect with the default end-response ends this request. Any print, punch
             ' or formula actions checked after reconciliation do not run here.
@@ -534,16 +546,22 @@ Partial Public Class HMENU1
 
             If gLock = 0 Then
                 mae.Open()
-                ' Form 4 is prepared from HENY051, and form 5 from HENY06. Forms 6 and 6-1 share
-                ' HENY071.
-                mae.HEN前("HENY051", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    ' Form 4 is prepared from HENY051, and form 5 from HENY06. Forms 6 and 6-1 share
+                    ' HENY071.
+                    mae.HEN前("HENY051", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H04更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H04更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             ' As with form 2, the redirect ends the request and skips the later actions.
@@ -583,14 +601,20 @@ Partial Public Class HMENU1
         If 処理2.Checked = True Then
             If gLock = 0 Then
                 mae.Open()
-                mae.HEN前("HENY06", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY06", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H05更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H05更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("H05画.aspx")
         End If
@@ -626,18 +650,24 @@ Partial Public Class HMENU1
         '   データ作成
         If 処理1.Checked = True Then     ' 前期高齢者
             mae.Open()
-            ' HENY071 is also the source for form 6-1. The two forms differ only in the range and
-            ' in the kou methods called.
-            mae.HEN前("HENY071", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
-            mae.Close()
+            Try
+                ' HENY071 is also the source for form 6-1. The two forms differ only in the range and
+                ' in the kou methods called.
+                mae.HEN前("HENY071", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
+            Finally
+                mae.Close()
+            End Try
 
             kou.Open()
-            kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-            kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-            kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-            kou.H06転(Mn.複保F)
-            kou.H06更(Mn.複保F)
-            kou.Close()
+            Try
+                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                kou.H06転(Mn.複保F)
+                kou.H06更(Mn.複保F)
+            Finally
+                kou.Close()
+            End Try
 
             han.HS画(gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "データ集計処理　様式６", "")
@@ -652,14 +682,20 @@ Partial Public Class HMENU1
             If gLock = 0 Then
 
                 mae.Open()
-                mae.HEN前("HENY071", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY071", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H06更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H06更(0)
+                Finally
+                    kou.Close()
+                End Try
 
             End If
 
@@ -699,16 +735,22 @@ Partial Public Class HMENU1
 
         If 処理1.Checked = True Then     ' 前期高齢者
             mae.Open()
-            mae.HEN前("HENY071", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-            mae.Close()
+            Try
+                mae.HEN前("HENY071", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+            Finally
+                mae.Close()
+            End Try
 
             kou.Open()
-            kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-            kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-            kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-            kou.H0601転(Mn.複保F)
-            kou.H0601更(Mn.複保F)
-            kou.Close()
+            Try
+                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                kou.H0601転(Mn.複保F)
+                kou.H0601更(Mn.複保F)
+            Finally
+                kou.Close()
+            End Try
 
             han.HS画(gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "データ集計処理　様式６－１", "")
@@ -722,15 +764,21 @@ Partial Public Class HMENU1
 
             If gLock = 0 Then
                 mae.Open()
-                mae.HEN前("HENY071", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY071", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                ' The reconcile update is passed 0 where aggregation passes Mn.複保F.
-                kou.H0601更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    ' The reconcile update is passed 0 where aggregation passes Mn.複保F.
+                    kou.H0601更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             Response.Redirect("H0601画.aspx")

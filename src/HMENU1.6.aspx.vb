@@ -9,22 +9,28 @@ Partial Public Class HMENU1
         ' Each 処理 radio button is tested in its own If block, not ElseIf. Only 様式６－２ offers 処理1.
         If 処理1.Checked = True Then '【処理：チェックデータ】
             mae.Open()
-            ' 様式６－２ passes StHcd組 (300) here, where every other form passes 1. The last argument,
-            ' 887, is the same for all forms.
-            mae.HEN前("HENY072", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-            mae.Close()
+            Try
+                ' 様式６－２ passes StHcd組 (300) here, where every other form passes 1. The last argument,
+                ' 887, is the same for all forms.
+                mae.HEN前("HENY072", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+            Finally
+                mae.Close()
+            End Try
 
             kou.Open()
-            ' The update calls take only a flag, so year, prefecture and insurer numbers reach kou
-            ' through these fields. They are set before the calls.
-            kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-            kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-            kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-            ' The aggregate path runs 転 and then 更 with Mn.複保F. The edit path below runs only 更,
-            ' with 0.
-            kou.H0602転(Mn.複保F)
-            kou.H0602更(Mn.複保F)
-            kou.Close()
+            Try
+                ' The update calls take only a flag, so year, prefecture and insurer numbers reach kou
+                ' through these fields. They are set before the calls.
+                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                ' The aggregate path runs 転 and then 更 with Mn.複保F. The edit path below runs only 更,
+                ' with 0.
+                kou.H0602転(Mn.複保F)
+                kou.H0602更(Mn.複保F)
+            Finally
+                kou.Close()
+            End Try
 
             han.HS画(gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
 
@@ -42,15 +48,21 @@ Partial Public Class HMENU1
             ' the tables as they stand.
             If gLock = 0 Then
                 mae.Open()
-                mae.HEN前("HENY072", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY072", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0602更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0602更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             ' Response.Redirect(String) ends the response, so with 処理2 checked none of the print,
@@ -93,24 +105,30 @@ Partial Public Class HMENU1
             If gLock = 0 Then
 
                 mae.Open()
+                Try
 
-                ' HENY09F11 is run once for each index 1 to 60. HENY09F12 then follows once with
-                ' index 0.
-                For s = 1 To 60
-                    mae.HEN前("HENY09F11", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, 1, 887)
-                Next
+                    ' HENY09F11 is run once for each index 1 to 60. HENY09F12 then follows once with
+                    ' index 0.
+                    For s = 1 To 60
+                        mae.HEN前("HENY09F11", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, 1, 887)
+                    Next
 
-                mae.HEN前("HENY09F12", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
+                    mae.HEN前("HENY09F12", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
 
-                mae.Close()
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H081F更1(0)
-                kou.H081F更2(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H081F更1(0)
+                    kou.H081F更2(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             Response.Redirect("H081F画.aspx")
@@ -180,22 +198,28 @@ Partial Public Class HMENU1
 
             If gLock = 0 Then
                 mae.Open()
+                Try
 
-                For s = 1 To 60
-                    mae.HEN前("HENY092F11", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, 1, 887)
-                Next
+                    For s = 1 To 60
+                        mae.HEN前("HENY092F11", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, 1, 887)
+                    Next
 
-                mae.HEN前("HENY092F12", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
+                    mae.HEN前("HENY092F12", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
 
-                mae.Close()
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H081FZ更1(0)
-                kou.H081FZ更2(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H081FZ更1(0)
+                    kou.H081FZ更2(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             Response.Redirect("H081FZ画.aspx")
@@ -258,15 +282,21 @@ Partial Public Class HMENU1
         If 処理2.Checked = True Then '【処理：更新処理】
             If gLock = 0 Then
                 mae.Open()
-                mae.HEN前("HENY091", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY091", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0801更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0801更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             Response.Redirect("H0801画.aspx")
@@ -304,22 +334,28 @@ Partial Public Class HMENU1
             If gLock = 0 Then
 
                 mae.Open()
+                Try
 
-                For s = 1 To 60
-                    mae.HEN前("HENY09F21", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, 1, 887)
-                Next
+                    For s = 1 To 60
+                        mae.HEN前("HENY09F21", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, 1, 887)
+                    Next
 
-                mae.HEN前("HENY09F22", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
+                    mae.HEN前("HENY09F22", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
 
-                mae.Close()
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H082F更1(0)
-                kou.H082F更2(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H082F更1(0)
+                    kou.H082F更2(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             Response.Redirect("H082F画.aspx")
@@ -385,22 +421,28 @@ Partial Public Class HMENU1
 
             If gLock = 0 Then
                 mae.Open()
+                Try
 
-                For s = 1 To 60
-                    mae.HEN前("HENY092F21", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, 1, 887)
-                Next
+                    For s = 1 To 60
+                        mae.HEN前("HENY092F21", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, 1, 887)
+                    Next
 
-                mae.HEN前("HENY092F22", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
+                    mae.HEN前("HENY092F22", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
 
-                mae.Close()
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H082FZ更1(0)
-                kou.H082FZ更2(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H082FZ更1(0)
+                    kou.H082FZ更2(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             Response.Redirect("H082FZ画.aspx")
@@ -462,15 +504,21 @@ Partial Public Class HMENU1
         If 処理2.Checked = True Then '【処理：更新処理】
             If gLock = 0 Then
                 mae.Open()
-                mae.HEN前("HENY0912", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY0912", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0802更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0802更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             Response.Redirect("H0802画.aspx")
@@ -508,24 +556,30 @@ Partial Public Class HMENU1
             If gLock = 0 Then
 
                 mae.Open()
+                Try
 
-                ' This form loops 1 to 36, where the other 附表 forms loop 1 to 60. The bounds are
-                ' per form and not shared.
-                For s = 1 To 36
-                    mae.HEN前("HENY09F31", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, 1, 887)
-                Next
+                    ' This form loops 1 to 36, where the other 附表 forms loop 1 to 60. The bounds are
+                    ' per form and not shared.
+                    For s = 1 To 36
+                        mae.HEN前("HENY09F31", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, 1, 887)
+                    Next
 
-                mae.HEN前("HENY09F32", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
+                    mae.HEN前("HENY09F32", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
 
-                mae.Close()
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H083F更1(0)
-                kou.H083F更2(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H083F更1(0)
+                    kou.H083F更2(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             Response.Redirect("H083F画.aspx")
@@ -584,15 +638,21 @@ Partial Public Class HMENU1
         If 処理2.Checked = True Then '【処理：更新処理】
             If gLock = 0 Then
                 mae.Open()
-                mae.HEN前("HENY0913", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY0913", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0803更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0803更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             Response.Redirect("H0803画.aspx")

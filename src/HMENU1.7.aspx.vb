@@ -32,22 +32,28 @@ Partial Public Class HMENU1
             ' screen still happens.
             If gLock = 0 Then
                 mae.Open()
-                ' Every row from 1 to 36 is carried forward, then row 0 of the second table.
-                For s = 1 To 36
-                    mae.HEN前("HENY09F41", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, 1, 887)
-                Next
-                mae.HEN前("HENY09F42", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
-                ' mae is closed before kou is opened, so the two are never open at the same time
-                ' here.
-                mae.Close()
+                Try
+                    ' Every row from 1 to 36 is carried forward, then row 0 of the second table.
+                    For s = 1 To 36
+                        mae.HEN前("HENY09F41", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, 1, 887)
+                    Next
+                    mae.HEN前("HENY09F42", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
+                    ' mae is closed before kou is opened, so the two are never open at the same time
+                    ' here.
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                ' Runs after all HEN前 calls, so it sees the rows just carried forward.
-                kou.H084F更1(0)
-                kou.H084F更2(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    ' Runs after all HEN前 calls, so it sees the rows just carried forward.
+                    kou.H084F更1(0)
+                    kou.H084F更2(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             '入力画面へ遷移
@@ -118,14 +124,20 @@ Partial Public Class HMENU1
         If 処理2.Checked = True Then ' 前年度引継
             If gLock = 0 Then
                 mae.Open()
-                mae.HEN前("HENY0914", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY0914", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0804更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0804更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             '入力画面へ遷移
@@ -166,24 +178,30 @@ Partial Public Class HMENU1
         If 処理2.Checked = True Then ' 前年度引継
             If gLock = 0 Then
                 mae.Open()
-                For s = 1 To 54
-                    ' Of 1 to 54 only four blocks of nine are carried forward: 1-9, 16-24, 31-39
-                    ' and 46-54, 36 rows in all. Rows 10-15, 25-30 and 40-45 are skipped.
-                    If (s >= 1 And s <= 9) Or (s >= 16 And s <= 24) Or (s >= 31 And s <= 39) Or (s >= 46 And s <= 54) Then
-                        ' Passes StHcd組 (300) where the 様式８－４ handlers pass 1. HS印 below is given
-                        ' the same value for this form.
-                        mae.HEN前("HENY101F11", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, StHcd組, 887)
-                    End If
-                Next
-                mae.HEN前("HENY101F12", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    For s = 1 To 54
+                        ' Of 1 to 54 only four blocks of nine are carried forward: 1-9, 16-24, 31-39
+                        ' and 46-54, 36 rows in all. Rows 10-15, 25-30 and 40-45 are skipped.
+                        If (s >= 1 And s <= 9) Or (s >= 16 And s <= 24) Or (s >= 31 And s <= 39) Or (s >= 46 And s <= 54) Then
+                            ' Passes StHcd組 (300) where the 様式８－４ handlers pass 1. HS印 below is given
+                            ' the same value for this form.
+                            mae.HEN前("HENY101F11", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, StHcd組, 887)
+                        End If
+                    Next
+                    mae.HEN前("HENY101F12", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H091F更1(0)
-                kou.H091F更2(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H091F更1(0)
+                    kou.H091F更2(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             '入力画面へ遷移
@@ -244,15 +262,21 @@ Partial Public Class HMENU1
         If 処理2.Checked = True Then ' 前年度引継
             If gLock = 0 Then
                 mae.Open()
-                mae.HEN前("HENY1011", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Try
+                    mae.HEN前("HENY1011", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
 
-                mae.Close()
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0901更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0901更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             '入力画面へ遷移
@@ -289,20 +313,26 @@ Partial Public Class HMENU1
         If 処理2.Checked = True Then ' 前年度引継
             If gLock = 0 Then
                 mae.Open()
-                For s = 1 To 54
-                    If (s >= 1 And s <= 9) Or (s >= 16 And s <= 24) Or (s >= 31 And s <= 39) Or (s >= 46 And s <= 54) Then
-                        mae.HEN前("HENY101F21", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, StHcd組, 887)
-                    End If
-                Next
-                mae.HEN前("HENY101F22", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    For s = 1 To 54
+                        If (s >= 1 And s <= 9) Or (s >= 16 And s <= 24) Or (s >= 31 And s <= 39) Or (s >= 46 And s <= 54) Then
+                            mae.HEN前("HENY101F21", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, StHcd組, 887)
+                        End If
+                    Next
+                    mae.HEN前("HENY101F22", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H092F更1(0)
-                kou.H092F更2(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H092F更1(0)
+                    kou.H092F更2(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             '入力画面へ遷移
@@ -362,22 +392,28 @@ Partial Public Class HMENU1
         If 処理2.Checked = True Then ' 前年度引継
             If gLock = 0 Then
                 mae.Open()
-                For s = 1 To 54
-                    If (s >= 1 And s <= 9) Or (s >= 16 And s <= 24) Or (s >= 31 And s <= 39) Or (s >= 46 And s <= 54) Then
-                        ' The row loop calls HEN前09, while the row 0 call below uses HEN前, unlike
-                        ' the other 附表 handlers.
-                        mae.HEN前09("HENY102F21", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, StHcd組, 887)
-                    End If
-                Next
-                mae.HEN前("HENY102F22", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    For s = 1 To 54
+                        If (s >= 1 And s <= 9) Or (s >= 16 And s <= 24) Or (s >= 31 And s <= 39) Or (s >= 46 And s <= 54) Then
+                            ' The row loop calls HEN前09, while the row 0 call below uses HEN前, unlike
+                            ' the other 附表 handlers.
+                            mae.HEN前09("HENY102F21", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, StHcd組, 887)
+                        End If
+                    Next
+                    mae.HEN前("HENY102F22", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H092FZ更1(0)
-                kou.H092FZ更2(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H092FZ更1(0)
+                    kou.H092FZ更2(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             '入力画面へ遷移
@@ -435,14 +471,20 @@ Partial Public Class HMENU1
         If 処理2.Checked = True Then ' 前年度引継
             If gLock = 0 Then
                 mae.Open()
-                mae.HEN前("HENY10112", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY10112", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0902更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0902更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             '入力画面へ遷移
@@ -482,22 +524,28 @@ Partial Public Class HMENU1
         If 処理2.Checked = True Then ' 前年度引継
             If gLock = 0 Then
                 mae.Open()
-                For s = 1 To 54
-                    ' This form uses blocks of seven with gaps of two: 1-7, 10-16, 19-25 and
-                    ' 28-34, 28 rows in all. Rows 35 to 54 never match.
-                    If (s >= 1 And s <= 7) Or (s >= 10 And s <= 16) Or (s >= 19 And s <= 25) Or (s >= 28 And s <= 34) Then
-                        mae.HEN前("HENY101F31", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, StHcd組, 887)
-                    End If
-                Next
-                mae.HEN前("HENY101F32", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    For s = 1 To 54
+                        ' This form uses blocks of seven with gaps of two: 1-7, 10-16, 19-25 and
+                        ' 28-34, 28 rows in all. Rows 35 to 54 never match.
+                        If (s >= 1 And s <= 7) Or (s >= 10 And s <= 16) Or (s >= 19 And s <= 25) Or (s >= 28 And s <= 34) Then
+                            mae.HEN前("HENY101F31", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, StHcd組, 887)
+                        End If
+                    Next
+                    mae.HEN前("HENY101F32", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H093F更1(0)
-                kou.H093F更2(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H093F更1(0)
+                    kou.H093F更2(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             '入力画面へ遷移
@@ -555,14 +603,20 @@ Partial Public Class HMENU1
         If 処理2.Checked = True Then ' 前年度引継
             If gLock = 0 Then
                 mae.Open()
-                mae.HEN前("HENY10113", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY10113", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0903更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0903更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             '入力画面へ遷移

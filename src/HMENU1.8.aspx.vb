@@ -37,12 +37,15 @@ Partial Public Class HMENU1
                 ' The year, prefecture and insurer are copied onto kou after Open and before the
                 ' update calls, because those calls take only the 0 argument.
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H094F更1(0)
-                kou.H094F更2(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H094F更1(0)
+                    kou.H094F更2(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
             ' Response.Redirect(url) ends the response, so when 処理2 is checked the print, CSV and
             ' PDF branches below never run.
@@ -110,15 +113,21 @@ Partial Public Class HMENU1
         If 処理2.Checked = True Then
             If gLock = 0 Then
                 mae.Open()
-                mae.HEN前("HENY10114", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY10114", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0904更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0904更(0)
+                Finally
+                    kou.Close()
+                End Try
 
             End If
             Response.Redirect("H0904画.aspx")
@@ -152,16 +161,19 @@ Partial Public Class HMENU1
         If 処理2.Checked = True Then
             If gLock = 0 Then
                 mae.Open()
-                ' The 7-A forms use the municipal range 1..EdHcd市. The union forms use
-                ' StHcd組..887.
-                mae.HEN前("HENY08001", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
-                mae.HEN前("HENY08002", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
-                mae.HEN前("HENY08003", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
-                ' The A tables prepared here are the same ones 様070AZ_Click prepares on its own,
-                ' so both handlers leave them in the same state.
-                mae.HEN前("HENY08001A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
-                mae.HEN前("HENY08003A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
-                mae.Close()
+                Try
+                    ' The 7-A forms use the municipal range 1..EdHcd市. The union forms use
+                    ' StHcd組..887.
+                    mae.HEN前("HENY08001", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
+                    mae.HEN前("HENY08002", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
+                    mae.HEN前("HENY08003", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
+                    ' The A tables prepared here are the same ones 様070AZ_Click prepares on its own,
+                    ' so both handlers leave them in the same state.
+                    mae.HEN前("HENY08001A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
+                    mae.HEN前("HENY08003A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
                 kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
@@ -241,22 +253,28 @@ Partial Public Class HMENU1
         If 処理2.Checked = True Then
             If gLock = 0 Then
                 mae.Open()
-                ' This runs only the A tables and the Z/13/23/5 updates that 様070A_Click also
-                ' runs, in the same relative order.
-                mae.HEN前("HENY08001A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
-                mae.HEN前("HENY08003A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
-                mae.Close()
+                Try
+                    ' This runs only the A tables and the Z/13/23/5 updates that 様070A_Click also
+                    ' runs, in the same relative order.
+                    mae.HEN前("HENY08001A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
+                    mae.HEN前("HENY08003A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H07Z更13(0)
-                kou.H07Z更23(0)
-                kou.H07更13(0)
-                kou.H07更23(0)
-                kou.H07更5(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H07Z更13(0)
+                    kou.H07Z更23(0)
+                    kou.H07更13(0)
+                    kou.H07更23(0)
+                    kou.H07更5(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("H07Z画.aspx")
         End If
@@ -289,44 +307,50 @@ Partial Public Class HMENU1
         If 処理2.Checked = True Then
             If gLock = 0 Then
                 mae.Open()
-                mae.HEN前("HENY08011", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.HEN前("HENY08012", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.HEN前("HENY08011A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY08011", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                    mae.HEN前("HENY08012", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                    mae.HEN前("HENY08011A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0701更CL1(0)
-                kou.H0701更CL2(0)
-                kou.H0701Z更CL1(0)
-                kou.H0701更11(0)
-                ' H0701更ST() separates the groups, and H0701更23 runs again after H0701Z更25. Keep
-                ' this order.
-                kou.H0701更ST()
-                kou.H0701更12(0)
-                kou.H0701更13(0)
-                kou.H0701更21(0)
-                kou.H0701Z更21(0)
-                kou.H0701更ST()
-                kou.H0701更22(0)
-                kou.H0701Z更22(0)
-                kou.H0701更23(0)
-                kou.H0701Z更23(0)
-                kou.H0701Z更24(0)
-                kou.H0701Z更25()
-                kou.H0701更23(0)
-                kou.H0701更31(0)
-                kou.H0701更ST()
-                kou.H0701更32(0)
-                kou.H0701更33(0)
-                kou.H0701更41(0)
-                kou.H0701更ST()
-                kou.H0701更42(0)
-                kou.H0701更43(0)
-                kou.H0701更5(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0701更CL1(0)
+                    kou.H0701更CL2(0)
+                    kou.H0701Z更CL1(0)
+                    kou.H0701更11(0)
+                    ' H0701更ST() separates the groups, and H0701更23 runs again after H0701Z更25. Keep
+                    ' this order.
+                    kou.H0701更ST()
+                    kou.H0701更12(0)
+                    kou.H0701更13(0)
+                    kou.H0701更21(0)
+                    kou.H0701Z更21(0)
+                    kou.H0701更ST()
+                    kou.H0701更22(0)
+                    kou.H0701Z更22(0)
+                    kou.H0701更23(0)
+                    kou.H0701Z更23(0)
+                    kou.H0701Z更24(0)
+                    kou.H0701Z更25()
+                    kou.H0701更23(0)
+                    kou.H0701更31(0)
+                    kou.H0701更ST()
+                    kou.H0701更32(0)
+                    kou.H0701更33(0)
+                    kou.H0701更41(0)
+                    kou.H0701更ST()
+                    kou.H0701更42(0)
+                    kou.H0701更43(0)
+                    kou.H0701更5(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("H0701画.aspx")
         End If
@@ -359,18 +383,24 @@ Partial Public Class HMENU1
         If 処理2.Checked = True Then
             If gLock = 0 Then
                 mae.Open()
-                ' This is the same A table and the same 23/5 updates as the tail of 様0701_Click.
-                mae.HEN前("HENY08011A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    ' This is the same A table and the same 23/5 updates as the tail of 様0701_Click.
+                    mae.HEN前("HENY08011A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0701Z更23(0)
-                kou.H0701更23(0)
-                kou.H0701更5(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0701Z更23(0)
+                    kou.H0701更23(0)
+                    kou.H0701更5(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("H0701Z画.aspx")
         End If
@@ -403,44 +433,50 @@ Partial Public Class HMENU1
         If 処理2.Checked = True Then
             If gLock = 0 Then
                 mae.Open()
-                mae.HEN前("HENY08021", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.HEN前("HENY08022", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.HEN前("HENY08021A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY08021", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                    mae.HEN前("HENY08022", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                    mae.HEN前("HENY08021A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0702更CL1(0)
-                kou.H0702更CL2(0)
-                kou.H0702Z更CL1(0)
-                kou.H0702更11(0)
-                ' This mirrors the 様0701_Click sequence step for step, including the repeated
-                ' H0702更23 after H0702Z更25.
-                kou.H0702更ST()
-                kou.H0702更12(0)
-                kou.H0702更13(0)
-                kou.H0702更21(0)
-                kou.H0702Z更21(0)
-                kou.H0702更ST()
-                kou.H0702更22(0)
-                kou.H0702Z更22(0)
-                kou.H0702更23(0)
-                kou.H0702Z更23(0)
-                kou.H0702Z更24(0)
-                kou.H0702Z更25()
-                kou.H0702更23(0)
-                kou.H0702更31(0)
-                kou.H0702更ST()
-                kou.H0702更32(0)
-                kou.H0702更33(0)
-                kou.H0702更41(0)
-                kou.H0702更ST()
-                kou.H0702更42(0)
-                kou.H0702更43(0)
-                kou.H0702更5(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0702更CL1(0)
+                    kou.H0702更CL2(0)
+                    kou.H0702Z更CL1(0)
+                    kou.H0702更11(0)
+                    ' This mirrors the 様0701_Click sequence step for step, including the repeated
+                    ' H0702更23 after H0702Z更25.
+                    kou.H0702更ST()
+                    kou.H0702更12(0)
+                    kou.H0702更13(0)
+                    kou.H0702更21(0)
+                    kou.H0702Z更21(0)
+                    kou.H0702更ST()
+                    kou.H0702更22(0)
+                    kou.H0702Z更22(0)
+                    kou.H0702更23(0)
+                    kou.H0702Z更23(0)
+                    kou.H0702Z更24(0)
+                    kou.H0702Z更25()
+                    kou.H0702更23(0)
+                    kou.H0702更31(0)
+                    kou.H0702更ST()
+                    kou.H0702更32(0)
+                    kou.H0702更33(0)
+                    kou.H0702更41(0)
+                    kou.H0702更ST()
+                    kou.H0702更42(0)
+                    kou.H0702更43(0)
+                    kou.H0702更5(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("H0702画.aspx")
         End If
@@ -473,18 +509,24 @@ Partial Public Class HMENU1
         If 処理2.Checked = True Then
             If gLock = 0 Then
                 mae.Open()
-                ' This is the same A table and the same 23/5 updates as the tail of 様0702_Click.
-                mae.HEN前("HENY08021A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    ' This is the same A table and the same 23/5 updates as the tail of 様0702_Click.
+                    mae.HEN前("HENY08021A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0702Z更23(0)
-                kou.H0702更23(0)
-                kou.H0702更5(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0702Z更23(0)
+                    kou.H0702更23(0)
+                    kou.H0702更5(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("H0702Z画.aspx")
         End If

@@ -13,28 +13,34 @@ Partial Public Class HMENU1
 
             '前データ
             mae.Open()
-            ' Previous data comes from HENY08031 and HENY08032 before kou recalculates. The edit
-            ' path below also refreshes HENY08031A.
-            mae.HEN前("HENY08031", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-            mae.HEN前("HENY08032", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-            mae.Close()
+            Try
+                ' Previous data comes from HENY08031 and HENY08032 before kou recalculates. The edit
+                ' path below also refreshes HENY08031A.
+                mae.HEN前("HENY08031", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                mae.HEN前("HENY08032", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+            Finally
+                mae.Close()
+            End Try
 
             kou.Open()
-            ' kou gets the year, prefecture and insurer numbers after every Open. Nothing in this
-            ' class sets them anywhere else, so each handler assigns them before its first update
-            ' call.
-            kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-            kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-            kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-            ' Aggregation passes Mn.複保F to every update step, while the edit-screen refresh below
-            ' passes 0.
-            kou.H0703転(Mn.複保F)
-            kou.H0703更13(Mn.複保F)
-            kou.H0703更23(Mn.複保F)
-            kou.H0703更33(Mn.複保F)
-            kou.H0703更43(Mn.複保F)
-            kou.H0703更5(Mn.複保F)
-            kou.Close()
+            Try
+                ' kou gets the year, prefecture and insurer numbers after every Open. Nothing in this
+                ' class sets them anywhere else, so each handler assigns them before its first update
+                ' call.
+                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                ' Aggregation passes Mn.複保F to every update step, while the edit-screen refresh below
+                ' passes 0.
+                kou.H0703転(Mn.複保F)
+                kou.H0703更13(Mn.複保F)
+                kou.H0703更23(Mn.複保F)
+                kou.H0703更33(Mn.複保F)
+                kou.H0703更43(Mn.複保F)
+                kou.H0703更5(Mn.複保F)
+            Finally
+                kou.Close()
+            End Try
 
             ' This uses the same StHcd組..887 range as the HEN前 calls above. Keep the ranges in
             ' step if either changes.
@@ -58,72 +64,78 @@ Partial Public Class HMENU1
             If gLock = 0 Then
 
                 mae.Open()
-                mae.HEN前("HENY08031", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.HEN前("HENY08032", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.HEN前("HENY08031A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY08031", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                    mae.HEN前("HENY08032", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                    mae.HEN前("HENY08031A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                ' Each block follows one pattern: clear, run H0703更DEL, loop over the numbered
-                ' rows, call the block total, then H0703更ST before the remaining steps. Blocks 10
-                ' and 20 loop 1 to 9, and blocks 30 and 40 loop 1 to 7. Keep new steps inside the
-                ' block they belong to.
-                kou.H0703更CL1(0)
-                kou.H0703更CL2(0)
-                kou.H0703Z更CL1(0)
-                kou.H0703更DEL()
-                For i As Integer = 1 To 9
-                    kou.H0703更10A(0, i)
-                    kou.H0703更10B(0, i)
-                Next
-                kou.H0703更11(0)
-                kou.H0703更ST()
-                kou.H0703更12(0)
-                kou.H0703更13(0)
-                kou.H0703更DEL()
-                For i As Integer = 1 To 9
-                    kou.H0703更20A(0, i)
-                    kou.H0703更20B(0, i)
-                    kou.H0703Z更20A(0, i)
-                    kou.H0703Z更20B(0, i)
-                Next
-                kou.H0703更21(0)
-                kou.H0703更212(0)
-                kou.H0703Z更21(0)
-                kou.H0703Z更212(0)
-                kou.H0703更ST()
-                kou.H0703更22(0)
-                kou.H0703Z更22(0)
-                kou.H0703更23(0)
-                kou.H0703Z更23(0)
-                kou.H0703Z更24(0)
-                kou.H0703Z更25()
-                ' H0703更23 appears twice in this sequence, once before and once after H0703Z更24
-                ' and H0703Z更25. Keep both calls in their places.
-                kou.H0703更23(0)
-                kou.H0703更DEL()
-                For i As Integer = 1 To 7
-                    kou.H0703更30A(0, i)
-                    kou.H0703更30B(0, i)
-                Next
-                kou.H0703更31(0)
-                kou.H0703更ST()
-                kou.H0703更32(0)
-                kou.H0703更33(0)
-                kou.H0703更DEL()
-                For i As Integer = 1 To 7
-                    kou.H0703更40A(0, i)
-                    kou.H0703更40B(0, i)
-                Next
-                kou.H0703更41(0)
-                kou.H0703更ST()
-                kou.H0703更42(0)
-                kou.H0703更43(0)
-                kou.H0703更5(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    ' Each block follows one pattern: clear, run H0703更DEL, loop over the numbered
+                    ' rows, call the block total, then H0703更ST before the remaining steps. Blocks 10
+                    ' and 20 loop 1 to 9, and blocks 30 and 40 loop 1 to 7. Keep new steps inside the
+                    ' block they belong to.
+                    kou.H0703更CL1(0)
+                    kou.H0703更CL2(0)
+                    kou.H0703Z更CL1(0)
+                    kou.H0703更DEL()
+                    For i As Integer = 1 To 9
+                        kou.H0703更10A(0, i)
+                        kou.H0703更10B(0, i)
+                    Next
+                    kou.H0703更11(0)
+                    kou.H0703更ST()
+                    kou.H0703更12(0)
+                    kou.H0703更13(0)
+                    kou.H0703更DEL()
+                    For i As Integer = 1 To 9
+                        kou.H0703更20A(0, i)
+                        kou.H0703更20B(0, i)
+                        kou.H0703Z更20A(0, i)
+                        kou.H0703Z更20B(0, i)
+                    Next
+                    kou.H0703更21(0)
+                    kou.H0703更212(0)
+                    kou.H0703Z更21(0)
+                    kou.H0703Z更212(0)
+                    kou.H0703更ST()
+                    kou.H0703更22(0)
+                    kou.H0703Z更22(0)
+                    kou.H0703更23(0)
+                    kou.H0703Z更23(0)
+                    kou.H0703Z更24(0)
+                    kou.H0703Z更25()
+                    ' H0703更23 appears twice in this sequence, once before and once after H0703Z更24
+                    ' and H0703Z更25. Keep both calls in their places.
+                    kou.H0703更23(0)
+                    kou.H0703更DEL()
+                    For i As Integer = 1 To 7
+                        kou.H0703更30A(0, i)
+                        kou.H0703更30B(0, i)
+                    Next
+                    kou.H0703更31(0)
+                    kou.H0703更ST()
+                    kou.H0703更32(0)
+                    kou.H0703更33(0)
+                    kou.H0703更DEL()
+                    For i As Integer = 1 To 7
+                        kou.H0703更40A(0, i)
+                        kou.H0703更40B(0, i)
+                    Next
+                    kou.H0703更41(0)
+                    kou.H0703更ST()
+                    kou.H0703更42(0)
+                    kou.H0703更43(0)
+                    kou.H0703更5(0)
+                Finally
+                    kou.Close()
+                End Try
 
             End If
 
@@ -173,19 +185,25 @@ Partial Public Class HMENU1
             If gLock = 0 Then
 
                 mae.Open()
-                ' The continuation sheet refreshes only HENY08031A, which 様0703 also refreshes in
-                ' its edit path.
-                mae.HEN前("HENY08031A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    ' The continuation sheet refreshes only HENY08031A, which 様0703 also refreshes in
+                    ' its edit path.
+                    mae.HEN前("HENY08031A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0703Z更23(0)
-                kou.H0703更23(0)
-                kou.H0703更5(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0703Z更23(0)
+                    kou.H0703更23(0)
+                    kou.H0703更5(0)
+                Finally
+                    kou.Close()
+                End Try
 
             End If
 
@@ -231,17 +249,23 @@ Partial Public Class HMENU1
             If gLock = 0 Then
 
                 mae.Open()
-                ' 様式１０ uses the 1..EdHcd市 range both here and in HS印 below, so the two calls must
-                ' change together.
-                mae.HEN前("HENY11", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
-                mae.Close()
+                Try
+                    ' 様式１０ uses the 1..EdHcd市 range both here and in HS印 below, so the two calls must
+                    ' change together.
+                    mae.HEN前("HENY11", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H10更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H10更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             Response.Redirect("H10画.aspx")
@@ -283,15 +307,21 @@ Partial Public Class HMENU1
             If gLock = 0 Then
 
                 mae.Open()
-                mae.HEN前("HENY111", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY111", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H1001更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H1001更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             Response.Redirect("H1001画.aspx")
@@ -333,15 +363,21 @@ Partial Public Class HMENU1
             If gLock = 0 Then
 
                 mae.Open()
-                mae.HEN前("HENY112", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY112", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H1002更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H1002更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             Response.Redirect("H1002画.aspx")
@@ -382,16 +418,22 @@ Partial Public Class HMENU1
 
             If gLock = 0 Then
                 mae.Open()
-                ' 様式１１ uses the 1..EdHcd市 range, matching the HS印 call below.
-                mae.HEN前("HENY12", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
-                mae.Close()
+                Try
+                    ' 様式１１ uses the 1..EdHcd市 range, matching the HS印 call below.
+                    mae.HEN前("HENY12", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H11更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H11更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             Response.Redirect("H11画.aspx")
@@ -432,15 +474,21 @@ Partial Public Class HMENU1
 
             If gLock = 0 Then
                 mae.Open()
-                mae.HEN前("HENY13", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY13", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H12更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H12更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             Response.Redirect("H12画.aspx")
@@ -482,22 +530,28 @@ Partial Public Class HMENU1
             If gLock = 0 Then
 
                 mae.Open()
-                ' The range 1..887 covers both insurer ranges, so previous data is refreshed for
-                ' any number in them. HS印 below uses the same span.
-                mae.HEN前("HENY01", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
-                mae.Close()
+                Try
+                    ' The range 1..887 covers both insurer ranges, so previous data is refreshed for
+                    ' any number in them. HS印 below uses the same span.
+                    mae.HEN前("HENY01", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                If gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ >= 1 And gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ <= EdHcd市 Then
-                    kou.H01更1(0)
-                End If
-                If gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ >= StHcd組 And gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ <= 887 Then
-                    kou.H01更2(0)
-                End If
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    If gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ >= 1 And gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ <= EdHcd市 Then
+                        kou.H01更1(0)
+                    End If
+                    If gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ >= StHcd組 And gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ <= 887 Then
+                        kou.H01更2(0)
+                    End If
+                Finally
+                    kou.Close()
+                End Try
 
             End If 'gLock = 0 Then
 
@@ -560,15 +614,21 @@ Partial Public Class HMENU1
             If gLock = 0 Then
 
                 mae.Open()
-                mae.HEN前("HENY012", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)   'StHcd組:887
-                mae.Close()
+                Try
+                    mae.HEN前("HENY012", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)   'StHcd組:887
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0102更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0102更(0)
+                Finally
+                    kou.Close()
+                End Try
 
             End If
 
@@ -612,15 +672,21 @@ Partial Public Class HMENU1
             If gLock = 0 Then
 
                 mae.Open()
-                mae.HEN前("HENK03", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)   'StHcd組:887
-                mae.Close()
+                Try
+                    mae.HEN前("HENK03", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)   'StHcd組:887
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.HK34更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.HK34更(0)
+                Finally
+                    kou.Close()
+                End Try
 
             End If
 
@@ -664,16 +730,22 @@ Partial Public Class HMENU1
             If gLock = 0 Then
 
                 mae.Open()
-                mae.HEN前("HENK03B", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)   'StHcd組:887
-                mae.Close()
+                Try
+                    mae.HEN前("HENK03B", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)   'StHcd組:887
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.HK34B更(0)
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.HK34B更(0)
 
-                kou.Close()
+                Finally
+                    kou.Close()
+                End Try
 
             End If
 

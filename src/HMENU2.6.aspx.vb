@@ -16,26 +16,32 @@ Partial Public Class HMENU2
             ' straight away.
             If gLock = 0 Then
                 mae.Open()
-                s = 1
-                ' HEN前 runs once for each s from 1 to 36 for HENY09F41, then once with 0 for
-                ' HENY09F42. mae is closed before kou opens, so the kou updates start only after
-                ' every HEN前 call has returned.
-                While s <= 36
-                    Call mae.HEN前("HENY09F41", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, 1, 887)
-                    s += 1
-                End While
-                Call mae.HEN前("HENY09F42", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
-                mae.Close()
+                Try
+                    s = 1
+                    ' HEN前 runs once for each s from 1 to 36 for HENY09F41, then once with 0 for
+                    ' HENY09F42. mae is closed before kou opens, so the kou updates start only after
+                    ' every HEN前 call has returned.
+                    While s <= 36
+                        Call mae.HEN前("HENY09F41", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, 1, 887)
+                        s += 1
+                    End While
+                    Call mae.HEN前("HENY09F42", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 ' kou gets the year and both numbers through its fields, so they are set before
                 ' the update calls, which take only 0.
                 kou.Open()                  '###0507
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H084F更1(0)
-                kou.H084F更2(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H084F更1(0)
+                    kou.H084F更2(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
             ' Response.Redirect with only a URL ends the response by throwing
             ' ThreadAbortException, so no print, CSV or PDF step below runs in the same click.
@@ -99,15 +105,21 @@ Partial Public Class HMENU2
         If 処理2.Checked Then
             If gLock = 0 Then
                 mae.Open()
-                Call mae.HEN前("HENY0914", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
-                mae.Close()
+                Try
+                    Call mae.HEN前("HENY0914", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()                  '###0507
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0804更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0804更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("H0804画.aspx")
         End If
@@ -138,28 +150,34 @@ Partial Public Class HMENU2
         If 処理2.Checked Then
             If gLock = 0 Then
                 mae.Open()
-                s = 1
-                While s <= 54
-                    ' Only 36 of the 54 values of s are sent: four runs of nine (1–9, 16–24,
-                    ' 31–39, 46–54), skipping the six-value gaps 10–15, 25–30 and 40–45.
-                    If (s >= 1 And s <= 9) _
-                    Or (s >= 16 And s <= 24) _
-                    Or (s >= 31 And s <= 39) _
-                    Or (s >= 46 And s <= 54) Then
-                        Call mae.HEN前("HENY101F11", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, StHcd組, 887)
-                    End If
-                    s += 1
-                End While
-                Call mae.HEN前("HENY101F12", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    s = 1
+                    While s <= 54
+                        ' Only 36 of the 54 values of s are sent: four runs of nine (1–9, 16–24,
+                        ' 31–39, 46–54), skipping the six-value gaps 10–15, 25–30 and 40–45.
+                        If (s >= 1 And s <= 9) _
+                        Or (s >= 16 And s <= 24) _
+                        Or (s >= 31 And s <= 39) _
+                        Or (s >= 46 And s <= 54) Then
+                            Call mae.HEN前("HENY101F11", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, StHcd組, 887)
+                        End If
+                        s += 1
+                    End While
+                    Call mae.HEN前("HENY101F12", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()                  '###0507
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H091F更1(0)
-                kou.H091F更2(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H091F更1(0)
+                    kou.H091F更2(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("H091F画.aspx")
         End If
@@ -210,15 +228,21 @@ Partial Public Class HMENU2
         If 処理2.Checked Then
             If gLock = 0 Then
                 mae.Open()
-                Call mae.HEN前("HENY1011", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    Call mae.HEN前("HENY1011", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()                  '###0507
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0901更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0901更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("H0901画.aspx")
         End If
@@ -249,25 +273,31 @@ Partial Public Class HMENU2
         If 処理2.Checked Then
             If gLock = 0 Then
                 mae.Open()
-                s = 1
-                While s <= 54
-                    If (s >= 1 And s <= 9) _
-                    Or (s >= 16 And s <= 24) _
-                    Or (s >= 31 And s <= 39) _
-                    Or (s >= 46 And s <= 54) Then
-                        Call mae.HEN前("HENY101F21", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, StHcd組, 887)
-                    End If
-                    s += 1
-                End While
-                Call mae.HEN前("HENY101F22", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    s = 1
+                    While s <= 54
+                        If (s >= 1 And s <= 9) _
+                        Or (s >= 16 And s <= 24) _
+                        Or (s >= 31 And s <= 39) _
+                        Or (s >= 46 And s <= 54) Then
+                            Call mae.HEN前("HENY101F21", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, StHcd組, 887)
+                        End If
+                        s += 1
+                    End While
+                    Call mae.HEN前("HENY101F22", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()                  '###0507
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H092F更1(0)
-                kou.H092F更2(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H092F更1(0)
+                    kou.H092F更2(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("H092F画.aspx")
         End If
@@ -323,27 +353,33 @@ Partial Public Class HMENU2
         If 処理2.Checked Then
             If gLock = 0 Then
                 mae.Open()
-                s = 1
-                While s <= 54
-                    If (s >= 1 And s <= 9) _
-                    Or (s >= 16 And s <= 24) _
-                    Or (s >= 31 And s <= 39) _
-                    Or (s >= 46 And s <= 54) Then
-                        ' HEN前09 is used only here, for the rows of HENY102F21; the closing
-                        ' HENY102F22 call uses HEN前 like the other forms.
-                        Call mae.HEN前09("HENY102F21", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, StHcd組, 887)  '下位互換対象データなし
-                    End If
-                    s += 1
-                End While
-                Call mae.HEN前("HENY102F22", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    s = 1
+                    While s <= 54
+                        If (s >= 1 And s <= 9) _
+                        Or (s >= 16 And s <= 24) _
+                        Or (s >= 31 And s <= 39) _
+                        Or (s >= 46 And s <= 54) Then
+                            ' HEN前09 is used only here, for the rows of HENY102F21; the closing
+                            ' HENY102F22 call uses HEN前 like the other forms.
+                            Call mae.HEN前09("HENY102F21", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, StHcd組, 887)  '下位互換対象データなし
+                        End If
+                        s += 1
+                    End While
+                    Call mae.HEN前("HENY102F22", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()                  '###0507
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H092FZ更1(0)
-                kou.H092FZ更2(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H092FZ更1(0)
+                    kou.H092FZ更2(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("H092FZ画.aspx")
         End If
@@ -393,15 +429,21 @@ Partial Public Class HMENU2
         If 処理2.Checked Then
             If gLock = 0 Then
                 mae.Open()
-                Call mae.HEN前("HENY10112", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    Call mae.HEN前("HENY10112", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()                  '###0507
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0902更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0902更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("H0902画.aspx")
         End If
@@ -432,28 +474,34 @@ Partial Public Class HMENU2
         If 処理2.Checked Then
             If gLock = 0 Then
                 mae.Open()
-                s = 1
-                While s <= 54
-                    ' And binds tighter than Or, so each range is tested as its own pair. This
-                    ' picks four runs of seven (1–7, 10–16, 19–25, 28–34), 28 calls in all, and s
-                    ' from 35 to 54 calls nothing.
-                    If (s >= 1 And s <= 7 _
-                    Or s >= 10 And s <= 16 _
-                    Or s >= 19 And s <= 25 _
-                    Or s >= 28 And s <= 34) Then
-                        Call mae.HEN前("HENY101F31", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, StHcd組, 887)
-                    End If
-                    s += 1
-                End While
-                Call mae.HEN前("HENY101F32", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    s = 1
+                    While s <= 54
+                        ' And binds tighter than Or, so each range is tested as its own pair. This
+                        ' picks four runs of seven (1–7, 10–16, 19–25, 28–34), 28 calls in all, and s
+                        ' from 35 to 54 calls nothing.
+                        If (s >= 1 And s <= 7 _
+                        Or s >= 10 And s <= 16 _
+                        Or s >= 19 And s <= 25 _
+                        Or s >= 28 And s <= 34) Then
+                            Call mae.HEN前("HENY101F31", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, s, Mn.複保F, StHcd組, 887)
+                        End If
+                        s += 1
+                    End While
+                    Call mae.HEN前("HENY101F32", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()                  '###0507
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H093F更1(0)
-                kou.H093F更2(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H093F更1(0)
+                    kou.H093F更2(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("H093F画.aspx")
         End If
@@ -503,15 +551,21 @@ Partial Public Class HMENU2
         If 処理2.Checked Then
             If gLock = 0 Then
                 mae.Open()
-                Call mae.HEN前("HENY10113", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    Call mae.HEN前("HENY10113", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()                  '###0507
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0903更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0903更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("H0903画.aspx")
         End If

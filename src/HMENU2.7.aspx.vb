@@ -15,25 +15,31 @@ Partial Public Class HMENU2
             If gLock = 0 Then
                 '画面項目初期化   
                 mae.Open()
-                ' Only i = 1–7, 10–16, 19–25 and 28–34 reset HENY101F41, 28 calls in all. The
-                ' values 8–9, 17–18, 26–27 and 35–54 pass through the loop without a call.
-                For i = 1 To 54
-                    If (i >= 1 And i <= 7) Or (i >= 10 And i <= 16) Or (i >= 19 And i <= 25) Or (i >= 28 And i <= 34) Then
-                        mae.HEN前("HENY101F41", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, i, Mn.複保F, StHcd組, 887)  '17/03/06 887追加計算式へ
-                    End If
-                Next i
-                ' HENY101F42 is reset once, with 0, after all the per-i resets of HENY101F41.
-                mae.HEN前("HENY101F42", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)    '17/03/06 887追加計算式へ
-                mae.Close()
+                Try
+                    ' Only i = 1–7, 10–16, 19–25 and 28–34 reset HENY101F41, 28 calls in all. The
+                    ' values 8–9, 17–18, 26–27 and 35–54 pass through the loop without a call.
+                    For i = 1 To 54
+                        If (i >= 1 And i <= 7) Or (i >= 10 And i <= 16) Or (i >= 19 And i <= 25) Or (i >= 28 And i <= 34) Then
+                            mae.HEN前("HENY101F41", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, i, Mn.複保F, StHcd組, 887)  '17/03/06 887追加計算式へ
+                        End If
+                    Next i
+                    ' HENY101F42 is reset once, with 0, after all the per-i resets of HENY101F41.
+                    mae.HEN前("HENY101F42", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)    '17/03/06 887追加計算式へ
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                ' The 更 calls take only a 0 argument, so the year and both codes must be set on
-                ' kou before any of them.
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H094F更1(0)     '17/08/17
-                kou.H094F更2(0)     '17/08/17
-                kou.Close()
+                Try
+                    ' The 更 calls take only a 0 argument, so the year and both codes must be set on
+                    ' kou before any of them.
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H094F更1(0)     '17/08/17
+                    kou.H094F更2(0)     '17/08/17
+                Finally
+                    kou.Close()
+                End Try
             End If
             ' Response.Redirect ends the request here, so nothing below runs when 処理2 is checked.
             ' With gLock nonzero the form opens on its stored data, with no reset or
@@ -99,14 +105,20 @@ Partial Public Class HMENU2
         If 処理2.Checked = True Then
             If gLock = 0 Then
                 mae.Open()
-                mae.HEN前("HENY10114", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887) '17/03/06 887追加計算式へ
-                mae.Close()
+                Try
+                    mae.HEN前("HENY10114", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887) '17/03/06 887追加計算式へ
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0904更(0)     '17/08/17
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0904更(0)     '17/08/17
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("H0904画.aspx")
         End If
@@ -134,56 +146,62 @@ Partial Public Class HMENU2
         If 処理2.Checked = True Then
             If gLock = 0 Then
                 mae.Open()
-                ' Every reset for this form uses the 1 to EdHcd市 range, as does its print.
-                mae.HEN前("HENY08001", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市) '17/03/06 EdHCD市追加計算式へ
-                mae.HEN前("HENY08002", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市) '17/03/06 EdHCD市追加計算式へ
-                mae.HEN前("HENY08003", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市) '17/03/06 EdHCD市追加計算式へ
-                mae.HEN前("HENY08001A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市) '17/03/06 EdHCD市追加計算式へ
-                mae.HEN前("HENY08003A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市) '17/03/06 EdHCD市追加計算式へ
-                mae.Close()
+                Try
+                    ' Every reset for this form uses the 1 to EdHcd市 range, as does its print.
+                    mae.HEN前("HENY08001", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市) '17/03/06 EdHCD市追加計算式へ
+                    mae.HEN前("HENY08002", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市) '17/03/06 EdHCD市追加計算式へ
+                    mae.HEN前("HENY08003", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市) '17/03/06 EdHCD市追加計算式へ
+                    mae.HEN前("HENY08001A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市) '17/03/06 EdHCD市追加計算式へ
+                    mae.HEN前("HENY08003A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市) '17/03/06 EdHCD市追加計算式へ
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H07更CL1(0)     '17/08/17
-                kou.H07更CL2(0)     '17/08/17
-                kou.H07更CL3(0)     '17/08/17
-                kou.H07Z更CL1(0)    '17/08/17
-                kou.H07Z更CL2(0)    '17/08/17
-                kou.H07更11(0)      '17/08/17
-                kou.H07Z更11(0)     '17/08/17
-                ' H07更ST sits between the x1 and x2 steps of groups 1 to 4, after 11, 21, 31 and
-                ' 41.
-                kou.H07更ST()       '17/04/07
-                kou.H07更12(0)      '17/08/17
-                kou.H07Z更12(0)     '17/08/17
-                kou.H07更13(0)      '17/08/17
-                kou.H07Z更13(0)     '17/08/17
-                kou.H07Z更14(0)     '17/08/17
-                kou.H07更21(0)      '17/08/17
-                kou.H07Z更21(0)     '17/08/17
-                kou.H07更ST()       '17/04/07
-                kou.H07更22(0)      '17/08/17
-                kou.H07Z更22(0)     '17/08/17
-                kou.H07更23(0)      '17/08/17
-                kou.H07Z更23(0)     '17/08/17
-                kou.H07Z更24(0)     '17/08/17
-                kou.H07Z更55()   '17/06/10
-                ' H07更13 and H07更23 run a second time here, after H07Z更55 and before the 3x steps.
-                ' Keep both runs and this position when editing the list.
-                kou.H07更13(0)      '17/08/17
-                kou.H07更23(0)      '17/08/17
-                kou.H07更31(0)      '17/08/17
-                kou.H07更ST()       '17/04/07
-                kou.H07更32(0)      '17/08/17
-                kou.H07更33(0)      '17/08/17
-                kou.H07更41(0)      '17/08/17
-                kou.H07更ST()       '17/04/07
-                kou.H07更42(0)      '17/08/17
-                kou.H07更43(0)      '17/08/17
-                kou.H07更5(0)       '17/08/17
-                kou.H07更6(0)       '17/08/17
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H07更CL1(0)     '17/08/17
+                    kou.H07更CL2(0)     '17/08/17
+                    kou.H07更CL3(0)     '17/08/17
+                    kou.H07Z更CL1(0)    '17/08/17
+                    kou.H07Z更CL2(0)    '17/08/17
+                    kou.H07更11(0)      '17/08/17
+                    kou.H07Z更11(0)     '17/08/17
+                    ' H07更ST sits between the x1 and x2 steps of groups 1 to 4, after 11, 21, 31 and
+                    ' 41.
+                    kou.H07更ST()       '17/04/07
+                    kou.H07更12(0)      '17/08/17
+                    kou.H07Z更12(0)     '17/08/17
+                    kou.H07更13(0)      '17/08/17
+                    kou.H07Z更13(0)     '17/08/17
+                    kou.H07Z更14(0)     '17/08/17
+                    kou.H07更21(0)      '17/08/17
+                    kou.H07Z更21(0)     '17/08/17
+                    kou.H07更ST()       '17/04/07
+                    kou.H07更22(0)      '17/08/17
+                    kou.H07Z更22(0)     '17/08/17
+                    kou.H07更23(0)      '17/08/17
+                    kou.H07Z更23(0)     '17/08/17
+                    kou.H07Z更24(0)     '17/08/17
+                    kou.H07Z更55()   '17/06/10
+                    ' H07更13 and H07更23 run a second time here, after H07Z更55 and before the 3x steps.
+                    ' Keep both runs and this position when editing the list.
+                    kou.H07更13(0)      '17/08/17
+                    kou.H07更23(0)      '17/08/17
+                    kou.H07更31(0)      '17/08/17
+                    kou.H07更ST()       '17/04/07
+                    kou.H07更32(0)      '17/08/17
+                    kou.H07更33(0)      '17/08/17
+                    kou.H07更41(0)      '17/08/17
+                    kou.H07更ST()       '17/04/07
+                    kou.H07更42(0)      '17/08/17
+                    kou.H07更43(0)      '17/08/17
+                    kou.H07更5(0)       '17/08/17
+                    kou.H07更6(0)       '17/08/17
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("H07画.aspx")
         End If
@@ -216,19 +234,25 @@ Partial Public Class HMENU2
             If gLock = 0 Then
                 '画面項目初期化   
                 mae.Open()
-                mae.HEN前("HENY08001A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市) '17/03/06 EdHCD市追加計算式へ
-                mae.HEN前("HENY08003A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市) '17/03/06 EdHCD市追加計算式へ
-                mae.Close()
+                Try
+                    mae.HEN前("HENY08001A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市) '17/03/06 EdHCD市追加計算式へ
+                    mae.HEN前("HENY08003A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市) '17/03/06 EdHCD市追加計算式へ
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H07Z更13(0)     '17/08/17
-                kou.H07Z更23(0)     '17/08/17
-                kou.H07更13(0)      '17/08/17
-                kou.H07更23(0)      '17/08/17
-                kou.H07更5(0)       '17/08/17
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H07Z更13(0)     '17/08/17
+                    kou.H07Z更23(0)     '17/08/17
+                    kou.H07更13(0)      '17/08/17
+                    kou.H07更23(0)      '17/08/17
+                    kou.H07更5(0)       '17/08/17
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("H07Z画.aspx")
         End If
@@ -256,43 +280,49 @@ Partial Public Class HMENU2
             If gLock = 0 Then
                 '画面項目初期化   
                 mae.Open()
-                mae.HEN前("HENY08011", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887) '17/03/06 887追加計算式へ
-                mae.HEN前("HENY08012", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887) '17/03/06 887追加計算式へ
-                mae.HEN前("HENY08011A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887) '17/03/06 887追加計算式へ
-                mae.Close()
+                Try
+                    mae.HEN前("HENY08011", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887) '17/03/06 887追加計算式へ
+                    mae.HEN前("HENY08012", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887) '17/03/06 887追加計算式へ
+                    mae.HEN前("HENY08011A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887) '17/03/06 887追加計算式へ
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0701更CL1(0)      '17/03/
-                kou.H0701更CL2(0)      '17/03/
-                kou.H0701Z更CL1(0)     '17/03/
-                kou.H0701更11(0)       '17/03/
-                ' H0701更ST sits between the x1 and x2 steps of groups 1 to 4, as in 様070A_Click.
-                kou.H0701更ST()        '17/04/07
-                kou.H0701更12(0)       '17/03/
-                kou.H0701更13(0)       '17/03/
-                kou.H0701更21(0)       '17/03/
-                kou.H0701Z更21(0)      '17/03/
-                kou.H0701更ST()        '17/04/07
-                kou.H0701更22(0)       '17/03/
-                kou.H0701Z更22(0)      '17/03/
-                kou.H0701更23(0)       '17/03/
-                kou.H0701Z更23(0)      '17/03/
-                kou.H0701Z更24(0)      '17/03/
-                kou.H0701Z更25()    '17/06/10
-                ' H0701更23 runs a second time here, after H0701Z更25. Keep both runs in this order.
-                kou.H0701更23(0)       '17/03/
-                kou.H0701更31(0)       '17/03/
-                kou.H0701更ST()        '17/04/07
-                kou.H0701更32(0)       '17/03/
-                kou.H0701更33(0)       '17/03/
-                kou.H0701更41(0)       '17/03/
-                kou.H0701更ST()        '17/04/07
-                kou.H0701更42(0)       '17/03/
-                kou.H0701更43(0)       '17/03/
-                kou.H0701更5(0)     '17/03/
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0701更CL1(0)      '17/03/
+                    kou.H0701更CL2(0)      '17/03/
+                    kou.H0701Z更CL1(0)     '17/03/
+                    kou.H0701更11(0)       '17/03/
+                    ' H0701更ST sits between the x1 and x2 steps of groups 1 to 4, as in 様070A_Click.
+                    kou.H0701更ST()        '17/04/07
+                    kou.H0701更12(0)       '17/03/
+                    kou.H0701更13(0)       '17/03/
+                    kou.H0701更21(0)       '17/03/
+                    kou.H0701Z更21(0)      '17/03/
+                    kou.H0701更ST()        '17/04/07
+                    kou.H0701更22(0)       '17/03/
+                    kou.H0701Z更22(0)      '17/03/
+                    kou.H0701更23(0)       '17/03/
+                    kou.H0701Z更23(0)      '17/03/
+                    kou.H0701Z更24(0)      '17/03/
+                    kou.H0701Z更25()    '17/06/10
+                    ' H0701更23 runs a second time here, after H0701Z更25. Keep both runs in this order.
+                    kou.H0701更23(0)       '17/03/
+                    kou.H0701更31(0)       '17/03/
+                    kou.H0701更ST()        '17/04/07
+                    kou.H0701更32(0)       '17/03/
+                    kou.H0701更33(0)       '17/03/
+                    kou.H0701更41(0)       '17/03/
+                    kou.H0701更ST()        '17/04/07
+                    kou.H0701更42(0)       '17/03/
+                    kou.H0701更43(0)       '17/03/
+                    kou.H0701更5(0)     '17/03/
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("H0701画.aspx")
         End If
@@ -325,16 +355,22 @@ Partial Public Class HMENU2
             If gLock = 0 Then
                 '画面項目初期化   
                 mae.Open()
-                mae.HEN前("HENY08011A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887) '17/03/06 887追加計算式へ
-                mae.Close()
+                Try
+                    mae.HEN前("HENY08011A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887) '17/03/06 887追加計算式へ
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0701Z更23(0)      '17/03/
-                kou.H0701更23(0)       '17/03/
-                kou.H0701更5(0)     '17/03/
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0701Z更23(0)      '17/03/
+                    kou.H0701更23(0)       '17/03/
+                    kou.H0701更5(0)     '17/03/
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("H0701Z画.aspx")
         End If
@@ -364,43 +400,49 @@ Partial Public Class HMENU2
             If gLock = 0 Then
                 '画面項目初期化   
                 mae.Open()
-                mae.HEN前("HENY08021", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887) '17/03/06 887追加計算式へ
-                mae.HEN前("HENY08022", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887) '17/03/06 887追加計算式へ
-                mae.HEN前("HENY08021A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887) '17/03/06 887追加計算式へ
-                mae.Close()
+                Try
+                    mae.HEN前("HENY08021", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887) '17/03/06 887追加計算式へ
+                    mae.HEN前("HENY08022", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887) '17/03/06 887追加計算式へ
+                    mae.HEN前("HENY08021A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887) '17/03/06 887追加計算式へ
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0702更CL1(0)      '17/03/
-                kou.H0702更CL2(0)      '17/03/
-                kou.H0702Z更CL1(0)     '17/03/
-                kou.H0702更11(0)       '17/03/
-                ' H0702更ST sits between the x1 and x2 steps of groups 1 to 4, as in 様070A_Click.
-                kou.H0702更ST()        '17/04/07
-                kou.H0702更12(0)       '17/03/
-                kou.H0702更13(0)       '17/03/
-                kou.H0702更21(0)       '17/03/
-                kou.H0702Z更21(0)      '17/03/
-                kou.H0702更ST()        '17/04/07
-                kou.H0702更22(0)       '17/03/
-                kou.H0702Z更22(0)      '17/03/
-                kou.H0702更23(0)       '17/03/
-                kou.H0702Z更23(0)      '17/03/
-                kou.H0702Z更24(0)      '17/03/
-                kou.H0702Z更25()    '17/06/10
-                ' H0702更23 runs a second time here, after H0702Z更25. Keep both runs in this order.
-                kou.H0702更23(0)       '17/03/
-                kou.H0702更31(0)       '17/03/
-                kou.H0702更ST()        '17/04/07
-                kou.H0702更32(0)       '17/03/
-                kou.H0702更33(0)       '17/03/
-                kou.H0702更41(0)       '17/03/
-                kou.H0702更ST()        '17/04/07
-                kou.H0702更42(0)       '17/03/
-                kou.H0702更43(0)       '17/03/
-                kou.H0702更5(0)     '17/03/
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0702更CL1(0)      '17/03/
+                    kou.H0702更CL2(0)      '17/03/
+                    kou.H0702Z更CL1(0)     '17/03/
+                    kou.H0702更11(0)       '17/03/
+                    ' H0702更ST sits between the x1 and x2 steps of groups 1 to 4, as in 様070A_Click.
+                    kou.H0702更ST()        '17/04/07
+                    kou.H0702更12(0)       '17/03/
+                    kou.H0702更13(0)       '17/03/
+                    kou.H0702更21(0)       '17/03/
+                    kou.H0702Z更21(0)      '17/03/
+                    kou.H0702更ST()        '17/04/07
+                    kou.H0702更22(0)       '17/03/
+                    kou.H0702Z更22(0)      '17/03/
+                    kou.H0702更23(0)       '17/03/
+                    kou.H0702Z更23(0)      '17/03/
+                    kou.H0702Z更24(0)      '17/03/
+                    kou.H0702Z更25()    '17/06/10
+                    ' H0702更23 runs a second time here, after H0702Z更25. Keep both runs in this order.
+                    kou.H0702更23(0)       '17/03/
+                    kou.H0702更31(0)       '17/03/
+                    kou.H0702更ST()        '17/04/07
+                    kou.H0702更32(0)       '17/03/
+                    kou.H0702更33(0)       '17/03/
+                    kou.H0702更41(0)       '17/03/
+                    kou.H0702更ST()        '17/04/07
+                    kou.H0702更42(0)       '17/03/
+                    kou.H0702更43(0)       '17/03/
+                    kou.H0702更5(0)     '17/03/
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("H0702画.aspx")
         End If
@@ -433,16 +475,22 @@ Partial Public Class HMENU2
             If gLock = 0 Then
                 '画面項目初期化   
                 mae.Open()
-                mae.HEN前("HENY08021A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887) '17/03/06 887追加計算式へ
-                mae.Close()
+                Try
+                    mae.HEN前("HENY08021A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887) '17/03/06 887追加計算式へ
+                Finally
+                    mae.Close()
+                End Try
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0702Z更23(0)      '17/03/
-                kou.H0702更23(0)       '17/03/
-                kou.H0702更5(0)     '17/03/
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0702Z更23(0)      '17/03/
+                    kou.H0702更23(0)       '17/03/
+                    kou.H0702更5(0)     '17/03/
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("H0702Z画.aspx")
         End If

@@ -14,25 +14,31 @@ Partial Public Class HMENU2
             ' mae is closed before kou is opened, so the two are never open at once in these
             ' handlers.
             mae.Open()
-            mae.HEN前("HENY08031", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-            mae.HEN前("HENY08032", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-            mae.Close()
+            Try
+                mae.HEN前("HENY08031", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                mae.HEN前("HENY08032", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+            Finally
+                mae.Close()
+            End Try
 
             kou.Open()
-            ' kou's year, prefecture and insurer are set after Open and before any update call.
-            ' The update calls themselves take only 0, the flag or a loop index.
-            kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-            kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-            kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-            ' The aggregation passes Mn.複保F to each step, where the entry preparation below passes
-            ' 0.
-            kou.H0703転(Mn.複保F)
-            kou.H0703更13(Mn.複保F)
-            kou.H0703更23(Mn.複保F)
-            kou.H0703更33(Mn.複保F)
-            kou.H0703更43(Mn.複保F)
-            kou.H0703更5(Mn.複保F)
-            kou.Close()
+            Try
+                ' kou's year, prefecture and insurer are set after Open and before any update call.
+                ' The update calls themselves take only 0, the flag or a loop index.
+                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                ' The aggregation passes Mn.複保F to each step, where the entry preparation below passes
+                ' 0.
+                kou.H0703転(Mn.複保F)
+                kou.H0703更13(Mn.複保F)
+                kou.H0703更23(Mn.複保F)
+                kou.H0703更33(Mn.複保F)
+                kou.H0703更43(Mn.複保F)
+                kou.H0703更5(Mn.複保F)
+            Finally
+                kou.Close()
+            End Try
 
             han.HS画(gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
 
@@ -52,78 +58,84 @@ Partial Public Class HMENU2
             'ロック確認
             If gLock = 0 Then
                 mae.Open()
-                mae.HEN前("HENY08031", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.HEN前("HENY08032", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.HEN前("HENY08031A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY08031", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                    mae.HEN前("HENY08032", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                    mae.HEN前("HENY08031A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0703更CL1(0)
-                kou.H0703更CL2(0)
-                kou.H0703Z更CL1(0)
-                kou.H0703更DEL()
-                ' The 10 and 20 blocks pass s = 1 to 9 as the second argument, while the 30 and 40
-                ' blocks pass 1 to 7. Each block begins with H0703更DEL and puts H0703更ST between
-                ' its x1 and x2 steps.
-                For s As Integer = 1 To 9
-                    kou.H0703更10A(0, s)
-                    kou.H0703更10B(0, s)
-                Next
-                kou.H0703更11(0)
-                kou.H0703更ST()
-                kou.H0703更12(0)
-                kou.H0703更13(0)
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0703更CL1(0)
+                    kou.H0703更CL2(0)
+                    kou.H0703Z更CL1(0)
+                    kou.H0703更DEL()
+                    ' The 10 and 20 blocks pass s = 1 to 9 as the second argument, while the 30 and 40
+                    ' blocks pass 1 to 7. Each block begins with H0703更DEL and puts H0703更ST between
+                    ' its x1 and x2 steps.
+                    For s As Integer = 1 To 9
+                        kou.H0703更10A(0, s)
+                        kou.H0703更10B(0, s)
+                    Next
+                    kou.H0703更11(0)
+                    kou.H0703更ST()
+                    kou.H0703更12(0)
+                    kou.H0703更13(0)
 
-                kou.H0703更DEL()
-                For s As Integer = 1 To 9
-                    kou.H0703更20A(0, s)
-                    kou.H0703更20B(0, s)
-                    kou.H0703Z更20A(0, s)
-                    kou.H0703Z更20B(0, s)
-                Next
-                kou.H0703更21(0)
-                kou.H0703更212(0)
-                kou.H0703Z更21(0)
-                kou.H0703Z更212(0)
-                kou.H0703更ST()
-                kou.H0703更22(0)
-                kou.H0703Z更22(0)
+                    kou.H0703更DEL()
+                    For s As Integer = 1 To 9
+                        kou.H0703更20A(0, s)
+                        kou.H0703更20B(0, s)
+                        kou.H0703Z更20A(0, s)
+                        kou.H0703Z更20B(0, s)
+                    Next
+                    kou.H0703更21(0)
+                    kou.H0703更212(0)
+                    kou.H0703Z更21(0)
+                    kou.H0703Z更212(0)
+                    kou.H0703更ST()
+                    kou.H0703更22(0)
+                    kou.H0703Z更22(0)
 
-                ' H0703更23 runs here and again after the Z steps below. Keep the Z更23, Z更24 and
-                ' Z更25 calls between the two.
-                kou.H0703更23(0)
-                kou.H0703Z更23(0)
-                kou.H0703Z更24(0)
-                kou.H0703Z更25()
+                    ' H0703更23 runs here and again after the Z steps below. Keep the Z更23, Z更24 and
+                    ' Z更25 calls between the two.
+                    kou.H0703更23(0)
+                    kou.H0703Z更23(0)
+                    kou.H0703Z更24(0)
+                    kou.H0703Z更25()
 
-                kou.H0703更23(0)
+                    kou.H0703更23(0)
 
-                kou.H0703更DEL()
-                For s As Integer = 1 To 7
-                    kou.H0703更30A(0, s)
-                    kou.H0703更30B(0, s)
-                Next
-                kou.H0703更31(0)
-                kou.H0703更ST()
-                kou.H0703更32(0)
-                kou.H0703更33(0)
+                    kou.H0703更DEL()
+                    For s As Integer = 1 To 7
+                        kou.H0703更30A(0, s)
+                        kou.H0703更30B(0, s)
+                    Next
+                    kou.H0703更31(0)
+                    kou.H0703更ST()
+                    kou.H0703更32(0)
+                    kou.H0703更33(0)
 
-                kou.H0703更DEL()
-                For s As Integer = 1 To 7
-                    kou.H0703更40A(0, s)
-                    kou.H0703更40B(0, s)
-                Next
-                kou.H0703更41(0)
-                kou.H0703更ST()
-                kou.H0703更42(0)
-                kou.H0703更43(0)
+                    kou.H0703更DEL()
+                    For s As Integer = 1 To 7
+                        kou.H0703更40A(0, s)
+                        kou.H0703更40B(0, s)
+                    Next
+                    kou.H0703更41(0)
+                    kou.H0703更ST()
+                    kou.H0703更42(0)
+                    kou.H0703更43(0)
 
-                kou.H0703更5(0)
+                    kou.H0703更5(0)
 
-                kou.Close()
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             ' Response.Redirect with one argument ends the response, so nothing after it in this
@@ -168,22 +180,28 @@ Partial Public Class HMENU2
             If gLock = 0 Then
 
                 mae.Open()
-                mae.HEN前("HENY08031A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Try
+                    mae.HEN前("HENY08031A", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
 
-                mae.Close()
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                ' Only the 様式７－３続紙 share of the full 様0703 sequence runs here: Z更23, then 更23,
-                ' then 更5, in that order.
-                kou.H0703Z更23(0)
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    ' Only the 様式７－３続紙 share of the full 様0703 sequence runs here: Z更23, then 更23,
+                    ' then 更5, in that order.
+                    kou.H0703Z更23(0)
 
-                kou.H0703更23(0)
-                kou.H0703更5(0)
+                    kou.H0703更23(0)
+                    kou.H0703更5(0)
 
-                kou.Close()
+                Finally
+                    kou.Close()
+                End Try
 
             End If
 
@@ -219,15 +237,21 @@ Partial Public Class HMENU2
             If gLock = 0 Then
 
                 mae.Open()
-                mae.HEN前("HENY11", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY11", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H10更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H10更(0)
+                Finally
+                    kou.Close()
+                End Try
 
             End If
 
@@ -264,15 +288,21 @@ Partial Public Class HMENU2
             If gLock = 0 Then
 
                 mae.Open()
-                mae.HEN前("HENY111", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY111", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H1001更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H1001更(0)
+                Finally
+                    kou.Close()
+                End Try
 
             End If
 
@@ -308,16 +338,22 @@ Partial Public Class HMENU2
             If gLock = 0 Then
 
                 mae.Open()
-                mae.HEN前("HENY112", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Try
+                    mae.HEN前("HENY112", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
 
-                mae.Close()
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H1002更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H1002更(0)
+                Finally
+                    kou.Close()
+                End Try
 
             End If
 
@@ -353,15 +389,21 @@ Partial Public Class HMENU2
             If gLock = 0 Then
 
                 mae.Open()
-                mae.HEN前("HENY12", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY12", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, EdHcd市)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H11更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H11更(0)
+                Finally
+                    kou.Close()
+                End Try
 
             End If
 
@@ -397,15 +439,21 @@ Partial Public Class HMENU2
             If gLock = 0 Then
 
                 mae.Open()
-                mae.HEN前("HENY13", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY13", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H12更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H12更(0)
+                Finally
+                    kou.Close()
+                End Try
 
             End If
 
@@ -441,26 +489,32 @@ Partial Public Class HMENU2
             If gLock = 0 Then
 
                 mae.Open()
-                ' 様式１ prepares and prints the whole range 1 to 887 at once. The update and
-                ' redirect below then pick one half.
-                mae.HEN前("HENY01", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
-                mae.Close()
+                Try
+                    ' 様式１ prepares and prints the whole range 1 to 887 at once. The update and
+                    ' redirect below then pick one half.
+                    mae.HEN前("HENY01", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, 1, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                ' The H01 update is chosen by insurer number: 1 to 299 runs H01更1, 300 to 887 runs
-                ' H01更2. Outside both ranges, HEN前 above still runs but no update does.
-                If 1 <= gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ And gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ <= EdHcd市 Then
-                    kou.H01更1(0)
-                End If
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    ' The H01 update is chosen by insurer number: 1 to 299 runs H01更1, 300 to 887 runs
+                    ' H01更2. Outside both ranges, HEN前 above still runs but no update does.
+                    If 1 <= gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ And gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ <= EdHcd市 Then
+                        kou.H01更1(0)
+                    End If
 
-                If StHcd組 <= gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ And gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ <= 887 Then
-                    kou.H01更2(0)
-                End If
+                    If StHcd組 <= gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ And gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ <= 887 Then
+                        kou.H01更2(0)
+                    End If
 
-                kou.Close()
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             ' Only one of these two redirects can fire, because the ranges do not overlap. For an
@@ -512,15 +566,21 @@ Partial Public Class HMENU2
             If gLock = 0 Then
 
                 mae.Open()
-                mae.HEN前("HENY012", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENY012", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.H0102更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.H0102更(0)
+                Finally
+                    kou.Close()
+                End Try
 
             End If
             Response.Redirect("H0102画.aspx")
@@ -555,15 +615,21 @@ Partial Public Class HMENU2
             If gLock = 0 Then
 
                 mae.Open()
-                mae.HEN前("HENK03", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENK03", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.HK34更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.HK34更(0)
+                Finally
+                    kou.Close()
+                End Try
 
             End If
             Response.Redirect("HK34画.aspx")
@@ -598,15 +664,21 @@ Partial Public Class HMENU2
             If gLock = 0 Then
 
                 mae.Open()
-                mae.HEN前("HENK03B", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
-                mae.Close()
+                Try
+                    mae.HEN前("HENK03B", gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, Mn.複保F, StHcd組, 887)
+                Finally
+                    mae.Close()
+                End Try
 
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-                kou.HK34B更(0)
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+                    kou.HK34B更(0)
+                Finally
+                    kou.Close()
+                End Try
             End If
 
             Response.Redirect("HK34B画.aspx")

@@ -34,6 +34,15 @@ Public Class MenuTests
     End Sub
 
     <Fact>
+    Public Sub Insurer_number_box_keeps_the_insurer_on_a_number_that_is_not_whole()
+        Insurer(44, 344, "福岡県", "試験組合44")
+        Dim b As New Browser
+        b.Enter("ins44", 44, 344, 2020)
+        b.Post("", New Dictionary(Of String, String) From {{"HCD", "344.6"}, {"__EVENTTARGET", "HCD"}})
+        Assert.Equal("344", Value(b, "HCD"))                   ' not 345, another insurer
+    End Sub
+
+    <Fact>
     Public Sub Prefecture_user_reaches_HMENU2_for_an_insurer_and_its_screens_return_there()
         Insurer(41, 341, "試験県41", "試験組合41")
         TestDb.Exec("DELETE FROM HENY111 WHERE TCD = 41")

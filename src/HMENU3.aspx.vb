@@ -1256,10 +1256,13 @@ Public Class HMENU3
             Session("Param") = pm
             If gLock = 0 Then
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.HK31公集2()
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.HK31公集2()
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("HK31公画.aspx")
         End If

@@ -243,7 +243,7 @@ Partial Public Class ClsPrintH
         If gﾈﾝﾄﾞ = "2021/01/01" Then
             ' When the year two before gﾈﾝﾄﾞ is 2019, its label is fixed to 令和1. Each override
             ' here tests gﾈﾝﾄﾞ for exactly 1 January, so any other day in the year falls through
-            ' to GetWareki. Wareki1 has no such override.
+            ' to GetWareki.
             StrSQL = StrSQL & ",'令和1' as Wareki02"
         Else
             StrSQL = StrSQL & ",'" & cm.GetWareki(DateAdd("yyyy", -2, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki02"
@@ -263,7 +263,11 @@ Partial Public Class ClsPrintH
         End If
         '2019/05/31　MOD END 
 
-        StrSQL = StrSQL & ",'" & cm.GetWareki(DateAdd("yyyy", 1, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki1"
+        If gﾈﾝﾄﾞ = "2018/01/01" Then
+            StrSQL = StrSQL & ",'令和1' as Wareki1"
+        Else
+            StrSQL = StrSQL & ",'" & cm.GetWareki(DateAdd("yyyy", 1, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki1"
+        End If
         '★ここまで
 
         StrSQL = StrSQL & ", hm1.TNM as hm1_TNM"
@@ -384,7 +388,11 @@ Partial Public Class ClsPrintH
         End If
         '2019/05/31　MOD END 
 
-        StrSQL = StrSQL & ",'" & cm.GetWareki(DateAdd("yyyy", 1, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki1"
+        If gﾈﾝﾄﾞ = "2018/01/01" Then
+            StrSQL = StrSQL & ",'令和1' as Wareki1"
+        Else
+            StrSQL = StrSQL & ",'" & cm.GetWareki(DateAdd("yyyy", 1, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki1"
+        End If
         '★ここまで
 
 

@@ -216,7 +216,7 @@ Partial Public Class H082FZ画
  
     ' メッセージ表示
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
-        pMsg2 = pMsg2.Replace(ControlChars.Cr, "").Replace(ControlChars.Lf, "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(ControlChars.Cr, "").Replace(ControlChars.Lf, "").Replace("'", "").Replace("""", "")
         ClientScript.RegisterClientScriptBlock(Me.GetType, "Mess1",
                                                "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")
 

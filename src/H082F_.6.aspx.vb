@@ -218,7 +218,7 @@ Partial Public Class H082F画
     Private Sub JMsgBox(pMsg1 As String, pMsg2 As String)
         ' The text is placed inside a single-quoted script literal, so line breaks and quotes are
         ' stripped from pMsg2; pMsg1 is inserted as it is.
-        pMsg2 = pMsg2.Replace(Chr(13), "").Replace(Chr(10), "").Replace("'", "").Replace("""", "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(Chr(13), "").Replace(Chr(10), "").Replace("'", "").Replace("""", "")
         ' The key is fixed, so only the first message registered in a response is shown.
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" & pMsg1 & "\n" & pMsg2 & "'); </script>")
     End Sub

@@ -265,7 +265,7 @@ Partial Public Class H10公画
     ''' message registered in a request is shown.
     ''' </summary>
     Private Sub JMsgBox(pMsg1 As String, pMsg2 As String)
-        pMsg2 = pMsg2.Replace(Chr(13), "").Replace(Chr(10), "").Replace("'", "").Replace(ControlChars.Quote, "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(Chr(13), "").Replace(Chr(10), "").Replace("'", "").Replace(ControlChars.Quote, "")
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Mess1", "<script type='text/javascript'>alert('" + pMsg1 + "\n" + pMsg2 + "'); </script>")
     End Sub
 End Class

@@ -1449,7 +1449,7 @@ Public Class HCHECK
         Dim wMsg As String
 
         ' コントロール文字除去
-        pMsg2 = pMsg2.Replace(Chr(13), "").Replace(Chr(10), "").Replace(Chr(39), "").Replace(Chr(34), "")
+        pMsg2 = pMsg2.Replace("\", "\\").Replace(Chr(13), "").Replace(Chr(10), "").Replace(Chr(39), "").Replace(Chr(34), "")
         wMsg = "alert('" + pMsg1 + "\n" + pMsg2 + "');window.close();"
 
         ClientScript.RegisterClientScriptBlock(Me.GetType(), "Error", wMsg, True)

@@ -200,6 +200,7 @@ Partial Public Class HFDMENU2
             lhaPS.WaitForExit()
 
             Dim ReturnCode As Long = lhaPS.ExitCode
+            lhaPS.Dispose()
             If ReturnCode <> 0 Then
                 MSG_STR.Value = "ファイルの圧縮に失敗しました。ERR:" & HFDMENU1.ErrorMessage_Unlha32(ReturnCode)
                 MSG_KBN.Value = "1"

@@ -564,6 +564,7 @@ Public Class H07B公画
             Dim ip As String = Web.HttpContext.Current.Request.UserHostAddress
             Dim browser As String = Request.Browser.Browser + Request.Browser.Version
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ip, browser, guserid, "H07B公画", s_meth, ex.Source, ex.Message))
+            JMsgBox(s_meth, ex.Message)
 
         Finally
             ' This runs on every path, including after the Exit Sub at the end of the successful

@@ -195,6 +195,7 @@ Partial Public Class ClsSum
         Catch ex As Exception
             Throw New Exception("HB33集7 " & ex.Message, ex)
         Finally
+            If dr2 IsNot Nothing Then dr2.Dispose()
             If dr IsNot Nothing Then dr.Dispose()
         End Try
 

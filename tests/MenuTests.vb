@@ -204,6 +204,24 @@ Public Class MenuTests
         Assert.EndsWith("/HMENU1.aspx", Page(b))
     End Sub
 
+    <Fact>
+    Public Sub Annex_form_rows_after_a_row_without_business_name_still_load()
+        Insurer(42, 42, "試験県42", "試験市42")
+        TestDb.Exec("DELETE FROM HENY09F11 WHERE TCD = 42")
+        TestDb.Exec("DELETE FROM 地単名称ﾏｽﾀ WHERE CD = '429901'")
+        TestDb.Exec("INSERT INTO 地単名称ﾏｽﾀ (CD, 事業名) VALUES ('429901', '試験事業42')")
+        TestDb.Exec("DELETE FROM 附表事業名 WHERE CD = '429901'")
+        TestDb.Exec("INSERT INTO 附表事業名 (NENDO, 調整率, 区分, CD, 中名称, 小CD, 市組区分) VALUES ('2020/01/01', 0.95, 1, '429901', '試験', '01', 0)")
+        ' Row 1 has no business name stored (NULL); row 2 has one.
+        TestDb.Exec("INSERT INTO HENY09F11 (NENDO, TCD, HCD, DIV, H0001) VALUES ('2020/01/01', 42, 42, 1, NULL), ('2020/01/01', 42, 42, 2, '429901')")
+        Dim b As New Browser
+        b.Enter("ins42", 42, 42, 2020)
+        b.Post("事業名設定")
+        b.Post("", New Dictionary(Of String, String) From {{"様式名", "0801F"}, {"__EVENTTARGET", "様式名"}})
+        Dim row2 As String = Regex.Match(b.Html, "<select name=""事業名1_02"".*?</select>", RegexOptions.Singleline).Value
+        Assert.Contains("<option selected=""selected"" value=""4299"">", row2)
+    End Sub
+
     Private Shared Sub Insurer(ByVal tcd As Integer, ByVal hcd As Integer, ByVal tnm As String, ByVal hnm As String)
         TestDb.Exec("DELETE FROM 都道府県ﾏｽﾀ WHERE TCD = ?", tcd)
         TestDb.Exec("INSERT INTO 都道府県ﾏｽﾀ (TCD, TNM) VALUES (?, ?)", tcd, tnm)

@@ -22,6 +22,8 @@ Partial Public Class 報告選択HF
         Dim db As New OdbcDbIf
         Dim Connected As Boolean = False
         Dim rd As OdbcDataReader = Nothing
+        Dim prevPage As String = NOW_PAGE.Value
+        Dim prevLastHcd As String = LAST_HCD.Value
 
         GAMEN_DISP = False
 
@@ -114,6 +116,8 @@ Partial Public Class 報告選択HF
             Return True
 
         Catch ex As Exception
+            NOW_PAGE.Value = prevPage
+            LAST_HCD.Value = prevLastHcd
             MSG_STR.Value = "GAMEN_DISP " & ex.Message
             MSG_KBN.Value = "1"
         Finally

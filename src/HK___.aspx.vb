@@ -1525,7 +1525,8 @@ Public Class HK実行中
         Catch ex As Exception
             Throw New Exception("HAN作成", ex)
         Finally
-
+            If dr2 IsNot Nothing Then dr2.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
         End Try
 
     End Function
@@ -1799,7 +1800,8 @@ Public Class HK実行中
         Catch ex As Exception
             Throw New Exception("HAN更新", ex)
         Finally
-
+            If dr2 IsNot Nothing Then dr2.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
         End Try
 
     End Function

@@ -662,14 +662,17 @@ Public Class 附表設定H
         Dim wCD3 As String = ""
 
         mae.Open()
-        ' HEN前 runs once for each DIV from 1 to 60 of the first table and once with DIV 0 for the
-        ' second table. All of these calls finish before the update connection opens, so they see
-        ' the rows as they were before this save.
-        For cou = 1 To 60
-            mae.HEN前(wTBL1, gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, cou, 0, 1, 887)
-        Next cou
-        mae.HEN前(wTBL2, gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, 0, 1, 887)
-        mae.Close()
+        Try
+            ' HEN前 runs once for each DIV from 1 to 60 of the first table and once with DIV 0 for the
+            ' second table. All of these calls finish before the update connection opens, so they see
+            ' the rows as they were before this save.
+            For cou = 1 To 60
+                mae.HEN前(wTBL1, gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, cou, 0, 1, 887)
+            Next cou
+            mae.HEN前(wTBL2, gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, 0, 1, 887)
+        Finally
+            mae.Close()
+        End Try
 
         Try
 
@@ -832,11 +835,14 @@ Public Class 附表設定H
         Dim wCD3 As String = ""
 
         mae.Open()
-        For cou = 1 To 60
-            mae.HEN前(wTBL1, gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, cou, 0, 1, 887)
-        Next cou
-        mae.HEN前(wTBL2, gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, 0, 1, 887)
-        mae.Close()
+        Try
+            For cou = 1 To 60
+                mae.HEN前(wTBL1, gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, cou, 0, 1, 887)
+            Next cou
+            mae.HEN前(wTBL2, gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, 0, 1, 887)
+        Finally
+            mae.Close()
+        End Try
 
         Try
 

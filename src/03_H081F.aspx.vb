@@ -78,7 +78,7 @@ Partial Public Class H081F画
 
         '更新日付を作成する。
         Dim WK_KOSIN As DateTime = DateTime.Now
-        gupdchk(0) = WK_KOSIN.ToString("yyyy/MM/dd HH:mm:ss") & WK_KOSIN.Millisecond
+        gupdchk(0) = WK_KOSIN.ToString("yyyy/MM/dd HH:mm:ss") & WK_KOSIN.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -128,7 +128,7 @@ Partial Public Class H081F画
         Dim WW_MyName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
         '更新日付を作成する。
         Dim WK_KOSIN As DateTime = DateTime.Now
-        gupdchk(0) = WK_KOSIN.ToString("yyyy/MM/dd HH:mm:ss") & WK_KOSIN.Millisecond
+        gupdchk(0) = WK_KOSIN.ToString("yyyy/MM/dd HH:mm:ss") & WK_KOSIN.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try

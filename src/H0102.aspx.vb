@@ -240,9 +240,9 @@ Public Class H0102画
         '更新チェック用項目設定
         Dim dtNow As DateTime = DateTime.Now
         ' The stamp is the time as "yyyy/MM/dd HH:mm:ss" (19 characters) followed by the
-        ' millisecond without padding. Cutting to 20 keeps only its first digit, so a millisecond
-        ' of 789 gives the time plus "7". Milliseconds 7, 70 and 789 all end in "7".
-        gupdchk(0) = dtNow.ToString("yyyy/MM/dd HH:mm:ss") & CStr(dtNow.Millisecond)
+        ' millisecond padded to three digits. Cutting to 20 keeps only its first digit, so a
+        ' millisecond of 789 gives the time plus "7", and 7 and 70 end in "0".
+        gupdchk(0) = dtNow.ToString("yyyy/MM/dd HH:mm:ss") & dtNow.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -281,7 +281,7 @@ Public Class H0102画
 
         '更新チェック用項目設定
         Dim dtNow As DateTime = DateTime.Now
-        gupdchk(0) = dtNow.ToString("yyyy/MM/dd HH:mm:ss") & CStr(dtNow.Millisecond)
+        gupdchk(0) = dtNow.ToString("yyyy/MM/dd HH:mm:ss") & dtNow.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
             Sql = Sql_Update_Set_01()

@@ -245,10 +245,10 @@ Public Class H01画1
 
         Dim dtToday As DateTime = DateTime.Now
         ' The stamp is the 19-character "yyyy/MM/dd HH:mm:ss" text followed by the millisecond
-        ' count. Substring(0, 20) keeps only the first digit of that count, so 789 ms adds "7" and
-        ' 5 ms adds "5". The count always has at least one digit, so the string is never shorter
-        ' than 20.
-        gupdchk(0) = dtToday.ToString("yyyy/MM/dd HH:mm:ss") & dtToday.Millisecond
+        ' count padded to three digits. Substring(0, 20) keeps only the first digit of that count,
+        ' so 789 ms adds "7" and 5 ms adds "0". The count always has three digits, so the string is
+        ' never shorter than 20.
+        gupdchk(0) = dtToday.ToString("yyyy/MM/dd HH:mm:ss") & dtToday.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
             dbWK.Connect("kokuho", "kokuho", "kokuho", -1)
@@ -290,7 +290,7 @@ Public Class H01画1
         Dim ProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
 
         Dim dtToday As DateTime = DateTime.Now
-        gupdchk(0) = dtToday.ToString("yyyy/MM/dd HH:mm:ss") & dtToday.Millisecond
+        gupdchk(0) = dtToday.ToString("yyyy/MM/dd HH:mm:ss") & dtToday.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
 

@@ -239,9 +239,9 @@ Public Class H01公画
         Dim methodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
         Data_Update = False
         Dim DateD As DateTime = DateTime.Now
-        gupdchk(0) = DateD.ToString("yyyy/MM/dd HH:mm:ss") & DateD.Millisecond
+        gupdchk(0) = DateD.ToString("yyyy/MM/dd HH:mm:ss") & DateD.Millisecond.ToString("000")
         ' "yyyy/MM/dd HH:mm:ss" is 19 characters, so the cut keeps only the first digit of the
-        ' unpadded millisecond. Both 457 and 4 give "4".
+        ' millisecond padded to three digits: 457 gives "4" and 4 gives "0".
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
             sql = Sql_Update_Set_01()

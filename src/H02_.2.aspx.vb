@@ -254,7 +254,7 @@ Public Class H02画
         '******************************
         '更新チェック
         Dim nowTime As DateTime = DateTime.Now
-        gupdchk(0) = nowTime.ToString("yyyy/MM/dd HH:mm:ss") & nowTime.Millisecond
+        gupdchk(0) = nowTime.ToString("yyyy/MM/dd HH:mm:ss") & nowTime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -303,10 +303,10 @@ Public Class H02画
         '******************************
         '更新チェック
         Dim nowTime As DateTime = DateTime.Now
-        ' The format gives 19 characters and the millisecond adds 1 to 3 digits, so Substring(0,
-        ' 20) never runs short. Only the leading millisecond digit is kept: 457 ms gives
-        ' "…:304"-style endings with "4", and 5 ms and 500 ms both give "5".
-        gupdchk(0) = nowTime.ToString("yyyy/MM/dd HH:mm:ss") & nowTime.Millisecond
+        ' The format gives 19 characters and the millisecond adds 3 digits, so Substring(0, 20)
+        ' never runs short. Only the leading millisecond digit is kept: 457 ms gives
+        ' "…:304"-style endings with "4", 5 ms gives "0" and 500 ms gives "5".
+        gupdchk(0) = nowTime.ToString("yyyy/MM/dd HH:mm:ss") & nowTime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try

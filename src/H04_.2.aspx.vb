@@ -274,10 +274,10 @@ Public Class H04画
         'キーの更新日付取得
         Dim UpDateNow As Date = Date.Now
         ' The stamp is "yyyy/MM/dd HH:mm:ss" (19 characters) followed by the millisecond count,
-        ' with no padding. Cutting it to 20 characters keeps only the first digit of that count:
-        ' 789 ms gives "…:ss7", 45 ms gives "…:ss4", and 5 ms gives "…:ss5". The result is always
+        ' padded to three digits. Cutting it to 20 characters keeps only the first digit of that
+        ' count: 789 ms gives "…:ss7", and 45 ms and 5 ms give "…:ss0". The result is always
         ' at least 20 characters long, so the Substring cannot fail.
-        gupdchk(0) = UpDateNow.ToString("yyyy/MM/dd HH:mm:ss") & UpDateNow.Millisecond
+        gupdchk(0) = UpDateNow.ToString("yyyy/MM/dd HH:mm:ss") & UpDateNow.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         ' This overload manages its own connection and transaction. The rollback runs only if
@@ -341,7 +341,7 @@ Public Class H04画
         Dim UpDateNow As Date = Date.Now
         ' This builds the same 20-character stamp as in Data_Update(). It must be in gupdchk(0)
         ' before Sql_Update_Set_01 runs, because that method writes it into UPDCHK.
-        gupdchk(0) = UpDateNow.ToString("yyyy/MM/dd HH:mm:ss") & UpDateNow.Millisecond
+        gupdchk(0) = UpDateNow.ToString("yyyy/MM/dd HH:mm:ss") & UpDateNow.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try

@@ -352,11 +352,11 @@ Partial Public Class H05画
 
         '新しくタイムスタンプ取得
         Dim W_TimeStamp As DateTime = DateTime.Now
-        ' The new stamp is the 19-character date-time plus the millisecond count, unpadded.
-        ' Because milliseconds always add at least one digit, the string is at least 20 characters
+        ' The new stamp is the 19-character date-time plus the millisecond count, padded to three
+        ' digits. Because milliseconds always add three digits, the string is at least 20 characters
         ' and Substring(0, 20) cannot fail. Only the first millisecond digit survives: 457 ms
         ' appends "457", and the cut keeps "4".
-        gupdchk(0) = W_TimeStamp.ToString("yyyy/MM/dd HH:mm:ss") & W_TimeStamp.Millisecond
+        gupdchk(0) = W_TimeStamp.ToString("yyyy/MM/dd HH:mm:ss") & W_TimeStamp.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -415,7 +415,7 @@ Partial Public Class H05画
         Dim W_TimeStamp As DateTime = DateTime.Now
         ' The stamp is built the same way as in the overload without a connection: 19 characters
         ' plus the first millisecond digit.
-        gupdchk(0) = W_TimeStamp.ToString("yyyy/MM/dd HH:mm:ss") & W_TimeStamp.Millisecond
+        gupdchk(0) = W_TimeStamp.ToString("yyyy/MM/dd HH:mm:ss") & W_TimeStamp.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try

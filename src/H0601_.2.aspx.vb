@@ -637,10 +637,10 @@ Public Class H0601画
         Dim NowD As Date = Date.Now
 
 
-        gupdchk(0) = NowD.ToString("yyyy/MM/dd HH:mm:ss") & NowD.Millisecond
+        gupdchk(0) = NowD.ToString("yyyy/MM/dd HH:mm:ss") & NowD.Millisecond.ToString("000")
         ' The formatted time is always 19 characters, so the cut keeps one more character: the
-        ' first digit of the millisecond count, which is not zero-padded. Milliseconds 7, 45 and
-        ' 123 give "7", "4" and "1", and 5 and 500 both give "5". The string is never shorter than
+        ' first digit of the millisecond count, which is zero-padded to three digits. Milliseconds
+        ' 7, 45 and 123 give "0", "0" and "1", and 500 gives "5". The string is never shorter than
         ' 20, so Substring cannot throw here.
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
@@ -699,7 +699,7 @@ Public Class H0601画
         Dim accessInfo As String
         Dim NowD As Date = Date.Now
 
-        gupdchk(0) = NowD.ToString("yyyy/MM/dd HH:mm:ss") & NowD.Millisecond
+        gupdchk(0) = NowD.ToString("yyyy/MM/dd HH:mm:ss") & NowD.Millisecond.ToString("000")
         ' The stamp is built before the try. On any failure gupdchk(0) already holds the unsaved
         ' stamp, and the caller's catch clears it.
         gupdchk(0) = gupdchk(0).Substring(0, 20)

@@ -327,11 +327,11 @@ Public Class H0602画
         Data_Update = False
 
         Dim dtime As DateTime = DateTime.Now
-        ' The stamp is "yyyy/MM/dd HH:mm:ss" (19 characters) plus the unpadded millisecond count,
-        ' cut to 20 characters, so only the leading millisecond digit survives. For example,
-        ' 10:15:30 at 457 ms gives "2020/04/01 10:15:304". Millisecond always gives at least one
-        ' digit, so Substring never runs short.
-        gupdchk(0) = dtime.ToString("yyyy/MM/dd HH:mm:ss") & dtime.Millisecond
+        ' The stamp is "yyyy/MM/dd HH:mm:ss" (19 characters) plus the millisecond count padded to
+        ' three digits, cut to 20 characters, so only the leading millisecond digit survives. For
+        ' example, 10:15:30 at 457 ms gives "2020/04/01 10:15:304". Millisecond always gives three
+        ' digits, so Substring never runs short.
+        gupdchk(0) = dtime.ToString("yyyy/MM/dd HH:mm:ss") & dtime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -383,7 +383,7 @@ Public Class H0602画
         Dim dtime As DateTime = DateTime.Now
         ' Same 20-character stamp as in Data_Update(). Both overloads must build it the same way,
         ' because the UPDCHK written here is compared character for character on the next save.
-        gupdchk(0) = dtime.ToString("yyyy/MM/dd HH:mm:ss") & dtime.Millisecond
+        gupdchk(0) = dtime.ToString("yyyy/MM/dd HH:mm:ss") & dtime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
             'sql文設定

@@ -330,10 +330,9 @@ Public Class H06画
         Dim rtn As Boolean = False
         Dim nowdate As DateTime = DateTime.Now
         ' UPDCHK stamp for this save. "yyyy/MM/dd HH:mm:ss" is 19 characters and Millisecond adds
-        ' one to three digits, so Substring(0, 20) keeps only the first millisecond digit: 7 ms
-        ' and 700 ms both end in "7". The string is never shorter than 20, so the cut cannot
-        ' throw.
-        gupdchk(0) = nowdate.ToString("yyyy/MM/dd HH:mm:ss") & nowdate.Millisecond
+        ' three digits, so Substring(0, 20) keeps only the first millisecond digit: 7 ms ends in
+        ' "0" and 700 ms in "7". The string is never shorter than 20, so the cut cannot throw.
+        gupdchk(0) = nowdate.ToString("yyyy/MM/dd HH:mm:ss") & nowdate.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -386,7 +385,7 @@ Public Class H06画
         Dim mName As String = System.Reflection.MethodBase.GetCurrentMethod().Name 'Add 2021/11/18
 
         Dim nowdate As DateTime = DateTime.Now
-        gupdchk(0) = nowdate.ToString("yyyy/MM/dd HH:mm:ss") & nowdate.Millisecond
+        gupdchk(0) = nowdate.ToString("yyyy/MM/dd HH:mm:ss") & nowdate.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
 

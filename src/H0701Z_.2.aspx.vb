@@ -328,7 +328,7 @@ Public Class H0701Z画
 
         '更新チェック用キー作成
         Dim pTime As DateTime = DateTime.Now
-        gupdchk(0) = pTime.ToString("yyyy/MM/dd HH:mm:ss") & CStr(pTime.Millisecond)
+        gupdchk(0) = pTime.ToString("yyyy/MM/dd HH:mm:ss") & pTime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         '---------------------------------------------------------
@@ -375,7 +375,7 @@ Public Class H0701Z画
 
         '更新チェック用キー作成
         Dim pTime As DateTime = DateTime.Now
-        gupdchk(0) = pTime.ToString("yyyy/MM/dd HH:mm:ss") & CStr(pTime.Millisecond)
+        gupdchk(0) = pTime.ToString("yyyy/MM/dd HH:mm:ss") & pTime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         '---------------------------------------------------------

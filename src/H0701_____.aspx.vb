@@ -101,10 +101,10 @@ Partial Public Class H0701画
         Data_Update = False
         Dim dtDate As Date = Date.Now
         '更新チェック用
-        gupdchk(0) = dtDate.ToString("yyyy/MM/dd HH:mm:ss") & dtDate.Millisecond
-        ' The stamp is 19 characters of date and time plus the unpadded millisecond, cut to 20. So
-        ' only the leading digit of the millisecond survives: 456 gives "4" and 7 gives "7". The
-        ' cut cannot fail, since the millisecond adds at least one digit.
+        gupdchk(0) = dtDate.ToString("yyyy/MM/dd HH:mm:ss") & dtDate.Millisecond.ToString("000")
+        ' The stamp is 19 characters of date and time plus the millisecond padded to three digits,
+        ' cut to 20. So only the leading digit of the millisecond survives: 456 gives "4" and 7
+        ' gives "0". The cut cannot fail, since the millisecond adds three digits.
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -171,7 +171,7 @@ Partial Public Class H0701画
 
         Dim dtDate As Date = Date.Now
         '更新チェック用
-        gupdchk(0) = dtDate.ToString("yyyy/MM/dd HH:mm:ss") & dtDate.Millisecond
+        gupdchk(0) = dtDate.ToString("yyyy/MM/dd HH:mm:ss") & dtDate.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
 

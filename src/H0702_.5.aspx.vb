@@ -87,11 +87,11 @@ Partial Public Class H0702画
         Dim blnRtn As Boolean = False
         Dim dt As DateTime
         dt = DateTime.Now
-        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond
-        ' The stamp is the 19-character "yyyy/MM/dd HH:mm:ss" text plus the millisecond, cut to 20
-        ' characters. At 457 ms the text ends in "457" and only "4" survives the cut. At 5 ms it
-        ' ends in "5" and is already exactly 20 long. The millisecond always adds at least one
-        ' digit, so Substring(0, 20) never runs past the end.
+        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond.ToString("000")
+        ' The stamp is the 19-character "yyyy/MM/dd HH:mm:ss" text plus the millisecond padded to
+        ' three digits, cut to 20 characters. At 457 ms the text ends in "457" and only "4"
+        ' survives the cut. At 5 ms it ends in "005" and "0" survives. The millisecond always adds
+        ' three digits, so Substring(0, 20) never runs past the end.
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
             dbIf.Connect("kokuho", "kokuho", "kokuho", -1)
@@ -144,7 +144,7 @@ Partial Public Class H0702画
         Dim sMethodName As String = Reflection.MethodBase.GetCurrentMethod().Name
         Dim dt As DateTime
         dt = DateTime.Now
-        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond
+        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
             strSQL = Sql_Update_Set_01()

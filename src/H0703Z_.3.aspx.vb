@@ -366,10 +366,10 @@ Partial Public Class H0703Z画
 
         udate = Date.Now
 
-        ' The stamp is "yyyy/MM/dd HH:mm:ss" (19 characters) followed by the millisecond count,
-        ' cut to 20 characters. At 12:34:56.789 it gives "2020/06/01 12:34:567". It keeps the
-        ' leading digit of the millisecond count, not tenths, so 5 ms also yields "…:565".
-        gupdchk(0) = udate.ToString("yyyy/MM/dd HH:mm:ss") & CStr(udate.Millisecond)
+        ' The stamp is "yyyy/MM/dd HH:mm:ss" (19 characters) followed by the millisecond count
+        ' padded to three digits, cut to 20 characters. At 12:34:56.789 it gives
+        ' "2020/06/01 12:34:567". It keeps the tenths digit, so 5 ms yields "…:560".
+        gupdchk(0) = udate.ToString("yyyy/MM/dd HH:mm:ss") & udate.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)        '20桁にする
 
         Try
@@ -427,7 +427,7 @@ Partial Public Class H0703Z画
         Dim udate As Date = Date.Now
         ' Same 20-character stamp as in Data_Update(), for example "2020/06/01 12:34:567". The
         ' session array must have at least three elements, because index 2 is written below.
-        gupdchk(0) = udate.ToString("yyyy/MM/dd HH:mm:ss") & CStr(udate.Millisecond)
+        gupdchk(0) = udate.ToString("yyyy/MM/dd HH:mm:ss") & udate.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)        '20桁にする
 
         Try

@@ -115,10 +115,10 @@ Partial Public Class H0703画
         Dim Flg As Boolean = False
         Dim upddate As Date
         upddate = Date.Now
-        ' The stamp is 19 characters of date and time plus the millisecond value with no zero
-        ' padding. Substring(0, 20) keeps only its first digit, so 7 ms, 70 ms and 700 ms all end
-        ' in "7", and 345 ms ends in "3".
-        gupdchk(0) = upddate.ToString("yyyy/MM/dd HH:mm:ss") & upddate.Millisecond
+        ' The stamp is 19 characters of date and time plus the millisecond value zero-padded to
+        ' three digits. Substring(0, 20) keeps only its first digit, so 7 ms and 70 ms end in "0",
+        ' 700 ms in "7", and 345 ms in "3".
+        gupdchk(0) = upddate.ToString("yyyy/MM/dd HH:mm:ss") & upddate.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -194,7 +194,7 @@ Partial Public Class H0703画
         upddate = Date.Now
         ' Same stamp format as the other overload: 19 characters plus the first digit of the
         ' millisecond value.
-        gupdchk(0) = upddate.ToString("yyyy/MM/dd HH:mm:ss") & upddate.Millisecond
+        gupdchk(0) = upddate.ToString("yyyy/MM/dd HH:mm:ss") & upddate.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try

@@ -213,7 +213,7 @@ Public Class H07B公画
         Dim dt As Date = DateTime.Now
         ' 一応、ミリ秒まで取得するが、jvogd1tmblで保持しているのは秒までなので
         ' 実際に持つ値は秒単位となる。（SQL Server側も秒単位なので同じと考えられる 2017/08/16）
-        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond
+        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond.ToString("000")
         ' 20170912
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         '

@@ -168,13 +168,13 @@ Partial Public Class H07Z画
 
         ' Read once so the date part and the millisecond part of the stamp come from the same
         ' instant. The stamp is the 19-character "yyyy/MM/dd HH:mm:ss" text followed by the
-        ' millisecond with no zero padding, cut to 20 characters. Only the first millisecond digit
-        ' survives: millisecond 7 and 700 both end in "7", and 345 ends in "3". At least one digit
-        ' always follows the 19 characters, so the cut never runs past the end.
+        ' millisecond zero-padded to three digits, cut to 20 characters. Only the first millisecond
+        ' digit survives: millisecond 7 ends in "0", 700 in "7", and 345 in "3". Three digits
+        ' always follow the 19 characters, so the cut never runs past the end.
         Dim dtNow As DateTime = DateTime.Now()
 
         '更新チェック()
-        gupdchk(0) = (dtNow.ToString("yyyy/MM/dd HH:mm:ss") & dtNow.Millisecond)
+        gupdchk(0) = (dtNow.ToString("yyyy/MM/dd HH:mm:ss") & dtNow.Millisecond.ToString("000"))
 
         ' 20桁にする
         gupdchk(0) = gupdchk(0).Substring(0, 20)

@@ -110,11 +110,11 @@ Partial Public Class H07画
 
         ' 更新チェック用データ更新
         Dim dt As DateTime = DateTime.Now
-        ' The stamp is the 19-character "yyyy/MM/dd HH:mm:ss" text plus the millisecond, cut to 20
-        ' characters, so only the first digit of the millisecond is kept. For example, 123 ms adds
-        ' "123" and keeps "1", while 7 ms and 700 ms both keep "7". The cut never fails, because
-        ' at least one digit always follows the 19 characters.
-        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond
+        ' The stamp is the 19-character "yyyy/MM/dd HH:mm:ss" text plus the millisecond padded to
+        ' three digits, cut to 20 characters, so only the first digit of the millisecond is kept.
+        ' For example, 123 ms adds "123" and keeps "1", 7 ms adds "007" and keeps "0", and 700 ms
+        ' keeps "7". The cut never fails, because three digits always follow the 19 characters.
+        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -189,8 +189,8 @@ Partial Public Class H07画
         ' 更新チェック用データ更新
         Dim dt As DateTime = DateTime.Now
         ' Same 20-character stamp as the connection-owning overload. The 20th character is the
-        ' first digit of the millisecond, not tenths of a second.
-        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond
+        ' tenths of a second.
+        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try

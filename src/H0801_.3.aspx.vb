@@ -404,10 +404,10 @@ Partial Public Class H0801画
         Data_Update = False
 
         Dim d As DateTime = DateTime.Now
-        ' The stamp is "yyyy/MM/dd HH:mm:ss" (19 characters) plus the millisecond count unpadded,
-        ' so it is always at least 20 characters long and Substring never fails. Only the first
-        ' millisecond digit is kept: 123 ms gives "…:ss1" and 7 ms gives "…:ss7".
-        gupdchk(0) = d.ToString("yyyy/MM/dd HH:mm:ss") & d.Millisecond
+        ' The stamp is "yyyy/MM/dd HH:mm:ss" (19 characters) plus the millisecond count padded to
+        ' three digits, so it is always at least 20 characters long and Substring never fails. Only
+        ' the first millisecond digit is kept: 123 ms gives "…:ss1" and 7 ms gives "…:ss0".
+        gupdchk(0) = d.ToString("yyyy/MM/dd HH:mm:ss") & d.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -455,7 +455,7 @@ Partial Public Class H0801画
         Data_Update = False
         Dim usercontrolid As String = System.Reflection.MethodBase.GetCurrentMethod.Name
         Dim d As DateTime = DateTime.Now
-        gupdchk(0) = d.ToString("yyyy/MM/dd HH:mm:ss") & d.Millisecond
+        gupdchk(0) = d.ToString("yyyy/MM/dd HH:mm:ss") & d.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try

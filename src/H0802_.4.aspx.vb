@@ -380,10 +380,10 @@ Partial Public Class H0802画
         Dim ProcFlg As Boolean = False
         Dim NowTime As DateTime = DateTime.Now
 
-        ' The stamp is "yyyy/MM/dd HH:mm:ss" (19 characters) plus an unpadded millisecond count,
-        ' cut to 20 characters. So only the first digit of the milliseconds survives: 7 ms and 734
-        ' ms both give "…:ss7".
-        gupdchk(0) = NowTime.ToString("yyyy/MM/dd HH:mm:ss") & NowTime.Millisecond
+        ' The stamp is "yyyy/MM/dd HH:mm:ss" (19 characters) plus a millisecond count padded to
+        ' three digits, cut to 20 characters. So only the first digit of the milliseconds survives:
+        ' 7 ms gives "…:ss0" and 734 ms gives "…:ss7".
+        gupdchk(0) = NowTime.ToString("yyyy/MM/dd HH:mm:ss") & NowTime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
             DB.Connect("kokuho", "kokuho", "kokuho", -1)
@@ -429,7 +429,7 @@ Partial Public Class H0802画
         Dim MethodName As String = MethodBase.GetCurrentMethod().Name
         Dim NowTime As DateTime = DateTime.Now
 
-        gupdchk(0) = NowTime.ToString("yyyy/MM/dd HH:mm:ss") & NowTime.Millisecond
+        gupdchk(0) = NowTime.ToString("yyyy/MM/dd HH:mm:ss") & NowTime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
             '更新

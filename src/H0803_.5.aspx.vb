@@ -386,11 +386,11 @@ Partial Public Class H0803画
 
         '排他制御
         Dim dtNow As Date = DateTime.Now
-        gupdchk(0) = dtNow.ToString("yyyy/MM/dd HH:mm:ss") & dtNow.Millisecond
+        gupdchk(0) = dtNow.ToString("yyyy/MM/dd HH:mm:ss") & dtNow.Millisecond.ToString("000")
         ' The stamp is the 19 characters of "yyyy/MM/dd HH:mm:ss" plus the first digit of the
-        ' millisecond, which is not zero-padded. A millisecond of 456 adds "4", and 7 and 700 both
-        ' add "7". The millisecond adds at least one digit, so the string is always at least 20
-        ' characters and the Substring cannot throw.
+        ' millisecond, which is zero-padded to three digits. A millisecond of 456 adds "4", 7 adds
+        ' "0" and 700 adds "7". The millisecond adds three digits, so the string is always at least
+        ' 20 characters and the Substring cannot throw.
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
 
@@ -448,9 +448,9 @@ Partial Public Class H0803画
 
         '排他制御
         Dim dtNow As Date = DateTime.Now
-        gupdchk(0) = dtNow.ToString("yyyy/MM/dd HH:mm:ss") & dtNow.Millisecond
+        gupdchk(0) = dtNow.ToString("yyyy/MM/dd HH:mm:ss") & dtNow.Millisecond.ToString("000")
         ' The stamp is built the same way as in the transaction version: the seconds-precision
-        ' time plus the first digit of the unpadded millisecond, cut to 20 characters.
+        ' time plus the first digit of the three-digit millisecond, cut to 20 characters.
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
 

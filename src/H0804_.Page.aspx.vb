@@ -392,9 +392,9 @@ Partial Public Class H0804画
 
         '排他制御
         Dim dtNow As Date = DateTime.Now
-        gupdchk(0) = dtNow.ToString("yyyy/MM/dd HH:mm:ss") & dtNow.Millisecond
+        gupdchk(0) = dtNow.ToString("yyyy/MM/dd HH:mm:ss") & dtNow.Millisecond.ToString("000")
         ' The stamp is built the same way as in the transaction version: the seconds-precision
-        ' time plus the first digit of the unpadded millisecond, cut to 20 characters.
+        ' time plus the first digit of the three-digit millisecond, cut to 20 characters.
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
 

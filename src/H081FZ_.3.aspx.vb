@@ -89,7 +89,7 @@ Partial Class H081FZ画
         Dim flag As Boolean = False
 
         Dim tempdt As Date = Date.Now
-        gupdchk(0) = tempdt.ToString("yyyy/MM/dd HH:mm:ss") & tempdt.Millisecond          ' UPDCHK取得用
+        gupdchk(0) = tempdt.ToString("yyyy/MM/dd HH:mm:ss") & tempdt.Millisecond.ToString("000")          ' UPDCHK取得用
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -139,7 +139,7 @@ Partial Class H081FZ画
         Dim msg As String = System.Reflection.MethodBase.GetCurrentMethod().Name
 
         Dim tempdt As Date = Date.Now
-        gupdchk(0) = tempdt.ToString("yyyy/MM/dd HH:mm:ss") & tempdt.Millisecond          ' UPDCHK取得用
+        gupdchk(0) = tempdt.ToString("yyyy/MM/dd HH:mm:ss") & tempdt.Millisecond.ToString("000")          ' UPDCHK取得用
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try

@@ -94,12 +94,11 @@ Partial Public Class H082F画
         Dim rtnVal As Boolean = False
         Dim dtDateTime As DateTime = DateTime.Now
 
-        gupdchk(0) = dtDateTime.ToString("yyyy/MM/dd HH:mm:ss") & dtDateTime.Millisecond
-        ' The format gives 19 characters and the millisecond is added without padding, so keeping
-        ' 20 characters keeps only its first digit. For example, 7 ms gives "...:ss7" and 123 ms
-        ' gives "...:ss1", and 5 ms and 500 ms give the same stamp. "/" and ":" in a custom format
-        ' take the current culture's separators, so if those separators change length, the cut
-        ' falls in a different place.
+        gupdchk(0) = dtDateTime.ToString("yyyy/MM/dd HH:mm:ss") & dtDateTime.Millisecond.ToString("000")
+        ' The format gives 19 characters and the millisecond is added padded to three digits, so
+        ' keeping 20 characters keeps only its first digit. For example, 7 ms gives "...:ss0" and
+        ' 123 ms gives "...:ss1". "/" and ":" in a custom format take the current culture's
+        ' separators, so if those separators change length, the cut falls in a different place.
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
 
@@ -160,7 +159,7 @@ Partial Public Class H082F画
 
         Dim dtDateTime As DateTime = DateTime.Now
 
-        gupdchk(0) = dtDateTime.ToString("yyyy/MM/dd HH:mm:ss") & dtDateTime.Millisecond
+        gupdchk(0) = dtDateTime.ToString("yyyy/MM/dd HH:mm:ss") & dtDateTime.Millisecond.ToString("000")
         ' This builds the same 20-character stamp as the overload that owns its connection: 19
         ' characters of date and time, then the first digit of the millisecond.
         gupdchk(0) = gupdchk(0).Substring(0, 20)

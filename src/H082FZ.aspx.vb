@@ -110,9 +110,9 @@ Partial Public Class H082FZ画
 
         'データ更新
         Dim dt As DateTime = DateTime.Now
-        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond
-        ' The stamp is 19 characters of date and time followed by the unpadded millisecond count,
-        ' so it always has at least 20 characters and this cut cannot fail.
+        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond.ToString("000")
+        ' The stamp is 19 characters of date and time followed by the three-digit millisecond
+        ' count, so it always has at least 20 characters and this cut cannot fail.
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -184,9 +184,9 @@ Partial Public Class H082FZ画
 
         ' gupdchk(0) changes before the Try, so it holds the new stamp even when the update fails.
         Dim dt As DateTime = DateTime.Now
-        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond
-        ' Same 20-character stamp as in the other overload: only the first digit of the unpadded
-        ' milliseconds survives.
+        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond.ToString("000")
+        ' Same 20-character stamp as in the other overload: only the first digit of the
+        ' three-digit milliseconds survives.
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try

@@ -138,11 +138,11 @@ Partial Public Class H083F画
         'update時間チェック用
         Dim dtnow As Date
         dtnow = DateTime.Now
-        ' The formatted part is always 19 characters, and Millisecond is added without zero
-        ' padding. Keeping 20 characters therefore keeps only its first digit: 457 ms keeps "4", 7
-        ' ms keeps "7". Substring cannot fail here, since Millisecond always adds at least one
-        ' digit.
-        gupdchk(0) = dtnow.ToString("yyyy/MM/dd HH:mm:ss") & dtnow.Millisecond
+        ' The formatted part is always 19 characters, and Millisecond is added zero-padded to
+        ' three digits. Keeping 20 characters therefore keeps only its first digit: 457 ms keeps
+        ' "4", 7 ms keeps "0". Substring cannot fail here, since Millisecond always adds three
+        ' digits.
+        gupdchk(0) = dtnow.ToString("yyyy/MM/dd HH:mm:ss") & dtnow.Millisecond.ToString("000")
         'ミリ秒を抜く
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
@@ -209,7 +209,7 @@ Partial Public Class H083F画
         dtnow = DateTime.Now
         ' Same 20-character stamp as Data_Update(): 19 characters of date and time plus the first
         ' digit of Millisecond.
-        gupdchk(0) = dtnow.ToString("yyyy/MM/dd HH:mm:ss") & dtnow.Millisecond
+        gupdchk(0) = dtnow.ToString("yyyy/MM/dd HH:mm:ss") & dtnow.Millisecond.ToString("000")
         'ミリ秒を抜く
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 

@@ -109,10 +109,10 @@ Partial Public Class H084F画
         Data_Update = False
 
         Dim dtToday As DateTime = DateTime.Now()
-        ' "yyyy/MM/dd HH:mm:ss" is always 19 characters and Millisecond adds one to three unpadded
-        ' digits, so the string has 20 to 22 characters. Substring(0, 20) never throws and keeps
-        ' only the first digit of the millisecond value.
-        gupdchk(0) = dtToday.ToString("yyyy/MM/dd HH:mm:ss") & dtToday.Millisecond
+        ' "yyyy/MM/dd HH:mm:ss" is always 19 characters and Millisecond adds three zero-padded
+        ' digits, so the string has 22 characters. Substring(0, 20) never throws and keeps only
+        ' the tenths digit of the millisecond value.
+        gupdchk(0) = dtToday.ToString("yyyy/MM/dd HH:mm:ss") & dtToday.Millisecond.ToString("000")
         ' This 20-character value is the new UPDCHK token written by the update statements and
         ' copied into gupdchk(1) and gupdchk(2) after success.
         gupdchk(0) = gupdchk(0).Substring(0, 20)
@@ -167,7 +167,7 @@ Partial Public Class H084F画
         Dim Method As String = System.Reflection.MethodBase.GetCurrentMethod().Name
 
         Dim dtToday As DateTime = DateTime.Now()
-        gupdchk(0) = dtToday.ToString("yyyy/MM/dd HH:mm:ss") & dtToday.Millisecond
+        gupdchk(0) = dtToday.ToString("yyyy/MM/dd HH:mm:ss") & dtToday.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
 

@@ -120,11 +120,11 @@ Partial Public Class H091F画
         Dim ret As Boolean = False   '処理結果（True:成功、False:失敗）
         Dim wk_datetime As DateTime
         wk_datetime = DateTime.Now()
-        ' The stamp is "yyyy/MM/dd HH:mm:ss" (19 characters) followed by the millisecond without
-        ' zero padding, then cut to 20 characters. The result is always at least 20 characters, so
-        ' Substring never throws. Only the millisecond's first digit survives: 7 ms and 700 ms
-        ' both end in "7", and 345 ms ends in "3".
-        gupdchk(0) = wk_datetime.ToString("yyyy/MM/dd HH:mm:ss") & wk_datetime.Millisecond
+        ' The stamp is "yyyy/MM/dd HH:mm:ss" (19 characters) followed by the millisecond
+        ' zero-padded to three digits, then cut to 20 characters. The result is always at least 20
+        ' characters, so Substring never throws. Only the millisecond's first digit survives: 7 ms
+        ' ends in "0", 700 ms in "7", and 345 ms in "3".
+        gupdchk(0) = wk_datetime.ToString("yyyy/MM/dd HH:mm:ss") & wk_datetime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -187,7 +187,7 @@ Partial Public Class H091F画
 
         Dim wk_datetime As DateTime
         wk_datetime = DateTime.Now()
-        gupdchk(0) = wk_datetime.ToString("yyyy/MM/dd HH:mm:ss") & wk_datetime.Millisecond
+        gupdchk(0) = wk_datetime.ToString("yyyy/MM/dd HH:mm:ss") & wk_datetime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try

@@ -125,11 +125,11 @@ Partial Public Class H092FZ画
         Dim nowcdt As Date = System.DateTime.Now
         ' gupdchk must already hold at least three elements. Slot 0 gets the new stamp here, and
         ' slots 1 and 2 get it only after a successful save.
-        gupdchk(0) = nowcdt.ToString("yyyy/MM/dd HH:mm:ss") & nowcdt.Millisecond
-        ' The stamp is the 19-character "yyyy/MM/dd HH:mm:ss" text followed by the unpadded
+        gupdchk(0) = nowcdt.ToString("yyyy/MM/dd HH:mm:ss") & nowcdt.Millisecond.ToString("000")
+        ' The stamp is the 19-character "yyyy/MM/dd HH:mm:ss" text followed by the three-digit
         ' millisecond number, cut to 20 characters, so only the first digit of that number is
         ' kept. Example: 10:05:03 with 457 ms gives "...10:05:034", and with 7 ms gives
-        ' "...10:05:037". The cut never fails because at least one digit is always appended.
+        ' "...10:05:030". The cut never fails because three digits are always appended.
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         '_______________________________________________________二重処理防止　2017/01/24　ADD END
 
@@ -200,7 +200,7 @@ Partial Public Class H092FZ画
         ' This overload neither begins, commits nor closes anything. The caller owns the
         ' transaction on db and must roll it back when this throws.
         Dim nowcdt As Date = System.DateTime.Now
-        gupdchk(0) = nowcdt.ToString("yyyy/MM/dd HH:mm:ss") & nowcdt.Millisecond
+        gupdchk(0) = nowcdt.ToString("yyyy/MM/dd HH:mm:ss") & nowcdt.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
 

@@ -108,10 +108,10 @@ Partial Public Class H092F画
         Data_Update = False
 
         Dim dtNow As DateTime = DateTime.Now
-        ' "yyyy/MM/dd HH:mm:ss" is 19 characters, and the millisecond is appended without padding.
-        ' The cut to 20 therefore keeps only its first digit, so 7, 70 and 789 milliseconds all
-        ' add "7". Near-simultaneous saves can thus produce equal values.
-        gupdchk(0) = dtNow.ToString("yyyy/MM/dd HH:mm:ss") & dtNow.Millisecond
+        ' "yyyy/MM/dd HH:mm:ss" is 19 characters, and the millisecond is appended padded to three
+        ' digits. The cut to 20 therefore keeps only its first digit, the tenths of a second: 7 and
+        ' 70 milliseconds add "0", 789 adds "7".
+        gupdchk(0) = dtNow.ToString("yyyy/MM/dd HH:mm:ss") & dtNow.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -175,8 +175,8 @@ Partial Public Class H092F画
 
         Dim dtNow As DateTime = DateTime.Now
         ' Same 20-character stamp as the other overload: 19 characters of date and time plus the
-        ' first digit of the unpadded millisecond.
-        gupdchk(0) = dtNow.ToString("yyyy/MM/dd HH:mm:ss") & dtNow.Millisecond
+        ' first digit of the three-digit millisecond.
+        gupdchk(0) = dtNow.ToString("yyyy/MM/dd HH:mm:ss") & dtNow.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try

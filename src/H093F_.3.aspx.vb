@@ -134,10 +134,10 @@ Partial Public Class H093F画
         dtnow = DateTime.Now
 
         ' 更新チェック用配列の0番目に現在時刻をセット
-        gupdchk(0) = dtnow.ToString("yyyy/MM/dd HH:mm:ss") & dtnow.Millisecond
+        gupdchk(0) = dtnow.ToString("yyyy/MM/dd HH:mm:ss") & dtnow.Millisecond.ToString("000")
         ' The formatted part is always 19 characters, so cutting to 20 keeps only the first digit
-        ' of the unpadded millisecond value. For example, milliseconds 7, 75 and 789 give the
-        ' endings 7, 7 and 7. The length is never below 20, so Substring never throws here.
+        ' of the three-digit millisecond value. For example, milliseconds 7, 75 and 789 give the
+        ' endings 0, 0 and 7. The length is never below 20, so Substring never throws here.
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -215,7 +215,7 @@ Partial Public Class H093F画
         dtnow = DateTime.Now
 
         ' 更新チェック用配列の0番目に現在時刻をセット
-        gupdchk(0) = dtnow.ToString("yyyy/MM/dd HH:mm:ss") & dtnow.Millisecond
+        gupdchk(0) = dtnow.ToString("yyyy/MM/dd HH:mm:ss") & dtnow.Millisecond.ToString("000")
         ' The stamp is built the same way as in the connection-owning overload: 19 characters plus
         ' the first millisecond digit.
         gupdchk(0) = gupdchk(0).Substring(0, 20)

@@ -100,11 +100,11 @@ Partial Public Class H094F画
 
         'データセット後の更新日付データを再セット()
         Dim dtNowTime As DateTime = DateTime.Now
-        ' The stamp is "yyyy/MM/dd HH:mm:ss" (19 characters) plus the unpadded millisecond, cut to
-        ' 20 characters, so only the millisecond's first digit survives: 789 ms keeps "7", and 5
-        ' ms and 500 ms both keep "5". These lines sit outside Try, so if gupdchk is Nothing or
+        ' The stamp is "yyyy/MM/dd HH:mm:ss" (19 characters) plus the three-digit millisecond, cut
+        ' to 20 characters, so only the millisecond's first digit survives: 789 ms keeps "7", 5 ms
+        ' keeps "0" and 500 ms keeps "5". These lines sit outside Try, so if gupdchk is Nothing or
         ' shorter than three elements the exception reaches the caller with no message box.
-        gupdchk(0) = dtNowTime.ToString("yyyy/MM/dd HH:mm:ss") & dtNowTime.Millisecond
+        gupdchk(0) = dtNowTime.ToString("yyyy/MM/dd HH:mm:ss") & dtNowTime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
             db.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1) 'DB接続 
@@ -167,7 +167,7 @@ Partial Public Class H094F画
 
         'データセット後の更新日付データを再セット()
         Dim dtNowTime As DateTime = DateTime.Now
-        gupdchk(0) = dtNowTime.ToString("yyyy/MM/dd HH:mm:ss") & dtNowTime.Millisecond
+        gupdchk(0) = dtNowTime.ToString("yyyy/MM/dd HH:mm:ss") & dtNowTime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
 

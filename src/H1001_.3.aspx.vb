@@ -328,12 +328,12 @@ Partial Public Class H1001画
         Dim tr_start As Boolean = False
         Dim rtn As Boolean = False
         Dim dt As DateTime = DateTime.Now
-        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond
+        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond.ToString("000")
 
-        ' The stamp is "yyyy/MM/dd HH:mm:ss" (19 characters) plus the millisecond with no padding,
-        ' then cut to 20 characters. Only the first millisecond digit survives, so 7 ms and 712 ms
-        ' both end in "7". The cut never fails because at least one digit always follows the
-        ' seconds.
+        ' The stamp is "yyyy/MM/dd HH:mm:ss" (19 characters) plus the millisecond padded to three
+        ' digits, then cut to 20 characters. Only the first millisecond digit survives, so 7 ms
+        ' ends in "0" and 712 ms in "7". The cut never fails because three digits always follow
+        ' the seconds.
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -384,7 +384,7 @@ Partial Public Class H1001画
         Dim method As String = GetCurrentMethod.Name
 
         Dim dt As DateTime = DateTime.Now
-        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond
+        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond.ToString("000")
 
         ' Same 20-character cut as the other Data_Update: 19 characters of date and time plus the
         ' first digit of the millisecond.

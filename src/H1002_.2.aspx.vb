@@ -326,12 +326,11 @@ Public Class H1002画
         'ＤＢへ登録する時の最新更新者名・日時の設定
         Dim NowDate As DateTime = DateTime.Now
         ' A new stamp is built for this save as "yyyy/MM/dd HH:mm:ss" (19 characters) plus the
-        ' millisecond digits. For example, 2020/06/15 10:30:45 with 123 ms gives "2020/06/15
+        ' three millisecond digits. For example, 2020/06/15 10:30:45 with 123 ms gives "2020/06/15
         ' 10:30:45123".
-        gupdchk(0) = NowDate.ToString("yyyy/MM/dd HH:mm:ss") & NowDate.Millisecond
+        gupdchk(0) = NowDate.ToString("yyyy/MM/dd HH:mm:ss") & NowDate.Millisecond.ToString("000")
         ' The stamp is cut to 20 characters, which keeps only the first millisecond digit. The
-        ' example becomes "2020/06/15 10:30:451". A millisecond value below 10 gives a string of
-        ' exactly 20 characters.
+        ' example becomes "2020/06/15 10:30:451". A millisecond value below 100 gives "0".
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -384,7 +383,7 @@ Public Class H1002画
 
         'ＤＢへ登録する時の最新更新者名・日時の設定
         Dim NowDate As DateTime = DateTime.Now
-        gupdchk(0) = NowDate.ToString("yyyy/MM/dd HH:mm:ss") & NowDate.Millisecond
+        gupdchk(0) = NowDate.ToString("yyyy/MM/dd HH:mm:ss") & NowDate.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         ' Unlike the parameterless overload, this one has no transaction of its own. It logs and

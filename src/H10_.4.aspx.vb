@@ -338,10 +338,10 @@ Partial Public Class H10画
         Data_Update = False
 
         Dim nowTime As Date = DateTime.Now
-        ' The stamp is the 19-character "yyyy/MM/dd HH:mm:ss" plus the unpadded millisecond count,
-        ' cut to 20 characters. Only the leading millisecond digit survives, so 7 ms and 700 ms
-        ' both end in 7, and 123 ms ends in 1.
-        gupdchk(0) = nowTime.ToString("yyyy/MM/dd HH:mm:ss") & CStr(nowTime.Millisecond)
+        ' The stamp is the 19-character "yyyy/MM/dd HH:mm:ss" plus the three-digit millisecond
+        ' count, cut to 20 characters. Only the leading millisecond digit survives, so 7 ms ends in
+        ' 0, 700 ms in 7, and 123 ms in 1.
+        gupdchk(0) = nowTime.ToString("yyyy/MM/dd HH:mm:ss") & nowTime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -393,7 +393,7 @@ Partial Public Class H10画
         Dim nowTime As Date = DateTime.Now
         ' Same 20-character stamp as the other overload: 19 date-time characters plus the leading
         ' millisecond digit.
-        gupdchk(0) = nowTime.ToString("yyyy/MM/dd HH:mm:ss") & CStr(nowTime.Millisecond)
+        gupdchk(0) = nowTime.ToString("yyyy/MM/dd HH:mm:ss") & nowTime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try

@@ -386,11 +386,11 @@ Partial Public Class H10公画
         Dim nowCdate As DateTime = DateTime.Now
 
         ' The formatted time is always 19 characters, and the millisecond count is appended
-        ' unpadded, so this value is at least 20 characters long.
-        gupdchk(0) = nowCdate.ToString("yyyy/MM/dd HH:mm:ss") & nowCdate.Millisecond
+        ' padded to three digits, so this value is at least 20 characters long.
+        gupdchk(0) = nowCdate.ToString("yyyy/MM/dd HH:mm:ss") & nowCdate.Millisecond.ToString("000")
 
         ' Cutting to 20 characters keeps only the first digit of the millisecond count. For
-        ' example, 45 ms and 4 ms both leave a trailing "4", and 7 ms and 700 ms both leave "7".
+        ' example, 45 ms and 4 ms both leave a trailing "0", and 700 ms leaves "7".
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try

@@ -239,11 +239,11 @@ Public Class H11画
         Data_Update = False
 
         Dim dt As DateTime = Date.Now()
-        ' The format gives 19 characters, then the millisecond is appended without padding.
+        ' The format gives 19 characters, then the millisecond is appended padded to three digits.
         ' Substring(0, 20) keeps only its first digit. For example, 12:34:56 and 789 ms gives
-        ' "…12:34:56789", which is cut to "…12:34:567". At least one digit is always appended, so
-        ' the string is never shorter than 20.
-        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond
+        ' "…12:34:56789", which is cut to "…12:34:567", and 7 ms gives "…12:34:560". Three digits
+        ' are always appended, so the string is never shorter than 20.
+        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -298,7 +298,7 @@ Public Class H11画
         Dim mBase As String = System.Reflection.MethodBase.GetCurrentMethod().Name
 
         Dim dt As DateTime = Date.Now()
-        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond
+        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try

@@ -206,7 +206,7 @@ Partial Public Class H12画
         Dim mBase As String = System.Reflection.MethodBase.GetCurrentMethod().Name
 
         Dim dt As DateTime = Date.Now()
-        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond
+        gupdchk(0) = dt.ToString("yyyy/MM/dd HH:mm:ss") & dt.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try

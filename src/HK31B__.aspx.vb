@@ -255,9 +255,9 @@ Public Class HK31公画
         '2)の対応(★必要な場合のみコーディング)↓
         '更新日時のSave。この値で他ユーザが更新したかどうか確認する
         Dim dttime As DateTime = DateTime.Now
-        ' "yyyy/MM/dd HH:mm:ss" is 19 characters. The millisecond is appended unpadded, and the
-        ' cut to 20 keeps only its first digit, so 7, 70 and 700 all add "7".
-        gupdchk(0) = dttime.ToString("yyyy/MM/dd HH:mm:ss") & dttime.Millisecond
+        ' "yyyy/MM/dd HH:mm:ss" is 19 characters. The millisecond is appended padded to three
+        ' digits, and the cut to 20 keeps only its first digit, so 7 and 70 add "0", 700 adds "7".
+        gupdchk(0) = dttime.ToString("yyyy/MM/dd HH:mm:ss") & dttime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         '2)の対応↑
 

@@ -239,10 +239,10 @@ Public Class HK34B画
         Dim ret As Boolean = False
 
         Dim upddt As DateTime = DateTime.Now
-        ' The date-time part is 19 characters long and the milliseconds are appended without
-        ' padding. Cutting to 20 characters keeps only the first millisecond digit: 789 ms ends in
-        ' "7", 45 ms ends in "4", 5 ms ends in "5".
-        gupdchk(0) = upddt.ToString("yyyy/MM/dd HH:mm:ss") & upddt.Millisecond
+        ' The date-time part is 19 characters long and the milliseconds are appended padded to
+        ' three digits. Cutting to 20 characters keeps only the first millisecond digit: 789 ms ends
+        ' in "7", 45 ms and 5 ms end in "0".
+        gupdchk(0) = upddt.ToString("yyyy/MM/dd HH:mm:ss") & upddt.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -295,7 +295,7 @@ Public Class HK34B画
         Dim MethodName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
 
         Dim upddt As DateTime = DateTime.Now
-        gupdchk(0) = upddt.ToString("yyyy/MM/dd HH:mm:ss") & upddt.Millisecond
+        gupdchk(0) = upddt.ToString("yyyy/MM/dd HH:mm:ss") & upddt.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
 

@@ -263,7 +263,7 @@ Public Class HK34画
 
         '更新チェック用
         Dim ws As Date = Date.Now
-        gupdchk(0) = ws.ToString("yyyy/MM/dd HH:mm:ss") & ws.Millisecond '更新用updchkセット
+        gupdchk(0) = ws.ToString("yyyy/MM/dd HH:mm:ss") & ws.Millisecond.ToString("000") '更新用updchkセット
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -312,7 +312,7 @@ Public Class HK34画
 
         '更新チェック用
         Dim ws As Date = Date.Now
-        gupdchk(0) = ws.ToString("yyyy/MM/dd HH:mm:ss") & ws.Millisecond '更新用updchkセット
+        gupdchk(0) = ws.ToString("yyyy/MM/dd HH:mm:ss") & ws.Millisecond.ToString("000") '更新用updchkセット
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try

@@ -192,7 +192,7 @@ Public Class HK35B画
         ' millisecond digits follow, so the string always has at least 20 characters. With a
         ' millisecond of 457 the cut keeps only "4", so two saves in the same tenth of a second
         ' get the same token.
-        gupdchk(0) = nowDate.ToString("yyyy/MM/dd HH:mm:ss") & nowDate.Millisecond
+        gupdchk(0) = nowDate.ToString("yyyy/MM/dd HH:mm:ss") & nowDate.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -229,7 +229,7 @@ Public Class HK35B画
         Dim ret As Boolean = False
         Dim c_mname As String = MethodBase.GetCurrentMethod().Name '自メソッド名
         Dim nowDate As DateTime = DateTime.Now
-        gupdchk(0) = nowDate.ToString("yyyy/MM/dd HH:mm:ss") & nowDate.Millisecond
+        gupdchk(0) = nowDate.ToString("yyyy/MM/dd HH:mm:ss") & nowDate.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         '++++++++++++++++++++++++++++++++++++

@@ -278,11 +278,11 @@ Public Class HK35画
 
         Dim wdatetime As Date
         wdatetime = DateTime.Now
-        ' The stamp is "yyyy/MM/dd HH:mm:ss" (19 characters) followed by the unpadded millisecond
-        ' value, cut to 20 characters. Only the first digit of the milliseconds survives: 7 ms and
-        ' 700 ms both give "…:ss7", and 457 ms gives "…:ss4". The millisecond part always adds at
-        ' least one digit, so Substring(0, 20) cannot run short.
-        gupdchk(0) = wdatetime.ToString("yyyy/MM/dd HH:mm:ss") & wdatetime.Millisecond
+        ' The stamp is "yyyy/MM/dd HH:mm:ss" (19 characters) followed by the three-digit
+        ' millisecond value, cut to 20 characters. Only the first digit of the milliseconds
+        ' survives: 7 ms gives "…:ss0", 700 ms "…:ss7", and 457 ms "…:ss4". The millisecond part
+        ' always adds three digits, so Substring(0, 20) cannot run short.
+        gupdchk(0) = wdatetime.ToString("yyyy/MM/dd HH:mm:ss") & wdatetime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
@@ -327,7 +327,7 @@ Public Class HK35画
 
         Dim wdatetime As Date
         wdatetime = DateTime.Now
-        gupdchk(0) = wdatetime.ToString("yyyy/MM/dd HH:mm:ss") & wdatetime.Millisecond
+        gupdchk(0) = wdatetime.ToString("yyyy/MM/dd HH:mm:ss") & wdatetime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
 

@@ -325,10 +325,10 @@ Partial Public Class H01画2
         Dim nowtime As Date = Date.Now
 
         '他端末でのデータ更新チェック
-        gupdchk(0) = nowtime.ToString("yyyy/MM/dd HH:mm:ss") & nowtime.Millisecond
-        ' The stamp is 19 characters of date and time followed by the milliseconds without
-        ' padding, so it is never shorter than 20 and Substring cannot throw. Cutting to 20 keeps
-        ' only the first millisecond digit: 7 ms keeps "7", 123 ms keeps "1".
+        gupdchk(0) = nowtime.ToString("yyyy/MM/dd HH:mm:ss") & nowtime.Millisecond.ToString("000")
+        ' The stamp is 19 characters of date and time followed by the milliseconds padded to
+        ' three digits, so it is never shorter than 20 and Substring cannot throw. Cutting to 20
+        ' keeps only the first millisecond digit: 7 ms keeps "0", 123 ms keeps "1".
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
             'DB更新
@@ -382,9 +382,9 @@ Partial Public Class H01画2
         Dim nowtime As Date = Date.Now
 
         '他端末でのデータ更新チェック
-        gupdchk(0) = nowtime.ToString("yyyy/MM/dd HH:mm:ss") & nowtime.Millisecond
-        ' Same stamp as in the other Data_Update: 19 characters plus one or more millisecond
-        ' digits, cut to 20.
+        gupdchk(0) = nowtime.ToString("yyyy/MM/dd HH:mm:ss") & nowtime.Millisecond.ToString("000")
+        ' Same stamp as in the other Data_Update: 19 characters plus three millisecond digits,
+        ' cut to 20.
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try

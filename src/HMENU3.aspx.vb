@@ -75,7 +75,7 @@ Public Class HMENU3
                         gken = wK(6)
                         ggap = wK(7)
                         dkey = CInt(wK(8))                                          'ＤＢ接続先Key
-                        gopt3 = wK(12)
+                        If wK.Length > 12 Then gopt3 = wK(12)
                     End If
                     pm.gklpara = wCook
                     pm.guserid = guserid
@@ -1256,10 +1256,13 @@ Public Class HMENU3
             Session("Param") = pm
             If gLock = 0 Then
                 kou.Open()
-                kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-                kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-                kou.HK31公集2()
-                kou.Close()
+                Try
+                    kou.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+                    kou.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+                    kou.HK31公集2()
+                Finally
+                    kou.Close()
+                End Try
             End If
             Response.Redirect("HK31公画.aspx")
         End If
@@ -1513,6 +1516,8 @@ Public Class HMENU3
             End If
             Session("Param") = pm
         Catch ex As Exception
+            SysLock_Get = 1
+            pm.gLock = 1
         Finally
             If dr IsNot Nothing Then dr.Dispose()
             db1.Dispose()

@@ -34,6 +34,15 @@ Public Class MenuTests
     End Sub
 
     <Fact>
+    Public Sub Insurer_number_box_keeps_the_insurer_on_a_number_that_is_not_whole()
+        Insurer(44, 344, "福岡県", "試験組合44")
+        Dim b As New Browser
+        b.Enter("ins44", 44, 344, 2020)
+        b.Post("", New Dictionary(Of String, String) From {{"HCD", "344.6"}, {"__EVENTTARGET", "HCD"}})
+        Assert.Equal("344", Value(b, "HCD"))                   ' not 345, another insurer
+    End Sub
+
+    <Fact>
     Public Sub Prefecture_user_reaches_HMENU2_for_an_insurer_and_its_screens_return_there()
         Insurer(41, 341, "試験県41", "試験組合41")
         TestDb.Exec("DELETE FROM HENY111 WHERE TCD = 41")
@@ -158,6 +167,22 @@ Public Class MenuTests
     End Sub
 
     <Fact>
+    Public Sub Csv_download_of_a_file_gone_from_the_work_folder_tells_the_user()
+        Insurer(42, 342, "試験県42", "試験組合42")
+        TestDb.Exec("DELETE FROM HENY051 WHERE TCD = 42")
+        TestDb.Exec("INSERT INTO HENY051 (NENDO, TCD, HCD, DIV) VALUES ('2020/01/01', 42, 342, 0)")
+        Dim b As New Browser
+        b.Enter("ins42", 42, 342, 2020)
+        Mode(b, 5)
+        b.Post("様04")
+        b.Post("Button3")                                       ' writes the file
+        IO.File.Delete(Value(b, "DWPATH").Replace("\", "/"))   ' the work folder was cleared meanwhile
+        b.Post("Button3")
+        Assert.Equal("text/html", b.ContentType)
+        Assert.Contains("ファイルをダウンロードできませんでした。", b.Html)
+    End Sub
+
+    <Fact>
     Public Sub Business_names_are_saved_for_the_chosen_annex_form()
         Insurer(43, 43, "試験県43", "試験市43")
         TestDb.Exec("DELETE FROM HENY09F11 WHERE TCD = 43")
@@ -177,6 +202,24 @@ Public Class MenuTests
         Assert.Matches("<option selected=""selected"" value=""01"">", b.Html)
         b.Post("終了")
         Assert.EndsWith("/HMENU1.aspx", Page(b))
+    End Sub
+
+    <Fact>
+    Public Sub Annex_form_rows_after_a_row_without_business_name_still_load()
+        Insurer(42, 42, "試験県42", "試験市42")
+        TestDb.Exec("DELETE FROM HENY09F11 WHERE TCD = 42")
+        TestDb.Exec("DELETE FROM 地単名称ﾏｽﾀ WHERE CD = '429901'")
+        TestDb.Exec("INSERT INTO 地単名称ﾏｽﾀ (CD, 事業名) VALUES ('429901', '試験事業42')")
+        TestDb.Exec("DELETE FROM 附表事業名 WHERE CD = '429901'")
+        TestDb.Exec("INSERT INTO 附表事業名 (NENDO, 調整率, 区分, CD, 中名称, 小CD, 市組区分) VALUES ('2020/01/01', 0.95, 1, '429901', '試験', '01', 0)")
+        ' Row 1 has no business name stored (NULL); row 2 has one.
+        TestDb.Exec("INSERT INTO HENY09F11 (NENDO, TCD, HCD, DIV, H0001) VALUES ('2020/01/01', 42, 42, 1, NULL), ('2020/01/01', 42, 42, 2, '429901')")
+        Dim b As New Browser
+        b.Enter("ins42", 42, 42, 2020)
+        b.Post("事業名設定")
+        b.Post("", New Dictionary(Of String, String) From {{"様式名", "0801F"}, {"__EVENTTARGET", "様式名"}})
+        Dim row2 As String = Regex.Match(b.Html, "<select name=""事業名1_02"".*?</select>", RegexOptions.Singleline).Value
+        Assert.Contains("<option selected=""selected"" value=""4299"">", row2)
     End Sub
 
     Private Shared Sub Insurer(ByVal tcd As Integer, ByVal hcd As Integer, ByVal tnm As String, ByVal hnm As String)

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0102.aspx.vb" Inherits="SELNETIX.H0102画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0102画.aspx.vb" Inherits="SELNETIX.H0102画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

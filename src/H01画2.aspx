@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="X_____.aspx.vb" Inherits="SELNETIX.H01画2" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H01画2.aspx.vb" Inherits="SELNETIX.H01画2" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H04_.2.aspx.vb" Inherits="SELNETIX.H04画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H04画.aspx.vb" Inherits="SELNETIX.H04画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

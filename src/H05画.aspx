@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H05_.3.aspx.vb" Inherits="SELNETIX.H05画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H05画.aspx.vb" Inherits="SELNETIX.H05画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0602_.2.aspx.vb" Inherits="SELNETIX.H0602画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0602画.aspx.vb" Inherits="SELNETIX.H0602画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

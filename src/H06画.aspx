@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H06_.2.aspx.vb" Inherits="SELNETIX.H06画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H06画.aspx.vb" Inherits="SELNETIX.H06画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0701Z_.2.aspx.vb" Inherits="SELNETIX.H0701Z画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0701Z画.aspx.vb" Inherits="SELNETIX.H0701Z画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

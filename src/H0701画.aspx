@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0701_.3.aspx.vb" Inherits="SELNETIX.H0701画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0701画.aspx.vb" Inherits="SELNETIX.H0701画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

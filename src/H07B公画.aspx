@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H07B_.aspx.vb" Inherits="SELNETIX.H07B公画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H07B公画.aspx.vb" Inherits="SELNETIX.H07B公画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H07Z_.3.aspx.vb" Inherits="SELNETIX.H07Z画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H07Z画.aspx.vb" Inherits="SELNETIX.H07Z画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

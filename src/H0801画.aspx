@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0801_.3.aspx.vb" Inherits="SELNETIX.H0801画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0801画.aspx.vb" Inherits="SELNETIX.H0801画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0802_.4.aspx.vb" Inherits="SELNETIX.H0802画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0802画.aspx.vb" Inherits="SELNETIX.H0802画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

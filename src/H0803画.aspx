@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0803_.5.aspx.vb" Inherits="SELNETIX.H0803画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0803画.aspx.vb" Inherits="SELNETIX.H0803画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

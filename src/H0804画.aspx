@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0804_.Page.aspx.vb" Inherits="SELNETIX.H0804画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0804画.aspx.vb" Inherits="SELNETIX.H0804画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H081FZ_.2.aspx.vb" Inherits="SELNETIX.H081FZ画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H081FZ画.aspx.vb" Inherits="SELNETIX.H081FZ画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H081F_.4.aspx.vb" Inherits="SELNETIX.H081F画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H081F画.aspx.vb" Inherits="SELNETIX.H081F画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

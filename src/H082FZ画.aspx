@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H082FZ_.3.aspx.vb" Inherits="SELNETIX.H082FZ画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H082FZ画.aspx.vb" Inherits="SELNETIX.H082FZ画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

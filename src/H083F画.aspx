@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H083F_.3.aspx.vb" Inherits="SELNETIX.H083F画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H083F画.aspx.vb" Inherits="SELNETIX.H083F画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

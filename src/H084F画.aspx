@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H084F_.2.aspx.vb" Inherits="SELNETIX.H084F画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H084F画.aspx.vb" Inherits="SELNETIX.H084F画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H1001_.3.aspx.vb" Inherits="SELNETIX.H1001画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H1001画.aspx.vb" Inherits="SELNETIX.H1001画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H1002_.2.aspx.vb" Inherits="SELNETIX.H1002画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H1002画.aspx.vb" Inherits="SELNETIX.H1002画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H10__.2.aspx.vb" Inherits="SELNETIX.H10公画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H10公画.aspx.vb" Inherits="SELNETIX.H10公画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H10_.4.aspx.vb" Inherits="SELNETIX.H10画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H10画.aspx.vb" Inherits="SELNETIX.H10画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H12_.Page.aspx.vb" Inherits="SELNETIX.H12画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H12画.aspx.vb" Inherits="SELNETIX.H12画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

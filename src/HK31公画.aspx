@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HK31B__.aspx.vb" Inherits="SELNETIX.HK31公画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HK31公画.aspx.vb" Inherits="SELNETIX.HK31公画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HK34B_.2.aspx.vb" Inherits="SELNETIX.HK34B画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HK34B画.aspx.vb" Inherits="SELNETIX.HK34B画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

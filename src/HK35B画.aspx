@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HK35B_.2.aspx.vb" Inherits="SELNETIX.HK35B画" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HK35B画.aspx.vb" Inherits="SELNETIX.HK35B画" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,0 @@
-Partial Public Class H01画2
-    Inherits System.Web.UI.Page
-
-End Class

@@ -1,4 +1,0 @@
-Partial Public Class H082F画
-    Inherits System.Web.UI.Page
-
-End Class

@@ -1,8 +1,0 @@
-Option Strict On
-Option Explicit On
-
-
-Partial Public Class H082F画
-    Inherits System.Web.UI.Page
-
-End Class

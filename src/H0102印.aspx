@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0102_.aspx.vb" Inherits="SELNETIX.H0102印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0102印.aspx.vb" Inherits="SELNETIX.H0102印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

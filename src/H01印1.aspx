@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H01_1.aspx.vb" Inherits="SELNETIX.H01印1" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H01印1.aspx.vb" Inherits="SELNETIX.H01印1" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

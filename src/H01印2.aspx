@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H01_2.aspx.vb" Inherits="SELNETIX.H01印2" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H01印2.aspx.vb" Inherits="SELNETIX.H01印2" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

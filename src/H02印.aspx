@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H02_.aspx.vb" Inherits="SELNETIX.H02印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H02印.aspx.vb" Inherits="SELNETIX.H02印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H04_.aspx.vb" Inherits="SELNETIX.H04印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H04印.aspx.vb" Inherits="SELNETIX.H04印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H05_.aspx.vb" Inherits="SELNETIX.H05印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H05印.aspx.vb" Inherits="SELNETIX.H05印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0601_.aspx.vb" Inherits="SELNETIX.H0601印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0601印.aspx.vb" Inherits="SELNETIX.H0601印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H06_.aspx.vb" Inherits="SELNETIX.H06印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H06印.aspx.vb" Inherits="SELNETIX.H06印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

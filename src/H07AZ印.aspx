@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H07AZ_.aspx.vb" Inherits="SELNETIX.H07AZ印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H07AZ印.aspx.vb" Inherits="SELNETIX.H07AZ印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

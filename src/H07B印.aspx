@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H07B_.2.aspx.vb" Inherits="SELNETIX.H07B印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H07B印.aspx.vb" Inherits="SELNETIX.H07B印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0801__.aspx.vb" Inherits="SELNETIX.H0801公印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0801公印.aspx.vb" Inherits="SELNETIX.H0801公印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0803__.aspx.vb" Inherits="SELNETIX.H0803公印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0803公印.aspx.vb" Inherits="SELNETIX.H0803公印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0804_.aspx.vb" Inherits="SELNETIX.H0804印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0804印.aspx.vb" Inherits="SELNETIX.H0804印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

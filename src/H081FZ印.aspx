@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="_____.aspx.vb" Inherits="SELNETIX.H081FZ印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H081FZ印.aspx.vb" Inherits="SELNETIX.H081FZ印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

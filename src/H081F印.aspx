@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H081F_.aspx.vb" Inherits="SELNETIX.H081F印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H081F印.aspx.vb" Inherits="SELNETIX.H081F印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0901_.aspx.vb" Inherits="SELNETIX.H0901印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H0901印.aspx.vb" Inherits="SELNETIX.H0901印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H092FZ_.aspx.vb" Inherits="SELNETIX.H092FZ印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H092FZ印.aspx.vb" Inherits="SELNETIX.H092FZ印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H1001_.aspx.vb" Inherits="SELNETIX.H1001印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H1001印.aspx.vb" Inherits="SELNETIX.H1001印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

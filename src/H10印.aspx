@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H10_.aspx.vb" Inherits="SELNETIX.H10印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H10印.aspx.vb" Inherits="SELNETIX.H10印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

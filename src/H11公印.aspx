@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H11__.aspx.vb" Inherits="SELNETIX.H11公印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H11公印.aspx.vb" Inherits="SELNETIX.H11公印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H11_.aspx.vb" Inherits="SELNETIX.H11印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H11印.aspx.vb" Inherits="SELNETIX.H11印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

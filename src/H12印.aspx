@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H12_.aspx.vb" Inherits="SELNETIX.H12印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="H12印.aspx.vb" Inherits="SELNETIX.H12印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HB31_.aspx.vb" Inherits="SELNETIX.HB31印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HB31印.aspx.vb" Inherits="SELNETIX.HB31印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

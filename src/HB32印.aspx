@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HB32_.aspx.vb" Inherits="SELNETIX.HB32印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HB32印.aspx.vb" Inherits="SELNETIX.HB32印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HB33_.aspx.vb" Inherits="SELNETIX.HB33印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HB33印.aspx.vb" Inherits="SELNETIX.HB33印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

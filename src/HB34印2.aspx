@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HB34_2.aspx.vb" Inherits="SELNETIX.HB34印2" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HB34印2.aspx.vb" Inherits="SELNETIX.HB34印2" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

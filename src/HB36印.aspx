@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HB36_.aspx.vb" Inherits="SELNETIX.HB36印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HB36印.aspx.vb" Inherits="SELNETIX.HB36印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

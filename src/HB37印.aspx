@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HB37_.aspx.vb" Inherits="SELNETIX.HB37印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HB37印.aspx.vb" Inherits="SELNETIX.HB37印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

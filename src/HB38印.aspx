@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HB0308_HB38_.aspx.vb" Inherits="SELNETIX.HB38印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HB38印.aspx.vb" Inherits="SELNETIX.HB38印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HJERR_.aspx.vb" Inherits="SELNETIX.HJERR印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HJERR印.aspx.vb" Inherits="SELNETIX.HJERR印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HJERR_2.aspx.vb" Inherits="SELNETIX.HJERR印2" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HJERR印2.aspx.vb" Inherits="SELNETIX.HJERR印2" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

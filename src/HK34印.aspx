@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HK34_.aspx.vb" Inherits="SELNETIX.HK34印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HK34印.aspx.vb" Inherits="SELNETIX.HK34印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

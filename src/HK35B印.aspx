@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HK35B_.aspx.vb" Inherits="SELNETIX.HK35B印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HK35B印.aspx.vb" Inherits="SELNETIX.HK35B印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

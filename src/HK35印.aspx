@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HK35_.aspx.vb" Inherits="SELNETIX.HK35印" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HK35印.aspx.vb" Inherits="SELNETIX.HK35印" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HK___.aspx.vb" Inherits="SELNETIX.HK実行中" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="HK実行中.aspx.vb" Inherits="SELNETIX.HK実行中" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

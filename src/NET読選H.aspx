@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="NET__.3.aspx.vb" Inherits="SELNETIX.NET読選" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="NET読選.aspx.vb" Inherits="SELNETIX.NET読選" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

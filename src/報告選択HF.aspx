@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="____HF.3.aspx.vb" Inherits="SELNETIX.報告選択HF" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="報告選択HF.aspx.vb" Inherits="SELNETIX.報告選択HF" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="____H.aspx.vb" Inherits="SELNETIX.進行状況H" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="進行状況H.aspx.vb" Inherits="SELNETIX.進行状況H" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

@@ -1,4 +1,4 @@
-﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="____H.2.aspx.vb" Inherits="SELNETIX.附表設定H" %>
+﻿<%@ Page Language="vb" AutoEventWireup="false" CodeBehind="附表設定H.aspx.vb" Inherits="SELNETIX.附表設定H" %>
 <!DOCTYPE html>
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head runat="server">

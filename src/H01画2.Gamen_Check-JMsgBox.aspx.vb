@@ -28,7 +28,7 @@ Partial Public Class H01画2
         '--------------------------------------------------------
         Me.H0031.Text = StrConv(Me.H0031.Text, vbNarrow)
         If IsNumeric(Me.H0031.Text) = False Then
-            Me.H0031.Text = CInt(0)
+            Me.H0031.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0031
@@ -39,7 +39,7 @@ Partial Public Class H01画2
 
         Me.H0038.Text = StrConv(Me.H0038.Text, vbNarrow)
         If IsNumeric(Me.H0038.Text) = False Then
-            Me.H0038.Text = CInt(0)
+            Me.H0038.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0038
@@ -51,7 +51,7 @@ Partial Public Class H01画2
         '--- 共同保険者（者の数）
         Me.H0039.Text = StrConv(Me.H0039.Text, vbNarrow)
         If IsNumeric(Me.H0039.Text) = False Then
-            Me.H0039.Text = CInt(0)
+            Me.H0039.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0039
@@ -63,7 +63,7 @@ Partial Public Class H01画2
         '--- 準拠規約（改正内容）
         Me.H0040.Text = StrConv(Me.H0040.Text, vbNarrow)
         If IsNumeric(Me.H0040.Text) = False Then
-            Me.H0040.Text = CInt(0)
+            Me.H0040.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0040
@@ -75,7 +75,7 @@ Partial Public Class H01画2
         '--- 臨時議会（改正内容）
         Me.H0042.Text = StrConv(Me.H0042.Text, vbNarrow)
         If IsNumeric(Me.H0042.Text) = False Then
-            Me.H0042.Text = CInt(0)
+            Me.H0042.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0042
@@ -87,7 +87,7 @@ Partial Public Class H01画2
         '--- 臨時議員（附帯する事項）
         Me.H0043.Text = StrConv(Me.H0043.Text, vbNarrow)
         If IsNumeric(Me.H0043.Text) = False Then
-            Me.H0043.Text = CInt(0)
+            Me.H0043.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0043
@@ -100,7 +100,7 @@ Partial Public Class H01画2
         '--- 定率報酬（円）
         Me.H0131.Text = StrConv(Me.H0131.Text, vbNarrow)
         If IsNumeric(Me.H0131.Text) = False Then
-            Me.H0131.Text = CInt(0)
+            Me.H0131.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0131
@@ -112,7 +112,7 @@ Partial Public Class H01画2
         '--- 定額報酬（円）
         Me.H0134.Text = StrConv(Me.H0134.Text, vbNarrow)
         If IsNumeric(Me.H0134.Text) = False Then
-            Me.H0134.Text = CInt(0)
+            Me.H0134.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0134
@@ -124,7 +124,7 @@ Partial Public Class H01画2
         '--- 支給議員数（）
         Me.H0132.Text = StrConv(Me.H0132.Text, vbNarrow)
         If IsNumeric(Me.H0132.Text) = False Then
-            Me.H0132.Text = CInt(0)
+            Me.H0132.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0132
@@ -136,7 +136,7 @@ Partial Public Class H01画2
         '--- 活動費（円）
         Me.H0133.Text = StrConv(Me.H0133.Text, vbNarrow)
         If IsNumeric(Me.H0133.Text) = False Then
-            Me.H0133.Text = CInt(0)
+            Me.H0133.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0133
@@ -148,7 +148,7 @@ Partial Public Class H01画2
         '--- 支給議員数（）
         Me.H0136.Text = StrConv(Me.H0136.Text, vbNarrow)
         If IsNumeric(Me.H0136.Text) = False Then
-            Me.H0136.Text = CInt(0)
+            Me.H0136.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0136
@@ -160,7 +160,7 @@ Partial Public Class H01画2
         '--- 期末手当額（円）
         Me.H0137.Text = StrConv(Me.H0137.Text, vbNarrow)
         If IsNumeric(Me.H0137.Text) = False Then
-            Me.H0137.Text = CInt(0)
+            Me.H0137.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0137
@@ -172,7 +172,7 @@ Partial Public Class H01画2
         '--- 業務見込書（千円までの見込み）
         Me.H0160.Text = StrConv(Me.H0160.Text, vbNarrow)
         If IsNumeric(Me.H0160.Text) = False Then
-            Me.H0160.Text = CInt(0)
+            Me.H0160.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0160
@@ -188,7 +188,7 @@ Partial Public Class H01画2
         '--- 議員報酬（円）
         Me.H0062.Text = StrConv(Me.H0062.Text, vbNarrow)
         If IsNumeric(Me.H0062.Text) = False Then
-            Me.H0062.Text = CInt(0)
+            Me.H0062.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0062
@@ -200,7 +200,7 @@ Partial Public Class H01画2
         '--- 改選時費用弁償額（円）
         Me.H0063.Text = StrConv(Me.H0063.Text, vbNarrow)
         If IsNumeric(Me.H0063.Text) = False Then
-            Me.H0063.Text = CInt(0)
+            Me.H0063.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0063
@@ -212,7 +212,7 @@ Partial Public Class H01画2
         '--- 定額分総額（円）
         Me.H0092.Text = StrConv(Me.H0092.Text, vbNarrow)
         If IsNumeric(Me.H0092.Text) = False Then
-            Me.H0092.Text = CInt(0)
+            Me.H0092.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0092
@@ -224,7 +224,7 @@ Partial Public Class H01画2
         '--- 活動費額（円）
         Me.H0093.Text = StrConv(Me.H0093.Text, vbNarrow)
         If IsNumeric(Me.H0093.Text) = False Then
-            Me.H0093.Text = CInt(0)
+            Me.H0093.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0093
@@ -240,7 +240,7 @@ Partial Public Class H01画2
         '--- 支給議員数（）
         Me.H0142.Text = StrConv(Me.H0142.Text, vbNarrow)
         If IsNumeric(Me.H0142.Text) = False Then
-            Me.H0142.Text = CInt(0)
+            Me.H0142.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0142
@@ -252,7 +252,7 @@ Partial Public Class H01画2
         '--- 定額単価（円）
         Me.H0143.Text = StrConv(Me.H0143.Text, vbNarrow)
         If IsNumeric(Me.H0143.Text) = False Then
-            Me.H0143.Text = CInt(0)
+            Me.H0143.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0143
@@ -268,7 +268,7 @@ Partial Public Class H01画2
         '--- 上限額（円）
         Me.H0122.Text = StrConv(Me.H0122.Text, vbNarrow)
         If IsNumeric(Me.H0122.Text) = False Then
-            Me.H0122.Text = CInt(0)
+            Me.H0122.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0122
@@ -280,7 +280,7 @@ Partial Public Class H01画2
         '--- 支給額（円）
         Me.H0123.Text = StrConv(Me.H0123.Text, vbNarrow)
         If IsNumeric(Me.H0123.Text) = False Then
-            Me.H0123.Text = CInt(0)
+            Me.H0123.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0123
@@ -295,7 +295,7 @@ Partial Public Class H01画2
         '--- 衛生費・公用負担額（円）
         Me.H0172.Text = StrConv(Me.H0172.Text, vbNarrow)
         If IsNumeric(Me.H0172.Text) = False Then
-            Me.H0172.Text = CInt(0)
+            Me.H0172.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0172
@@ -306,7 +306,7 @@ Partial Public Class H01画2
         '--- 一般負担額①（円）
         Me.H0173.Text = StrConv(Me.H0173.Text, vbNarrow)
         If IsNumeric(Me.H0173.Text) = False Then
-            Me.H0173.Text = CInt(0)
+            Me.H0173.Text = "0"
             If Errflg = False Then
                 Errflg = True
                 objErrorControl = H0173

@@ -592,7 +592,7 @@ Public Class H06画
         ' check. Blank input fails IsNumeric and becomes "0". Valid input is rewritten as a whole
         ' number, so 1234.6 becomes "1,235", and that rounded value is the one saved.
         If Not IsNumeric(H0011.Text) Then
-            H0011.Text = CStr(0)
+            H0011.Text = "0"
             If msg = "" Then
                 msg = "True"
                 focus = H0011
@@ -604,7 +604,7 @@ Public Class H06画
         '//数値チェック
         H0012.Text = StrConv(H0012.Text, vbNarrow)
         If Not IsNumeric(H0012.Text) Then
-            H0012.Text = CStr(0)
+            H0012.Text = "0"
             If msg = "" Then
                 msg = "True"
                 focus = H0012
@@ -616,7 +616,7 @@ Public Class H06画
         '//数値チェック
         H0021.Text = StrConv(H0021.Text, vbNarrow)
         If Not IsNumeric(H0021.Text) Then
-            H0021.Text = CStr(0)
+            H0021.Text = "0"
             If msg = "" Then
                 msg = "True"
                 focus = H0021
@@ -628,7 +628,7 @@ Public Class H06画
         '//数値チェック
         H0032.Text = StrConv(H0032.Text, vbNarrow)
         If Not IsNumeric(H0032.Text) Then
-            H0032.Text = CStr(0)
+            H0032.Text = "0"
             If msg = "" Then
                 msg = "True"
                 focus = H0032
@@ -640,7 +640,7 @@ Public Class H06画
         '//数値チェック
         H0051.Text = StrConv(H0051.Text, vbNarrow)
         If Not IsNumeric(H0051.Text) Then
-            H0051.Text = CStr(0)
+            H0051.Text = "0"
             If msg = "" Then
                 msg = "True"
                 focus = H0051
@@ -652,7 +652,7 @@ Public Class H06画
         '//数値チェック
         H0052.Text = StrConv(H0052.Text, vbNarrow)
         If Not IsNumeric(H0052.Text) Then
-            H0052.Text = CStr(0)
+            H0052.Text = "0"
             If msg = "" Then
                 msg = "True"
                 focus = H0052
@@ -664,7 +664,7 @@ Public Class H06画
         '//数値チェック
         H0092.Text = StrConv(H0092.Text, vbNarrow)
         If Not IsNumeric(H0092.Text) Then
-            H0092.Text = CStr(0)
+            H0092.Text = "0"
             If msg = "" Then
                 msg = "True"
                 focus = H0092
@@ -676,7 +676,7 @@ Public Class H06画
         '//数値チェック
         H0372.Text = StrConv(H0372.Text, vbNarrow)
         If Not IsNumeric(H0372.Text) Then
-            H0372.Text = CStr(0)
+            H0372.Text = "0"
             If msg = "" Then
                 msg = "True"
                 focus = H0372
@@ -688,7 +688,7 @@ Public Class H06画
         '//数値チェック
         H0102.Text = StrConv(H0102.Text, vbNarrow)
         If Not IsNumeric(H0102.Text) Then
-            H0102.Text = CStr(0)
+            H0102.Text = "0"
             If msg = "" Then
                 msg = "True"
                 focus = H0102
@@ -700,7 +700,7 @@ Public Class H06画
         '//数値チェック
         H0112.Text = StrConv(H0112.Text, vbNarrow)
         If Not IsNumeric(H0112.Text) Then
-            H0112.Text = CStr(0)
+            H0112.Text = "0"
             If msg = "" Then
                 msg = "True"
                 focus = H0112
@@ -712,7 +712,7 @@ Public Class H06画
         '//数値チェック
         H0192.Text = StrConv(H0192.Text, vbNarrow)
         If Not IsNumeric(H0192.Text) Then
-            H0192.Text = CStr(0)
+            H0192.Text = "0"
             If msg = "" Then
                 msg = "True"
                 focus = H0192
@@ -724,7 +724,7 @@ Public Class H06画
         '//数値チェック
         H0382.Text = StrConv(H0382.Text, vbNarrow)
         If Not IsNumeric(H0382.Text) Then
-            H0382.Text = CStr(0)
+            H0382.Text = "0"
             If msg = "" Then
                 msg = "True"
                 focus = H0382
@@ -736,7 +736,7 @@ Public Class H06画
         '//数値チェック
         H0202.Text = StrConv(H0202.Text, vbNarrow)
         If Not IsNumeric(H0202.Text) Then
-            H0202.Text = CStr(0)
+            H0202.Text = "0"
             If msg = "" Then
                 msg = "True"
                 focus = H0202
@@ -748,7 +748,7 @@ Public Class H06画
         '//数値チェック
         H0212.Text = StrConv(H0212.Text, vbNarrow)
         If Not IsNumeric(H0212.Text) Then
-            H0212.Text = CStr(0)
+            H0212.Text = "0"
             If msg = "" Then
                 msg = "True"
                 focus = H0212
@@ -760,7 +760,7 @@ Public Class H06画
         '//数値チェック
         H0291.Text = StrConv(H0291.Text, vbNarrow)
         If Not IsNumeric(H0291.Text) Then
-            H0291.Text = CStr(0)
+            H0291.Text = "0"
             If msg = "" Then
                 msg = "True"
                 focus = H0291
@@ -772,7 +772,7 @@ Public Class H06画
         '//数値チェック
         H0292.Text = StrConv(H0292.Text, vbNarrow)
         If Not IsNumeric(H0292.Text) Then
-            H0292.Text = CStr(0)
+            H0292.Text = "0"
             If msg = "" Then
                 msg = "True"
                 focus = H0292
@@ -784,7 +784,7 @@ Public Class H06画
         '//数値チェック
         H0331.Text = StrConv(H0331.Text, vbNarrow)
         If Not IsNumeric(H0331.Text) Then
-            H0331.Text = CStr(0)
+            H0331.Text = "0"
             If msg = "" Then
                 msg = "True"
                 focus = H0331
@@ -796,7 +796,7 @@ Public Class H06画
         '//数値チェック
         H0332.Text = StrConv(H0332.Text, vbNarrow)
         If Not IsNumeric(H0332.Text) Then
-            H0332.Text = CStr(0)
+            H0332.Text = "0"
             If msg = "" Then
                 msg = "True"
                 focus = H0332
@@ -808,7 +808,7 @@ Public Class H06画
         '//数値チェック
         H0333.Text = StrConv(H0333.Text, vbNarrow)
         If Not IsNumeric(H0333.Text) Then
-            H0333.Text = CStr(0)
+            H0333.Text = "0"
             If msg = "" Then
                 msg = "True"
                 focus = H0333
@@ -820,7 +820,7 @@ Public Class H06画
         '//数値チェック
         H0334.Text = StrConv(H0334.Text, vbNarrow)
         If Not IsNumeric(H0334.Text) Then
-            H0334.Text = CStr(0)
+            H0334.Text = "0"
             If msg = "" Then
                 msg = "True"
                 focus = H0334

@@ -348,7 +348,7 @@ Public Class H07B公画
         ' shown. Resubmitting without correcting the entry therefore saves 0. Only the first
         ' failing box receives focus.
         If Not IsNumeric(H5241.Text) Then
-            H5241.Text = CStr(0)
+            H5241.Text = "0"
             If Not flg Then
                 flg = True
                 obj = H5241
@@ -360,7 +360,7 @@ Public Class H07B公画
         End If
         H5252.Text = StrConv(H5252.Text, VbStrConv.Narrow)    '全角を半角に変換
         If Not IsNumeric(H5252.Text) Then
-            H5252.Text = CStr(0)
+            H5252.Text = "0"
             If Not flg Then
                 flg = True
                 obj = H5252
@@ -371,7 +371,7 @@ Public Class H07B公画
 
         H5211.Text = StrConv(H5211.Text, VbStrConv.Narrow)    '全角を半角に変換
         If Not IsNumeric(H5211.Text) Then
-            H5211.Text = CStr(0)
+            H5211.Text = "0"
             If Not flg Then
                 flg = True
                 obj = H5211
@@ -381,7 +381,7 @@ Public Class H07B公画
         End If
         H5272.Text = StrConv(H5272.Text, VbStrConv.Narrow)    '全角を半角に変換
         If Not IsNumeric(H5272.Text) Then
-            H5272.Text = CStr(0)
+            H5272.Text = "0"
             If Not flg Then
                 flg = True
                 obj = H5272
@@ -391,7 +391,7 @@ Public Class H07B公画
         End If
         H5301.Text = StrConv(H5301.Text, VbStrConv.Narrow)    '全角を半角に変換
         If Not IsNumeric(H5301.Text) Then
-            H5301.Text = CStr(0)
+            H5301.Text = "0"
             If Not flg Then
                 flg = True
                 obj = H5301
@@ -401,7 +401,7 @@ Public Class H07B公画
         End If
         H5302.Text = StrConv(H5302.Text, VbStrConv.Narrow)    '全角を半角に変換
         If Not IsNumeric(H5302.Text) Then
-            H5302.Text = CStr(0)
+            H5302.Text = "0"
             If Not flg Then
                 flg = True
                 obj = H5302
@@ -412,7 +412,7 @@ Public Class H07B公画
 
         H5311.Text = StrConv(H5311.Text, VbStrConv.Narrow)    '全角を半角に変換
         If Not IsNumeric(H5311.Text) Then
-            H5311.Text = CStr(0)
+            H5311.Text = "0"
             If Not flg Then
                 flg = True
                 obj = H5311
@@ -423,7 +423,7 @@ Public Class H07B公画
 
         H5312.Text = StrConv(H5312.Text, VbStrConv.Narrow)    '全角を半角に変換
         If Not IsNumeric(H5312.Text) Then
-            H5312.Text = CStr(0)
+            H5312.Text = "0"
             If Not flg Then
                 flg = True
                 obj = H5312
@@ -434,7 +434,7 @@ Public Class H07B公画
 
         H5331.Text = StrConv(H5331.Text, VbStrConv.Narrow)    '全角を半角に変換
         If Not IsNumeric(H5331.Text) Then
-            H5331.Text = CStr(0)
+            H5331.Text = "0"
             If Not flg Then
                 flg = True
                 obj = H5331

@@ -151,7 +151,7 @@ Public Class H01画1
             For Each c As Object In Page.Controls
                 ' Only the page and its direct children are searched. The first visible, editable
                 ' TextBox in each container gets focus.
-                For Each ctl As Object In CType(c, Object).Controls
+                For Each ctl As Object In c.Controls
                     If (ctl.GetType.ToString = "System.Web.UI.WebControls.TextBox") Then
                         If ctl.Visible = True And ctl.ReadOnly = False Then
                             ctl.Focus()

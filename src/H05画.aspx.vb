@@ -40,8 +40,8 @@ Partial Public Class H05画
         ' example, year 2019, month 201904, prefecture 1, insurer 301 and division 5 give
         ' "2019"+"201904"+"01"+"301"+"05" = "20192019040130105". Each padded part has a fixed
         ' width only while its number stays within that many digits.
-        gchkkey = CStr(gﾈﾝﾄﾞ.ToString("yyyy")) & CStr(gﾈﾝｹﾞﾂ.ToString("yyyyMM")) &
-                  CStr(gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ.ToString("d2")) & CStr(gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ.ToString("d3")) & CStr(gdiv.ToString("d2"))
+        gchkkey = gﾈﾝﾄﾞ.ToString("yyyy") & gﾈﾝｹﾞﾂ.ToString("yyyyMM") &
+                  gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ.ToString("d2") & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ.ToString("d3") & gdiv.ToString("d2")
 
         'ｾｯｼｮﾝからMAX_KEYを取得
         If Session.Item("UpdChk") IsNot Nothing Then
@@ -232,7 +232,7 @@ Partial Public Class H05画
             H0188.Attributes.Add("onfocus", "this.select();")
 
             '年度 テキスト編集
-            NENDO.Text = CStr(gﾈﾝﾄﾞ.ToString("yyyy/MM/dd"))
+            NENDO.Text = gﾈﾝﾄﾞ.ToString("yyyy/MM/dd")
 
 
             '画面中央の見出し
@@ -244,12 +244,12 @@ Partial Public Class H05画
 
 
             '都道府県品名
-            TCD.Text = CStr(gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ.ToString("00"))
+            TCD.Text = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ.ToString("00")
             ' The zero-padded code goes into the condition without quotes.
             TNM.Text = cm.Refer("都道府県ﾏｽﾀ", "TNM", "TCD = " & TCD.Text, "")
 
             '個人事業所品名
-            HCD.Text = CStr(gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ.ToString("000"))
+            HCD.Text = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ.ToString("000")
             HNM.Text = cm.Refer("保険者マスタ", "HNM", "HCD = " & HCD.Text, "")
 
             'DB取得　項目移送   

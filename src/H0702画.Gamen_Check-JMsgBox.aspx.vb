@@ -395,7 +395,7 @@ Partial Public Class H0702画
 
     Protected Sub 仕様ボタン_Click(sender As Object, e As EventArgs) Handles 仕様ボタン.Click
         ' The PDF name ends in the four-digit year of gﾈﾝﾄﾞ, so there is one file per year.
-        Call Window_Open("PDF/H070200_" & CStr(gﾈﾝﾄﾞ.ToString("yyyy")) & ".pdf", "計算式表示")
+        Call Window_Open("PDF/H070200_" & gﾈﾝﾄﾞ.ToString("yyyy") & ".pdf", "計算式表示")
     End Sub
 
     Protected Sub 戻るボタン_Click(sender As Object, e As EventArgs) Handles 戻るボタン.Click

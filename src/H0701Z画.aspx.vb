@@ -755,9 +755,9 @@ Public Class H0701Z画
 
             SQL1 = "Delete From HENY08011A Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
 
-            Dim line = cm.Refer2("変更有無表", "FLG60", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
+            Dim FLG60 = cm.Refer2("変更有無表", "FLG60", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
 
-            If line = 0 Then
+            If FLG60 = 0 Then
 
                 odbc.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
                 Try

@@ -760,9 +760,9 @@ Public Class H0702Z画
 
             SQL1 = "Delete From HENY08021A Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
 
-            Dim line = cm.Refer2("変更有無表", "FLG61", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
+            Dim FLG61 = cm.Refer2("変更有無表", "FLG61", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
 
-            If line = 0 Then
+            If FLG61 = 0 Then
 
                 odbc.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
                 Try

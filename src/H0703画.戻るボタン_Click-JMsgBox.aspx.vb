@@ -37,10 +37,10 @@ Partial Public Class H0703画
             Sql &= "Delete From HENY08032 Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
 
             '変更申請チェック
-            Dim FLG02 As Decimal = cm.Refer2("変更有無表", "FLG23", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
+            Dim FLG23 As Decimal = cm.Refer2("変更有無表", "FLG23", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
             ' Rows are deleted only when FLG23 in 変更有無表 is 0. For any other value the cancel path
             ' only writes the log.
-            If FLG02 = 0 Then
+            If FLG23 = 0 Then
                 Try
                     myDB.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
                     myDB.ExecuteSql5(Sql, -1)

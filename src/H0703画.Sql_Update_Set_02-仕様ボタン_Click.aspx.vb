@@ -1012,13 +1012,11 @@ Partial Public Class H0703画
             ' wrote, since all of them ran on this transaction.
             db.RollbackTransaction()
 
-            ' time holds the client's host address, not a time; it is passed as the first argument
-            ' of the log format.
-            Dim time As String = HttpContext.Current.Request.UserHostAddress
+            Dim ipAddress As String = HttpContext.Current.Request.UserHostAddress
             Dim brow As String = Request.Browser.Browser + Request.Browser.Version   ''ブラウザー
             ' The log line records the address, browser name and version, user id, screen name,
             ' method name, and the exception's source and message.
-            Call cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, time, brow, guserid, "H0703画", msg_midasi, ex.Source, ex.Message))   ''ログファイル
+            Call cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ipAddress, brow, guserid, "H0703画", msg_midasi, ex.Source, ex.Message))   ''ログファイル
 
             ' ex.Message is shown to the user unchanged, with the method name as the title.
             Call JMsgBox(msg_midasi, ex.Message)

@@ -221,8 +221,8 @@ Public Class H01公画
             Data_Set = True
         Catch ex As Exception
             Dim userHostAddress As String = System.Web.HttpContext.Current.Request.UserHostAddress
-            Dim guserid2 As String = Me.Request.Browser.Browser & Me.Request.Browser.Version
-            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, userHostAddress, guserid2, guserid, "H01公画", methodName, ex.Source, ex.Message))
+            Dim browserInfo As String = Me.Request.Browser.Browser & Me.Request.Browser.Version
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, userHostAddress, browserInfo, guserid, "H01公画", methodName, ex.Source, ex.Message))
             If dbRead IsNot Nothing Then dbRead.Dispose()
             Throw ex
 
@@ -257,8 +257,8 @@ Public Class H01公画
         Catch ex As Exception
 
             Dim userHostAddress As String = System.Web.HttpContext.Current.Request.UserHostAddress
-            Dim guserid2 As String = Me.Request.Browser.Browser & Me.Request.Browser.Version
-            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, userHostAddress, guserid2, guserid, "H01公画", methodName, ex.Source, ex.Message))
+            Dim browserInfo As String = Me.Request.Browser.Browser & Me.Request.Browser.Version
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, userHostAddress, browserInfo, guserid, "H01公画", methodName, ex.Source, ex.Message))
             Throw
 
         End Try
@@ -590,8 +590,8 @@ Public Class H01公画
             db.RollbackTransaction()
             Call JMsgBox(methodName, ex.Message)
             Dim userHostAddress As String = System.Web.HttpContext.Current.Request.UserHostAddress
-            Dim guserid2 As String = Me.Request.Browser.Browser & Me.Request.Browser.Version
-            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, userHostAddress, guserid2, guserid, "H01公画", methodName, ex.Source, ex.Message))
+            Dim browserInfo As String = Me.Request.Browser.Browser & Me.Request.Browser.Version
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, userHostAddress, browserInfo, guserid, "H01公画", methodName, ex.Source, ex.Message))
 
         Finally
             db.Disconnect()

@@ -1057,8 +1057,8 @@ Public Class H06画
     Private Sub Window_Open(ByVal pName As String, Optional ByVal pTitle As String = "印刷画面")
         ' A random key keeps repeated clicks from reusing a startup-script key, which ClientScript
         ' would ignore.
-        Dim nRandDouble As Integer = New System.Random().Next(99999)
-        ClientScript.RegisterStartupScript(Me.GetType, "Key" & nRandDouble.ToString("00000"), "<script type='text/javascript'>window.open('" & pName & "','" & pTitle & "','scrollbars=yes,left=0,top=0,resizable=yes,width=900,height=750')</script>")
+        Dim nRand As Integer = New System.Random().Next(99999)
+        ClientScript.RegisterStartupScript(Me.GetType, "Key" & nRand.ToString("00000"), "<script type='text/javascript'>window.open('" & pName & "','" & pTitle & "','scrollbars=yes,left=0,top=0,resizable=yes,width=900,height=750')</script>")
     End Sub
 
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)

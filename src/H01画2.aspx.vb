@@ -221,9 +221,7 @@ Partial Public Class H01画2
                 ' by its exact name, so controls derived from TextBox are not matched. Exit For
                 ' leaves only the inner loop.
                 For Each ctlchild As Object In ctl.Controls
-                    Dim s = ctlchild.GetType.ToString
-
-                    If s = "System.Web.UI.WebControls.TextBox" Then
+                    If ctlchild.GetType.ToString = "System.Web.UI.WebControls.TextBox" Then
                         ' Read-only boxes are skipped so the focus goes to the first box the user
                         ' can type in.
                         If ctlchild.Visible = True And ctlchild.ReadOnly = False Then

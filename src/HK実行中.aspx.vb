@@ -71,7 +71,7 @@ Public Class HK実行中
             If Session("DSN") IsNot Nothing Then
                 DSN = Session("DSN")
             End If
-            Dim para As String = CType(Me.Page.Request.QueryString.Get("P"), String) ' P:ﾊﾟﾗﾒｰﾀｰ
+            Dim para As String = Me.Page.Request.QueryString.Get("P") ' P:ﾊﾟﾗﾒｰﾀｰ
 
             ' A missing P comes back as Nothing, which also equals "" in VB. Err_Rtn then
             ' redirects and ends the request.

@@ -247,7 +247,7 @@ Public Class HK実行中
         Dim ErrCnt As Integer   '読込エラー数
         Dim PGDIV As String
         Dim pRET As String
-        Dim A As Boolean
+        Dim ErrWritten As Boolean
         Dim pKbn As String
         Dim pTcd As String
         Dim pDSN As String
@@ -287,7 +287,7 @@ Public Class HK実行中
         Err_MSG = ""
         pRET = "0"
         ErrCnt = 0
-        A = False
+        ErrWritten = False
 
         pKbn = pPara(3)
         pTcd = pPara(4)
@@ -531,10 +531,10 @@ Public Class HK実行中
             cm2.TaskWrite("M,270,270", pFile)
 
         Catch ex As Exception
-            ' On an exception the message goes out with code 9 and the menu page. A is set so the
+            ' On an exception the message goes out with code 9 and the menu page. ErrWritten is set so the
             ' Finally does not write a second result line after this one.
             cm2.TaskWrite("9," & ex.Message & ",HFDMENU1.aspx", pFile)
-            A = True
+            ErrWritten = True
             Exit Try
         Finally
             If ST Then
@@ -542,7 +542,7 @@ Public Class HK実行中
             End If
 
             '***20140115
-            If A = False Then
+            If ErrWritten = False Then
                 ' Every exit from the Try that did not throw ends here and writes the final result
                 ' line. That includes the early Return False paths for a missing HNK0010 or a
                 ' year/prefecture mismatch. The poller leaves this page only when it reads code 0

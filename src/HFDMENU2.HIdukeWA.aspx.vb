@@ -40,14 +40,14 @@ Partial Public Class HFDMENU2
         '     pKAZU=数値
         '　　　pYM='Y'/'M'/'D'
         '出力：iCnt + pYM 
-        Dim AA = pDate
+        Dim wRtn = pDate
 
         Try
 
             ' An empty date comes back unchanged, without parsing.
             If pDate = "" Then
-                AA = pDate
-                Return AA
+                wRtn = pDate
+                Return wRtn
             Else
                 ' An 8-character value is taken as yyyymmdd, so "20190131" becomes "2019/01/31".
                 ' Any other length goes to the parser as given.
@@ -73,8 +73,8 @@ Partial Public Class HFDMENU2
 
                 ' An unknown pYM leaves the date unchanged. The result is in the culture's general
                 ' format and includes the time, not yyyy/mm/dd.
-                AA = wDate.ToString()
-                Return AA
+                wRtn = wDate.ToString()
+                Return wRtn
             End If
 
         Catch ex As Exception

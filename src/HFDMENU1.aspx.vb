@@ -1317,7 +1317,7 @@ Check:
         Dim gGenpyoPath As String = "IN_" & sv_tcd & sv_hcd & "_" & System.DateTime.Now.ToString("yyyyMMdd") & "_" & System.DateTime.Now.ToString("HHmmss") & System.DateTime.Now.Millisecond.ToString("000")
 
         Dim Temp As String = ""
-        Dim el As Encoding = Encoding.GetEncoding(932)
+        Dim enc As Encoding = Encoding.GetEncoding(932)
         Dim FD_TXT As String = ""
         Dim FD_TXT2 As String = ""
         Dim gIN_CNT As Integer = 0
@@ -1426,19 +1426,19 @@ Check:
                             If File.Exists(WorkPath & "\" & gGenpyoPath & "\" & FD_file.Name) = True Then
                                 Dim objReader As System.IO.StreamReader
                                 objReader = New  _
-                                  System.IO.StreamReader(WorkPath & "\" & gGenpyoPath & "\" & FD_file.Name, el)
+                                  System.IO.StreamReader(WorkPath & "\" & gGenpyoPath & "\" & FD_file.Name, enc)
                                 FD_TXT = objReader.ReadToEnd '1つ目のファイル内容
                                 objReader.Close()
 
                                 File.Delete(WorkPath & "\" & gGenpyoPath & "\" & FD_file.Name)
 
                                 objReader = New  _
-                                  System.IO.StreamReader(WorkPath & "\" & Temp & "\" & FD_file.Name, el)
+                                  System.IO.StreamReader(WorkPath & "\" & Temp & "\" & FD_file.Name, enc)
                                 FD_TXT2 = objReader.ReadToEnd '2つ目のファイル内容
                                 objReader.Close()
 
                                 Dim objWriter As New  _
-                                    System.IO.StreamWriter(WorkPath & "\" & gGenpyoPath & "\" & FD_file.Name, True, el)
+                                    System.IO.StreamWriter(WorkPath & "\" & gGenpyoPath & "\" & FD_file.Name, True, enc)
                                 objWriter.Write(FD_TXT + FD_TXT2) '1つ目に2つ目の内容を追加
                                 objWriter.Close()
 
@@ -1465,7 +1465,7 @@ Check:
 
                     Dim objReader As System.IO.StreamReader
                     objReader = New  _
-                      System.IO.StreamReader(WorkPath & "\" & gGenpyoPath & "\HNK0010", el)
+                      System.IO.StreamReader(WorkPath & "\" & gGenpyoPath & "\HNK0010", enc)
                     FD_TXT = objReader.ReadToEnd '1つ目のファイル内容
                     objReader.Close()
 

@@ -20,7 +20,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim R As System.Data.Odbc.OdbcDataReader = Nothing
         Dim SQL As String = ""
         Dim Buff As String = ""
-        Dim pTrue As Boolean = False
+        Dim fileOpen As Boolean = False
         Dim outCnt As Integer = 0 'HY0602CV総括表用データ件数
         '集計SQL
         '出力データを取得するＳＱＬ文の生成
@@ -99,9 +99,9 @@ Partial Public Class FPDCLASShcsvH30
         ' Code page 932 is Shift-JIS. Passing False overwrites any existing file at pPATH instead
         ' of appending.
         Dim sw As New StreamWriter(pPATH, False, sjis1_enc)
-        ' pTrue stays True while the writer is open. Finally then closes it only when the normal
+        ' fileOpen stays True while the writer is open. Finally then closes it only when the normal
         ' Close below was skipped.
-        pTrue = True
+        fileOpen = True
         Try
             'ヘッダー出力
             Buff = ""
@@ -241,13 +241,13 @@ Partial Public Class FPDCLASShcsvH30
                 End While    'WHILEの終わり
             End If
             sw.Close()
-            pTrue = False
+            fileOpen = False
         Catch ex As Exception
             ' The message is prefixed with the function name and the cause is kept as the inner
             ' exception. Failures surface only as exceptions, so a normal return is always True.
             Throw New Exception("HY0602CV " & ex.Message, ex)
         Finally
-            If pTrue = True Then
+            If fileOpen = True Then
                 sw.Close()
             End If
             ' This runs after an exception too. A file holding only the header, or nothing at all,

@@ -10,7 +10,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim MyReader As System.Data.Odbc.OdbcDataReader = Nothing
         Dim SQL As String = ""
         Dim retStr As String = ""
-        Dim foundFlag As Boolean = False
+        Dim fileOpen As Boolean = False
         Dim cnt As Integer = 0
 
         SQL += "SELECT "
@@ -96,7 +96,7 @@ Partial Public Class FPDCLASShcsvH30
         ' so an earlier file at pPATH is lost even when this run finds nothing.
         Dim sw As New StreamWriter(pPATH, False, enc)
 
-        foundFlag = True
+        fileOpen = True
         Try
             ' The header order must match the field order appended per row and the SELECT list.
             ' H0081_A is headed as H0081.
@@ -270,7 +270,7 @@ Partial Public Class FPDCLASShcsvH30
             sw.Close()
             ' Cleared after the normal close so that Finally does not close the writer a second
             ' time. While it is still True, Finally closes it after a failure.
-            foundFlag = False
+            fileOpen = False
             Exit Try
 
             '例外処理
@@ -279,7 +279,7 @@ Partial Public Class FPDCLASShcsvH30
             ' exception.
             Throw New Exception("HY06CV " & ex.Message, ex)
         Finally
-            If foundFlag Then sw.Close()
+            If fileOpen Then sw.Close()
             ' When no row was written, the file is removed even though the header was written, so
             ' callers must treat a missing file as "no data". Otherwise the row count is added to
             ' the running total HENCNT.

@@ -15,7 +15,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim OdbcReader As System.Data.Odbc.OdbcDataReader = Nothing
         Dim strSQL As String = ""
         Dim strw_CSV As String = ""
-        Dim fs As Boolean = False
+        Dim fileOpen As Boolean = False
         Dim hcnt As Integer = 0
         '*******************************************
         strSQL = "SELECT "
@@ -101,9 +101,9 @@ Partial Public Class FPDCLASShcsvH30
         ' pPATH.
         Dim _encode As System.Text.Encoding = System.Text.Encoding.GetEncoding(932)
         Dim objFile As StreamWriter = New StreamWriter(pPATH, False, _encode)
-        ' fs marks the writer as still open, so Finally closes it only when the normal close was
+        ' fileOpen marks the writer as still open, so Finally closes it only when the normal close was
         ' not reached.
-        fs = True
+        fileOpen = True
         Try
             '****************************************************************************************
             strw_CSV = ""
@@ -302,13 +302,13 @@ Partial Public Class FPDCLASShcsvH30
             '****************************************************************************************
 
             objFile.Close()
-            fs = False
+            fileOpen = False
         Catch ex As Exception
             ' The function name is prefixed and the original error is kept as the inner exception.
             ' The function therefore either returns True or throws; False is never returned.
             Throw New Exception("HY0701ZCV " & ex.Message(), ex)
         Finally
-            If fs Then objFile.Close()
+            If fileOpen Then objFile.Close()
             ' This runs after an error too. With zero rows the file is deleted. Otherwise it is
             ' kept, including rows written before any error, and those rows are added to HENCNT.
             If hcnt = 0 And File.Exists(pPATH) = True Then

@@ -9,7 +9,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim RS As System.Data.Odbc.OdbcDataReader = Nothing
         Dim WW_SQL As String = ""
         Dim WW_SQLDATA As String = ""
-        Dim WW_HEADER As Boolean = False
+        Dim WW_OPEN As Boolean = False
         Dim WW_COUNT As Integer = 0
 
 
@@ -310,7 +310,7 @@ Partial Public Class FPDCLASShcsvH30
         ' This flag means the writer is still open and needs closing. It is cleared only after the
         ' normal Close below, so Finally closes the file exactly once on every path that enters
         ' the Try.
-        WW_HEADER = True
+        WW_OPEN = True
 
         Try
 
@@ -921,10 +921,10 @@ Partial Public Class FPDCLASShcsvH30
 
             End If
 
-            ' This is the normal close. Clearing WW_HEADER right after it stops Finally from
+            ' This is the normal close. Clearing WW_OPEN right after it stops Finally from
             ' closing the writer a second time.
             WW_FILE.Close()
-            WW_HEADER = False
+            WW_OPEN = False
 
 
         Catch ex As Exception
@@ -935,7 +935,7 @@ Partial Public Class FPDCLASShcsvH30
         Finally
             ' This runs only when the Try left early, so any buffered lines are flushed before the
             ' file is deleted or kept below.
-            If WW_HEADER = True Then
+            If WW_OPEN = True Then
                 WW_FILE.Close()
             End If
 

@@ -10,7 +10,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim dRd As OdbcDataReader = Nothing
         Dim sSql As String = ""
         Dim wSTR As String = ""
-        Dim WW_JIG1 As Boolean = False
+        Dim wOpen As Boolean = False
         Dim wCNT As Integer = 0
 
         '********************************************************************************************************************
@@ -93,7 +93,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim fn As System.IO.StreamWriter = New System.IO.StreamWriter(pPATH, False, enc)
         ' Marks the writer as open. Finally closes it only if the normal path did not reach
         ' fn.Close().
-        WW_JIG1 = True
+        wOpen = True
         Try
             'タイトル
             Dim wTITLE As String = ""
@@ -253,13 +253,13 @@ Partial Public Class FPDCLASShcsvH30
             End If
 
             fn.Close()
-            WW_JIG1 = False
+            wOpen = False
         Catch ex As Exception
             ' Prefixes the method name and keeps the original exception as the inner one.
             Throw New Exception("HY0702ZCV " & ex.Message, ex)
         Finally
             '例外発生時はここで処理をおさめる
-            If WW_JIG1 = True Then
+            If wOpen = True Then
                 fn.Close()
             End If
 

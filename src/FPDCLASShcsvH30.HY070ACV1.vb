@@ -26,8 +26,8 @@ Partial Public Class FPDCLASShcsvH30
         Dim reccnt As Integer = 0
         Dim sw As System.IO.StreamWriter
         Dim enc As System.Text.Encoding
-        ' WW_csv is True only while the writer is open and has not yet been closed normally.
-        Dim WW_csv As Boolean = False
+        ' WW_OPEN is True only while the writer is open and has not yet been closed normally.
+        Dim WW_OPEN As Boolean = False
 
         ' Every column gets an alias made of its table prefix, an underscore and its column name.
         ' The reader below looks columns up by these aliases. Renaming one here without changing
@@ -641,7 +641,7 @@ Partial Public Class FPDCLASShcsvH30
         sw = New System.IO.StreamWriter(pPATH, False, enc)
         ' From here until the normal Close this flag marks the writer as open, so the Finally
         ' block can close it if anything below throws.
-        WW_csv = True
+        WW_OPEN = True
         'タイトル行の追加
         Try
             ' The header line must list exactly the columns the loop appends, in the same order
@@ -1851,7 +1851,7 @@ Partial Public Class FPDCLASShcsvH30
             sw.Close()
             ' Clearing the flag right after the normal Close keeps the Finally block from closing
             ' the writer a second time.
-            WW_csv = False
+            WW_OPEN = False
 
         Catch ex As Exception
             ' The message is prefixed with the function name, and the original exception is kept
@@ -1859,10 +1859,10 @@ Partial Public Class FPDCLASShcsvH30
             ' leaves, so a caller never gets the False value set at the start.
             Throw New Exception("HY070ACV1 " & ex.Message, ex)
         Finally
-            ' WW_csv is True only between opening the writer and the normal Close. So this Close
+            ' WW_OPEN is True only between opening the writer and the normal Close. So this Close
             ' runs only when an exception left the writer open. It also closes the file before the
             ' delete below tries to remove it.
-            If WW_csv = True Then
+            If WW_OPEN = True Then
                 sw.Close()
             End If
             ' reccnt is zero in two cases: the query returned nothing, or an exception struck

@@ -17,7 +17,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim dbReader As System.Data.Odbc.OdbcDataReader = Nothing
         Dim strSQL As String = ""
         Dim strLine As String = ""
-        Dim fl As Boolean = False
+        Dim fileOpen As Boolean = False
         ' Starting at 0 means a failure before the first row is written is handled as an empty
         ' export, and the file is deleted.
         Dim cntRec As Integer = 0
@@ -346,10 +346,10 @@ Partial Public Class FPDCLASShcsvH30
         ' (Shift-JIS). If opening fails, the exception leaves the method without the "HY070AZCV"
         ' prefix, the Finally block does not run, and HENCNT is unchanged.
         Dim MySr As New System.IO.StreamWriter(pPATH, False, System.Text.Encoding.GetEncoding(932))
-        ' fl stays True until the normal Close inside the Try. The Finally block therefore closes
+        ' fileOpen stays True until the normal Close inside the Try. The Finally block therefore closes
         ' the writer only when the Try body failed before that point. The file must be closed
         ' there before the empty-file check can delete it.
-        fl = True
+        fileOpen = True
         Try
 
             strLine = ""
@@ -996,10 +996,10 @@ Partial Public Class FPDCLASShcsvH30
                     cntRec = cntRec + 1
                 Loop
             End If
-            ' On the normal path the writer is closed here, and fl is cleared so the Finally block
+            ' On the normal path the writer is closed here, and fileOpen is cleared so the Finally block
             ' does not close it a second time.
             MySr.Close()
-            fl = False
+            fileOpen = False
 
         Catch ex As Exception
             ' The original exception is kept as InnerException. The prefix shows which export
@@ -1007,7 +1007,7 @@ Partial Public Class FPDCLASShcsvH30
             Throw New Exception("HY070AZCV " & ex.Message, ex)
         Finally
             ' This also runs on the error path, after the Catch has rethrown.
-            If fl Then MySr.Close()
+            If fileOpen Then MySr.Close()
             'レコードが0件なら
             If (cntRec = 0) And (System.IO.File.Exists(pPATH)) Then
                 ' The file is removed only when no data row was written. An empty result therefore

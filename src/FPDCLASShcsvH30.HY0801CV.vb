@@ -22,7 +22,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim RS As System.Data.Odbc.OdbcDataReader = Nothing
         Dim SQL As String = ""
         Dim strW As String = ""
-        Dim fg As Boolean
+        Dim fileOpen As Boolean
         Dim r As Integer = 0
 
         ' The select list, the header in ﾍﾀﾞｰ and the row built in the loop must list the
@@ -187,7 +187,7 @@ Partial Public Class FPDCLASShcsvH30
         ' the "HY0801CV" prefix, and nothing is deleted. Passing False overwrites any existing
         ' file at pPATH.
         Dim sw As New StreamWriter(pPATH, False, sjis)
-        fg = True
+        fileOpen = True
 
         Try
 
@@ -498,10 +498,10 @@ Partial Public Class FPDCLASShcsvH30
 
                 End While
             End If
-            ' fg is cleared only after a successful close, so Finally closes the writer only when
+            ' fileOpen is cleared only after a successful close, so Finally closes the writer only when
             ' the Try left it open.
             sw.Close()
-            fg = False
+            fileOpen = False
 
         Catch ex As Exception
             ' The message gains the method name, and the original exception stays as
@@ -509,7 +509,7 @@ Partial Public Class FPDCLASShcsvH30
             Throw New Exception("HY0801CV " + ex.Message, ex)
 
         Finally
-            If fg Then
+            If fileOpen Then
                 sw.Close()
             End If
             ' An empty result leaves a file holding only the header, which is removed here. This

@@ -43,7 +43,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim drData As OdbcDataReader = Nothing
         Dim strSQL As String = ""
         Dim strLINE As String = ""
-        Dim SWbinary As Boolean = False
+        Dim swOpen As Boolean = False
         Dim lngFILE_CNT As Integer = 0
         Dim 項目 As New List(Of String())       '{見出し, 別名, 形式 X/R/N/L}
         Dim 参照 As New List(Of String)
@@ -83,7 +83,7 @@ Partial Public Class FPDCLASShcsvH30
         strSQL += " ORDER BY tb1.NENDO ASC, tb1.HCD ASC"
 
         Dim sw As New System.IO.StreamWriter(pPATH, False, System.Text.Encoding.GetEncoding(932))
-        SWbinary = True
+        swOpen = True
 
         Try
             strLINE = """年度"",""保険者番号"",""保険者名"",""H0151"""
@@ -133,12 +133,12 @@ Partial Public Class FPDCLASShcsvH30
                 lngFILE_CNT = lngFILE_CNT + 1
             End While
             sw.Close()
-            SWbinary = False
+            swOpen = False
 
         Catch ex As Exception
             Throw New Exception(pName & " " & ex.Message, ex)
         Finally
-            If SWbinary = True Then
+            If swOpen = True Then
                 sw.Close()
             End If
             If drData IsNot Nothing Then drData.Dispose()

@@ -17,7 +17,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim drData As System.Data.Odbc.OdbcDataReader = Nothing
         Dim strSQL As String = ""
         Dim strLINE As String = ""
-        Dim SWbinary As Boolean = False
+        Dim swOpen As Boolean = False
 
         ' This counts data lines written, excluding the header. Finally reads it to choose between
         ' deleting the file and adding to HENCNT.
@@ -404,7 +404,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim sw As New System.IO.StreamWriter(pPATH, False, SWENC)
         ' The flag records that the writer is still open. Finally uses it to close the writer only
         ' when the normal path did not already close it.
-        SWbinary = True
+        swOpen = True
 
         Try
             strLINE = ""
@@ -1266,7 +1266,7 @@ Partial Public Class FPDCLASShcsvH30
             sw.Close()
             ' This is cleared right after the normal close so that Finally does not close the
             ' writer again.
-            SWbinary = False
+            swOpen = False
 
         Catch ex As Exception
             ' The error is rethrown with the function name as a prefix, and the original exception
@@ -1276,7 +1276,7 @@ Partial Public Class FPDCLASShcsvH30
         Finally
             ' On an exception the normal close was skipped. The writer is closed here so the file
             ' is flushed and released before the delete check runs.
-            If SWbinary = True Then
+            If swOpen = True Then
                 sw.Close()
             End If
 

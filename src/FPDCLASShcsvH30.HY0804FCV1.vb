@@ -17,9 +17,9 @@ Partial Public Class FPDCLASShcsvH30
         Dim odrA As Odbc.OdbcDataReader = Nothing
         Dim strSQL As String = ""
         Dim strSQL1 As String = ""
-        ' bolEnd stays True while the writer may still be open. The Finally block closes the
+        ' bolOpen stays True while the writer may still be open. The Finally block closes the
         ' writer itself only when the normal path did not get as far as its own Close.
-        Dim bolEnd As Boolean = False
+        Dim bolOpen As Boolean = False
         ' intCNT counts data lines only, never the title row. Zero therefore means the file holds
         ' nothing but headings.
         Dim intCNT As Integer = 0
@@ -408,7 +408,7 @@ Partial Public Class FPDCLASShcsvH30
 
         ' This is set before the Try so that any failure after the writer has opened leaves the
         ' flag True for the Finally block.
-        bolEnd = True
+        bolOpen = True
         Try
 
             'タイトル行
@@ -1299,7 +1299,7 @@ Partial Public Class FPDCLASShcsvH30
 
             ' The flag is cleared only after a successful close, so the Finally block does not
             ' close the writer a second time.
-            bolEnd = False
+            bolOpen = False
 
         Catch ex As Exception
             ' The function name is prefixed to the message and the original exception is kept as
@@ -1310,7 +1310,7 @@ Partial Public Class FPDCLASShcsvH30
 
             ' On the error path, the writer is closed here so that the file is no longer held open
             ' when it may be deleted just below.
-            If bolEnd = True Then
+            If bolOpen = True Then
 
                 CTS1.Close()
             End If

@@ -13,7 +13,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim objReader As OdbcDataReader = Nothing
         Dim strSQL As String = ""            'SQL文
         Dim strWRK As String = ""            'ワーク文字列
-        Dim tstFlag As Boolean = False
+        Dim fileOpen As Boolean = False
         Dim myRecCount As Integer = 0
 
         'SQL
@@ -159,9 +159,9 @@ Partial Public Class FPDCLASShcsvH30
         'ファイルへ書き込む
         Dim hFILE As New System.IO.StreamWriter(pPATH, False, enc)
 
-        ' tstFlag stays True until the normal close, so Finally closes the writer only when an
+        ' fileOpen stays True until the normal close, so Finally closes the writer only when an
         ' exception skipped that close.
-        tstFlag = True
+        fileOpen = True
 
         ' The writer is opened before Try, so a failure to create or overwrite pPATH escapes
         ' without the HY0902CV prefix and skips the Finally block.
@@ -453,14 +453,14 @@ Partial Public Class FPDCLASShcsvH30
             End If
 
             hFILE.Close()
-            tstFlag = False
+            fileOpen = False
 
         Catch ex As Exception
             ' The method name is put in front of the message, and the original exception is kept
             ' as the inner exception.
             Throw New Exception("HY0902CV " & ex.Message, ex)
         Finally
-            If tstFlag = True Then
+            If fileOpen = True Then
                 hFILE.Close()
             End If
             ' A run with no data rows deletes the file even though the header was written, so the

@@ -19,7 +19,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim RS As OdbcDataReader = Nothing 'DataReader 
         Dim SQL As String = ""
         Dim buf As String = ""
-        Dim rec As Boolean = False
+        Dim fileOpen As Boolean = False
         Dim wcnt As Integer = 0
 
         ' Each selected column name has the form H{section}01{column}0{group}, with section 1
@@ -306,7 +306,7 @@ Partial Public Class FPDCLASShcsvH30
         ' written as they are read.
         SQL &= " ORDER BY tb1.NENDO ASC , tb1.HCD ASC "
 
-        rec = False
+        fileOpen = False
         ' Code page 932 is Shift-JIS. Characters it cannot represent are written as the
         ' encoder's replacement character rather than raising an error.
         Dim objEncoding As System.Text.Encoding = System.Text.Encoding.GetEncoding(932)
@@ -317,7 +317,7 @@ Partial Public Class FPDCLASShcsvH30
 
         ' The flag is set only once the writer exists, so the Finally block never tries to
         ' close a writer that was not opened.
-        rec = True
+        fileOpen = True
         Try
             '------------------------------
             'ヘッダセット
@@ -1064,9 +1064,9 @@ Partial Public Class FPDCLASShcsvH30
             End If
             objSW.Close()
             ' The flag is cleared after the explicit close so the Finally block does not close
-            ' the writer a second time. If anything above throws, rec is still True and the
+            ' the writer a second time. If anything above throws, fileOpen is still True and the
             ' Finally block closes the writer.
-            rec = False
+            fileOpen = False
 
         Catch ex As Exception
             ' The method name is prefixed to the message, and the original exception is kept
@@ -1076,7 +1076,7 @@ Partial Public Class FPDCLASShcsvH30
         Finally
             ' The writer must be closed before the delete below, because File.Delete cannot
             ' remove the file while this handle still holds it open.
-            If rec Then objSW.Close()
+            If fileOpen Then objSW.Close()
             '■■ﾜｰｸ用のして削除
             If wcnt = 0 And System.IO.File.Exists(pPATH) Then
                 System.IO.File.Delete(pPATH)

@@ -23,7 +23,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim SQLtxt1 As String = ""
 
         Dim sCSV As String = ""
-        Dim errflag As Boolean = False
+        Dim fileOpen As Boolean = False
         ' hhb counts the data lines written, excluding the header. It decides both the
         ' empty-file delete and the HENCNT increment.
         Dim hhb As Integer = 0
@@ -337,9 +337,9 @@ Partial Public Class FPDCLASShcsvH30
         ' the Try, so a failure to open the path propagates without the function-name prefix.
         ' In that case neither the delete nor the HENCNT update in the Finally block runs.
         SR = New System.IO.StreamWriter(pPATH, False, encoding)
-        ' errflag stays True until the normal Close succeeds. The Finally block uses it to
+        ' fileOpen stays True until the normal Close succeeds. The Finally block uses it to
         ' close the writer only when the Try was left early.
-        errflag = True
+        fileOpen = True
 
         Try
             'ヘッダー
@@ -1175,7 +1175,7 @@ Partial Public Class FPDCLASShcsvH30
             SR.Close()
             ' This is cleared only after Close has flushed the file, so a failure while
             ' closing still sends the Finally block down the closing path.
-            errflag = False
+            fileOpen = False
 
         Catch ex As Exception
             ' Any failure in the header, the query or the row building is rethrown. The
@@ -1187,7 +1187,7 @@ Partial Public Class FPDCLASShcsvH30
             ' writer is closed here, and the delete and count steps below still run. If some
             ' lines were written before the failure, the partial file is kept and those lines
             ' are added to HENCNT. If none were written, the file is deleted.
-            If errflag = True Then
+            If fileOpen = True Then
 
                 ' This Close runs only when the Try was left before its own Close completed.
                 SR.Close()

@@ -23,7 +23,7 @@ Partial Public Class FPDCLASShcsvH30
                              ByVal pﾎｹﾝｼｬﾊﾞﾝｺﾞｳ As String) As Boolean
         Dim hists As OdbcDataReader = Nothing
         Dim 医療機関SQL, str出力 As String
-        Dim outFile As Boolean = False
+        Dim fileOpen As Boolean = False
         Dim CNT As Integer = 0
 
         ' In the query, g選択=0 picks the one insurer given by pﾎｹﾝｼｬﾊﾞﾝｺﾞｳ and g選択=1 picks every
@@ -119,7 +119,7 @@ Partial Public Class FPDCLASShcsvH30
         sw_f = New StreamWriter(pPATH, False, enc)
         ' Marks the writer as still open, so Finally closes it only when the normal Close was not
         ' reached.
-        outFile = True
+        fileOpen = True
         '-------------------------------------------------------------------------------------------------
         Try
             'ヘッダ行追加
@@ -289,12 +289,12 @@ Partial Public Class FPDCLASShcsvH30
             End If
             sw_f.Close()
             ' Cleared after the normal Close so Finally does not close the writer a second time.
-            outFile = False
+            fileOpen = False
         Catch ex As Exception
             ' Prefixes the method name and keeps the original exception as the inner one.
             Throw New Exception("HY1001CV " & ex.Message, ex)
         Finally
-            If (outFile = True) Then
+            If (fileOpen = True) Then
                 sw_f.Close()
             End If
             '0件ファイル削除

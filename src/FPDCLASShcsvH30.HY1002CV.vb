@@ -12,7 +12,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim Reader As OdbcDataReader = Nothing
         Dim SQLtxt As String = ""
         Dim HENSU As String = ""
-        Dim cflg As Boolean = False
+        Dim fileOpen As Boolean = False
         Dim CNT As Integer = 0
         '年度表
         SQLtxt = "SELECT "
@@ -99,9 +99,9 @@ Partial Public Class FPDCLASShcsvH30
         ' Code page 932 is Shift-JIS. False overwrites any existing file at pPATH instead of
         ' appending.
         Dim reStream As New StreamWriter(pPATH, False, enc)
-        ' cflg stays True while the writer is open, so Finally closes it only when the normal
+        ' fileOpen stays True while the writer is open, so Finally closes it only when the normal
         ' Close was not reached.
-        cflg = True
+        fileOpen = True
         Try
 
             HENSU = ""
@@ -251,14 +251,14 @@ Partial Public Class FPDCLASShcsvH30
             reStream.Close()
             ' Cleared only after a successful Close, so Finally does not close the writer a second
             ' time.
-            cflg = False
+            fileOpen = False
         Catch ex As Exception
             ' The function name is prefixed to the message and the original exception is kept as
             ' the inner exception. Because of this, a failure reaches the caller as an exception
             ' rather than as a False return.
             Throw New Exception("HY1002CV " & ex.Message, ex)
         Finally
-            If cflg = True Then
+            If fileOpen = True Then
                 reStream.Close()
             End If
             ' A run with no data rows removes the file, even though the header line was already

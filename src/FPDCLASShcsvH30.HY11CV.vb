@@ -13,7 +13,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim SQLcmd As String = ""
         Dim WW_Line As String = ""
 
-        Dim hflag As Boolean = False
+        Dim fileOpen As Boolean = False
         Dim hcnt As Integer = 0
         '
         SQLcmd = ""
@@ -61,9 +61,9 @@ Partial Public Class FPDCLASShcsvH30
 
         ' Code page 932 is Shift-JIS. False overwrites any existing file at pPATH.
         Dim fs As New System.IO.StreamWriter(pPATH, False, System.Text.Encoding.GetEncoding(932))
-        ' hflag stays True until the normal close, so Finally closes the writer only when the Try
+        ' fileOpen stays True until the normal close, so Finally closes the writer only when the Try
         ' block left early.
-        hflag = True
+        fileOpen = True
         Try
             WW_Line = ""
             WW_Line &= """年度"""
@@ -140,13 +140,13 @@ Partial Public Class FPDCLASShcsvH30
             End If
             fs.Close()
 
-            hflag = False
+            fileOpen = False
         Catch ex As Exception
             ' Errors are rethrown with the function name prefixed, so callers see an exception
             ' rather than a False result.
             Throw New Exception("HY11CV " + ex.Message, ex)
         Finally
-            If hflag = True Then
+            If fileOpen = True Then
                 fs.Close()
             End If
 

@@ -8,7 +8,7 @@ Partial Public Class FPDCLASShcsvH30
     ''' and any failure is rethrown with the method name prefixed.
     ''' </summary>
     Public Function HY0102CV(ByVal g選択 As Integer, ByVal pPATH As String, ByVal pﾈﾝﾄﾞ As String, ByVal pﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ As String, ByVal pﾎｹﾝｼｬﾊﾞﾝｺﾞｳ As String) As Boolean
-        Dim dc As OdbcDataReader = Nothing
+        Dim dr As OdbcDataReader = Nothing
         Dim SQL As String = ""
         Dim 出力項目 As String = ""
         Dim w_open As Boolean = False
@@ -111,47 +111,47 @@ Partial Public Class FPDCLASShcsvH30
             wrstr = wrstr & ",""H0175"""
             sw1.WriteLine(wrstr)
 
-            dc = DBJ.ExecuteSql2(SQL, -1)
+            dr = DBJ.ExecuteSql2(SQL, -1)
 
             ' With no rows the file holds only the header, iFILCNT stays 0 and Finally deletes it.
-            If dc.HasRows = True Then
-                While dc.Read
+            If dr.HasRows = True Then
+                While dr.Read
                     出力項目 = ""
-                    出力項目 &= """" & GetWareki2(dc("tb1_NENDO"), "ggJJ年度") & """"
-                    出力項目 &= "," & Val(dc("tb1_HCD")).ToString("000")
-                    出力項目 &= "," & If(IsDBNull(Refer("保険者マスタ", "HNM", "TCD=" & dc("tb1_TCD") & " AND " & "HCD" & "=" & dc("tb1_HCD"))) = False,
-                                        If(Refer("保険者マスタ", "HNM", "TCD=" & dc("tb1_TCD") & " AND " & "HCD" & "=" & dc("tb1_HCD")) <> "",
-                                        """" & Refer("保険者マスタ", "HNM", "TCD=" & dc("tb1_TCD") & " AND " & "HCD" & "=" & dc("tb1_HCD")) & """", ""), "")
-                    出力項目 &= "," & dc("tb1_H0061")
-                    出力項目 &= "," & dc("tb1_H0063")
-                    出力項目 &= "," & dc("tb1_H0064")
-                    出力項目 &= "," & dc("tb1_H0065")
-                    出力項目 &= "," & dc("tb1_H0066")
-                    出力項目 &= "," & dc("tb1_H0071")
-                    出力項目 &= "," & dc("tb1_H0072")
-                    出力項目 &= "," & dc("tb1_H0073")
-                    出力項目 &= "," & dc("tb1_H0074")
-                    出力項目 &= "," & dc("tb1_H0075")
-                    出力項目 &= "," & dc("tb1_H0081")
-                    出力項目 &= "," & dc("tb1_H0082")
-                    出力項目 &= "," & dc("tb1_H0083")
-                    出力項目 &= "," & dc("tb1_H0084")
-                    出力項目 &= "," & dc("tb1_H0085")
-                    出力項目 &= "," & dc("tb1_H0141")
-                    出力項目 &= "," & dc("tb1_H0142")
-                    出力項目 &= "," & dc("tb1_H0143")
-                    出力項目 &= "," & dc("tb1_H0144")
-                    出力項目 &= "," & dc("tb1_H0145")
-                    出力項目 &= "," & dc("tb1_H0121")
-                    出力項目 &= "," & dc("tb1_H0122")
-                    出力項目 &= "," & dc("tb1_H0123")
-                    出力項目 &= "," & dc("tb1_H0124")
-                    出力項目 &= "," & dc("tb1_H0125")
-                    出力項目 &= "," & dc("tb1_H0171")
-                    出力項目 &= "," & dc("tb1_H0172")
-                    出力項目 &= "," & dc("tb1_H0173")
-                    出力項目 &= "," & dc("tb1_H0174")
-                    出力項目 &= "," & dc("tb1_H0175")
+                    出力項目 &= """" & GetWareki2(dr("tb1_NENDO"), "ggJJ年度") & """"
+                    出力項目 &= "," & Val(dr("tb1_HCD")).ToString("000")
+                    出力項目 &= "," & If(IsDBNull(Refer("保険者マスタ", "HNM", "TCD=" & dr("tb1_TCD") & " AND " & "HCD" & "=" & dr("tb1_HCD"))) = False,
+                                        If(Refer("保険者マスタ", "HNM", "TCD=" & dr("tb1_TCD") & " AND " & "HCD" & "=" & dr("tb1_HCD")) <> "",
+                                        """" & Refer("保険者マスタ", "HNM", "TCD=" & dr("tb1_TCD") & " AND " & "HCD" & "=" & dr("tb1_HCD")) & """", ""), "")
+                    出力項目 &= "," & dr("tb1_H0061")
+                    出力項目 &= "," & dr("tb1_H0063")
+                    出力項目 &= "," & dr("tb1_H0064")
+                    出力項目 &= "," & dr("tb1_H0065")
+                    出力項目 &= "," & dr("tb1_H0066")
+                    出力項目 &= "," & dr("tb1_H0071")
+                    出力項目 &= "," & dr("tb1_H0072")
+                    出力項目 &= "," & dr("tb1_H0073")
+                    出力項目 &= "," & dr("tb1_H0074")
+                    出力項目 &= "," & dr("tb1_H0075")
+                    出力項目 &= "," & dr("tb1_H0081")
+                    出力項目 &= "," & dr("tb1_H0082")
+                    出力項目 &= "," & dr("tb1_H0083")
+                    出力項目 &= "," & dr("tb1_H0084")
+                    出力項目 &= "," & dr("tb1_H0085")
+                    出力項目 &= "," & dr("tb1_H0141")
+                    出力項目 &= "," & dr("tb1_H0142")
+                    出力項目 &= "," & dr("tb1_H0143")
+                    出力項目 &= "," & dr("tb1_H0144")
+                    出力項目 &= "," & dr("tb1_H0145")
+                    出力項目 &= "," & dr("tb1_H0121")
+                    出力項目 &= "," & dr("tb1_H0122")
+                    出力項目 &= "," & dr("tb1_H0123")
+                    出力項目 &= "," & dr("tb1_H0124")
+                    出力項目 &= "," & dr("tb1_H0125")
+                    出力項目 &= "," & dr("tb1_H0171")
+                    出力項目 &= "," & dr("tb1_H0172")
+                    出力項目 &= "," & dr("tb1_H0173")
+                    出力項目 &= "," & dr("tb1_H0174")
+                    出力項目 &= "," & dr("tb1_H0175")
 
                     sw1.WriteLine(CNM_CUT(出力項目))
 
@@ -181,8 +181,8 @@ Partial Public Class FPDCLASShcsvH30
                 ' rows are still added to HENCNT.
                 HENCNT = HENCNT + iFILCNT
             End If
-            If dc IsNot Nothing Then
-                dc.Dispose()
+            If dr IsNot Nothing Then
+                dr.Dispose()
             End If
         End Try
 

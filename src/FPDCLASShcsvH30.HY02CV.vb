@@ -9,7 +9,7 @@ Partial Public Class FPDCLASShcsvH30
     Public Function HY02CV(g選択 As Integer, pPATH As String, pﾈﾝﾄﾞ As String, pﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ As String, pﾎｹﾝｼｬﾊﾞﾝｺﾞｳ As String) As Boolean
         '古い医療費通知H30年度変換テーブル 管内無し
 
-        Dim BACHKNKI As System.Data.Odbc.OdbcDataReader = Nothing
+        Dim RS As System.Data.Odbc.OdbcDataReader = Nothing
         Dim SQL As String, OtLine As String
 
         Dim FILE_OPEN_F As Boolean
@@ -117,54 +117,54 @@ Partial Public Class FPDCLASShcsvH30
             objSW.WriteLine(OtLine)
 
             'SQL実行&読込
-            BACHKNKI = DBJ.ExecuteSql2(SQL, -1)
+            RS = DBJ.ExecuteSql2(SQL, -1)
 
-            If BACHKNKI.HasRows = True Then
-                While BACHKNKI.Read()
+            If RS.HasRows = True Then
+                While RS.Read()
 
                     OtLine = ""
                     '年度西暦→和暦変換
-                    If BACHKNKI.Item("tb1_NENDO") = "2019/01/01" Then
+                    If RS.Item("tb1_NENDO") = "2019/01/01" Then
                         '2019/01/01は平成30年度とする（仕様書より）
-                        OtLine = OtLine & """" & GetWareki2(CStr(DateAdd("M", 5, BACHKNKI.Item("tb1_NENDO"))), "ggJJ年度") & """"
+                        OtLine = OtLine & """" & GetWareki2(CStr(DateAdd("M", 5, RS.Item("tb1_NENDO"))), "ggJJ年度") & """"
                     Else
-                        OtLine = OtLine & """" & GetWareki2(CStr(BACHKNKI.Item("tb1_NENDO")), "ggJJ年度") & """"
+                        OtLine = OtLine & """" & GetWareki2(CStr(RS.Item("tb1_NENDO")), "ggJJ年度") & """"
                     End If
                     '保険者コード
-                    OtLine = OtLine & "," & Val(BACHKNKI.Item("tb1_HCD")).ToString("000")
+                    OtLine = OtLine & "," & Val(RS.Item("tb1_HCD")).ToString("000")
                     '保険者名(名前マスタ)
                     OtLine = OtLine & "," & _
-                        If(IsDBNull(Refer("保険者マスタ", "HNM", "TCD=" & BACHKNKI.Item("tb1_TCD") & " AND " & "HCD" & "=" & BACHKNKI.Item("tb1_HCD"))) = False, _
-                            If(Refer("保険者マスタ", "HNM", "TCD=" & BACHKNKI.Item("tb1_TCD") & " AND " & "HCD" & "=" & BACHKNKI.Item("tb1_HCD")) <> "", _
-                                """" & Refer("保険者マスタ", "HNM", "TCD=" & BACHKNKI.Item("tb1_TCD") & " AND " & "HCD" & "=" & BACHKNKI.Item("tb1_HCD")) & """", ""), "")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0011")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0012")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0021")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0022")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0031")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0032")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0041")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0042")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0051")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0052")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0061")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0062")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0071")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0072")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0081")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0082")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0091")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0092")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0101")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0102")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0111")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0112")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0121")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0122")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0131")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0132")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0141")
-                    OtLine = OtLine & "," & BACHKNKI.Item("tb1_H0142")
+                        If(IsDBNull(Refer("保険者マスタ", "HNM", "TCD=" & RS.Item("tb1_TCD") & " AND " & "HCD" & "=" & RS.Item("tb1_HCD"))) = False, _
+                            If(Refer("保険者マスタ", "HNM", "TCD=" & RS.Item("tb1_TCD") & " AND " & "HCD" & "=" & RS.Item("tb1_HCD")) <> "", _
+                                """" & Refer("保険者マスタ", "HNM", "TCD=" & RS.Item("tb1_TCD") & " AND " & "HCD" & "=" & RS.Item("tb1_HCD")) & """", ""), "")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0011")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0012")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0021")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0022")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0031")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0032")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0041")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0042")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0051")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0052")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0061")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0062")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0071")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0072")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0081")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0082")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0091")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0092")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0101")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0102")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0111")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0112")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0121")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0122")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0131")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0132")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0141")
+                    OtLine = OtLine & "," & RS.Item("tb1_H0142")
 
                     objSW.WriteLine(CNM_CUT(OtLine))
                     ' Counted after the write, so only rows actually written are added.
@@ -194,8 +194,8 @@ Partial Public Class FPDCLASShcsvH30
             Else
                 HENCNT = HENCNT + cnt
             End If
-            If BACHKNKI IsNot Nothing Then
-                BACHKNKI.Dispose()
+            If RS IsNot Nothing Then
+                RS.Dispose()
             End If
         End Try
         HY02CV = True

@@ -3,7 +3,7 @@ Imports System.Data.Odbc
 Partial Public Class FPDCLASShcsvH30
 
     Public Function HY04CV(ByVal g選択 As Integer, ByVal pPATH As String, ByVal pﾈﾝﾄﾞ As String, ByVal pﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ As String, ByVal pﾎｹﾝｼｬﾊﾞﾝｺﾞｳ As String) As Boolean
-        Dim dt As System.Data.Odbc.OdbcDataReader = Nothing
+        Dim dr As System.Data.Odbc.OdbcDataReader = Nothing
 
         Dim msg As String = ""
         Dim sData As String = ""
@@ -135,68 +135,68 @@ Partial Public Class FPDCLASShcsvH30
             sData &= ",""H0153"""
             sw.WriteLine(sData)
 
-            dt = DBJ.ExecuteSql2(msg, -1)
-            If dt.HasRows Then
-                Do While dt.Read()
+            dr = DBJ.ExecuteSql2(msg, -1)
+            If dr.HasRows Then
+                Do While dr.Read()
                     '取得したデータをもとにCSVファイルを書き込む
                     sData = ""
                     ' The year 2019/01/01 is moved 5 months to 2019/06/01 before the era label is
                     ' made. Every other year is formatted as stored.
-                    If dt("tb1_NENDO") = "2019/01/01" Then
-                        sData &= """" & GetWareki2(DateAdd("M", 5, dt("tb1_NENDO")), "ggJJ年度") & """"
+                    If dr("tb1_NENDO") = "2019/01/01" Then
+                        sData &= """" & GetWareki2(DateAdd("M", 5, dr("tb1_NENDO")), "ggJJ年度") & """"
                     Else
-                        sData &= """" & GetWareki2(dt("tb1_NENDO"), "ggJJ年度") & """"
+                        sData &= """" & GetWareki2(dr("tb1_NENDO"), "ggJJ年度") & """"
                     End If
                     ' HCD is padded to three digits, so 305 gives "305".
-                    sData &= "," & Val(dt("tb1_HCD")).ToString("000")
+                    sData &= "," & Val(dr("tb1_HCD")).ToString("000")
                     ' A missing or empty name gives an empty, unquoted field. Any other name is
                     ' wrapped in quotes.
-                    sData &= "," & If(IsDBNull(Refer("保険者マスタ", "HNM", "TCD=" & dt("tb1_TCD") & " AND " & "HCD" & "=" & dt("tb1_HCD"))) = False, If(Refer("保険者マスタ", "HNM", "TCD=" & dt("tb1_TCD") & " AND " & "HCD" & "=" & dt("tb1_HCD")) <> "", """" & Refer("保険者マスタ", "HNM", "TCD=" & dt("tb1_TCD") & " AND " & "HCD" & "=" & dt("tb1_HCD")) & """", ""), "")
-                    sData &= "," & dt("tb1_H0011")
-                    sData &= "," & dt("tb1_H0012")
-                    sData &= "," & dt("tb1_H0013")
-                    sData &= "," & dt("tb1_H0021")
-                    sData &= "," & dt("tb1_H0022")
-                    sData &= "," & dt("tb1_H0023")
-                    sData &= "," & dt("tb1_H0031")
-                    sData &= "," & dt("tb1_H0032")
-                    sData &= "," & dt("tb1_H0033")
-                    sData &= "," & dt("tb1_H0041")
-                    sData &= "," & dt("tb1_H0042")
-                    sData &= "," & dt("tb1_H0043")
-                    sData &= "," & dt("tb1_H0051")
-                    sData &= "," & dt("tb1_H0052")
-                    sData &= "," & dt("tb1_H0053")
-                    sData &= "," & dt("tb1_H0061")
-                    sData &= "," & dt("tb1_H0062")
-                    sData &= "," & dt("tb1_H0063")
-                    sData &= "," & dt("tb1_H0071")
-                    sData &= "," & dt("tb1_H0072")
-                    sData &= "," & dt("tb1_H0073")
-                    sData &= "," & dt("tb1_H0081")
-                    sData &= "," & dt("tb1_H0082")
-                    sData &= "," & dt("tb1_H0083")
-                    sData &= "," & dt("tb1_H0091")
-                    sData &= "," & dt("tb1_H0092")
-                    sData &= "," & dt("tb1_H0093")
-                    sData &= "," & dt("tb1_H0101")
-                    sData &= "," & dt("tb1_H0102")
-                    sData &= "," & dt("tb1_H0103")
-                    sData &= "," & dt("tb1_H0111")
-                    sData &= "," & dt("tb1_H0112")
-                    sData &= "," & dt("tb1_H0113")
-                    sData &= "," & dt("tb1_H0121")
-                    sData &= "," & dt("tb1_H0122")
-                    sData &= "," & dt("tb1_H0123")
-                    sData &= "," & dt("tb1_H0131")
-                    sData &= "," & dt("tb1_H0132")
-                    sData &= "," & dt("tb1_H0133")
-                    sData &= "," & dt("tb1_H0141")
-                    sData &= "," & dt("tb1_H0142")
-                    sData &= "," & dt("tb1_H0143")
-                    sData &= "," & dt("tb1_H0151")
-                    sData &= "," & dt("tb1_H0152")
-                    sData &= "," & dt("tb1_H0153")
+                    sData &= "," & If(IsDBNull(Refer("保険者マスタ", "HNM", "TCD=" & dr("tb1_TCD") & " AND " & "HCD" & "=" & dr("tb1_HCD"))) = False, If(Refer("保険者マスタ", "HNM", "TCD=" & dr("tb1_TCD") & " AND " & "HCD" & "=" & dr("tb1_HCD")) <> "", """" & Refer("保険者マスタ", "HNM", "TCD=" & dr("tb1_TCD") & " AND " & "HCD" & "=" & dr("tb1_HCD")) & """", ""), "")
+                    sData &= "," & dr("tb1_H0011")
+                    sData &= "," & dr("tb1_H0012")
+                    sData &= "," & dr("tb1_H0013")
+                    sData &= "," & dr("tb1_H0021")
+                    sData &= "," & dr("tb1_H0022")
+                    sData &= "," & dr("tb1_H0023")
+                    sData &= "," & dr("tb1_H0031")
+                    sData &= "," & dr("tb1_H0032")
+                    sData &= "," & dr("tb1_H0033")
+                    sData &= "," & dr("tb1_H0041")
+                    sData &= "," & dr("tb1_H0042")
+                    sData &= "," & dr("tb1_H0043")
+                    sData &= "," & dr("tb1_H0051")
+                    sData &= "," & dr("tb1_H0052")
+                    sData &= "," & dr("tb1_H0053")
+                    sData &= "," & dr("tb1_H0061")
+                    sData &= "," & dr("tb1_H0062")
+                    sData &= "," & dr("tb1_H0063")
+                    sData &= "," & dr("tb1_H0071")
+                    sData &= "," & dr("tb1_H0072")
+                    sData &= "," & dr("tb1_H0073")
+                    sData &= "," & dr("tb1_H0081")
+                    sData &= "," & dr("tb1_H0082")
+                    sData &= "," & dr("tb1_H0083")
+                    sData &= "," & dr("tb1_H0091")
+                    sData &= "," & dr("tb1_H0092")
+                    sData &= "," & dr("tb1_H0093")
+                    sData &= "," & dr("tb1_H0101")
+                    sData &= "," & dr("tb1_H0102")
+                    sData &= "," & dr("tb1_H0103")
+                    sData &= "," & dr("tb1_H0111")
+                    sData &= "," & dr("tb1_H0112")
+                    sData &= "," & dr("tb1_H0113")
+                    sData &= "," & dr("tb1_H0121")
+                    sData &= "," & dr("tb1_H0122")
+                    sData &= "," & dr("tb1_H0123")
+                    sData &= "," & dr("tb1_H0131")
+                    sData &= "," & dr("tb1_H0132")
+                    sData &= "," & dr("tb1_H0133")
+                    sData &= "," & dr("tb1_H0141")
+                    sData &= "," & dr("tb1_H0142")
+                    sData &= "," & dr("tb1_H0143")
+                    sData &= "," & dr("tb1_H0151")
+                    sData &= "," & dr("tb1_H0152")
+                    sData &= "," & dr("tb1_H0153")
                     sw.WriteLine(CNM_CUT(sData))
                     ' Only data rows are counted, not the header.
                     w件数 += 1
@@ -221,8 +221,8 @@ Partial Public Class FPDCLASShcsvH30
             Else
                 HENCNT = HENCNT + w件数
             End If
-            If dt IsNot Nothing Then
-                dt.Dispose()
+            If dr IsNot Nothing Then
+                dr.Dispose()
             End If
         End Try
         ' Success returns True. Failures throw instead of returning False.

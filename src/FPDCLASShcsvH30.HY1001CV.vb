@@ -21,7 +21,7 @@ Partial Public Class FPDCLASShcsvH30
     Public Function HY1001CV(ByVal g選択 As Integer, ByVal pPATH As String, _
                              ByVal pﾈﾝﾄﾞ As String, ByVal pﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ As String, _
                              ByVal pﾎｹﾝｼｬﾊﾞﾝｺﾞｳ As String) As Boolean
-        Dim hists As OdbcDataReader = Nothing
+        Dim dr As OdbcDataReader = Nothing
         Dim 医療機関SQL, str出力 As String
         Dim fileOpen As Boolean = False
         Dim CNT As Integer = 0
@@ -195,92 +195,92 @@ Partial Public Class FPDCLASShcsvH30
             str出力 &= ",""H0073"""
             sw_f.WriteLine(str出力)
 
-            hists = DBJ.ExecuteSql2(医療機関SQL, -1)        ' SQL を実行して結果返却
-            If (hists.HasRows) Then
-                While hists.Read
+            dr = DBJ.ExecuteSql2(医療機関SQL, -1)        ' SQL を実行して結果返却
+            If (dr.HasRows) Then
+                While dr.Read
                     str出力 = ""
                     ' Only the exact stored value 2019/01/01 is shifted five months, to
                     ' 2019/06/01, before the era label is built. Every other year value is
                     ' converted as stored.
-                    If (hists("tb1_NENDO") = "2019/01/01") Then
-                        str出力 &= """" & GetWareki2(CStr(DateAdd("M", 5, hists("tb1_NENDO"))), "ggJJ年度") & """"
+                    If (dr("tb1_NENDO") = "2019/01/01") Then
+                        str出力 &= """" & GetWareki2(CStr(DateAdd("M", 5, dr("tb1_NENDO"))), "ggJJ年度") & """"
                     Else
-                        str出力 &= """" & GetWareki2(hists("tb1_NENDO"), "ggJJ年度") & """"
+                        str出力 &= """" & GetWareki2(dr("tb1_NENDO"), "ggJJ年度") & """"
                     End If
                     ' Insurer number is padded to three digits, e.g. 5 becomes 005. The query
                     ' limits it to 300 to 887, so it is normally already three digits.
-                    str出力 &= "," & Val(hists("tb1_HCD")).ToString("000")
+                    str出力 &= "," & Val(dr("tb1_HCD")).ToString("000")
                     '保険者名を取得
-                    str出力 &= "," & If(IsDBNull(Refer("保険者マスタ", "HNM", "TCD=" & hists("tb1_TCD") & " AND " & "HCD" & "=" & hists("tb1_HCD"))) = True, _
-                                         "", If(Refer("保険者マスタ", "HNM", "TCD=" & hists("tb1_TCD") & " AND " & "HCD" & "=" & hists("tb1_HCD")) <> "", _
-                                                     """" & Refer("保険者マスタ", "HNM", "TCD=" & hists("tb1_TCD") & " AND " & "HCD" & "=" & hists("tb1_HCD")) & """", ""))
-                    str出力 &= "," & hists("tb1_H0111")
-                    str出力 &= "," & hists("tb1_H0112")
-                    str出力 &= "," & hists("tb1_H0113")
-                    str出力 &= "," & hists("tb1_H0121")
-                    str出力 &= "," & hists("tb1_H0122")
-                    str出力 &= "," & hists("tb1_H0123")
-                    str出力 &= "," & hists("tb1_H0131")
-                    str出力 &= "," & hists("tb1_H0132")
-                    str出力 &= "," & hists("tb1_H0133")
+                    str出力 &= "," & If(IsDBNull(Refer("保険者マスタ", "HNM", "TCD=" & dr("tb1_TCD") & " AND " & "HCD" & "=" & dr("tb1_HCD"))) = True, _
+                                         "", If(Refer("保険者マスタ", "HNM", "TCD=" & dr("tb1_TCD") & " AND " & "HCD" & "=" & dr("tb1_HCD")) <> "", _
+                                                     """" & Refer("保険者マスタ", "HNM", "TCD=" & dr("tb1_TCD") & " AND " & "HCD" & "=" & dr("tb1_HCD")) & """", ""))
+                    str出力 &= "," & dr("tb1_H0111")
+                    str出力 &= "," & dr("tb1_H0112")
+                    str出力 &= "," & dr("tb1_H0113")
+                    str出力 &= "," & dr("tb1_H0121")
+                    str出力 &= "," & dr("tb1_H0122")
+                    str出力 &= "," & dr("tb1_H0123")
+                    str出力 &= "," & dr("tb1_H0131")
+                    str出力 &= "," & dr("tb1_H0132")
+                    str出力 &= "," & dr("tb1_H0133")
                     ' Ratio columns are parsed as Decimal and always written with four decimals,
                     ' e.g. 1.5 becomes 1.5000. A null value here raises an exception, which ends
                     ' the whole export.
-                    str出力 &= "," & Decimal.Parse(hists("tb1_H0134")).ToString("0.0000")
-                    str出力 &= "," & hists("tb1_H0135")
-                    str出力 &= "," & hists("tb1_H0211")
-                    str出力 &= "," & hists("tb1_H0212")
-                    str出力 &= "," & hists("tb1_H0213")
-                    str出力 &= "," & hists("tb1_H0221")
-                    str出力 &= "," & hists("tb1_H0222")
-                    str出力 &= "," & hists("tb1_H0223")
-                    str出力 &= "," & hists("tb1_H0231")
-                    str出力 &= "," & hists("tb1_H0232")
-                    str出力 &= "," & hists("tb1_H0233")
-                    str出力 &= "," & Decimal.Parse(hists("tb1_H0234")).ToString("0.0000")
-                    str出力 &= "," & hists("tb1_H0235")
-                    str出力 &= "," & hists("tb1_H0311")
-                    str出力 &= "," & hists("tb1_H0312")
-                    str出力 &= "," & hists("tb1_H0313")
-                    str出力 &= "," & hists("tb1_H0321")
-                    str出力 &= "," & hists("tb1_H0322")
-                    str出力 &= "," & hists("tb1_H0323")
-                    str出力 &= "," & hists("tb1_H0331")
-                    str出力 &= "," & hists("tb1_H0332")
-                    str出力 &= "," & hists("tb1_H0333")
-                    str出力 &= "," & Decimal.Parse(hists("tb1_H0334")).ToString("0.0000")
-                    str出力 &= "," & hists("tb1_H0335")
-                    str出力 &= "," & hists("tb1_H0411")
-                    str出力 &= "," & hists("tb1_H0412")
-                    str出力 &= "," & hists("tb1_H0413")
-                    str出力 &= "," & hists("tb1_H0421")
-                    str出力 &= "," & hists("tb1_H0422")
-                    str出力 &= "," & hists("tb1_H0423")
-                    str出力 &= "," & hists("tb1_H0431")
-                    str出力 &= "," & hists("tb1_H0432")
-                    str出力 &= "," & hists("tb1_H0433")
-                    str出力 &= "," & Decimal.Parse(hists("tb1_H0434")).ToString("0.0000")
-                    str出力 &= "," & hists("tb1_H0435")
-                    str出力 &= "," & hists("tb1_H0511")
-                    str出力 &= "," & hists("tb1_H0512")
-                    str出力 &= "," & hists("tb1_H0513")
-                    str出力 &= "," & hists("tb1_H0521")
-                    str出力 &= "," & hists("tb1_H0522")
-                    str出力 &= "," & hists("tb1_H0523")
-                    str出力 &= "," & hists("tb1_H0531")
-                    str出力 &= "," & hists("tb1_H0532")
-                    str出力 &= "," & hists("tb1_H0533")
-                    str出力 &= "," & Decimal.Parse(hists("tb1_H0534")).ToString("0.0000")
-                    str出力 &= "," & hists("tb1_H0535")
-                    str出力 &= "," & hists("tb1_H0051")
-                    str出力 &= "," & hists("tb1_H0052")
-                    str出力 &= "," & hists("tb1_H0053")
-                    str出力 &= "," & hists("tb1_H0061")
-                    str出力 &= "," & hists("tb1_H0062")
-                    str出力 &= "," & hists("tb1_H0063")
-                    str出力 &= "," & hists("tb1_H0071")
-                    str出力 &= "," & hists("tb1_H0072")
-                    str出力 &= "," & hists("tb1_H0073")
+                    str出力 &= "," & Decimal.Parse(dr("tb1_H0134")).ToString("0.0000")
+                    str出力 &= "," & dr("tb1_H0135")
+                    str出力 &= "," & dr("tb1_H0211")
+                    str出力 &= "," & dr("tb1_H0212")
+                    str出力 &= "," & dr("tb1_H0213")
+                    str出力 &= "," & dr("tb1_H0221")
+                    str出力 &= "," & dr("tb1_H0222")
+                    str出力 &= "," & dr("tb1_H0223")
+                    str出力 &= "," & dr("tb1_H0231")
+                    str出力 &= "," & dr("tb1_H0232")
+                    str出力 &= "," & dr("tb1_H0233")
+                    str出力 &= "," & Decimal.Parse(dr("tb1_H0234")).ToString("0.0000")
+                    str出力 &= "," & dr("tb1_H0235")
+                    str出力 &= "," & dr("tb1_H0311")
+                    str出力 &= "," & dr("tb1_H0312")
+                    str出力 &= "," & dr("tb1_H0313")
+                    str出力 &= "," & dr("tb1_H0321")
+                    str出力 &= "," & dr("tb1_H0322")
+                    str出力 &= "," & dr("tb1_H0323")
+                    str出力 &= "," & dr("tb1_H0331")
+                    str出力 &= "," & dr("tb1_H0332")
+                    str出力 &= "," & dr("tb1_H0333")
+                    str出力 &= "," & Decimal.Parse(dr("tb1_H0334")).ToString("0.0000")
+                    str出力 &= "," & dr("tb1_H0335")
+                    str出力 &= "," & dr("tb1_H0411")
+                    str出力 &= "," & dr("tb1_H0412")
+                    str出力 &= "," & dr("tb1_H0413")
+                    str出力 &= "," & dr("tb1_H0421")
+                    str出力 &= "," & dr("tb1_H0422")
+                    str出力 &= "," & dr("tb1_H0423")
+                    str出力 &= "," & dr("tb1_H0431")
+                    str出力 &= "," & dr("tb1_H0432")
+                    str出力 &= "," & dr("tb1_H0433")
+                    str出力 &= "," & Decimal.Parse(dr("tb1_H0434")).ToString("0.0000")
+                    str出力 &= "," & dr("tb1_H0435")
+                    str出力 &= "," & dr("tb1_H0511")
+                    str出力 &= "," & dr("tb1_H0512")
+                    str出力 &= "," & dr("tb1_H0513")
+                    str出力 &= "," & dr("tb1_H0521")
+                    str出力 &= "," & dr("tb1_H0522")
+                    str出力 &= "," & dr("tb1_H0523")
+                    str出力 &= "," & dr("tb1_H0531")
+                    str出力 &= "," & dr("tb1_H0532")
+                    str出力 &= "," & dr("tb1_H0533")
+                    str出力 &= "," & Decimal.Parse(dr("tb1_H0534")).ToString("0.0000")
+                    str出力 &= "," & dr("tb1_H0535")
+                    str出力 &= "," & dr("tb1_H0051")
+                    str出力 &= "," & dr("tb1_H0052")
+                    str出力 &= "," & dr("tb1_H0053")
+                    str出力 &= "," & dr("tb1_H0061")
+                    str出力 &= "," & dr("tb1_H0062")
+                    str出力 &= "," & dr("tb1_H0063")
+                    str出力 &= "," & dr("tb1_H0071")
+                    str出力 &= "," & dr("tb1_H0072")
+                    str出力 &= "," & dr("tb1_H0073")
 
                     ' CNM_CUT is applied to data rows only; the header line is written as built.
                     sw_f.WriteLine(CNM_CUT(str出力))
@@ -305,8 +305,8 @@ Partial Public Class FPDCLASShcsvH30
             End If
 
             ' Released in Finally so the reader is disposed on failure as well.
-            If hists IsNot Nothing Then
-                hists.Dispose()                                '••• ADD 2016/5/9
+            If dr IsNot Nothing Then
+                dr.Dispose()                                '••• ADD 2016/5/9
             End If
         End Try
 

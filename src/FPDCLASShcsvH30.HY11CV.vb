@@ -8,7 +8,7 @@ Imports System.Data.Odbc
 Partial Public Class FPDCLASShcsvH30
 
     Public Function HY11CV(ByVal g選択 As Integer, ByVal pPATH As String, ByVal pﾈﾝﾄﾞ As String, ByVal pﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ As String, ByVal pﾎｹﾝｼｬﾊﾞﾝｺﾞｳ As String) As Boolean
-        Dim Red As OdbcDataReader = Nothing
+        Dim dr As OdbcDataReader = Nothing
 
         Dim SQLcmd As String = ""
         Dim WW_Line As String = ""
@@ -95,45 +95,45 @@ Partial Public Class FPDCLASShcsvH30
             ' The header has 26 columns. The row built below must keep the same order, as must the
             ' SELECT list.
             fs.WriteLine(WW_Line)
-            Red = DBJ.ExecuteSql2(SQLcmd, -1)
-            If Red.HasRows Then
-                Do Until Red.Read = False
+            dr = DBJ.ExecuteSql2(SQLcmd, -1)
+            If dr.HasRows Then
+                Do Until dr.Read = False
                     WW_Line = ""
                     ' Only this exact year value is moved forward five months, to 2019/06/01,
                     ' before the era label is made. All other years convert unchanged.
-                    If Red.Item("tb1_NENDO") = "2019/01/01" Then
-                        WW_Line &= """" & GetWareki2(DateAdd("M", 5, Red.Item("tb1_NENDO")), "ggJJ年度") & """"
+                    If dr.Item("tb1_NENDO") = "2019/01/01" Then
+                        WW_Line &= """" & GetWareki2(DateAdd("M", 5, dr.Item("tb1_NENDO")), "ggJJ年度") & """"
                     Else
-                        WW_Line &= """" & GetWareki2(Red.Item("tb1_NENDO"), "ggJJ年度") & """"
+                        WW_Line &= """" & GetWareki2(dr.Item("tb1_NENDO"), "ggJJ年度") & """"
                     End If
                     ' The provider number is zero-padded to three digits, e.g. 7 becomes "007".
-                    WW_Line &= "," & Val(Red.Item("tb1_HCD")).ToString("000")
+                    WW_Line &= "," & Val(dr.Item("tb1_HCD")).ToString("000")
                     ' The provider name is quoted only when the master has a non-empty value. A
                     ' null or empty name leaves an empty field.
-                    WW_Line &= "," & If(IsDBNull(Refer("保険者マスタ", "HNM", "TCD=" & Red.Item("tb1_TCD") & " AND " & "HCD" & "=" & Red.Item("tb1_HCD"))), "", If(Refer("保険者マスタ", "HNM", "TCD=" & Red.Item("tb1_TCD") & " AND " & "HCD" & "=" & Red.Item("tb1_HCD")) = "", "", """" & Refer("保険者マスタ", "HNM", "TCD=" & Red.Item("tb1_TCD") & " AND " & "HCD" & "=" & Red.Item("tb1_HCD")) & """"))
-                    WW_Line &= "," & Red.Item("tb1_H0011")
-                    WW_Line &= "," & Red.Item("tb1_H0021")
-                    WW_Line &= "," & Red.Item("tb1_H0031")
-                    WW_Line &= "," & Red.Item("tb1_H0041")
-                    WW_Line &= "," & Red.Item("tb1_H0042")
-                    WW_Line &= "," & Red.Item("tb1_H0051")
-                    WW_Line &= "," & Red.Item("tb1_H0052")
-                    WW_Line &= "," & Red.Item("tb1_H0061")
-                    WW_Line &= "," & Red.Item("tb1_H0062")
-                    WW_Line &= "," & Red.Item("tb1_H0141")
-                    WW_Line &= "," & Red.Item("tb1_H0142")
-                    WW_Line &= "," & Red.Item("tb1_H0171")
-                    WW_Line &= "," & Red.Item("tb1_H0172")
-                    WW_Line &= "," & Red.Item("tb1_H0151")
-                    WW_Line &= "," & Red.Item("tb1_H0152")
-                    WW_Line &= "," & Red.Item("tb1_H0091")
-                    WW_Line &= "," & Red.Item("tb1_H0092")
-                    WW_Line &= "," & Red.Item("tb1_H0121")
-                    WW_Line &= "," & Red.Item("tb1_H0122")
-                    WW_Line &= "," & Red.Item("tb1_H0131")
-                    WW_Line &= "," & Red.Item("tb1_H0132")
-                    WW_Line &= "," & Red.Item("tb1_H0301")
-                    WW_Line &= "," & Red.Item("tb1_H0302")
+                    WW_Line &= "," & If(IsDBNull(Refer("保険者マスタ", "HNM", "TCD=" & dr.Item("tb1_TCD") & " AND " & "HCD" & "=" & dr.Item("tb1_HCD"))), "", If(Refer("保険者マスタ", "HNM", "TCD=" & dr.Item("tb1_TCD") & " AND " & "HCD" & "=" & dr.Item("tb1_HCD")) = "", "", """" & Refer("保険者マスタ", "HNM", "TCD=" & dr.Item("tb1_TCD") & " AND " & "HCD" & "=" & dr.Item("tb1_HCD")) & """"))
+                    WW_Line &= "," & dr.Item("tb1_H0011")
+                    WW_Line &= "," & dr.Item("tb1_H0021")
+                    WW_Line &= "," & dr.Item("tb1_H0031")
+                    WW_Line &= "," & dr.Item("tb1_H0041")
+                    WW_Line &= "," & dr.Item("tb1_H0042")
+                    WW_Line &= "," & dr.Item("tb1_H0051")
+                    WW_Line &= "," & dr.Item("tb1_H0052")
+                    WW_Line &= "," & dr.Item("tb1_H0061")
+                    WW_Line &= "," & dr.Item("tb1_H0062")
+                    WW_Line &= "," & dr.Item("tb1_H0141")
+                    WW_Line &= "," & dr.Item("tb1_H0142")
+                    WW_Line &= "," & dr.Item("tb1_H0171")
+                    WW_Line &= "," & dr.Item("tb1_H0172")
+                    WW_Line &= "," & dr.Item("tb1_H0151")
+                    WW_Line &= "," & dr.Item("tb1_H0152")
+                    WW_Line &= "," & dr.Item("tb1_H0091")
+                    WW_Line &= "," & dr.Item("tb1_H0092")
+                    WW_Line &= "," & dr.Item("tb1_H0121")
+                    WW_Line &= "," & dr.Item("tb1_H0122")
+                    WW_Line &= "," & dr.Item("tb1_H0131")
+                    WW_Line &= "," & dr.Item("tb1_H0132")
+                    WW_Line &= "," & dr.Item("tb1_H0301")
+                    WW_Line &= "," & dr.Item("tb1_H0302")
                     fs.WriteLine(CNM_CUT(WW_Line))
                     hcnt = hcnt + 1
                 Loop
@@ -157,8 +157,8 @@ Partial Public Class FPDCLASShcsvH30
             Else
                 HENCNT = HENCNT + hcnt
             End If
-            If Red IsNot Nothing Then
-                Red.Dispose()
+            If dr IsNot Nothing Then
+                dr.Dispose()
             End If
         End Try
         HY11CV = True

@@ -12,7 +12,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim ODR As System.Data.Odbc.OdbcDataReader = Nothing
 
         Dim is書込中 As Boolean = False
-        Dim wsw As Integer = 0
+        Dim cnt As Integer = 0
 
         SQL = "SELECT "
         SQL += " tb1.TCD As tb1_TCD"
@@ -153,7 +153,7 @@ Partial Public Class FPDCLASShcsvH30
             sw2.WriteLine(wLine)
 
             ODR = DBJ.ExecuteSql2(SQL, -1)   'clsDBコマンド実行)
-            ' With no rows, only the header is written and wsw stays 0, so Finally deletes the
+            ' With no rows, only the header is written and cnt stays 0, so Finally deletes the
             ' file.
             If ODR.HasRows Then
                 While ODR.Read() = True
@@ -212,8 +212,8 @@ Partial Public Class FPDCLASShcsvH30
                     wLine += "," & ODR("tb1_H0094")
                     wLine += "," & ODR("tb1_H0095")
                     sw2.WriteLine(CNM_CUT(wLine))
-                    ' wsw counts data rows only, never the header.
-                    wsw += 1
+                    ' cnt counts data rows only, never the header.
+                    cnt += 1
                 End While
             End If
             sw2.Close()
@@ -232,11 +232,11 @@ Partial Public Class FPDCLASShcsvH30
             If is書込中 = True Then sw2.Close()
             ' Runs on success and on failure. A file without data rows is removed; otherwise
             ' the rows written are added to HENCNT.
-            If wsw = 0 And System.IO.File.Exists(pPATH) Then
+            If cnt = 0 And System.IO.File.Exists(pPATH) Then
                 'フッダーのみの場合は削除
                 System.IO.File.Delete(pPATH)
             Else
-                HENCNT += wsw
+                HENCNT += cnt
             End If
             If ODR IsNot Nothing Then ODR.Dispose()
 
@@ -254,7 +254,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim ODR As System.Data.Odbc.OdbcDataReader = Nothing
 
         Dim is書込中 As Boolean = False
-        Dim wsw As Integer = 0
+        Dim cnt As Integer = 0
 
         SQL = "SELECT "
         SQL += " tb1.TCD As tb1_TCD"
@@ -355,9 +355,9 @@ Partial Public Class FPDCLASShcsvH30
                     wLine += "," & ODR("tb1_H0041")
                     wLine += "," & ODR("tb1_H0042")
 
-                    ' Only data rows pass through CNM_CUT, and wsw counts them.
+                    ' Only data rows pass through CNM_CUT, and cnt counts them.
                     sw2.WriteLine(CNM_CUT(wLine))
-                    wsw += 1
+                    cnt += 1
                 End While
             End If
             sw2.Close()
@@ -371,11 +371,11 @@ Partial Public Class FPDCLASShcsvH30
             ' Closing first releases the handle so that File.Delete below can remove a
             ' header-only file.
             If is書込中 = True Then sw2.Close()
-            If wsw = 0 And System.IO.File.Exists(pPATH) Then
+            If cnt = 0 And System.IO.File.Exists(pPATH) Then
                 'フッダーのみの場合は削除
                 System.IO.File.Delete(pPATH)
             Else
-                HENCNT += wsw
+                HENCNT += cnt
             End If
             If ODR IsNot Nothing Then ODR.Dispose()
 

@@ -10,7 +10,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim SQLSTR As String = ""
         Dim OUTrecord As String = ""
         Dim ファイル書込み As Boolean = False
-        Dim hidCnt As Integer = 0
+        Dim cnt As Integer = 0
 
         SQLSTR = "SELECT "
         SQLSTR = SQLSTR & " tb1.TCD As tb1_TCD"
@@ -259,7 +259,7 @@ Partial Public Class FPDCLASShcsvH30
                     OUTrecord = OUTrecord & "," & RR("tb1_H0354")
 
                     SW.WriteLine(CNM_CUT(OUTrecord))
-                    hidCnt = hidCnt + 1
+                    cnt = cnt + 1
                 Loop
             End If
             ' The flag is cleared only after a normal close, so the Finally block closes the
@@ -280,10 +280,10 @@ Partial Public Class FPDCLASShcsvH30
             ' A file holding only the header is deleted. This also runs after an exception: if
             ' some rows were already written, the partial file is kept and its count is still
             ' added to HENCNT.
-            If hidCnt = 0 And System.IO.File.Exists(pPATH) = True Then
+            If cnt = 0 And System.IO.File.Exists(pPATH) = True Then
                 System.IO.File.Delete(pPATH)
             Else
-                HENCNT = HENCNT + hidCnt
+                HENCNT = HENCNT + cnt
             End If
             If RR IsNot Nothing Then
                 RR.Dispose()

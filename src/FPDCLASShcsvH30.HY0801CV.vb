@@ -23,7 +23,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim SQL As String = ""
         Dim strW As String = ""
         Dim fileOpen As Boolean
-        Dim r As Integer = 0
+        Dim cnt As Integer = 0
 
         ' The select list, the header in ﾍﾀﾞｰ and the row built in the loop must list the
         ' statistic columns in the same order. That order is not numeric: H0019 sits between H0013
@@ -492,9 +492,9 @@ Partial Public Class FPDCLASShcsvH30
                     strW = strW & "," & Decimal.Parse(RS("tb1_H0193")).ToString("0.0000")
 
                     sw.WriteLine(CNM_CUT(strW))
-                    ' r counts only rows handed to the writer, and it decides in Finally whether
+                    ' cnt counts only rows handed to the writer, and it decides in Finally whether
                     ' the file is kept.
-                    r = r + 1
+                    cnt = cnt + 1
 
                 End While
             End If
@@ -515,12 +515,12 @@ Partial Public Class FPDCLASShcsvH30
             ' An empty result leaves a file holding only the header, which is removed here. This
             ' also runs when an exception stopped the export before any data row was written. If
             ' it stopped later, the partial file stays and its rows still count toward HENCNT.
-            If r = 0 And System.IO.File.Exists(pPATH) Then
+            If cnt = 0 And System.IO.File.Exists(pPATH) Then
                 System.IO.File.Delete(pPATH)
             Else
                 ' HENCNT accumulates across calls and grows only by the rows written to a file
                 ' that is kept.
-                HENCNT = HENCNT + r
+                HENCNT = HENCNT + cnt
             End If
 
             If RS IsNot Nothing Then RS.Dispose()

@@ -16,7 +16,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim strOUT As String = ""
         Dim objOTJ1 As StreamWriter = Nothing
         Dim bolFILE As Boolean = False
-        Dim pCT As Integer = 0
+        Dim cnt As Integer = 0
 
         strSQL = "SELECT "
         strSQL = strSQL & " tb1.TCD As tb1_TCD"
@@ -443,10 +443,10 @@ Partial Public Class FPDCLASShcsvH30
                     ' This is the same four-decimal formatting as H0001, and it is the last column
                     ' of the row.
                     strOUT = strOUT & "," & Decimal.Parse(CStr(rs("tb1_H0193"))).ToString("0.0000")
-                    ' pCT counts only data rows. It decides both whether the file is deleted and
+                    ' cnt counts only data rows. It decides both whether the file is deleted and
                     ' what is added to HENCNT.
                     objOTJ1.WriteLine(CNM_CUT(strOUT))
-                    pCT += 1
+                    cnt += 1
                 Loop
             End If
 
@@ -468,10 +468,10 @@ Partial Public Class FPDCLASShcsvH30
             ' If no data row was written, the file is removed, including when an exception
             ' occurred before the first row. If the failure came after some rows, the file keeps
             ' the rows written so far and they are still counted in HENCNT.
-            If pCT = 0 And System.IO.File.Exists(pPATH) Then
+            If cnt = 0 And System.IO.File.Exists(pPATH) Then
                 System.IO.File.Delete(pPATH)
             Else
-                HENCNT += pCT
+                HENCNT += cnt
             End If
             ' The reader is released on every path, including when the query or formatting threw.
             If rs IsNot Nothing Then

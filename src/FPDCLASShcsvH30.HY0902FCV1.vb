@@ -15,7 +15,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim SQLSTR As String = ""
         Dim CSV_STR As String = ""
         Dim fileOpen As Boolean = False
-        Dim SW As Integer = 0
+        Dim cnt As Integer = 0
 
         ' Every column gets a tb1_ or tb2_ alias, and the row builder reads values by these names.
         ' The output column order is set by the row builder, not by this list. Renaming an alias
@@ -792,7 +792,7 @@ Partial Public Class FPDCLASShcsvH30
             writer.WriteLine(CSV_STR)
 
             READER = DBJ.ExecuteSql2(SQLSTR, -1)
-            ' With no rows the loop is skipped, SW stays 0, and the file is deleted in the
+            ' With no rows the loop is skipped, cnt stays 0, and the file is deleted in the
             ' Finally.
             If READER.HasRows = True Then
                 Do Until Not READER.Read
@@ -1224,10 +1224,10 @@ Partial Public Class FPDCLASShcsvH30
                     CSV_STR &= "," & Refer2("HENY101F22", "H4148", "NENDO='" & READER("tb1_NENDO") & "' AND " & "TCD" & "=" & READER("tb1_TCD") & " AND " & "HCD" & "=" & READER("tb1_HCD"))
                     CSV_STR &= "," & Refer2("HENY101F22", "H4149", "NENDO='" & READER("tb1_NENDO") & "' AND " & "TCD" & "=" & READER("tb1_TCD") & " AND " & "HCD" & "=" & READER("tb1_HCD"))
 
-                    ' Only data rows pass through CNM_CUT. SW counts a row only after its
+                    ' Only data rows pass through CNM_CUT. cnt counts a row only after its
                     ' WriteLine has returned.
                     writer.WriteLine(CNM_CUT(CSV_STR))
-                    SW = SW + 1
+                    cnt = cnt + 1
                 Loop
             End If
             ' Close flushes the buffered text to disk. A row count is final only after this line.
@@ -1245,16 +1245,16 @@ Partial Public Class FPDCLASShcsvH30
                 writer.Close()
             End If
             ' The header is always written, so the file exists even when the query returns
-            ' nothing. With SW at 0 the header-only file is removed. This also happens when an
+            ' nothing. With cnt at 0 the header-only file is removed. This also happens when an
             ' exception is thrown before the first data row. If an exception comes after some rows
-            ' were written, SW is above 0, so the partly written file is kept and HENCNT still
+            ' were written, cnt is above 0, so the partly written file is kept and HENCNT still
             ' grows before the exception leaves. And evaluates both sides here.
-            If SW = 0 And System.IO.File.Exists(pPATH) = True Then
+            If cnt = 0 And System.IO.File.Exists(pPATH) = True Then
                 System.IO.File.Delete(pPATH)
             Else
                 ' HENCNT is a running total kept outside this method. It grows only by data rows,
                 ' never by the header: 120 written rows add 120.
-                HENCNT = HENCNT + SW
+                HENCNT = HENCNT + cnt
             End If
             ' The reader is disposed after the file cleanup above.
             If READER IsNot Nothing Then READER.Dispose()

@@ -24,9 +24,9 @@ Partial Public Class FPDCLASShcsvH30
 
         Dim sCSV As String = ""
         Dim fileOpen As Boolean = False
-        ' hhb counts the data lines written, excluding the header. It decides both the
+        ' cnt counts the data lines written, excluding the header. It decides both the
         ' empty-file delete and the HENCNT increment.
-        Dim hhb As Integer = 0
+        Dim cnt As Integer = 0
 
         '================================================
         '集録実行
@@ -706,7 +706,7 @@ Partial Public Class FPDCLASShcsvH30
             '明細(被保険者)
             dr1 = DBJ.ExecuteSql2(SQLtxt1, -1)
 
-            ' With no rows, only the header has been written. hhb stays 0, and the file is
+            ' With no rows, only the header has been written. cnt stays 0, and the file is
             ' deleted in the Finally block.
             If dr1.HasRows Then
 
@@ -1166,7 +1166,7 @@ Partial Public Class FPDCLASShcsvH30
                     SR.WriteLine(CNM_CUT(sCSV))
                     ' A line is counted only after it has been written, so a line that fails
                     ' while being built is not counted.
-                    hhb = hhb + 1
+                    cnt = cnt + 1
 
                 End While
 
@@ -1194,7 +1194,7 @@ Partial Public Class FPDCLASShcsvH30
 
             End If
             'ZERO件ファイル作成の場合、作成されたｻｲｽﾞの小さいファイルを削除する
-            If hhb = 0 And System.IO.File.Exists(pPATH) = True Then
+            If cnt = 0 And System.IO.File.Exists(pPATH) = True Then
 
                 ' Only a run that wrote no data lines deletes the file. HENCNT grows only by
                 ' lines actually written, so an empty run leaves it unchanged.
@@ -1202,7 +1202,7 @@ Partial Public Class FPDCLASShcsvH30
 
             Else
                 '正常終了件数ｾｯﾄ
-                HENCNT = HENCNT + hhb
+                HENCNT = HENCNT + cnt
             End If
 
             ' The reader stays Nothing if the query call itself threw, which is why it is

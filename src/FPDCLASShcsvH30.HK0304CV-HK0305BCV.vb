@@ -79,7 +79,7 @@ Partial Public Class FPDCLASShcsvH30
 
         ' Code page 932 is Shift-JIS, and False overwrites any existing file. This is outside the
         ' Try, so a failure to open the file propagates unwrapped and deletes nothing.
-        Dim SR As New StreamWriter(pPATH, False, Encoding.GetEncoding(932))
+        Dim sw As New StreamWriter(pPATH, False, Encoding.GetEncoding(932))
         ' Marks the writer as open so Finally closes it only when the normal path did not.
         swSTART = True
 
@@ -124,7 +124,7 @@ Partial Public Class FPDCLASShcsvH30
             strWK &= ",""H0152"""
             strWK &= ",""H0153"""
             strWK &= ",""H0154"""
-            SR.WriteLine(strWK)
+            sw.WriteLine(strWK)
 
             ' The header is already written; if the query fails, bcnt stays 0 and Finally deletes
             ' the header-only file.
@@ -179,19 +179,19 @@ Partial Public Class FPDCLASShcsvH30
                     strCSV &= "," & If(Not IsDBNull(myReader("tb1_H0152")) AndAlso myReader("tb1_H0152").Length > 0, """" & myReader("tb1_H0152") & """", "")
                     strCSV &= "," & If(Not IsDBNull(myReader("tb1_H0153")) AndAlso myReader("tb1_H0153").Length > 0, """" & myReader("tb1_H0153") & """", "")
                     strCSV &= "," & If(Not IsDBNull(myReader("tb1_H0154")) AndAlso myReader("tb1_H0154").Length > 0, """" & myReader("tb1_H0154") & """", "")
-                    SR.WriteLine(CNM_CUT(strCSV))
+                    sw.WriteLine(CNM_CUT(strCSV))
                     bcnt += 1
                 End While
             End If
             ' Closed here so the file is flushed and released before Finally may delete it.
-            SR.Close()
+            sw.Close()
             swSTART = False
 
         Catch ex As Exception
             Throw New Exception("HK0304CV " + ex.Message, ex)
         Finally
             If swSTART = True Then
-                SR.Close()
+                sw.Close()
             End If
             ' Must run after the writer is closed, since an open writer would block the delete. A
             ' file with only the header is removed; otherwise the rows written are added to
@@ -254,7 +254,7 @@ Partial Public Class FPDCLASShcsvH30
         SQLSTR = SQLSTR & " ORDER BY tb1.NENDO ASC , tb1.HCD ASC "
         HK0305BCV = False
 
-        Dim SR As New StreamWriter(pPATH, False, Encoding.GetEncoding(932))
+        Dim sw As New StreamWriter(pPATH, False, Encoding.GetEncoding(932))
         swSTART = True
 
         Try
@@ -281,7 +281,7 @@ Partial Public Class FPDCLASShcsvH30
             strWK &= ",""H0062"""
             strWK &= ",""H0111"""
             strWK &= ",""H0112"""
-            SR.WriteLine(strWK)
+            sw.WriteLine(strWK)
 
             myReader = DBJ.ExecuteSql2(SQLSTR, -1)
             If myReader.HasRows Then
@@ -306,18 +306,18 @@ Partial Public Class FPDCLASShcsvH30
                     strCSV &= "," & myReader("tb1_H0062")
                     strCSV &= "," & myReader("tb1_H0111")
                     strCSV &= "," & myReader("tb1_H0112")
-                    SR.WriteLine(CNM_CUT(strCSV))
+                    sw.WriteLine(CNM_CUT(strCSV))
                     bcnt += 1
                 End While
             End If
-            SR.Close()
+            sw.Close()
             swSTART = False
 
         Catch ex As Exception
             Throw New Exception("HK0305BCV " + ex.Message, ex)
         Finally
             If swSTART = True Then
-                SR.Close()
+                sw.Close()
             End If
             If bcnt = 0 And File.Exists(pPATH) Then
                 File.Delete(pPATH)

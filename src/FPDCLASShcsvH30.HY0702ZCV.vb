@@ -90,9 +90,9 @@ Partial Public Class FPDCLASShcsvH30
         Dim enc As System.Text.Encoding = System.Text.Encoding.GetEncoding(932)
         ' False overwrites any existing file. The writer is opened outside Try, so if it cannot
         ' open, nothing is deleted and HENCNT is left unchanged.
-        Dim fn As System.IO.StreamWriter = New System.IO.StreamWriter(pPATH, False, enc)
+        Dim sw As System.IO.StreamWriter = New System.IO.StreamWriter(pPATH, False, enc)
         ' Marks the writer as open. Finally closes it only if the normal path did not reach
-        ' fn.Close().
+        ' sw.Close().
         wOpen = True
         Try
             'タイトル
@@ -160,7 +160,7 @@ Partial Public Class FPDCLASShcsvH30
             wTITLE &= ",""H2171"""
             wTITLE &= ",""H2173"""
             wTITLE &= ",""H2177"""
-            fn.WriteLine(wTITLE)
+            sw.WriteLine(wTITLE)
 
             dRd = DBJ.ExecuteSql2(sSql, -1)
 
@@ -247,12 +247,12 @@ Partial Public Class FPDCLASShcsvH30
                     wSTR &= "," & dRd("tb1_H2173")
                     wSTR &= "," & dRd("tb1_H2177")
                     ' Only data rows pass through CNM_CUT; the title row is written unchanged.
-                    fn.WriteLine(CNM_CUT(wSTR))
+                    sw.WriteLine(CNM_CUT(wSTR))
                     wCNT = wCNT + 1
                 End While
             End If
 
-            fn.Close()
+            sw.Close()
             wOpen = False
         Catch ex As Exception
             ' Prefixes the method name and keeps the original exception as the inner one.
@@ -260,7 +260,7 @@ Partial Public Class FPDCLASShcsvH30
         Finally
             '例外発生時はここで処理をおさめる
             If wOpen = True Then
-                fn.Close()
+                sw.Close()
             End If
 
             ' This runs after an exception too. With zero rows the file is deleted, header

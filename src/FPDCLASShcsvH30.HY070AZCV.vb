@@ -345,7 +345,7 @@ Partial Public Class FPDCLASShcsvH30
         ' The file is opened before the Try, overwriting any existing file, in code page 932
         ' (Shift-JIS). If opening fails, the exception leaves the method without the "HY070AZCV"
         ' prefix, the Finally block does not run, and HENCNT is unchanged.
-        Dim MySr As New System.IO.StreamWriter(pPATH, False, System.Text.Encoding.GetEncoding(932))
+        Dim MySw As New System.IO.StreamWriter(pPATH, False, System.Text.Encoding.GetEncoding(932))
         ' fileOpen stays True until the normal Close inside the Try. The Finally block therefore closes
         ' the writer only when the Try body failed before that point. The file must be closed
         ' there before the empty-file check can delete it.
@@ -645,7 +645,7 @@ Partial Public Class FPDCLASShcsvH30
             strLine = strLine & ",""H2208"""
             strLine = strLine & ",""H2209"""
             strLine = strLine & ",""H2207"""
-            MySr.WriteLine(strLine)
+            MySw.WriteLine(strLine)
 
             ' The query runs only after the header is written. A query that returns nothing still
             ' first produces a header-only file, which the Finally block then removes.
@@ -989,7 +989,7 @@ Partial Public Class FPDCLASShcsvH30
 
                     ' Each finished data row passes through CNM_CUT before it is written; the
                     ' header line does not.
-                    MySr.WriteLine(CNM_CUT(strLine))
+                    MySw.WriteLine(CNM_CUT(strLine))
 
                     ' cntRec counts data rows only. It decides both whether the file is deleted
                     ' and how much is added to HENCNT.
@@ -998,7 +998,7 @@ Partial Public Class FPDCLASShcsvH30
             End If
             ' On the normal path the writer is closed here, and fileOpen is cleared so the Finally block
             ' does not close it a second time.
-            MySr.Close()
+            MySw.Close()
             fileOpen = False
 
         Catch ex As Exception
@@ -1007,7 +1007,7 @@ Partial Public Class FPDCLASShcsvH30
             Throw New Exception("HY070AZCV " & ex.Message, ex)
         Finally
             ' This also runs on the error path, after the Catch has rethrown.
-            If fileOpen Then MySr.Close()
+            If fileOpen Then MySw.Close()
             'レコードが0件なら
             If (cntRec = 0) And (System.IO.File.Exists(pPATH)) Then
                 ' The file is removed only when no data row was written. An empty result therefore

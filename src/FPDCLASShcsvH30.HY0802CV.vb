@@ -14,7 +14,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim rs As OdbcDataReader = Nothing
         Dim strSQL As String = ""
         Dim strOUT As String = ""
-        Dim objOTJ1 As StreamWriter = Nothing
+        Dim sw As StreamWriter = Nothing
         Dim bolFILE As Boolean = False
         Dim cnt As Integer = 0
 
@@ -158,7 +158,7 @@ Partial Public Class FPDCLASShcsvH30
         Dim enc As System.Text.Encoding = System.Text.Encoding.GetEncoding(932)
         ' The file is created, or an existing one truncated, before the query runs. A previous
         ' file at pPATH is therefore lost even when this run finds no rows.
-        objOTJ1 = New StreamWriter(pPATH, False, enc)
+        sw = New StreamWriter(pPATH, False, enc)
         ' This flag tells Finally that the writer is still open and must be closed there. It stays
         ' True if an exception is raised before the normal close.
         bolFILE = True
@@ -292,7 +292,7 @@ Partial Public Class FPDCLASShcsvH30
             strOUT = strOUT & ",""H0191"""
             strOUT = strOUT & ",""H0192"""
             strOUT = strOUT & ",""H0193"""
-            objOTJ1.WriteLine(strOUT)
+            sw.WriteLine(strOUT)
             rs = DBJ.ExecuteSql2(strSQL, -1)
             ' With no rows, only the header is written, and the file is deleted in Finally.
             If rs.HasRows Then
@@ -445,13 +445,13 @@ Partial Public Class FPDCLASShcsvH30
                     strOUT = strOUT & "," & Decimal.Parse(CStr(rs("tb1_H0193"))).ToString("0.0000")
                     ' cnt counts only data rows. It decides both whether the file is deleted and
                     ' what is added to HENCNT.
-                    objOTJ1.WriteLine(CNM_CUT(strOUT))
+                    sw.WriteLine(CNM_CUT(strOUT))
                     cnt += 1
                 Loop
             End If
 
             ' The file is closed here on success so that Finally does not close it a second time.
-            objOTJ1.Close()
+            sw.Close()
             bolFILE = False
 
         Catch ex As Exception
@@ -463,7 +463,7 @@ Partial Public Class FPDCLASShcsvH30
         Finally
             ' Closing here on the failure path releases the file before it may be deleted below.
             If bolFILE = True Then
-                objOTJ1.Close()
+                sw.Close()
             End If
             ' If no data row was written, the file is removed, including when an exception
             ' occurred before the first row. If the failure came after some rows, the file keeps

@@ -402,7 +402,7 @@ Partial Public Class FPDCLASShcsvH30
         ' With append set to False, an existing file at pPATH is overwritten. The writer opens
         ' before the Try, so a bad path throws without the function-name prefix and never reaches
         ' the delete in the Finally block.
-        Dim CTS1 As New System.IO.StreamWriter(pPATH, False, enc)
+        Dim sw As New System.IO.StreamWriter(pPATH, False, enc)
         Dim strWRK As String = ""
 
 
@@ -812,7 +812,7 @@ Partial Public Class FPDCLASShcsvH30
             strWRK += ",""H4148"""
             strWRK += ",""H4149"""
             ' The title row is written as built. Only data lines pass through CNM_CUT.
-            CTS1.WriteLine(strWRK)
+            sw.WriteLine(strWRK)
 
             odrA = DBJ.ExecuteSql2(strSQL, -1)
             ' When the query returns nothing, only the title row is written and intCNT stays 0.
@@ -1285,7 +1285,7 @@ Partial Public Class FPDCLASShcsvH30
                     strWRK += "," & Refer2("HENY09F42", "H4149", "NENDO='" & odrA("tb1_NENDO") & "' AND " & "TCD" & "=" & odrA("tb1_TCD") & " AND " & "HCD" & "=" & odrA("tb1_HCD"))
 
                     ' CNM_CUT receives the whole line only after all 376 fields are in place.
-                    CTS1.WriteLine(CNM_CUT(strWRK))
+                    sw.WriteLine(CNM_CUT(strWRK))
                     ' This counts lines actually written in this call. The Finally block uses it
                     ' to decide whether the file is kept.
                     intCNT += 1
@@ -1295,7 +1295,7 @@ Partial Public Class FPDCLASShcsvH30
 
             ' Closing here flushes the Shift-JIS output before the Finally block looks at the
             ' file.
-            CTS1.Close()
+            sw.Close()
 
             ' The flag is cleared only after a successful close, so the Finally block does not
             ' close the writer a second time.
@@ -1312,7 +1312,7 @@ Partial Public Class FPDCLASShcsvH30
             ' when it may be deleted just below.
             If bolOpen = True Then
 
-                CTS1.Close()
+                sw.Close()
             End If
 
             ' A file with no data lines is removed, including one abandoned by an error before its

@@ -11,11 +11,11 @@ Partial Public Class FPDCLASShcsvH30
         Dim sr As System.Data.Odbc.OdbcDataReader = Nothing
         Dim SQL As String = ""
         Dim strWK As String = ""
-        Dim objFS As System.IO.StreamWriter
+        Dim objSW As System.IO.StreamWriter
         ' Counts data rows only, never the header line. The Finally block uses it both to decide
         ' whether the file is deleted and to add to HENCNT.
         Dim cnt As Integer
-        ' True from the moment objFS is created until it is closed on the normal path. The Finally
+        ' True from the moment objSW is created until it is closed on the normal path. The Finally
         ' block reads it so it closes the writer only when it is still open.
         Dim boolOpenFile As Boolean = False
 
@@ -392,7 +392,7 @@ Partial Public Class FPDCLASShcsvH30
         ' created before the Try, so a failure here reaches the caller without the HY0902FZCV1
         ' prefix and without running the Finally block. No file has been opened at that point, so
         ' there is nothing to close or delete.
-        objFS = New System.IO.StreamWriter(pPATH, False, EncShiftJIS)
+        objSW = New System.IO.StreamWriter(pPATH, False, EncShiftJIS)
 
         ' This must be set only after the constructor succeeds, so that the Finally block never
         ' calls Close on a writer that was never created.
@@ -794,7 +794,7 @@ Partial Public Class FPDCLASShcsvH30
             ' The header is written before the query runs. If the query fails or returns nothing,
             ' cnt stays 0 and the Finally block deletes the file, so a header-only file is never
             ' left behind.
-            objFS.WriteLine(strHEADER01)
+            objSW.WriteLine(strHEADER01)
 
             ' If this call throws, sr stays Nothing, and the Finally block checks for that before
             ' disposing it.
@@ -1230,13 +1230,13 @@ Partial Public Class FPDCLASShcsvH30
                     strWK += "," & CStr(Refer2("HENY102F22", "H4149", "NENDO='" & sr("tb1_NENDO") & "' AND TCD" & "=" & sr("tb1_TCD") & " AND HCD" & "=" & sr("tb1_HCD")))
                     ' CNM_CUT is applied to data rows only; the header line is written without it.
                     ' cnt increases only after the line has been handed to the writer.
-                    objFS.WriteLine(CNM_CUT(strWK))
+                    objSW.WriteLine(CNM_CUT(strWK))
                     cnt += 1
                 End While
             End If
             ' Closing here flushes the buffered lines to disk. The flag is cleared next so the
             ' Finally block does not close the writer a second time.
-            objFS.Close()
+            objSW.Close()
             boolOpenFile = False
         Catch ex As Exception
             ' The original exception is kept as the inner exception, with the function name added
@@ -1247,7 +1247,7 @@ Partial Public Class FPDCLASShcsvH30
             ' On the error path the writer is still open at this point. It has to be closed before
             ' the delete below, otherwise the file would still be held by this process.
             If boolOpenFile Then
-                objFS.Close()
+                objSW.Close()
             End If
             ' A file is deleted only when no data row was written. If an error occurs after some
             ' rows, those rows stay in the file and are still added to HENCNT.

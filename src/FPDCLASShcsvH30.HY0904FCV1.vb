@@ -18,7 +18,7 @@ Partial Public Class FPDCLASShcsvH30
         ' HENYFINP1/HENYFINP2 row in year and insurer order. Extra fields are filled from
         ' HENY101F42 and the insurer name from 保険者マスタ. pPATH is overwritten on every call, an
         ' empty result leaves no file, and written lines are added to HENCNT.
-        Dim SR As System.IO.StreamWriter = Nothing
+        Dim sw As System.IO.StreamWriter = Nothing
         Dim dr1 As System.Data.Odbc.OdbcDataReader = Nothing
         Dim SQLtxt1 As String = ""
 
@@ -336,7 +336,7 @@ Partial Public Class FPDCLASShcsvH30
         ' Passing False truncates any existing file at pPATH. The writer is created outside
         ' the Try, so a failure to open the path propagates without the function-name prefix.
         ' In that case neither the delete nor the HENCNT update in the Finally block runs.
-        SR = New System.IO.StreamWriter(pPATH, False, encoding)
+        sw = New System.IO.StreamWriter(pPATH, False, encoding)
         ' fileOpen stays True until the normal Close succeeds. The Finally block uses it to
         ' close the writer only when the Try was left early.
         fileOpen = True
@@ -701,7 +701,7 @@ Partial Public Class FPDCLASShcsvH30
             ' The header is written before the query runs. Even an empty result therefore
             ' first creates a file holding only this line, which the Finally block then
             ' removes.
-            SR.WriteLine(CMDTXT) 'ヘッダー
+            sw.WriteLine(CMDTXT) 'ヘッダー
 
             '明細(被保険者)
             dr1 = DBJ.ExecuteSql2(SQLtxt1, -1)
@@ -1163,7 +1163,7 @@ Partial Public Class FPDCLASShcsvH30
                     sCSV &= "," & CStr(Refer2("HENY101F42", "H4148", "NENDO='" & dr1("tb1_NENDO") & "' AND " & "TCD" & "=" & dr1("tb1_TCD") & " AND " & "HCD" & "=" & dr1("tb1_HCD")))
                     sCSV &= "," & CStr(Refer2("HENY101F42", "H4149", "NENDO='" & dr1("tb1_NENDO") & "' AND " & "TCD" & "=" & dr1("tb1_TCD") & " AND " & "HCD" & "=" & dr1("tb1_HCD")))
 
-                    SR.WriteLine(CNM_CUT(sCSV))
+                    sw.WriteLine(CNM_CUT(sCSV))
                     ' A line is counted only after it has been written, so a line that fails
                     ' while being built is not counted.
                     cnt = cnt + 1
@@ -1172,7 +1172,7 @@ Partial Public Class FPDCLASShcsvH30
 
             End If
 
-            SR.Close()
+            sw.Close()
             ' This is cleared only after Close has flushed the file, so a failure while
             ' closing still sends the Finally block down the closing path.
             fileOpen = False
@@ -1190,7 +1190,7 @@ Partial Public Class FPDCLASShcsvH30
             If fileOpen = True Then
 
                 ' This Close runs only when the Try was left before its own Close completed.
-                SR.Close()
+                sw.Close()
 
             End If
             'ZERO件ファイル作成の場合、作成されたｻｲｽﾞの小さいファイルを削除する

@@ -60,7 +60,7 @@ Partial Public Class FPDCLASShcsvH30
         HY11CV = False
 
         ' Code page 932 is Shift-JIS. False overwrites any existing file at pPATH.
-        Dim fs As New System.IO.StreamWriter(pPATH, False, System.Text.Encoding.GetEncoding(932))
+        Dim sw As New System.IO.StreamWriter(pPATH, False, System.Text.Encoding.GetEncoding(932))
         ' fileOpen stays True until the normal close, so Finally closes the writer only when the Try
         ' block left early.
         fileOpen = True
@@ -94,7 +94,7 @@ Partial Public Class FPDCLASShcsvH30
             WW_Line &= ",""H0302"""
             ' The header has 26 columns. The row built below must keep the same order, as must the
             ' SELECT list.
-            fs.WriteLine(WW_Line)
+            sw.WriteLine(WW_Line)
             dr = DBJ.ExecuteSql2(SQLcmd, -1)
             If dr.HasRows Then
                 Do Until dr.Read = False
@@ -134,11 +134,11 @@ Partial Public Class FPDCLASShcsvH30
                     WW_Line &= "," & dr.Item("tb1_H0132")
                     WW_Line &= "," & dr.Item("tb1_H0301")
                     WW_Line &= "," & dr.Item("tb1_H0302")
-                    fs.WriteLine(CNM_CUT(WW_Line))
+                    sw.WriteLine(CNM_CUT(WW_Line))
                     hcnt = hcnt + 1
                 Loop
             End If
-            fs.Close()
+            sw.Close()
 
             fileOpen = False
         Catch ex As Exception
@@ -147,7 +147,7 @@ Partial Public Class FPDCLASShcsvH30
             Throw New Exception("HY11CV " + ex.Message, ex)
         Finally
             If fileOpen = True Then
-                fs.Close()
+                sw.Close()
             End If
 
             ' A file holding only the header is deleted, so no rows means no file. This also

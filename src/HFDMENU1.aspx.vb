@@ -76,155 +76,155 @@ Public Class HFDMENU1
     Public Shared Function ErrorMessage_Unlha32(ByVal errCode As Long) As String
 
         Select Case errCode
-            Case 1 '
+            Case ERROR_FILE_NOTFOUND '
                 Return "'ファイルが見つかりません"
-            Case 2
+            Case ERROR_NOT_INSTALL
                 Return "Unlha32.dllがインストールされていません"
-            Case 3
+            Case ERROR_PROSESS_DOING
                 Return "DLLが動作中"
-            Case 4
+            Case ERROR_NOT_ARC
                 Return "対応書庫ではありません"
-            Case 5
+            Case ERROR_NOT_CMD
                 Return "コマンド引数が正しくない"
 
             Case 0
                 Return "正常に処理が終了しました。"
 
-            Case 32773
+            Case ERROR_DISK_SPACE
                 Return "ディスクの空き容量が足りません。"
-            Case 32774
+            Case ERROR_READ_ONLY
                 Return "読込専用の同名ファイルが存在しています。"
-            Case 32775
+            Case ERROR_USER_SKIP
                 Return "ユーザによりディレクトリ作成がキャンセルされました。"
-            Case 32776
+            Case ERROR_UNKNOWN_TYPE
                 Return "特殊属性のファイルへ上書きできませんでした。"
-            Case 32780
+            Case ERROR_FILE_CRC
                 Return "ファイルのCRCが書庫の情報と異なっています。"
-            Case 32781
+            Case ERROR_FILE_OPEN
                 Return "ファイルの内部的なオープンエラーです。"
-            Case 32782
+            Case ERROR_MORE_FRESH
                 Return "展開先に同名のファイルが存在しています。"
-            Case 32783
+            Case ERROR_NOT_EXIST
                 Return "ファイルが展開先に存在しません｡"
-            Case 32784
+            Case ERROR_ALREADY_EXIST
                 Return "同名のファイルが展開先に既に存在しています｡"
-            Case 32786
+            Case ERROR_MAKEDIRECTORY
                 Return "ディレクトリの作成に失敗しました｡"
-            Case 32787
+            Case ERROR_CANNOT_WRITE
                 Return "ファイルの書き込みに失敗しました。"
-            Case 32788
+            Case ERROR_HUFFMAN_CODE
                 Return "書庫が壊れています｡"
-            Case 32790
+            Case ERROR_HEADER_CRC
                 Return "ヘッダのCRCが一致しません。"
-            Case 32791
+            Case ERROR_HEADER_BROKEN
                 Return "書庫のヘッダが破損しています｡"
-            Case 32792
+            Case ERROR_ARC_FILE_OPEN
                 Return "書庫のオープンに失敗しました。"
-            Case 32793
+            Case ERROR_NOT_ARC_FILE
                 Return "書庫が指定されていません。"
-            Case 32794
+            Case ERROR_CANNOT_READ
                 Return "ファイルの読み込みに失敗しました。"
-            Case 32795
+            Case ERROR_FILE_STYLE
                 Return "このファイルはLZH書庫ではありません。"
-            Case 32796
+            Case ERROR_COMMAND_NAME
                 Return "コマンドに誤りがあります。"
-            Case 32797
+            Case ERROR_MORE_HEAP_MEMORY
                 Return "作業メモリを確保できませんでした。"
-            Case 32798
+            Case ERROR_ENOUGH_MEMORY
                 Return "処理結果のバッファを確保できませんでした。"
-            Case 32799
+            Case ERROR_ALREADY_RUNNING
                 Return "UNLHA32.DLL が既に動作中です。"
-            Case 32800
+            Case ERROR_USER_CANCEL
                 Return "ユーザにより、処理がキャンセルされました。"
-            Case 32801
+            Case ERROR_HARC_ISNOT_OPENED
                 Return "HARCハンドルが不正です。"
-            Case 32802
+            Case ERROR_NOT_SEARCH_MODE
                 Return "書庫の検索に失敗しました。"
-            Case 32803
+            Case ERROR_NOT_SUPPORT
                 Return "サポートされていないAPIです。"
-            Case 32804
+            Case ERROR_TIME_STAMP
                 Return "日時指定に誤りがあります。"
-            Case 32805
+            Case ERROR_TMP_OPEN
                 Return "作業ファイルが開けません。"
-            Case 32806
+            Case ERROR_LONG_FILE_NAME
                 Return "パス名が長すぎます。"
-            Case 32807
+            Case ERROR_ARC_READ_ONLY
                 Return "読込専用の書庫です。"
-            Case 32808
+            Case ERROR_SAME_NAME_FILE
                 Return "書庫に同じ名前のファイルが存在しています。"
-            Case 32809
+            Case ERROR_NOT_FIND_ARC_FILE
                 Return "指定された書庫ファイルが見つかりません。"
-            Case 32810
+            Case ERROR_RESPONSE_READ
                 Return "レスポンスファイルからの読込に失敗しました。"
-            Case 32811
+            Case ERROR_NOT_FILENAME
                 Return "ファイルが指定されていません｡"
-            Case 32812
+            Case ERROR_TMP_COPY
                 Return "作業用書庫へコピーできません。"
-            Case 32813
+            Case ERROR_EOF
                 Return "予期しない箇所でファイルの終わりが検知されたました｡"
-            Case 32814
+            Case ERROR_ADD_TO_LARC
                 Return "この書庫は操作できません。"
-            Case 32815
+            Case ERROR_TMP_BACK_SPACE
                 Return "作業中にディスクの空き容量がなくなりました。"
-            Case 32816
+            Case ERROR_SHARING
                 Return "ファイルの共有エラーが発生しました。"
-            Case 32817
+            Case ERROR_NOT_FIND_FILE
                 Return "ファイルが見当たりません。"
-            Case 32818
+            Case ERROR_LOG_FILE
                 Return "ログファイルへの書き込みに失敗しました｡"
-            Case 32819
+            Case ERROR_NO_DEVICE
                 Return "デバイス(ドライブ) にアクセスできません。"
-            Case 32820
+            Case ERROR_GET_ATTRIBUTES
                 Return "ファイルの属性取得に失敗しました｡"
-            Case 32821
+            Case ERROR_SET_ATTRIBUTES
                 Return "ファイルの属性変更に失敗しました。"
-            Case 32822
+            Case ERROR_GET_INFORMATION
                 Return "ファイルの情報取得に失敗しました。"
-            Case 32823
+            Case ERROR_GET_POINT
                 Return "ファイル操作に失敗しました。"
-            Case 32824
+            Case ERROR_SET_POINT
                 Return "ファイル操作に失敗しました。"
-            Case 32825
+            Case ERROR_CONVERT_TIME
                 Return "タイムスタンプの変換に失敗しました。"
-            Case 32826
+            Case ERROR_GET_TIME
                 Return "タイムスタンプの取得に失敗しました。"
-            Case 32827
+            Case ERROR_SET_TIME
                 Return "タイムスタンプの設定に失敗しました。"
-            Case 32828
+            Case ERROR_CLOSE_FILE
                 Return "ファイルをクローズできませんでした。"
-            Case 32829
+            Case ERROR_HEAP_MEMORY
                 Return "ヒープメモリの解放に失敗しました。"
-            Case 32830
+            Case ERROR_HANDLE
                 Return "FindClose の呼び出しに失敗しました｡"
-            Case 32831
+            Case ERROR_TIME_STAMP_RANGE
                 Return "タイムスタンプが不正です。"
-            Case 32832
+            Case ERROR_MAKE_ARCHIVE
                 Return "書庫が正常に作成できませんでした。"
-            Case 32833
+            Case ERROR_NOT_CONFIRM_NAME
                 Return "パス名が正しく記録できませんでした。"
-            Case 32834
+            Case ERROR_UNEXPECTED_EOF
                 Return "ヘッダ読み込みに失敗しました｡"
-            Case 32835
+            Case ERROR_INVALID_END_MARK
                 Return "不正な終了情報が書庫のエンドマークとして記録されています。"
-            Case 32836
+            Case ERROR_INVOLVED_LZH
                 Return "他の書庫に格納されている LZH書庫です。"
-            Case 32837
+            Case ERROR_NO_END_MARK
                 Return "必要な終了情報が書庫のエンドマークとして記録されていません。"
-            Case 32838
+            Case ERROR_HDR_INVALID_SIZE
                 Return "不正なヘッダサイズです。"
-            Case 32839
+            Case ERROR_UNKNOWN_LEVEL
                 Return "unlha32.DLL で扱えないヘッダ形式です。"
-            Case 32840
+            Case ERROR_BROKEN_DATA
                 Return " 格納ファイルが壊れています。"
-            Case 32841
+            Case ERROR_INVALID_PATH
                 Return "パスが基準ディレクトリやルートディレクトリを越えています。"
-            Case 32842
+            Case ERROR_TOO_BIG
                 Return "ファイルサイズが大きすぎます。"
-            Case 32843
+            Case ERROR_EXECUTABLE_FILE
                 Return "この拡張子は抑止されています。"
-            Case 32844
+            Case ERROR_INVALID_VALUE
                 Return "パラメータの整合性がとれません。"
-            Case 32845
+            Case ERROR_HDR_EXPLOIT
                 Return "不正なヘッダが見つかりました。"
 
             Case Else

@@ -31,7 +31,7 @@ Partial Public Class H0902画
         If Not IsNumeric(H0011.Text) Then
             ' The typed text is overwritten, so after a failed check the box shows 0 rather than
             ' what the user entered.
-            H0011.Text = CStr(0)
+            H0011.Text = "0"
             ' Only the first failing box is recorded. Later failures leave errControl on the
             ' earliest one in this method's order, so reordering the blocks changes which box gets
             ' focus.
@@ -53,7 +53,7 @@ Partial Public Class H0902画
         H0012.Text = StrConv(H0012.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0012.Text) Then
-            H0012.Text = CStr(0)
+            H0012.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0012
@@ -64,7 +64,7 @@ Partial Public Class H0902画
         H0014.Text = StrConv(H0014.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0014.Text) Then
-            H0014.Text = CStr(0)
+            H0014.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0014
@@ -75,7 +75,7 @@ Partial Public Class H0902画
         H0015.Text = StrConv(H0015.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0015.Text) Then
-            H0015.Text = CStr(0)
+            H0015.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0015
@@ -86,7 +86,7 @@ Partial Public Class H0902画
         H0016.Text = StrConv(H0016.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0016.Text) Then
-            H0016.Text = CStr(0)
+            H0016.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0016
@@ -97,7 +97,7 @@ Partial Public Class H0902画
         H0031.Text = StrConv(H0031.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0031.Text) Then
-            H0031.Text = CStr(0)
+            H0031.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0031
@@ -108,7 +108,7 @@ Partial Public Class H0902画
         H0032.Text = StrConv(H0032.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0032.Text) Then
-            H0032.Text = CStr(0)
+            H0032.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0032
@@ -119,7 +119,7 @@ Partial Public Class H0902画
         H0034.Text = StrConv(H0034.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0034.Text) Then
-            H0034.Text = CStr(0)
+            H0034.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0034
@@ -130,7 +130,7 @@ Partial Public Class H0902画
         H0035.Text = StrConv(H0035.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0035.Text) Then
-            H0035.Text = CStr(0)
+            H0035.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0035
@@ -141,7 +141,7 @@ Partial Public Class H0902画
         H0036.Text = StrConv(H0036.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0036.Text) Then
-            H0036.Text = CStr(0)
+            H0036.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0036
@@ -152,7 +152,7 @@ Partial Public Class H0902画
         H0051.Text = StrConv(H0051.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0051.Text) Then
-            H0051.Text = CStr(0)
+            H0051.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0051
@@ -163,7 +163,7 @@ Partial Public Class H0902画
         H0052.Text = StrConv(H0052.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0052.Text) Then
-            H0052.Text = CStr(0)
+            H0052.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0052
@@ -174,7 +174,7 @@ Partial Public Class H0902画
         H0054.Text = StrConv(H0054.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0054.Text) Then
-            H0054.Text = CStr(0)
+            H0054.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0054
@@ -185,7 +185,7 @@ Partial Public Class H0902画
         H0055.Text = StrConv(H0055.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0055.Text) Then
-            H0055.Text = CStr(0)
+            H0055.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0055
@@ -196,7 +196,7 @@ Partial Public Class H0902画
         H0056.Text = StrConv(H0056.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0056.Text) Then
-            H0056.Text = CStr(0)
+            H0056.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0056
@@ -207,7 +207,7 @@ Partial Public Class H0902画
         H0071.Text = StrConv(H0071.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0071.Text) Then
-            H0071.Text = CStr(0)
+            H0071.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0071
@@ -218,7 +218,7 @@ Partial Public Class H0902画
         H0072.Text = StrConv(H0072.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0072.Text) Then
-            H0072.Text = CStr(0)
+            H0072.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0072
@@ -229,7 +229,7 @@ Partial Public Class H0902画
         H0074.Text = StrConv(H0074.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0074.Text) Then
-            H0074.Text = CStr(0)
+            H0074.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0074
@@ -240,7 +240,7 @@ Partial Public Class H0902画
         H0075.Text = StrConv(H0075.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0075.Text) Then
-            H0075.Text = CStr(0)
+            H0075.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0075
@@ -251,7 +251,7 @@ Partial Public Class H0902画
         H0091.Text = StrConv(H0091.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0091.Text) Then
-            H0091.Text = CStr(0)
+            H0091.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0091
@@ -262,7 +262,7 @@ Partial Public Class H0902画
         H0092.Text = StrConv(H0092.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0092.Text) Then
-            H0092.Text = CStr(0)
+            H0092.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0092
@@ -273,7 +273,7 @@ Partial Public Class H0902画
         H0094.Text = StrConv(H0094.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0094.Text) Then
-            H0094.Text = CStr(0)
+            H0094.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0094
@@ -284,7 +284,7 @@ Partial Public Class H0902画
         H0095.Text = StrConv(H0095.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0095.Text) Then
-            H0095.Text = CStr(0)
+            H0095.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0095
@@ -295,7 +295,7 @@ Partial Public Class H0902画
         H0111.Text = StrConv(H0111.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0111.Text) Then
-            H0111.Text = CStr(0)
+            H0111.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0111
@@ -306,7 +306,7 @@ Partial Public Class H0902画
         H0112.Text = StrConv(H0112.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0112.Text) Then
-            H0112.Text = CStr(0)
+            H0112.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0112
@@ -317,7 +317,7 @@ Partial Public Class H0902画
         H0114.Text = StrConv(H0114.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0114.Text) Then
-            H0114.Text = CStr(0)
+            H0114.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0114
@@ -328,7 +328,7 @@ Partial Public Class H0902画
         H0115.Text = StrConv(H0115.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0115.Text) Then
-            H0115.Text = CStr(0)
+            H0115.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0115
@@ -339,7 +339,7 @@ Partial Public Class H0902画
         H0131.Text = StrConv(H0131.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0131.Text) Then
-            H0131.Text = CStr(0)
+            H0131.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0131
@@ -350,7 +350,7 @@ Partial Public Class H0902画
         H0132.Text = StrConv(H0132.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0132.Text) Then
-            H0132.Text = CStr(0)
+            H0132.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0132
@@ -361,7 +361,7 @@ Partial Public Class H0902画
         H0134.Text = StrConv(H0134.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0134.Text) Then
-            H0134.Text = CStr(0)
+            H0134.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0134
@@ -372,7 +372,7 @@ Partial Public Class H0902画
         H0135.Text = StrConv(H0135.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0135.Text) Then
-            H0135.Text = CStr(0)
+            H0135.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0135
@@ -383,7 +383,7 @@ Partial Public Class H0902画
         H0136.Text = StrConv(H0136.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0136.Text) Then
-            H0136.Text = CStr(0)
+            H0136.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0136
@@ -394,7 +394,7 @@ Partial Public Class H0902画
         H0141.Text = StrConv(H0141.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0141.Text) Then
-            H0141.Text = CStr(0)
+            H0141.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0141
@@ -405,7 +405,7 @@ Partial Public Class H0902画
         H0142.Text = StrConv(H0142.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0142.Text) Then
-            H0142.Text = CStr(0)
+            H0142.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0142
@@ -416,7 +416,7 @@ Partial Public Class H0902画
         H0144.Text = StrConv(H0144.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0144.Text) Then
-            H0144.Text = CStr(0)
+            H0144.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0144
@@ -427,7 +427,7 @@ Partial Public Class H0902画
         H0145.Text = StrConv(H0145.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0145.Text) Then
-            H0145.Text = CStr(0)
+            H0145.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0145
@@ -438,7 +438,7 @@ Partial Public Class H0902画
         H0146.Text = StrConv(H0146.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0146.Text) Then
-            H0146.Text = CStr(0)
+            H0146.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0146
@@ -449,7 +449,7 @@ Partial Public Class H0902画
         H0161.Text = StrConv(H0161.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0161.Text) Then
-            H0161.Text = CStr(0)
+            H0161.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0161
@@ -460,7 +460,7 @@ Partial Public Class H0902画
         H0162.Text = StrConv(H0162.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0162.Text) Then
-            H0162.Text = CStr(0)
+            H0162.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0162
@@ -471,7 +471,7 @@ Partial Public Class H0902画
         H0164.Text = StrConv(H0164.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0164.Text) Then
-            H0164.Text = CStr(0)
+            H0164.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0164
@@ -482,7 +482,7 @@ Partial Public Class H0902画
         H0165.Text = StrConv(H0165.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0165.Text) Then
-            H0165.Text = CStr(0)
+            H0165.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0165
@@ -493,7 +493,7 @@ Partial Public Class H0902画
         H0166.Text = StrConv(H0166.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0166.Text) Then
-            H0166.Text = CStr(0)
+            H0166.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0166
@@ -504,7 +504,7 @@ Partial Public Class H0902画
         H0171.Text = StrConv(H0171.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0171.Text) Then
-            H0171.Text = CStr(0)
+            H0171.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0171
@@ -515,7 +515,7 @@ Partial Public Class H0902画
         H0172.Text = StrConv(H0172.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0172.Text) Then
-            H0172.Text = CStr(0)
+            H0172.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0172
@@ -526,7 +526,7 @@ Partial Public Class H0902画
         H0174.Text = StrConv(H0174.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0174.Text) Then
-            H0174.Text = CStr(0)
+            H0174.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0174
@@ -537,7 +537,7 @@ Partial Public Class H0902画
         H0175.Text = StrConv(H0175.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0175.Text) Then
-            H0175.Text = CStr(0)
+            H0175.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0175
@@ -548,7 +548,7 @@ Partial Public Class H0902画
         H0176.Text = StrConv(H0176.Text, VbStrConv.Narrow)
 
         If Not IsNumeric(H0176.Text) Then
-            H0176.Text = CStr(0)
+            H0176.Text = "0"
             If session_error = False Then
                 session_error = True
                 errControl = H0176

@@ -26,7 +26,7 @@ Partial Public Class H0903画
         ' other bad entry.
         If Not IsNumeric(H0011.Text) Then
             ' The rejected text is overwritten, so the user sees 0 rather than what was typed.
-            H0011.Text = CStr(0)
+            H0011.Text = "0"
             ' Only the first bad field in check order is remembered. Later bad fields are still
             ' reset to 0 but do not take the focus, so the order of these blocks decides where the
             ' cursor lands.
@@ -47,7 +47,7 @@ Partial Public Class H0903画
         ' control changes.
         H0012.Text = StrConv(H0012.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0012.Text) Then
-            H0012.Text = CStr(0)
+            H0012.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0012
@@ -58,7 +58,7 @@ Partial Public Class H0903画
 
         H0014.Text = StrConv(H0014.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0014.Text) Then
-            H0014.Text = CStr(0)
+            H0014.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0014
@@ -69,7 +69,7 @@ Partial Public Class H0903画
 
         H0015.Text = StrConv(H0015.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0015.Text) Then
-            H0015.Text = CStr(0)
+            H0015.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0015
@@ -80,7 +80,7 @@ Partial Public Class H0903画
 
         H0016.Text = StrConv(H0016.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0016.Text) Then
-            H0016.Text = CStr(0)
+            H0016.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0016
@@ -91,7 +91,7 @@ Partial Public Class H0903画
 
         H0031.Text = StrConv(H0031.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0031.Text) Then
-            H0031.Text = CStr(0)
+            H0031.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0031
@@ -102,7 +102,7 @@ Partial Public Class H0903画
 
         H0032.Text = StrConv(H0032.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0032.Text) Then
-            H0032.Text = CStr(0)
+            H0032.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0032
@@ -113,7 +113,7 @@ Partial Public Class H0903画
 
         H0034.Text = StrConv(H0034.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0034.Text) Then
-            H0034.Text = CStr(0)
+            H0034.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0034
@@ -124,7 +124,7 @@ Partial Public Class H0903画
 
         H0035.Text = StrConv(H0035.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0035.Text) Then
-            H0035.Text = CStr(0)
+            H0035.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0035
@@ -135,7 +135,7 @@ Partial Public Class H0903画
 
         H0036.Text = StrConv(H0036.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0036.Text) Then
-            H0036.Text = CStr(0)
+            H0036.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0036
@@ -146,7 +146,7 @@ Partial Public Class H0903画
 
         H0051.Text = StrConv(H0051.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0051.Text) Then
-            H0051.Text = CStr(0)
+            H0051.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0051
@@ -157,7 +157,7 @@ Partial Public Class H0903画
 
         H0052.Text = StrConv(H0052.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0052.Text) Then
-            H0052.Text = CStr(0)
+            H0052.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0052
@@ -168,7 +168,7 @@ Partial Public Class H0903画
 
         H0054.Text = StrConv(H0054.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0054.Text) Then
-            H0054.Text = CStr(0)
+            H0054.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0054
@@ -179,7 +179,7 @@ Partial Public Class H0903画
 
         H0055.Text = StrConv(H0055.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0055.Text) Then
-            H0055.Text = CStr(0)
+            H0055.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0055
@@ -190,7 +190,7 @@ Partial Public Class H0903画
 
         H0056.Text = StrConv(H0056.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0056.Text) Then
-            H0056.Text = CStr(0)
+            H0056.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0056
@@ -201,7 +201,7 @@ Partial Public Class H0903画
 
         H0071.Text = StrConv(H0071.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0071.Text) Then
-            H0071.Text = CStr(0)
+            H0071.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0071
@@ -212,7 +212,7 @@ Partial Public Class H0903画
 
         H0072.Text = StrConv(H0072.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0072.Text) Then
-            H0072.Text = CStr(0)
+            H0072.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0072
@@ -223,7 +223,7 @@ Partial Public Class H0903画
 
         H0074.Text = StrConv(H0074.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0074.Text) Then
-            H0074.Text = CStr(0)
+            H0074.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0074
@@ -234,7 +234,7 @@ Partial Public Class H0903画
 
         H0075.Text = StrConv(H0075.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0075.Text) Then
-            H0075.Text = CStr(0)
+            H0075.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0075
@@ -245,7 +245,7 @@ Partial Public Class H0903画
 
         H0091.Text = StrConv(H0091.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0091.Text) Then
-            H0091.Text = CStr(0)
+            H0091.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0091
@@ -256,7 +256,7 @@ Partial Public Class H0903画
 
         H0092.Text = StrConv(H0092.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0092.Text) Then
-            H0092.Text = CStr(0)
+            H0092.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0092
@@ -267,7 +267,7 @@ Partial Public Class H0903画
 
         H0094.Text = StrConv(H0094.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0094.Text) Then
-            H0094.Text = CStr(0)
+            H0094.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0094
@@ -278,7 +278,7 @@ Partial Public Class H0903画
 
         H0095.Text = StrConv(H0095.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0095.Text) Then
-            H0095.Text = CStr(0)
+            H0095.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0095
@@ -289,7 +289,7 @@ Partial Public Class H0903画
 
         H0111.Text = StrConv(H0111.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0111.Text) Then
-            H0111.Text = CStr(0)
+            H0111.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0111
@@ -300,7 +300,7 @@ Partial Public Class H0903画
 
         H0112.Text = StrConv(H0112.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0112.Text) Then
-            H0112.Text = CStr(0)
+            H0112.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0112
@@ -311,7 +311,7 @@ Partial Public Class H0903画
 
         H0114.Text = StrConv(H0114.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0114.Text) Then
-            H0114.Text = CStr(0)
+            H0114.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0114
@@ -322,7 +322,7 @@ Partial Public Class H0903画
 
         H0115.Text = StrConv(H0115.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0115.Text) Then
-            H0115.Text = CStr(0)
+            H0115.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0115
@@ -333,7 +333,7 @@ Partial Public Class H0903画
 
         H0131.Text = StrConv(H0131.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0131.Text) Then
-            H0131.Text = CStr(0)
+            H0131.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0131
@@ -344,7 +344,7 @@ Partial Public Class H0903画
 
         H0132.Text = StrConv(H0132.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0132.Text) Then
-            H0132.Text = CStr(0)
+            H0132.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0132
@@ -355,7 +355,7 @@ Partial Public Class H0903画
 
         H0134.Text = StrConv(H0134.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0134.Text) Then
-            H0134.Text = CStr(0)
+            H0134.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0134
@@ -366,7 +366,7 @@ Partial Public Class H0903画
 
         H0135.Text = StrConv(H0135.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0135.Text) Then
-            H0135.Text = CStr(0)
+            H0135.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0135
@@ -377,7 +377,7 @@ Partial Public Class H0903画
 
         H0136.Text = StrConv(H0136.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0136.Text) Then
-            H0136.Text = CStr(0)
+            H0136.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0136
@@ -388,7 +388,7 @@ Partial Public Class H0903画
 
         H0141.Text = StrConv(H0141.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0141.Text) Then
-            H0141.Text = CStr(0)
+            H0141.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0141
@@ -399,7 +399,7 @@ Partial Public Class H0903画
 
         H0142.Text = StrConv(H0142.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0142.Text) Then
-            H0142.Text = CStr(0)
+            H0142.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0142
@@ -410,7 +410,7 @@ Partial Public Class H0903画
 
         H0144.Text = StrConv(H0144.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0144.Text) Then
-            H0144.Text = CStr(0)
+            H0144.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0144
@@ -421,7 +421,7 @@ Partial Public Class H0903画
 
         H0145.Text = StrConv(H0145.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0145.Text) Then
-            H0145.Text = CStr(0)
+            H0145.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0145
@@ -432,7 +432,7 @@ Partial Public Class H0903画
 
         H0146.Text = StrConv(H0146.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0146.Text) Then
-            H0146.Text = CStr(0)
+            H0146.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0146
@@ -443,7 +443,7 @@ Partial Public Class H0903画
 
         H0161.Text = StrConv(H0161.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0161.Text) Then
-            H0161.Text = CStr(0)
+            H0161.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0161
@@ -454,7 +454,7 @@ Partial Public Class H0903画
 
         H0162.Text = StrConv(H0162.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0162.Text) Then
-            H0162.Text = CStr(0)
+            H0162.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0162
@@ -465,7 +465,7 @@ Partial Public Class H0903画
 
         H0164.Text = StrConv(H0164.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0164.Text) Then
-            H0164.Text = CStr(0)
+            H0164.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0164
@@ -476,7 +476,7 @@ Partial Public Class H0903画
 
         H0165.Text = StrConv(H0165.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0165.Text) Then
-            H0165.Text = CStr(0)
+            H0165.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0165
@@ -487,7 +487,7 @@ Partial Public Class H0903画
 
         H0166.Text = StrConv(H0166.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0166.Text) Then
-            H0166.Text = CStr(0)
+            H0166.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0166
@@ -498,7 +498,7 @@ Partial Public Class H0903画
 
         H0171.Text = StrConv(H0171.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0171.Text) Then
-            H0171.Text = CStr(0)
+            H0171.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0171
@@ -509,7 +509,7 @@ Partial Public Class H0903画
 
         H0172.Text = StrConv(H0172.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0172.Text) Then
-            H0172.Text = CStr(0)
+            H0172.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0172
@@ -520,7 +520,7 @@ Partial Public Class H0903画
 
         H0174.Text = StrConv(H0174.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0174.Text) Then
-            H0174.Text = CStr(0)
+            H0174.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0174
@@ -531,7 +531,7 @@ Partial Public Class H0903画
 
         H0175.Text = StrConv(H0175.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0175.Text) Then
-            H0175.Text = CStr(0)
+            H0175.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0175
@@ -544,7 +544,7 @@ Partial Public Class H0903画
         ' position among the blocks sets its priority for receiving focus.
         H0176.Text = StrConv(H0176.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0176.Text) Then
-            H0176.Text = CStr(0)
+            H0176.Text = "0"
             If Not err Then
                 err = True
                 errObj = H0176

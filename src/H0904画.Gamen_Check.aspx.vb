@@ -41,7 +41,7 @@ Partial Public Class H0904画
         If Not IsNumeric(H0011.Text) Then
             ' The rejected text is replaced rather than kept, so the user sees "0" in this box and
             ' the wrong entry is gone.
-            H0011.Text = CStr(0)
+            H0011.Text = "0"
             ' Only the first failing box, in the order of these blocks, is kept for the focus.
             ' Later failures are still reset to "0" but do not move it. Reordering the blocks
             ' changes where the cursor lands.
@@ -56,7 +56,7 @@ Partial Public Class H0904画
 
         H0012.Text = StrConv(H0012.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0012.Text) Then
-            H0012.Text = CStr(0)
+            H0012.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0012 : End If
         Else
             H0012.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0012.Text))
@@ -64,7 +64,7 @@ Partial Public Class H0904画
 
         H0014.Text = StrConv(H0014.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0014.Text) Then
-            H0014.Text = CStr(0)
+            H0014.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0014 : End If
         Else
             H0014.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0014.Text))
@@ -72,7 +72,7 @@ Partial Public Class H0904画
 
         H0015.Text = StrConv(H0015.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0015.Text) Then
-            H0015.Text = CStr(0)
+            H0015.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0015 : End If
         Else
             H0015.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0015.Text))
@@ -80,7 +80,7 @@ Partial Public Class H0904画
 
         H0016.Text = StrConv(H0016.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0016.Text) Then
-            H0016.Text = CStr(0)
+            H0016.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0016 : End If
         Else
             H0016.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0016.Text))
@@ -91,7 +91,7 @@ Partial Public Class H0904画
         ' value or the format has to be made in every block to keep all the boxes consistent.
         H0031.Text = StrConv(H0031.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0031.Text) Then
-            H0031.Text = CStr(0)
+            H0031.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0031 : End If
         Else
             H0031.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0031.Text))
@@ -99,7 +99,7 @@ Partial Public Class H0904画
 
         H0032.Text = StrConv(H0032.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0032.Text) Then
-            H0032.Text = CStr(0)
+            H0032.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0032 : End If
         Else
             H0032.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0032.Text))
@@ -107,7 +107,7 @@ Partial Public Class H0904画
 
         H0034.Text = StrConv(H0034.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0034.Text) Then
-            H0034.Text = CStr(0)
+            H0034.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0034 : End If
         Else
             H0034.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0034.Text))
@@ -115,7 +115,7 @@ Partial Public Class H0904画
 
         H0035.Text = StrConv(H0035.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0035.Text) Then
-            H0035.Text = CStr(0)
+            H0035.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0035 : End If
         Else
             H0035.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0035.Text))
@@ -123,7 +123,7 @@ Partial Public Class H0904画
 
         H0036.Text = StrConv(H0036.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0036.Text) Then
-            H0036.Text = CStr(0)
+            H0036.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0036 : End If
         Else
             H0036.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0036.Text))
@@ -131,7 +131,7 @@ Partial Public Class H0904画
 
         H0051.Text = StrConv(H0051.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0051.Text) Then
-            H0051.Text = CStr(0)
+            H0051.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0051 : End If
         Else
             H0051.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0051.Text))
@@ -139,7 +139,7 @@ Partial Public Class H0904画
 
         H0052.Text = StrConv(H0052.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0052.Text) Then
-            H0052.Text = CStr(0)
+            H0052.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0052 : End If
         Else
             H0052.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0052.Text))
@@ -148,7 +148,7 @@ Partial Public Class H0904画
 
         H0054.Text = StrConv(H0054.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0054.Text) Then
-            H0054.Text = CStr(0)
+            H0054.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0054 : End If
         Else
             H0054.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0054.Text))
@@ -156,7 +156,7 @@ Partial Public Class H0904画
 
         H0055.Text = StrConv(H0055.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0055.Text) Then
-            H0055.Text = CStr(0)
+            H0055.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0055 : End If
         Else
             H0055.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0055.Text))
@@ -165,7 +165,7 @@ Partial Public Class H0904画
 
         H0056.Text = StrConv(H0056.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0056.Text) Then
-            H0056.Text = CStr(0)
+            H0056.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0056 : End If
         Else
             H0056.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0056.Text))
@@ -173,7 +173,7 @@ Partial Public Class H0904画
 
         H0071.Text = StrConv(H0071.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0071.Text) Then
-            H0071.Text = CStr(0)
+            H0071.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0071 : End If
         Else
             H0071.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0071.Text))
@@ -182,7 +182,7 @@ Partial Public Class H0904画
 
         H0072.Text = StrConv(H0072.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0072.Text) Then
-            H0072.Text = CStr(0)
+            H0072.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0072 : End If
         Else
             H0072.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0072.Text))
@@ -190,7 +190,7 @@ Partial Public Class H0904画
 
         H0074.Text = StrConv(H0074.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0074.Text) Then
-            H0074.Text = CStr(0)
+            H0074.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0074 : End If
         Else
             H0074.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0074.Text))
@@ -198,7 +198,7 @@ Partial Public Class H0904画
 
         H0075.Text = StrConv(H0075.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0075.Text) Then
-            H0075.Text = CStr(0)
+            H0075.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0075 : End If
         Else
             H0075.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0075.Text))
@@ -207,7 +207,7 @@ Partial Public Class H0904画
 
         H0091.Text = StrConv(H0091.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0091.Text) Then
-            H0091.Text = CStr(0)
+            H0091.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0091 : End If
         Else
             H0091.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0091.Text))
@@ -215,7 +215,7 @@ Partial Public Class H0904画
 
         H0092.Text = StrConv(H0092.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0092.Text) Then
-            H0092.Text = CStr(0)
+            H0092.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0092 : End If
         Else
             H0092.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0092.Text))
@@ -223,7 +223,7 @@ Partial Public Class H0904画
 
         H0094.Text = StrConv(H0094.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0094.Text) Then
-            H0094.Text = CStr(0)
+            H0094.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0094 : End If
         Else
             H0094.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0094.Text))
@@ -231,7 +231,7 @@ Partial Public Class H0904画
 
         H0095.Text = StrConv(H0095.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0095.Text) Then
-            H0095.Text = CStr(0)
+            H0095.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0095 : End If
         Else
             H0095.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0095.Text))
@@ -240,7 +240,7 @@ Partial Public Class H0904画
 
         H0111.Text = StrConv(H0111.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0111.Text) Then
-            H0111.Text = CStr(0)
+            H0111.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0111 : End If
         Else
             H0111.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0111.Text))
@@ -248,7 +248,7 @@ Partial Public Class H0904画
 
         H0112.Text = StrConv(H0112.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0112.Text) Then
-            H0112.Text = CStr(0)
+            H0112.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0112 : End If
         Else
             H0112.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0112.Text))
@@ -256,7 +256,7 @@ Partial Public Class H0904画
 
         H0114.Text = StrConv(H0114.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0114.Text) Then
-            H0114.Text = CStr(0)
+            H0114.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0114 : End If
         Else
             H0114.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0114.Text))
@@ -264,7 +264,7 @@ Partial Public Class H0904画
 
         H0115.Text = StrConv(H0115.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0115.Text) Then
-            H0115.Text = CStr(0)
+            H0115.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0115 : End If
         Else
             H0115.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0115.Text))
@@ -273,7 +273,7 @@ Partial Public Class H0904画
 
         H0131.Text = StrConv(H0131.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0131.Text) Then
-            H0131.Text = CStr(0)
+            H0131.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0131 : End If
         Else
             H0131.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0131.Text))
@@ -281,7 +281,7 @@ Partial Public Class H0904画
 
         H0132.Text = StrConv(H0132.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0132.Text) Then
-            H0132.Text = CStr(0)
+            H0132.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0132 : End If
         Else
             H0132.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0132.Text))
@@ -289,7 +289,7 @@ Partial Public Class H0904画
 
         H0134.Text = StrConv(H0134.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0134.Text) Then
-            H0134.Text = CStr(0)
+            H0134.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0134 : End If
         Else
             H0134.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0134.Text))
@@ -297,7 +297,7 @@ Partial Public Class H0904画
 
         H0135.Text = StrConv(H0135.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0135.Text) Then
-            H0135.Text = CStr(0)
+            H0135.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0135 : End If
         Else
             H0135.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0135.Text))
@@ -305,7 +305,7 @@ Partial Public Class H0904画
 
         H0136.Text = StrConv(H0136.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0136.Text) Then
-            H0136.Text = CStr(0)
+            H0136.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0136 : End If
         Else
             H0136.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0136.Text))
@@ -313,7 +313,7 @@ Partial Public Class H0904画
 
         H0141.Text = StrConv(H0141.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0141.Text) Then
-            H0141.Text = CStr(0)
+            H0141.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0141 : End If
         Else
             H0141.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0141.Text))
@@ -321,7 +321,7 @@ Partial Public Class H0904画
 
         H0142.Text = StrConv(H0142.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0142.Text) Then
-            H0142.Text = CStr(0)
+            H0142.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0142 : End If
         Else
             H0142.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0142.Text))
@@ -329,7 +329,7 @@ Partial Public Class H0904画
 
         H0144.Text = StrConv(H0144.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0144.Text) Then
-            H0144.Text = CStr(0)
+            H0144.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0144 : End If
         Else
             H0144.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0144.Text))
@@ -337,7 +337,7 @@ Partial Public Class H0904画
 
         H0145.Text = StrConv(H0145.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0145.Text) Then
-            H0145.Text = CStr(0)
+            H0145.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0145 : End If
         Else
             H0145.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0145.Text))
@@ -345,7 +345,7 @@ Partial Public Class H0904画
 
         H0146.Text = StrConv(H0146.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0146.Text) Then
-            H0146.Text = CStr(0)
+            H0146.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0146 : End If
         Else
             H0146.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0146.Text))
@@ -354,7 +354,7 @@ Partial Public Class H0904画
 
         H0161.Text = StrConv(H0161.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0161.Text) Then
-            H0161.Text = CStr(0)
+            H0161.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0161 : End If
         Else
             H0161.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0161.Text))
@@ -362,7 +362,7 @@ Partial Public Class H0904画
 
         H0162.Text = StrConv(H0162.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0162.Text) Then
-            H0162.Text = CStr(0)
+            H0162.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0162 : End If
         Else
             H0162.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0162.Text))
@@ -370,7 +370,7 @@ Partial Public Class H0904画
 
         H0164.Text = StrConv(H0164.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0164.Text) Then
-            H0164.Text = CStr(0)
+            H0164.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0164 : End If
         Else
             H0164.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0164.Text))
@@ -378,7 +378,7 @@ Partial Public Class H0904画
 
         H0165.Text = StrConv(H0165.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0165.Text) Then
-            H0165.Text = CStr(0)
+            H0165.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0165 : End If
         Else
             H0165.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0165.Text))
@@ -386,7 +386,7 @@ Partial Public Class H0904画
 
         H0166.Text = StrConv(H0166.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0166.Text) Then
-            H0166.Text = CStr(0)
+            H0166.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0166 : End If
         Else
             H0166.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0166.Text))
@@ -394,7 +394,7 @@ Partial Public Class H0904画
 
         H0171.Text = StrConv(H0171.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0171.Text) Then
-            H0171.Text = CStr(0)
+            H0171.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0171 : End If
         Else
             H0171.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0171.Text))
@@ -402,7 +402,7 @@ Partial Public Class H0904画
 
         H0172.Text = StrConv(H0172.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0172.Text) Then
-            H0172.Text = CStr(0)
+            H0172.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0172 : End If
         Else
             H0172.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0172.Text))
@@ -410,7 +410,7 @@ Partial Public Class H0904画
 
         H0174.Text = StrConv(H0174.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0174.Text) Then
-            H0174.Text = CStr(0)
+            H0174.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0174 : End If
         Else
             H0174.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0174.Text))
@@ -418,7 +418,7 @@ Partial Public Class H0904画
 
         H0175.Text = StrConv(H0175.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0175.Text) Then
-            H0175.Text = CStr(0)
+            H0175.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0175 : End If
         Else
             H0175.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0175.Text))
@@ -426,7 +426,7 @@ Partial Public Class H0904画
 
         H0176.Text = StrConv(H0176.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0176.Text) Then
-            H0176.Text = CStr(0)
+            H0176.Text = "0"
             If boolFocus = False Then : boolFocus = True : txtFocus = H0176 : End If
         Else
             H0176.Text = String.Format("{0:###,###,###,##0}", Decimal.Parse(H0176.Text))

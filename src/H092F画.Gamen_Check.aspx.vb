@@ -34,7 +34,7 @@ Partial Public Class H092F画
         If Not IsNumeric(H001101.Text) Then
             ' A bad entry is overwritten with "0" at once, so the user's original text is lost.
             ' The method does not stop here; it goes on to normalise every remaining box.
-            Me.H001101.Text = CStr(0)
+            Me.H001101.Text = "0"
             ' Only the first failing box is recorded. Later failures still reset their own box to
             ' "0" but leave obj on the earliest one. Which box counts as first follows the order
             ' of the blocks in this method, so moving a block changes where the cursor lands.
@@ -54,7 +54,7 @@ Partial Public Class H092F画
 
         H001201.Text = StrConv(H001201.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001201.Text) Then
-            Me.H001201.Text = CStr(0)
+            Me.H001201.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001201
@@ -65,7 +65,7 @@ Partial Public Class H092F画
 
         H001401.Text = StrConv(H001401.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001401.Text) Then
-            Me.H001401.Text = CStr(0)
+            Me.H001401.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001401
@@ -76,7 +76,7 @@ Partial Public Class H092F画
 
         H001501.Text = StrConv(H001501.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001501.Text) Then
-            Me.H001501.Text = CStr(0)
+            Me.H001501.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001501
@@ -87,7 +87,7 @@ Partial Public Class H092F画
 
         H001601.Text = StrConv(H001601.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001601.Text) Then
-            Me.H001601.Text = CStr(0)
+            Me.H001601.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001601
@@ -101,7 +101,7 @@ Partial Public Class H092F画
         ' passed.
         H001102.Text = StrConv(H001102.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001102.Text) Then
-            Me.H001102.Text = CStr(0)
+            Me.H001102.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001102
@@ -112,7 +112,7 @@ Partial Public Class H092F画
 
         H001202.Text = StrConv(H001202.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001202.Text) Then
-            Me.H001202.Text = CStr(0)
+            Me.H001202.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001202
@@ -123,7 +123,7 @@ Partial Public Class H092F画
 
         H001402.Text = StrConv(H001402.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001402.Text) Then
-            Me.H001402.Text = CStr(0)
+            Me.H001402.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001402
@@ -134,7 +134,7 @@ Partial Public Class H092F画
 
         H001502.Text = StrConv(H001502.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001502.Text) Then
-            Me.H001502.Text = CStr(0)
+            Me.H001502.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001502
@@ -145,7 +145,7 @@ Partial Public Class H092F画
 
         H001602.Text = StrConv(H001602.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001602.Text) Then
-            Me.H001602.Text = CStr(0)
+            Me.H001602.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001602
@@ -158,7 +158,7 @@ Partial Public Class H092F画
         ' digits need no separator.
         H001103.Text = StrConv(H001103.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001103.Text) Then
-            Me.H001103.Text = CStr(0)
+            Me.H001103.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001103
@@ -169,7 +169,7 @@ Partial Public Class H092F画
 
         H001203.Text = StrConv(H001203.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001203.Text) Then
-            Me.H001203.Text = CStr(0)
+            Me.H001203.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001203
@@ -180,7 +180,7 @@ Partial Public Class H092F画
 
         H001403.Text = StrConv(H001403.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001403.Text) Then
-            Me.H001403.Text = CStr(0)
+            Me.H001403.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001403
@@ -191,7 +191,7 @@ Partial Public Class H092F画
 
         H001503.Text = StrConv(H001503.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001503.Text) Then
-            Me.H001503.Text = CStr(0)
+            Me.H001503.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001503
@@ -202,7 +202,7 @@ Partial Public Class H092F画
 
         H001603.Text = StrConv(H001603.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001603.Text) Then
-            Me.H001603.Text = CStr(0)
+            Me.H001603.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001603
@@ -215,7 +215,7 @@ Partial Public Class H092F画
         ' False, even though nothing was typed.
         H001104.Text = StrConv(H001104.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001104.Text) Then
-            Me.H001104.Text = CStr(0)
+            Me.H001104.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001104
@@ -226,7 +226,7 @@ Partial Public Class H092F画
 
         H001204.Text = StrConv(H001204.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001204.Text) Then
-            Me.H001204.Text = CStr(0)
+            Me.H001204.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001204
@@ -237,7 +237,7 @@ Partial Public Class H092F画
 
         H001404.Text = StrConv(H001404.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001404.Text) Then
-            Me.H001404.Text = CStr(0)
+            Me.H001404.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001404
@@ -248,7 +248,7 @@ Partial Public Class H092F画
 
         H001504.Text = StrConv(H001504.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001504.Text) Then
-            Me.H001504.Text = CStr(0)
+            Me.H001504.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001504
@@ -259,7 +259,7 @@ Partial Public Class H092F画
 
         H001604.Text = StrConv(H001604.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001604.Text) Then
-            Me.H001604.Text = CStr(0)
+            Me.H001604.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001604
@@ -272,7 +272,7 @@ Partial Public Class H092F画
         ' not kept.
         H001105.Text = StrConv(H001105.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001105.Text) Then
-            Me.H001105.Text = CStr(0)
+            Me.H001105.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001105
@@ -283,7 +283,7 @@ Partial Public Class H092F画
 
         H001205.Text = StrConv(H001205.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001205.Text) Then
-            Me.H001205.Text = CStr(0)
+            Me.H001205.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001205
@@ -294,7 +294,7 @@ Partial Public Class H092F画
 
         H001405.Text = StrConv(H001405.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001405.Text) Then
-            Me.H001405.Text = CStr(0)
+            Me.H001405.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001405
@@ -305,7 +305,7 @@ Partial Public Class H092F画
 
         H001505.Text = StrConv(H001505.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001505.Text) Then
-            Me.H001505.Text = CStr(0)
+            Me.H001505.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001505
@@ -316,7 +316,7 @@ Partial Public Class H092F画
 
         H001605.Text = StrConv(H001605.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001605.Text) Then
-            Me.H001605.Text = CStr(0)
+            Me.H001605.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001605
@@ -328,7 +328,7 @@ Partial Public Class H092F画
         ' Boxes ending in 06. Leading zeros are dropped by the parse, so "0012" is shown as "12".
         H001106.Text = StrConv(H001106.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001106.Text) Then
-            Me.H001106.Text = CStr(0)
+            Me.H001106.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001106
@@ -339,7 +339,7 @@ Partial Public Class H092F画
 
         H001206.Text = StrConv(H001206.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001206.Text) Then
-            Me.H001206.Text = CStr(0)
+            Me.H001206.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001206
@@ -350,7 +350,7 @@ Partial Public Class H092F画
 
         H001406.Text = StrConv(H001406.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001406.Text) Then
-            Me.H001406.Text = CStr(0)
+            Me.H001406.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001406
@@ -361,7 +361,7 @@ Partial Public Class H092F画
 
         H001506.Text = StrConv(H001506.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001506.Text) Then
-            Me.H001506.Text = CStr(0)
+            Me.H001506.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001506
@@ -372,7 +372,7 @@ Partial Public Class H092F画
 
         H001606.Text = StrConv(H001606.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001606.Text) Then
-            Me.H001606.Text = CStr(0)
+            Me.H001606.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001606
@@ -385,7 +385,7 @@ Partial Public Class H092F画
         ' in the box.
         H001107.Text = StrConv(H001107.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001107.Text) Then
-            Me.H001107.Text = CStr(0)
+            Me.H001107.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001107
@@ -396,7 +396,7 @@ Partial Public Class H092F画
 
         H001207.Text = StrConv(H001207.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001207.Text) Then
-            Me.H001207.Text = CStr(0)
+            Me.H001207.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001207
@@ -407,7 +407,7 @@ Partial Public Class H092F画
 
         H001407.Text = StrConv(H001407.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001407.Text) Then
-            Me.H001407.Text = CStr(0)
+            Me.H001407.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001407
@@ -418,7 +418,7 @@ Partial Public Class H092F画
 
         H001507.Text = StrConv(H001507.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001507.Text) Then
-            Me.H001507.Text = CStr(0)
+            Me.H001507.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001507
@@ -429,7 +429,7 @@ Partial Public Class H092F画
 
         H001607.Text = StrConv(H001607.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001607.Text) Then
-            Me.H001607.Text = CStr(0)
+            Me.H001607.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001607
@@ -442,7 +442,7 @@ Partial Public Class H092F画
         ' back unchanged, so repeated postbacks leave it as it is.
         H001108.Text = StrConv(H001108.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001108.Text) Then
-            Me.H001108.Text = CStr(0)
+            Me.H001108.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001108
@@ -453,7 +453,7 @@ Partial Public Class H092F画
 
         H001208.Text = StrConv(H001208.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001208.Text) Then
-            Me.H001208.Text = CStr(0)
+            Me.H001208.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001208
@@ -464,7 +464,7 @@ Partial Public Class H092F画
 
         H001408.Text = StrConv(H001408.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001408.Text) Then
-            Me.H001408.Text = CStr(0)
+            Me.H001408.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001408
@@ -475,7 +475,7 @@ Partial Public Class H092F画
 
         H001508.Text = StrConv(H001508.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001508.Text) Then
-            Me.H001508.Text = CStr(0)
+            Me.H001508.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001508
@@ -486,7 +486,7 @@ Partial Public Class H092F画
 
         H001608.Text = StrConv(H001608.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001608.Text) Then
-            Me.H001608.Text = CStr(0)
+            Me.H001608.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001608
@@ -499,7 +499,7 @@ Partial Public Class H092F画
         ' sets kekka.
         H001109.Text = StrConv(H001109.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001109.Text) Then
-            Me.H001109.Text = CStr(0)
+            Me.H001109.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001109
@@ -510,7 +510,7 @@ Partial Public Class H092F画
 
         H001209.Text = StrConv(H001209.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001209.Text) Then
-            Me.H001209.Text = CStr(0)
+            Me.H001209.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001209
@@ -521,7 +521,7 @@ Partial Public Class H092F画
 
         H001409.Text = StrConv(H001409.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001409.Text) Then
-            Me.H001409.Text = CStr(0)
+            Me.H001409.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001409
@@ -532,7 +532,7 @@ Partial Public Class H092F画
 
         H001509.Text = StrConv(H001509.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001509.Text) Then
-            Me.H001509.Text = CStr(0)
+            Me.H001509.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001509
@@ -543,7 +543,7 @@ Partial Public Class H092F画
 
         H001609.Text = StrConv(H001609.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001609.Text) Then
-            Me.H001609.Text = CStr(0)
+            Me.H001609.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001609
@@ -555,7 +555,7 @@ Partial Public Class H092F画
         ' Boxes ending in 10. "９９９９９" is shown as "99,999".
         H001110.Text = StrConv(H001110.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001110.Text) Then
-            Me.H001110.Text = CStr(0)
+            Me.H001110.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001110
@@ -566,7 +566,7 @@ Partial Public Class H092F画
 
         H001210.Text = StrConv(H001210.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001210.Text) Then
-            Me.H001210.Text = CStr(0)
+            Me.H001210.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001210
@@ -577,7 +577,7 @@ Partial Public Class H092F画
 
         H001410.Text = StrConv(H001410.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001410.Text) Then
-            Me.H001410.Text = CStr(0)
+            Me.H001410.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001410
@@ -588,7 +588,7 @@ Partial Public Class H092F画
 
         H001510.Text = StrConv(H001510.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001510.Text) Then
-            Me.H001510.Text = CStr(0)
+            Me.H001510.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001510
@@ -599,7 +599,7 @@ Partial Public Class H092F画
 
         H001610.Text = StrConv(H001610.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001610.Text) Then
-            Me.H001610.Text = CStr(0)
+            Me.H001610.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001610
@@ -611,7 +611,7 @@ Partial Public Class H092F画
         ' Boxes ending in 11. Negative amounts are accepted: "-1234567" is shown as "-1,234,567".
         H001111.Text = StrConv(H001111.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001111.Text) Then
-            Me.H001111.Text = CStr(0)
+            Me.H001111.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001111
@@ -622,7 +622,7 @@ Partial Public Class H092F画
 
         H001211.Text = StrConv(H001211.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001211.Text) Then
-            Me.H001211.Text = CStr(0)
+            Me.H001211.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001211
@@ -633,7 +633,7 @@ Partial Public Class H092F画
 
         H001411.Text = StrConv(H001411.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001411.Text) Then
-            Me.H001411.Text = CStr(0)
+            Me.H001411.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001411
@@ -644,7 +644,7 @@ Partial Public Class H092F画
 
         H001511.Text = StrConv(H001511.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001511.Text) Then
-            Me.H001511.Text = CStr(0)
+            Me.H001511.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001511
@@ -655,7 +655,7 @@ Partial Public Class H092F画
 
         H001611.Text = StrConv(H001611.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001611.Text) Then
-            Me.H001611.Text = CStr(0)
+            Me.H001611.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001611
@@ -668,7 +668,7 @@ Partial Public Class H092F画
         ' check.
         H001112.Text = StrConv(H001112.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001112.Text) Then
-            Me.H001112.Text = CStr(0)
+            Me.H001112.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001112
@@ -679,7 +679,7 @@ Partial Public Class H092F画
 
         H001212.Text = StrConv(H001212.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001212.Text) Then
-            Me.H001212.Text = CStr(0)
+            Me.H001212.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001212
@@ -690,7 +690,7 @@ Partial Public Class H092F画
 
         H001412.Text = StrConv(H001412.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001412.Text) Then
-            Me.H001412.Text = CStr(0)
+            Me.H001412.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001412
@@ -701,7 +701,7 @@ Partial Public Class H092F画
 
         H001512.Text = StrConv(H001512.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001512.Text) Then
-            Me.H001512.Text = CStr(0)
+            Me.H001512.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001512
@@ -712,7 +712,7 @@ Partial Public Class H092F画
 
         H001612.Text = StrConv(H001612.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001612.Text) Then
-            Me.H001612.Text = CStr(0)
+            Me.H001612.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001612
@@ -724,7 +724,7 @@ Partial Public Class H092F画
         ' Boxes ending in 13. "000" passes and is shown as "0".
         H001113.Text = StrConv(H001113.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001113.Text) Then
-            Me.H001113.Text = CStr(0)
+            Me.H001113.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001113
@@ -735,7 +735,7 @@ Partial Public Class H092F画
 
         H001213.Text = StrConv(H001213.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001213.Text) Then
-            Me.H001213.Text = CStr(0)
+            Me.H001213.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001213
@@ -746,7 +746,7 @@ Partial Public Class H092F画
 
         H001413.Text = StrConv(H001413.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001413.Text) Then
-            Me.H001413.Text = CStr(0)
+            Me.H001413.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001413
@@ -757,7 +757,7 @@ Partial Public Class H092F画
 
         H001513.Text = StrConv(H001513.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001513.Text) Then
-            Me.H001513.Text = CStr(0)
+            Me.H001513.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001513
@@ -768,7 +768,7 @@ Partial Public Class H092F画
 
         H001613.Text = StrConv(H001613.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001613.Text) Then
-            Me.H001613.Text = CStr(0)
+            Me.H001613.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001613
@@ -781,7 +781,7 @@ Partial Public Class H092F画
         ' block runs first. Both boxes still show "0".
         H001114.Text = StrConv(H001114.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001114.Text) Then
-            Me.H001114.Text = CStr(0)
+            Me.H001114.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001114
@@ -792,7 +792,7 @@ Partial Public Class H092F画
 
         H001214.Text = StrConv(H001214.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001214.Text) Then
-            Me.H001214.Text = CStr(0)
+            Me.H001214.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001214
@@ -803,7 +803,7 @@ Partial Public Class H092F画
 
         H001414.Text = StrConv(H001414.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001414.Text) Then
-            Me.H001414.Text = CStr(0)
+            Me.H001414.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001414
@@ -814,7 +814,7 @@ Partial Public Class H092F画
 
         H001514.Text = StrConv(H001514.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001514.Text) Then
-            Me.H001514.Text = CStr(0)
+            Me.H001514.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001514
@@ -825,7 +825,7 @@ Partial Public Class H092F画
 
         H001614.Text = StrConv(H001614.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001614.Text) Then
-            Me.H001614.Text = CStr(0)
+            Me.H001614.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001614
@@ -837,7 +837,7 @@ Partial Public Class H092F画
         ' Boxes ending in 15. "２５０．４" narrows to "250.4", passes, and is shown as "250".
         H001115.Text = StrConv(H001115.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001115.Text) Then
-            Me.H001115.Text = CStr(0)
+            Me.H001115.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001115
@@ -848,7 +848,7 @@ Partial Public Class H092F画
 
         H001215.Text = StrConv(H001215.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001215.Text) Then
-            Me.H001215.Text = CStr(0)
+            Me.H001215.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001215
@@ -859,7 +859,7 @@ Partial Public Class H092F画
 
         H001415.Text = StrConv(H001415.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001415.Text) Then
-            Me.H001415.Text = CStr(0)
+            Me.H001415.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001415
@@ -870,7 +870,7 @@ Partial Public Class H092F画
 
         H001515.Text = StrConv(H001515.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001515.Text) Then
-            Me.H001515.Text = CStr(0)
+            Me.H001515.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001515
@@ -881,7 +881,7 @@ Partial Public Class H092F画
 
         H001615.Text = StrConv(H001615.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001615.Text) Then
-            Me.H001615.Text = CStr(0)
+            Me.H001615.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001615
@@ -894,7 +894,7 @@ Partial Public Class H092F画
         ' no separator below four digits.
         H001116.Text = StrConv(H001116.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001116.Text) Then
-            Me.H001116.Text = CStr(0)
+            Me.H001116.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001116
@@ -905,7 +905,7 @@ Partial Public Class H092F画
 
         H001216.Text = StrConv(H001216.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001216.Text) Then
-            Me.H001216.Text = CStr(0)
+            Me.H001216.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001216
@@ -916,7 +916,7 @@ Partial Public Class H092F画
 
         H001416.Text = StrConv(H001416.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001416.Text) Then
-            Me.H001416.Text = CStr(0)
+            Me.H001416.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001416
@@ -927,7 +927,7 @@ Partial Public Class H092F画
 
         H001516.Text = StrConv(H001516.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001516.Text) Then
-            Me.H001516.Text = CStr(0)
+            Me.H001516.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001516
@@ -938,7 +938,7 @@ Partial Public Class H092F画
 
         H001616.Text = StrConv(H001616.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001616.Text) Then
-            Me.H001616.Text = CStr(0)
+            Me.H001616.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001616
@@ -950,7 +950,7 @@ Partial Public Class H092F画
         ' Boxes ending in 17. "１２３４" is shown as "1,234" after narrowing and parsing.
         H001117.Text = StrConv(H001117.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001117.Text) Then
-            Me.H001117.Text = CStr(0)
+            Me.H001117.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001117
@@ -961,7 +961,7 @@ Partial Public Class H092F画
 
         H001217.Text = StrConv(H001217.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001217.Text) Then
-            Me.H001217.Text = CStr(0)
+            Me.H001217.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001217
@@ -972,7 +972,7 @@ Partial Public Class H092F画
 
         H001417.Text = StrConv(H001417.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001417.Text) Then
-            Me.H001417.Text = CStr(0)
+            Me.H001417.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001417
@@ -983,7 +983,7 @@ Partial Public Class H092F画
 
         H001517.Text = StrConv(H001517.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001517.Text) Then
-            Me.H001517.Text = CStr(0)
+            Me.H001517.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001517
@@ -994,7 +994,7 @@ Partial Public Class H092F画
 
         H001617.Text = StrConv(H001617.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001617.Text) Then
-            Me.H001617.Text = CStr(0)
+            Me.H001617.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001617
@@ -1006,7 +1006,7 @@ Partial Public Class H092F画
         ' Boxes ending in 18. H001618 is the last H0016nn box this method checks.
         H001118.Text = StrConv(H001118.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001118.Text) Then
-            Me.H001118.Text = CStr(0)
+            Me.H001118.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001118
@@ -1017,7 +1017,7 @@ Partial Public Class H092F画
 
         H001218.Text = StrConv(H001218.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001218.Text) Then
-            Me.H001218.Text = CStr(0)
+            Me.H001218.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001218
@@ -1028,7 +1028,7 @@ Partial Public Class H092F画
 
         H001418.Text = StrConv(H001418.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001418.Text) Then
-            Me.H001418.Text = CStr(0)
+            Me.H001418.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001418
@@ -1039,7 +1039,7 @@ Partial Public Class H092F画
 
         H001518.Text = StrConv(H001518.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001518.Text) Then
-            Me.H001518.Text = CStr(0)
+            Me.H001518.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001518
@@ -1050,7 +1050,7 @@ Partial Public Class H092F画
 
         H001618.Text = StrConv(H001618.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001618.Text) Then
-            Me.H001618.Text = CStr(0)
+            Me.H001618.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001618
@@ -1063,7 +1063,7 @@ Partial Public Class H092F画
         ' failure in H001519 is followed directly by the H001120 block.
         H001119.Text = StrConv(H001119.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001119.Text) Then
-            Me.H001119.Text = CStr(0)
+            Me.H001119.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001119
@@ -1074,7 +1074,7 @@ Partial Public Class H092F画
 
         H001219.Text = StrConv(H001219.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001219.Text) Then
-            Me.H001219.Text = CStr(0)
+            Me.H001219.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001219
@@ -1085,7 +1085,7 @@ Partial Public Class H092F画
 
         H001419.Text = StrConv(H001419.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001419.Text) Then
-            Me.H001419.Text = CStr(0)
+            Me.H001419.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001419
@@ -1096,7 +1096,7 @@ Partial Public Class H092F画
 
         H001519.Text = StrConv(H001519.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001519.Text) Then
-            Me.H001519.Text = CStr(0)
+            Me.H001519.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001519
@@ -1108,7 +1108,7 @@ Partial Public Class H092F画
         ' Boxes ending in 20, four per set. "９，８７６" narrows to "9,876" and stays "9,876".
         H001120.Text = StrConv(H001120.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001120.Text) Then
-            Me.H001120.Text = CStr(0)
+            Me.H001120.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001120
@@ -1119,7 +1119,7 @@ Partial Public Class H092F画
 
         H001220.Text = StrConv(H001220.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001220.Text) Then
-            Me.H001220.Text = CStr(0)
+            Me.H001220.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001220
@@ -1130,7 +1130,7 @@ Partial Public Class H092F画
 
         H001420.Text = StrConv(H001420.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001420.Text) Then
-            Me.H001420.Text = CStr(0)
+            Me.H001420.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001420
@@ -1141,7 +1141,7 @@ Partial Public Class H092F画
 
         H001520.Text = StrConv(H001520.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001520.Text) Then
-            Me.H001520.Text = CStr(0)
+            Me.H001520.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001520
@@ -1153,7 +1153,7 @@ Partial Public Class H092F画
         ' Boxes ending in 21. "-50.8" passes and is shown as "-51".
         H001121.Text = StrConv(H001121.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001121.Text) Then
-            Me.H001121.Text = CStr(0)
+            Me.H001121.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001121
@@ -1164,7 +1164,7 @@ Partial Public Class H092F画
 
         H001221.Text = StrConv(H001221.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001221.Text) Then
-            Me.H001221.Text = CStr(0)
+            Me.H001221.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001221
@@ -1175,7 +1175,7 @@ Partial Public Class H092F画
 
         H001421.Text = StrConv(H001421.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001421.Text) Then
-            Me.H001421.Text = CStr(0)
+            Me.H001421.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001421
@@ -1186,7 +1186,7 @@ Partial Public Class H092F画
 
         H001521.Text = StrConv(H001521.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001521.Text) Then
-            Me.H001521.Text = CStr(0)
+            Me.H001521.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001521
@@ -1199,7 +1199,7 @@ Partial Public Class H092F画
         ' failed.
         H001122.Text = StrConv(H001122.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001122.Text) Then
-            Me.H001122.Text = CStr(0)
+            Me.H001122.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001122
@@ -1210,7 +1210,7 @@ Partial Public Class H092F画
 
         H001222.Text = StrConv(H001222.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001222.Text) Then
-            Me.H001222.Text = CStr(0)
+            Me.H001222.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001222
@@ -1221,7 +1221,7 @@ Partial Public Class H092F画
 
         H001422.Text = StrConv(H001422.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001422.Text) Then
-            Me.H001422.Text = CStr(0)
+            Me.H001422.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001422
@@ -1232,7 +1232,7 @@ Partial Public Class H092F画
 
         H001522.Text = StrConv(H001522.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001522.Text) Then
-            Me.H001522.Text = CStr(0)
+            Me.H001522.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001522
@@ -1245,7 +1245,7 @@ Partial Public Class H092F画
         ' later block has run.
         H001123.Text = StrConv(H001123.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001123.Text) Then
-            Me.H001123.Text = CStr(0)
+            Me.H001123.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001123
@@ -1256,7 +1256,7 @@ Partial Public Class H092F画
 
         H001223.Text = StrConv(H001223.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001223.Text) Then
-            Me.H001223.Text = CStr(0)
+            Me.H001223.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001223
@@ -1267,7 +1267,7 @@ Partial Public Class H092F画
 
         H001423.Text = StrConv(H001423.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001423.Text) Then
-            Me.H001423.Text = CStr(0)
+            Me.H001423.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001423
@@ -1278,7 +1278,7 @@ Partial Public Class H092F画
 
         H001523.Text = StrConv(H001523.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001523.Text) Then
-            Me.H001523.Text = CStr(0)
+            Me.H001523.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001523
@@ -1290,7 +1290,7 @@ Partial Public Class H092F画
         ' Boxes ending in 24. "3000000" is shown as "3,000,000".
         H001124.Text = StrConv(H001124.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001124.Text) Then
-            Me.H001124.Text = CStr(0)
+            Me.H001124.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001124
@@ -1301,7 +1301,7 @@ Partial Public Class H092F画
 
         H001224.Text = StrConv(H001224.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001224.Text) Then
-            Me.H001224.Text = CStr(0)
+            Me.H001224.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001224
@@ -1312,7 +1312,7 @@ Partial Public Class H092F画
 
         H001424.Text = StrConv(H001424.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001424.Text) Then
-            Me.H001424.Text = CStr(0)
+            Me.H001424.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001424
@@ -1323,7 +1323,7 @@ Partial Public Class H092F画
 
         H001524.Text = StrConv(H001524.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001524.Text) Then
-            Me.H001524.Text = CStr(0)
+            Me.H001524.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001524
@@ -1335,7 +1335,7 @@ Partial Public Class H092F画
         ' Boxes ending in 25. "０００５" narrows to "0005" and is shown as "5".
         H001125.Text = StrConv(H001125.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001125.Text) Then
-            Me.H001125.Text = CStr(0)
+            Me.H001125.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001125
@@ -1346,7 +1346,7 @@ Partial Public Class H092F画
 
         H001225.Text = StrConv(H001225.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001225.Text) Then
-            Me.H001225.Text = CStr(0)
+            Me.H001225.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001225
@@ -1357,7 +1357,7 @@ Partial Public Class H092F画
 
         H001425.Text = StrConv(H001425.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001425.Text) Then
-            Me.H001425.Text = CStr(0)
+            Me.H001425.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001425
@@ -1368,7 +1368,7 @@ Partial Public Class H092F画
 
         H001525.Text = StrConv(H001525.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001525.Text) Then
-            Me.H001525.Text = CStr(0)
+            Me.H001525.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001525
@@ -1381,7 +1381,7 @@ Partial Public Class H092F画
         ' "12,345".
         H001126.Text = StrConv(H001126.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001126.Text) Then
-            Me.H001126.Text = CStr(0)
+            Me.H001126.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001126
@@ -1392,7 +1392,7 @@ Partial Public Class H092F画
 
         H001226.Text = StrConv(H001226.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001226.Text) Then
-            Me.H001226.Text = CStr(0)
+            Me.H001226.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001226
@@ -1403,7 +1403,7 @@ Partial Public Class H092F画
 
         H001426.Text = StrConv(H001426.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001426.Text) Then
-            Me.H001426.Text = CStr(0)
+            Me.H001426.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001426
@@ -1414,7 +1414,7 @@ Partial Public Class H092F画
 
         H001526.Text = StrConv(H001526.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001526.Text) Then
-            Me.H001526.Text = CStr(0)
+            Me.H001526.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001526
@@ -1426,7 +1426,7 @@ Partial Public Class H092F画
         ' Boxes ending in 27. "８８．９" narrows to "88.9" and is shown as "89".
         H001127.Text = StrConv(H001127.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001127.Text) Then
-            Me.H001127.Text = CStr(0)
+            Me.H001127.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001127
@@ -1437,7 +1437,7 @@ Partial Public Class H092F画
 
         H001227.Text = StrConv(H001227.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001227.Text) Then
-            Me.H001227.Text = CStr(0)
+            Me.H001227.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001227
@@ -1448,7 +1448,7 @@ Partial Public Class H092F画
 
         H001427.Text = StrConv(H001427.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001427.Text) Then
-            Me.H001427.Text = CStr(0)
+            Me.H001427.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001427
@@ -1459,7 +1459,7 @@ Partial Public Class H092F画
 
         H001527.Text = StrConv(H001527.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001527.Text) Then
-            Me.H001527.Text = CStr(0)
+            Me.H001527.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001527
@@ -1472,7 +1472,7 @@ Partial Public Class H092F画
         ' is placed on it.
         H001128.Text = StrConv(H001128.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001128.Text) Then
-            Me.H001128.Text = CStr(0)
+            Me.H001128.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001128
@@ -1483,7 +1483,7 @@ Partial Public Class H092F画
 
         H001228.Text = StrConv(H001228.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001228.Text) Then
-            Me.H001228.Text = CStr(0)
+            Me.H001228.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001228
@@ -1494,7 +1494,7 @@ Partial Public Class H092F画
 
         H001428.Text = StrConv(H001428.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001428.Text) Then
-            Me.H001428.Text = CStr(0)
+            Me.H001428.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001428
@@ -1505,7 +1505,7 @@ Partial Public Class H092F画
 
         H001528.Text = StrConv(H001528.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001528.Text) Then
-            Me.H001528.Text = CStr(0)
+            Me.H001528.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001528
@@ -1517,7 +1517,7 @@ Partial Public Class H092F画
         ' Boxes ending in 29. "－１０００" narrows to "-1000" and is shown as "-1,000".
         H001129.Text = StrConv(H001129.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001129.Text) Then
-            Me.H001129.Text = CStr(0)
+            Me.H001129.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001129
@@ -1528,7 +1528,7 @@ Partial Public Class H092F画
 
         H001229.Text = StrConv(H001229.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001229.Text) Then
-            Me.H001229.Text = CStr(0)
+            Me.H001229.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001229
@@ -1539,7 +1539,7 @@ Partial Public Class H092F画
 
         H001429.Text = StrConv(H001429.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001429.Text) Then
-            Me.H001429.Text = CStr(0)
+            Me.H001429.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001429
@@ -1550,7 +1550,7 @@ Partial Public Class H092F画
 
         H001529.Text = StrConv(H001529.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001529.Text) Then
-            Me.H001529.Text = CStr(0)
+            Me.H001529.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001529
@@ -1562,7 +1562,7 @@ Partial Public Class H092F画
         ' Boxes ending in 30. "456" passes and stays "456".
         H001130.Text = StrConv(H001130.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001130.Text) Then
-            Me.H001130.Text = CStr(0)
+            Me.H001130.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001130
@@ -1573,7 +1573,7 @@ Partial Public Class H092F画
 
         H001230.Text = StrConv(H001230.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001230.Text) Then
-            Me.H001230.Text = CStr(0)
+            Me.H001230.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001230
@@ -1584,7 +1584,7 @@ Partial Public Class H092F画
 
         H001430.Text = StrConv(H001430.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001430.Text) Then
-            Me.H001430.Text = CStr(0)
+            Me.H001430.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001430
@@ -1595,7 +1595,7 @@ Partial Public Class H092F画
 
         H001530.Text = StrConv(H001530.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001530.Text) Then
-            Me.H001530.Text = CStr(0)
+            Me.H001530.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001530
@@ -1607,7 +1607,7 @@ Partial Public Class H092F画
         ' Boxes ending in 31. "10000" is shown as "10,000".
         H001131.Text = StrConv(H001131.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001131.Text) Then
-            Me.H001131.Text = CStr(0)
+            Me.H001131.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001131
@@ -1618,7 +1618,7 @@ Partial Public Class H092F画
 
         H001231.Text = StrConv(H001231.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001231.Text) Then
-            Me.H001231.Text = CStr(0)
+            Me.H001231.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001231
@@ -1629,7 +1629,7 @@ Partial Public Class H092F画
 
         H001431.Text = StrConv(H001431.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001431.Text) Then
-            Me.H001431.Text = CStr(0)
+            Me.H001431.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001431
@@ -1640,7 +1640,7 @@ Partial Public Class H092F画
 
         H001531.Text = StrConv(H001531.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001531.Text) Then
-            Me.H001531.Text = CStr(0)
+            Me.H001531.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001531
@@ -1652,7 +1652,7 @@ Partial Public Class H092F画
         ' Boxes ending in 32. Text like "1２a" narrows to "12a", fails and becomes "0".
         H001132.Text = StrConv(H001132.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001132.Text) Then
-            Me.H001132.Text = CStr(0)
+            Me.H001132.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001132
@@ -1663,7 +1663,7 @@ Partial Public Class H092F画
 
         H001232.Text = StrConv(H001232.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001232.Text) Then
-            Me.H001232.Text = CStr(0)
+            Me.H001232.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001232
@@ -1674,7 +1674,7 @@ Partial Public Class H092F画
 
         H001432.Text = StrConv(H001432.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001432.Text) Then
-            Me.H001432.Text = CStr(0)
+            Me.H001432.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001432
@@ -1685,7 +1685,7 @@ Partial Public Class H092F画
 
         H001532.Text = StrConv(H001532.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001532.Text) Then
-            Me.H001532.Text = CStr(0)
+            Me.H001532.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001532
@@ -1697,7 +1697,7 @@ Partial Public Class H092F画
         ' Boxes ending in 33. "７７７７７７７" narrows and is shown as "7,777,777".
         H001133.Text = StrConv(H001133.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001133.Text) Then
-            Me.H001133.Text = CStr(0)
+            Me.H001133.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001133
@@ -1708,7 +1708,7 @@ Partial Public Class H092F画
 
         H001233.Text = StrConv(H001233.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001233.Text) Then
-            Me.H001233.Text = CStr(0)
+            Me.H001233.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001233
@@ -1719,7 +1719,7 @@ Partial Public Class H092F画
 
         H001433.Text = StrConv(H001433.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001433.Text) Then
-            Me.H001433.Text = CStr(0)
+            Me.H001433.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001433
@@ -1730,7 +1730,7 @@ Partial Public Class H092F画
 
         H001533.Text = StrConv(H001533.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001533.Text) Then
-            Me.H001533.Text = CStr(0)
+            Me.H001533.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001533
@@ -1742,7 +1742,7 @@ Partial Public Class H092F画
         ' Boxes ending in 34. "0.3" passes and is shown as "0".
         H001134.Text = StrConv(H001134.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001134.Text) Then
-            Me.H001134.Text = CStr(0)
+            Me.H001134.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001134
@@ -1753,7 +1753,7 @@ Partial Public Class H092F画
 
         H001234.Text = StrConv(H001234.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001234.Text) Then
-            Me.H001234.Text = CStr(0)
+            Me.H001234.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001234
@@ -1764,7 +1764,7 @@ Partial Public Class H092F画
 
         H001434.Text = StrConv(H001434.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001434.Text) Then
-            Me.H001434.Text = CStr(0)
+            Me.H001434.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001434
@@ -1775,7 +1775,7 @@ Partial Public Class H092F画
 
         H001534.Text = StrConv(H001534.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001534.Text) Then
-            Me.H001534.Text = CStr(0)
+            Me.H001534.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001534
@@ -1787,7 +1787,7 @@ Partial Public Class H092F画
         ' Boxes ending in 35. Mixed-width "２,500" narrows to "2,500" and is written back the same.
         H001135.Text = StrConv(H001135.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001135.Text) Then
-            Me.H001135.Text = CStr(0)
+            Me.H001135.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001135
@@ -1798,7 +1798,7 @@ Partial Public Class H092F画
 
         H001235.Text = StrConv(H001235.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001235.Text) Then
-            Me.H001235.Text = CStr(0)
+            Me.H001235.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001235
@@ -1809,7 +1809,7 @@ Partial Public Class H092F画
 
         H001435.Text = StrConv(H001435.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001435.Text) Then
-            Me.H001435.Text = CStr(0)
+            Me.H001435.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001435
@@ -1820,7 +1820,7 @@ Partial Public Class H092F画
 
         H001535.Text = StrConv(H001535.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001535.Text) Then
-            Me.H001535.Text = CStr(0)
+            Me.H001535.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001535
@@ -1833,7 +1833,7 @@ Partial Public Class H092F画
         ' earlier box passed.
         H001136.Text = StrConv(H001136.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001136.Text) Then
-            Me.H001136.Text = CStr(0)
+            Me.H001136.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001136
@@ -1844,7 +1844,7 @@ Partial Public Class H092F画
 
         H001236.Text = StrConv(H001236.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001236.Text) Then
-            Me.H001236.Text = CStr(0)
+            Me.H001236.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001236
@@ -1855,7 +1855,7 @@ Partial Public Class H092F画
 
         H001436.Text = StrConv(H001436.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001436.Text) Then
-            Me.H001436.Text = CStr(0)
+            Me.H001436.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001436
@@ -1866,7 +1866,7 @@ Partial Public Class H092F画
 
         H001536.Text = StrConv(H001536.Text, VbStrConv.Narrow)
         If Not IsNumeric(H001536.Text) Then
-            Me.H001536.Text = CStr(0)
+            Me.H001536.Text = "0"
             If kekka = False Then
                 kekka = True
                 obj = Me.H001536

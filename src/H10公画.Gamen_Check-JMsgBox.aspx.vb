@@ -23,7 +23,7 @@ Partial Public Class H10公画
 
         H0081.Text = StrConv(H0081.Text, VbStrConv.Narrow)
         If Not IsNumeric(H0081.Text) Then
-            H0081.Text = CStr(0)
+            H0081.Text = "0"
             ' The flag keeps the focus on the first control that failed.
             If bln = False Then
                 bln = True

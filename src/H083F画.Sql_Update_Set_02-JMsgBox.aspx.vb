@@ -187,7 +187,7 @@ Partial Public Class H083F画
         If 戻るボタン.OnClientClick = "" Then
             Dim hs As New ClsHan
             ' The HCD range 1 to 887 is the same range the UPDATE restricts to.
-            hs.HS画(gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, CLng(0), CLng(0), CLng(1), CLng(887))
+            hs.HS画(gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, 0, 1, 887)
 
             'ログ出力
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式８－３附表", "")

@@ -288,7 +288,7 @@ Partial Public Class H0903画
             sql = sql & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
 
             '制度導入年チェック
-            If CDec(cm.Refer2("変更有無表", "FLG49", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")) = 0 Then  '制度導入
+            If cm.Refer2("変更有無表", "FLG49", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then  '制度導入
                 'データ削除
                 cn.Connect("kokuho", "kokuho", "kokuho", -1)
                 ' Runs outside any transaction. It only runs when FLG49 in 変更有無表 is 0 for this

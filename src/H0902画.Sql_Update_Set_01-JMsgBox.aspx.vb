@@ -300,8 +300,7 @@ Partial Public Class H0902画
     Private Sub 入力_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles _
         入力01.CheckedChanged, 入力02.CheckedChanged, 入力03.CheckedChanged, 入力04.CheckedChanged, 入力05.CheckedChanged,
         入力06.CheckedChanged, 入力07.CheckedChanged, 入力08.CheckedChanged, 入力09.CheckedChanged, 入力10.CheckedChanged
-        Dim cs As Object = sender.id
-        Select Case cs
+        Select Case sender.id
             Case "入力01"
                 If 入力01.Checked Then
                     H0017.ReadOnly = False : H0017.Style.Add("background-color", "#FFFFFF")

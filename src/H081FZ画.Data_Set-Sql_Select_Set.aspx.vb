@@ -312,7 +312,7 @@ Partial Class H081FZ画
             H4141MK.Text = ""
             H4151MK.Text = ""
 
-            Dim PF As Integer = 0
+            Dim ErrFocus As Integer = 0
             Dim dtymd As Date
             Dim dtymd2 As Date
             Dim ct As Integer
@@ -508,8 +508,8 @@ Partial Class H081FZ画
                             H4150MK.Text = "ERR"
                             H4151MK.Text = "ERR"
                     End Select
-                    If PF = 0 Then
-                        PF = ct
+                    If ErrFocus = 0 Then
+                        ErrFocus = ct
                     End If
                 End If
             Next
@@ -701,14 +701,14 @@ Partial Class H081FZ画
                             H4151MK.Text = "CHK"
                     End Select
 
-                    If PF = 0 Then
-                        PF = ct
+                    If ErrFocus = 0 Then
+                        ErrFocus = ct
                     End If
                 End If
             Next
             '最初の入力個所にフォーカスを移動する
-            If PF <> 0 Then
-                CType(Me.Page.FindControl("H0011" & PF.ToString("00")), TextBox).Focus()
+            If ErrFocus <> 0 Then
+                CType(Me.Page.FindControl("H0011" & ErrFocus.ToString("00")), TextBox).Focus()
             End If
 
             'ページ印刷

@@ -374,7 +374,7 @@ Partial Public Class H082FZ画
             Dim enddt As Date
 
             ' 0 means no day was flagged. Days run from 1 to 60, so 0 never stands for a real day.
-            Dim errcnt As Integer : errcnt = 0
+            Dim errFocus As Integer : errFocus = 0
 
 
             ClsCheck.HJERR削()
@@ -514,11 +514,11 @@ Partial Public Class H082FZ画
                         Case 60
                             H4150MK.Text = "ERR" : H4151MK.Text = "ERR"
                     End Select
-                    ' errcnt keeps the earliest day that has an error. Warning days set it only
+                    ' errFocus keeps the earliest day that has an error. Warning days set it only
                     ' when no day had an error, so an earlier warning never takes focus from a
                     ' later error.
-                    If errcnt = 0 Then
-                        errcnt = idt
+                    If errFocus = 0 Then
+                        errFocus = idt
                     End If
                 End If
             Next idt
@@ -655,18 +655,18 @@ Partial Public Class H082FZ画
                         Case 60
                             H4150MK.Text = "CHK" : H4151MK.Text = "CHK"
                     End Select
-                    If errcnt = 0 Then
-                        errcnt = idt
+                    If errFocus = 0 Then
+                        errFocus = idt
                     End If
                 End If
             Next idt
 
             'エラーテキスト位置移動
-            If errcnt <> 0 Then
+            If errFocus <> 0 Then
                 ' The focus target is "H0011" plus the day as two digits, so day 7 gives H001107.
                 ' If that TextBox is not on the page, the exception skips the print window and
                 ' Data_Check returns False.
-                CType(Me.Page.FindControl("H0011" & errcnt.ToString("00")), TextBox).Focus()
+                CType(Me.Page.FindControl("H0011" & errFocus.ToString("00")), TextBox).Focus()
             End If
 
             'エラー印刷画面表示

@@ -316,8 +316,8 @@ Partial Public Class H091F画
             ' that are no longer flagged.
             Dim ym1 As Date
             Dim ym2 As Date
-            ' errflg stays 0 when no item was marked, and then focus is not moved.
-            Dim errflg As Integer = 0
+            ' errFocus stays 0 when no item was marked, and then focus is not moved.
+            Dim errFocus As Integer = 0
 
             'エラー情報初期化
             ck.HJERR削()
@@ -336,7 +336,7 @@ Partial Public Class H091F画
             For i As Integer = 1 To 36 + 24
                 ' Offsets are in days, not months: i = 16 looks up the date 16 days after gﾈﾝﾄﾞ.
                 ' The loop runs i from 1 to 60, but only 1-9, 16-24, 31-39 and 46-54 have labels,
-                ' so any other offset marks nothing and never sets errflg.
+                ' so any other offset marks nothing and never sets errFocus.
                 ym2 = DateAdd("d", i, ym1)
                 ' ym2 is turned into text by the current culture's date format, so the stored TUKI
                 ' text must be in that same format for any match to be found.
@@ -452,22 +452,22 @@ Partial Public Class H091F画
                             H4090MK.Text = "ERR"
                             H4091MK.Text = "ERR"
                     End Select
-                    ' errflg turns i into a running number over the four blocks of nine: 1-9 stay
+                    ' errFocus turns i into a running number over the four blocks of nine: 1-9 stay
                     ' as they are, 16-24 become 10-18, 31-39 become 19-27, and 46-54 become 28-36.
-                    ' For example, i = 33 gives 21. Only the first hit is kept because errflg has
+                    ' For example, i = 33 gives 21. Only the first hit is kept because errFocus has
                     ' to be 0 before it is set.
-                    If errflg = 0 Then
+                    If errFocus = 0 Then
                         If i >= 1 And i <= 9 Then
-                            errflg = i
+                            errFocus = i
                         End If
                         If i >= 16 And i <= 24 Then
-                            errflg = i - 6
+                            errFocus = i - 6
                         End If
                         If i >= 31 And i <= 39 Then
-                            errflg = i - 12
+                            errFocus = i - 12
                         End If
                         If i >= 46 And i <= 54 Then
-                            errflg = i - 18
+                            errFocus = i - 18
                         End If
                     End If
                 End If
@@ -475,7 +475,7 @@ Partial Public Class H091F画
 
             'CHK(正誤='△')の項目をセット
             ym1 = gﾈﾝﾄﾞ
-            ' Pass 2 marks CHK items. If pass 1 already set errflg, it is not replaced here, so
+            ' Pass 2 marks CHK items. If pass 1 already set errFocus, it is not replaced here, so
             ' focus goes to the first ERR item when there is one and to the first CHK item only
             ' otherwise.
             For i As Integer = 1 To 36 + 24
@@ -595,29 +595,29 @@ Partial Public Class H091F画
                             H4090MK.Text = "CHK"
                             H4091MK.Text = "CHK"
                     End Select
-                    If errflg = 0 Then
+                    If errFocus = 0 Then
                         If i >= 1 And i <= 9 Then
-                            errflg = i
+                            errFocus = i
                         End If
                         If i >= 16 And i <= 24 Then
-                            errflg = i - 6
+                            errFocus = i - 6
                         End If
                         If i >= 31 And i <= 39 Then
-                            errflg = i - 12
+                            errFocus = i - 12
                         End If
                         If i >= 46 And i <= 54 Then
-                            errflg = i - 18
+                            errFocus = i - 18
                         End If
                     End If
                 End If
             Next
 
-            If errflg <> 0 Then
+            If errFocus <> 0 Then
                 Dim txtbox As TextBox
-                ' The control name is "H0011" followed by errflg as two digits. errflg 3 gives
-                ' "H001103" and errflg 21 gives "H001121", which keeps item numbers 1-36 in step
+                ' The control name is "H0011" followed by errFocus as two digits. errFocus 3 gives
+                ' "H001103" and errFocus 21 gives "H001121", which keeps item numbers 1-36 in step
                 ' with the offsets mapped above.
-                txtbox = CType(Me.Page.FindControl("H0011" & errflg.ToString("00")), TextBox)
+                txtbox = CType(Me.Page.FindControl("H0011" & errFocus.ToString("00")), TextBox)
                 txtbox.Focus()
             End If
 

@@ -255,7 +255,7 @@ Partial Public Class H092FZ画
         '処理結果ワーク
         Dim returnCode As Boolean = False
         Dim Errclss As New ClsCheck
-        Dim ErrCD As Integer
+        Dim ErrFocus As Integer
 
         Errclss.Open()
 
@@ -356,7 +356,7 @@ Partial Public Class H092FZ画
             Dim dtD As Date
             Dim dtDD As Integer
 
-            ErrCD = 0
+            ErrFocus = 0
 
 
             ' The two clearing calls run before H092FZCHK and HJERR作, so the marks read below come
@@ -526,21 +526,21 @@ Partial Public Class H092FZ画
                             H4091MK.Text = "ERR"
 
                     End Select
-                    ' ErrCD keeps only the first flagged day, numbered 1 to 36 across the four
+                    ' ErrFocus keeps only the first flagged day, numbered 1 to 36 across the four
                     ' rows. Example: offset 33 gives 33 - 12 = 21, and offset 46 gives 46 - 18 =
                     ' 28.
-                    If ErrCD = 0 Then
+                    If ErrFocus = 0 Then
                         If dtDD >= 1 And dtDD <= 9 Then
-                            ErrCD = dtDD
+                            ErrFocus = dtDD
                         End If
                         If dtDD >= 16 And dtDD <= 24 Then
-                            ErrCD = dtDD - 6
+                            ErrFocus = dtDD - 6
                         End If
                         If dtDD >= 31 And dtDD <= 39 Then
-                            ErrCD = dtDD - 12
+                            ErrFocus = dtDD - 12
                         End If
                         If dtDD >= 46 And dtDD <= 54 Then
-                            ErrCD = dtDD - 18
+                            ErrFocus = dtDD - 18
                         End If
 
                     End If
@@ -550,7 +550,7 @@ Partial Public Class H092FZ画
             'E警告
             dtF = gﾈﾝﾄﾞ
             ' This pass runs after the error pass, so a day with both an error and a warning ends
-            ' up marked CHK. ErrCD still points at the first error day when one was found, because
+            ' up marked CHK. ErrFocus still points at the first error day when one was found, because
             ' it is only set while it is 0.
             For dtDD = 1 To 60
                 dtD = DateAdd("d", dtDD, dtF)
@@ -669,28 +669,28 @@ Partial Public Class H092FZ画
                             H4091MK.Text = "CHK"
 
                     End Select
-                    If ErrCD = 0 Then
+                    If ErrFocus = 0 Then
                         If dtDD >= 1 And dtDD <= 9 Then
-                            ErrCD = dtDD
+                            ErrFocus = dtDD
                         End If
                         If dtDD >= 16 And dtDD <= 24 Then
-                            ErrCD = dtDD - 6
+                            ErrFocus = dtDD - 6
                         End If
                         If dtDD >= 31 And dtDD <= 39 Then
-                            ErrCD = dtDD - 12
+                            ErrFocus = dtDD - 12
                         End If
                         If dtDD >= 46 And dtDD <= 54 Then
-                            ErrCD = dtDD - 18
+                            ErrFocus = dtDD - 18
                         End If
                     End If
                 End If
             Next
 
 
-            If ErrCD <> 0 Then
-                ' ErrCD is written with two digits to build the control name, e.g. 5 gives H001105
+            If ErrFocus <> 0 Then
+                ' ErrFocus is written with two digits to build the control name, e.g. 5 gives H001105
                 ' and 21 gives H001121. That control must exist on the page as a TextBox.
-                CType(Me.Page.FindControl("H0011" & ErrCD.ToString("00")), TextBox).Focus()
+                CType(Me.Page.FindControl("H0011" & ErrFocus.ToString("00")), TextBox).Focus()
             End If
 
             '帳票出力＿2017/02/02　追加　START

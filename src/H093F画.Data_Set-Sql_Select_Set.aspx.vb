@@ -332,7 +332,7 @@ Partial Public Class H093F画
 
             Dim TUKI As Date
             Dim KENSABI As Date
-            Dim H0011 As Integer = 0
+            Dim errFocus As Integer = 0
             Dim KENSA As Integer
 
             ''------------------ADD START-------------------20141120
@@ -450,18 +450,18 @@ Partial Public Class H093F画
                     ' skips the unlabelled offsets. Offsets 1–7 keep their value, 10–16 subtract
                     ' 2, 19–25 subtract 4 and 28–34 subtract 6. For example, offset 12 gives 10
                     ' and offset 28 gives 22.
-                    If H0011 = 0 Then
+                    If errFocus = 0 Then
                         If KENSA >= 1 And KENSA <= 7 Then
-                            H0011 = KENSA
+                            errFocus = KENSA
                         End If
                         If KENSA >= 10 And KENSA <= 16 Then
-                            H0011 = KENSA - 2
+                            errFocus = KENSA - 2
                         End If
                         If KENSA >= 19 And KENSA <= 25 Then
-                            H0011 = KENSA - 4
+                            errFocus = KENSA - 4
                         End If
                         If KENSA >= 28 And KENSA <= 34 Then
-                            H0011 = KENSA - 6
+                            errFocus = KENSA - 6
                         End If
                     End If
                 End If
@@ -561,30 +561,30 @@ Partial Public Class H093F画
                             H4070MK.Text = "CHK"
                             H4071MK.Text = "CHK"
                     End Select
-                    ' H0011 is shared with the error pass, so a warning row only becomes the focus
+                    ' errFocus is shared with the error pass, so a warning row only becomes the focus
                     ' target when that pass found no error row.
-                    If H0011 = 0 Then
+                    If errFocus = 0 Then
                         If KENSA >= 1 And KENSA <= 7 Then
-                            H0011 = KENSA
+                            errFocus = KENSA
                         End If
                         If KENSA >= 10 And KENSA <= 16 Then
-                            H0011 = KENSA - 2
+                            errFocus = KENSA - 2
                         End If
                         If KENSA >= 19 And KENSA <= 25 Then
-                            H0011 = KENSA - 4
+                            errFocus = KENSA - 4
                         End If
                         If KENSA >= 28 And KENSA <= 34 Then
-                            H0011 = KENSA - 6
+                            errFocus = KENSA - 6
                         End If
                     End If
                 End If
             Next
             ' エラーがあった場合最初のエラー欄にカーソルを移動
-            If H0011 <> 0 Then
+            If errFocus <> 0 Then
                 ' The control name is "H0011" followed by the two-digit row number, for example 10
                 ' gives "H001110". If no such TextBox exists, pCntrl is Nothing and Focus throws
                 ' into the Catch below.
-                Dim pCntrl As TextBox = DirectCast(Page.FindControl("H0011" & H0011.ToString("00")), TextBox)
+                Dim pCntrl As TextBox = DirectCast(Page.FindControl("H0011" & errFocus.ToString("00")), TextBox)
                 pCntrl.Focus()
             End If
 

@@ -282,7 +282,7 @@ Partial Public Class H094F画
             Dim CNT As Date
             Dim nichi As Date
             'スライド
-            Dim slide_page As Integer = 0
+            Dim errFocus As Integer = 0
 
             ' HJERR is read below by Exist, so these four calls must finish before the loops
             ' start.
@@ -294,7 +294,7 @@ Partial Public Class H094F画
             nichi = gﾈﾝﾄﾞ
             ' Day x maps to page p and row r as x = 9*(p-1) + r. Only x in 1-7, 10-16, 19-25 and
             ' 28-34 has labels. Days 8, 9, 17, 18, 26, 27, 35 and 36 are still queried but neither
-            ' mark a label nor set slide_page.
+            ' mark a label nor set errFocus.
             For x As Integer = 1 To 36
                 ' The date for day x is compared with TUKI as text. The Date is turned into a
                 ' string by VB's culture-dependent conversion, so the condition matches only when
@@ -394,21 +394,21 @@ Partial Public Class H094F画
                             H4071MK.Text = "ERR"
                     End Select
                     'スライド
-                    If slide_page = 0 Then
+                    If errFocus = 0 Then
                         ' Subtracting 2*(p-1) packs the four pages into one run from 1 to 28. For
                         ' example x = 21 (page 3, row 3) gives 17. Only the first flagged entry is
                         ' kept.
                         If (x >= 1) And (x <= 7) Then
-                            slide_page = x
+                            errFocus = x
                         End If
                         If (x >= 10) And (x <= 16) Then
-                            slide_page = x - 2
+                            errFocus = x - 2
                         End If
                         If (x >= 19) And (x <= 25) Then
-                            slide_page = x - 4
+                            errFocus = x - 4
                         End If
                         If (x >= 28) And (x <= 34) Then
-                            slide_page = x - 6
+                            errFocus = x - 6
                         End If
                     End If
                 End If
@@ -417,7 +417,7 @@ Partial Public Class H094F画
             '正誤△
             nichi = gﾈﾝﾄﾞ
             ' This warning pass runs after the error pass, so an entry flagged both ways ends with
-            ' "CHK" on its labels. slide_page keeps the first entry the error pass found. With an
+            ' "CHK" on its labels. errFocus keeps the first entry the error pass found. With an
             ' error at x = 20 and a warning at x = 3, focus goes to slide 16, not 3.
             For x As Integer = 1 To 36
                 CNT = DateAdd("d", x, nichi)
@@ -515,29 +515,29 @@ Partial Public Class H094F画
                             H4071MK.Text = "CHK"
                     End Select
                     'スライド
-                    If slide_page = 0 Then
+                    If errFocus = 0 Then
                         If (x >= 1) And (x <= 7) Then
-                            slide_page = x
+                            errFocus = x
                         End If
                         If (x >= 10) And (x <= 16) Then
-                            slide_page = x - 2
+                            errFocus = x - 2
                         End If
                         If (x >= 19) And (x <= 25) Then
-                            slide_page = x - 4
+                            errFocus = x - 4
                         End If
                         If (x >= 28) And (x <= 34) Then
-                            slide_page = x - 6
+                            errFocus = x - 6
                         End If
                     End If
                 End If
             Next
 
             'スライド
-            If slide_page <> 0 Then
-                ' slide_page 17 looks up "H001117" and 5 looks up "H001105". If no control has
+            If errFocus <> 0 Then
+                ' errFocus 17 looks up "H001117" and 5 looks up "H001105". If no control has
                 ' that ID, FindControl returns Nothing and Focus throws. Catch then shows the
                 ' message, the print window is not opened, and Data_Check returns False.
-                CType(Page.FindControl("H0011" & slide_page.ToString("00")), TextBox).Focus()
+                CType(Page.FindControl("H0011" & errFocus.ToString("00")), TextBox).Focus()
             End If
 
             'ERR1,ERR2印刷

@@ -305,16 +305,16 @@ Partial Public Class H0801画
             ' of reloading from the database.
             Data_Set()
 
-            Dim I As Object
+            Dim ctl As Object
 
             '------------------------------------------------------------------
             '「input」かつ「表示／入力可」のコントロールがある場合、
             'その中で一番上にコントロールにフォーカス
             '------------------------------------------------------------------
-            For Each I In Page.Controls
+            For Each ctl In Page.Controls
                 ' Only the page's direct children and their children are searched. Exit For ends
                 ' only the inner loop, and the outer loop moves on to the next top-level control.
-                For Each x As Object In I.Controls
+                For Each x As Object In ctl.Controls
                     ' The type is compared by exact name, so controls derived from TextBox are not
                     ' matched.
                     If x.GetType().ToString = "System.Web.UI.WebControls.TextBox" AndAlso (x.Visible = True And x.ReadOnly = False) Then
@@ -323,7 +323,7 @@ Partial Public Class H0801画
 
                     End If
                 Next
-            Next I
+            Next ctl
         End If
     End Sub
 

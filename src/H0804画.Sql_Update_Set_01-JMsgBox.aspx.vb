@@ -171,7 +171,7 @@ Partial Public Class H0804画
 
     Protected Sub 登録ボタン_Click(sender As Object, e As System.EventArgs) Handles 登録ボタン.Click
 
-        Dim Okey As New OdbcDbIf
+        Dim db As New OdbcDbIf
         ' Three slots mirror gupdchk(0) to gupdchk(2).
         Dim OrgUPchk() As String = {String.Empty, String.Empty, String.Empty}
         ' The running method's name, 登録ボタン_Click, is used as the error log entry and as the title
@@ -188,25 +188,25 @@ Partial Public Class H0804画
 
         Try
 
-            Okey.Connect("kokuho", "kokuho", "kokuho", -1)
-            Okey.BeginTransaction()
+            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.BeginTransaction()
 
-            Data_Update(Okey)
+            Data_Update(db)
             '****************************************
             '* 更新チェック機能 更新後に必ずCall
             '****************************************
-            Dim KokNN As New ClsKousin(Okey)
-            KokNN.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-            KokNN.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-            KokNN.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+            Dim kousin As New ClsKousin(db)
+            kousin.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+            kousin.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+            kousin.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
             ' Runs after Data_Update and before commit, against the same connection and
             ' transaction.
-            KokNN.H0804更(0)
+            kousin.H0804更(0)
             ' Runs inside the open transaction, so a failure here also undoes Data_Update.
-            Data_Set(Okey)
+            Data_Set(db)
             ' Commit comes only after the update, the ClsKousin call and Data_Set have all
             ' returned. An exception in any of them rolls back all three.
-            Okey.CommitTransaction()
+            db.CommitTransaction()
             戻るボタン.OnClientClick = ""
 
             JMsgBox("データ登録", "入力したデータを登録しました。")
@@ -220,7 +220,7 @@ Partial Public Class H0804画
             gupdchk(1) = OrgUPchk(1)
             gupdchk(2) = OrgUPchk(2)
             Session("UpdChk") = gupdchk
-            Okey.RollbackTransaction()
+            db.RollbackTransaction()
             '******************************
             '*  例外処理 ErrorLog 出力  *
             '******************************
@@ -233,7 +233,7 @@ Partial Public Class H0804画
             JMsgBox(MID, ex.Message)
         Finally
             ' Runs on both success and failure, so the connection is always closed.
-            Okey.Disconnect()
+            db.Disconnect()
         End Try
 
     End Sub
@@ -259,13 +259,13 @@ Partial Public Class H0804画
         ' An empty OnClientClick is the sign that 登録ボタン_Click committed its save in this
         ' page's life.
         If 戻るボタン.OnClientClick = "" Then
-            Dim X As New ClsHan
+            Dim han As New ClsHan
             ' The fixed arguments 0, 0, 1, 887 are passed as given. The range 1 to 887 matches the
             ' HCD range in the update.
-            X.HS画(gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, 0, 1, 887)
+            han.HS画(gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, 0, 1, 887)
             Call cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式８－４", "")
         Else
-            Dim Okey As New OdbcDbIf
+            Dim db As New OdbcDbIf
             Dim Sql As String
             Sql = "Delete From HENY0914 Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
             ' The row is deleted only when Refer2 returns 0 for FLG43 in 変更有無表 for this
@@ -273,12 +273,12 @@ Partial Public Class H0804画
             If cm.Refer2("変更有無表", "FLG43",
                       "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 ' A connection is opened only when the delete actually runs.
-                Okey.Connect("kokuho", "kokuho", "kokuho", -1)
+                db.Connect("kokuho", "kokuho", "kokuho", -1)
                 Try
-                    Okey.ExecuteSql5(Sql, -1)
+                    db.ExecuteSql5(Sql, -1)
                 Finally
-                    Okey.Disconnect()
-                    Okey.Dispose()
+                    db.Disconnect()
+                    db.Dispose()
                 End Try
             End If
             ' The cancel log entry is written whether or not the delete ran.
@@ -460,11 +460,11 @@ Partial Public Class H0804画
     ''' pTitle is the target window name, so opening again with the same title reuses that window.
     ''' </summary>
     Private Sub Window_Open(pName As String, Optional pTitle As String = "印刷画面")
-        Dim ps As New System.Random
+        Dim rnd As New System.Random
         ' Next(99999) gives 0 to 99998, formatted to five digits, so 42 becomes "Key00042".
         ' Startup scripts sharing a type and key are registered only once per request, so a
         ' different key lets a second window.open on the same postback still be emitted.
-        Dim myKey As Integer = ps.Next(99999)
+        Dim myKey As Integer = rnd.Next(99999)
         ClientScript.RegisterStartupScript(Me.GetType, "Key" & myKey.ToString("00000"), "<script type='text/javascript'>window.open('" & pName & "','" & pTitle & "','scrollbars=yes,left=0,top=0,resizable=yes,width=900,height=750')</script>")
     End Sub
 #End Region

@@ -139,8 +139,8 @@ Partial Public Class H082FZ画
         End If
 
         If 戻るボタン.OnClientClick = "" Then
-            Dim cb As New ClsHan
-            cb.HS画(gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, 0, 1, 887)
+            Dim han As New ClsHan
+            han.HS画(gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, 0, 1, 887)
 
             Call cm.Log_Put(guserid _
                , gﾈﾝﾄﾞ, gﾈﾝﾄﾞ _

@@ -402,8 +402,8 @@ Partial Public Class H0901画
         ' Startup scripts with the same type and key are registered only once. A random key lets
         ' several windows open from separate calls. Next(99999) gives 0 to 99998, shown as five
         ' digits, e.g. 42 → "Key00042".
-        Dim timing As New Random
-        Dim rno As Integer = timing.Next(99999)
+        Dim rnd As New Random
+        Dim rno As Integer = rnd.Next(99999)
         ' pTitle is the window name. Opening again with the same name reuses that window instead
         ' of creating a new one.
         ClientScript.RegisterStartupScript(Me.GetType, "Key" & rno.ToString("00000"),

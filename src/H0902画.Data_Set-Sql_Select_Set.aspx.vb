@@ -169,13 +169,13 @@ Partial Public Class H0902画
     ''' </summary>
     Private Function Data_Check() As Boolean
         Data_Check = False
-        Dim fs As New ClsCheck       'チェック処理クラス
-        fs.Open()
-        fs.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-        fs.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-        fs.gﾈﾝｹﾞﾂ = gﾈﾝｹﾞﾂ
-        fs.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-        fs.gdiv = gdiv
+        Dim chk As New ClsCheck       'チェック処理クラス
+        chk.Open()
+        chk.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+        chk.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+        chk.gﾈﾝｹﾞﾂ = gﾈﾝｹﾞﾂ
+        chk.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+        chk.gdiv = gdiv
 
         Try
             '==エラーラベル初期化
@@ -212,111 +212,111 @@ Partial Public Class H0902画
             H0191MK.Text = ""
             H0192MK.Text = ""
             'HJの内容をワークに作成
-            fs.HJERR削()
-            fs.HJERRW削()
-            fs.H0902CHK(0)  'H09(0=ALL:1=subH090:2=subH091::)
+            chk.HJERR削()
+            chk.HJERRW削()
+            chk.H0902CHK(0)  'H09(0=ALL:1=subH090:2=subH091::)
             ' The 32 passed here matches the 32 error codes, EH92001 to EH92032, looked up below.
-            fs.HJERR作(32)
+            chk.HJERR作(32)
 
             ' Error codes map to labels in order, not by field number. EH92001 to 008 go to H0021
             ' to H0028, 009 to 016 go to H0041 to H0048, 017 to 023 go to H0081 to H0087, 024 to
             ' 030 go to H0101 to H0107, and 031 and 032 go to H0191 and H0192. Adding or removing
             ' a flag means keeping this order, the clearing list and the count given to HJERR作 in
             ' step.
-            If fs.Exist(1, "EH92001", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92001", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0021MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92002", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92002", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0022MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92003", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92003", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0023MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92004", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92004", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0024MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92005", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92005", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0025MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92006", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92006", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0026MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92007", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92007", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0027MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92008", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92008", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0028MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92009", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92009", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0041MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92010", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92010", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0042MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92011", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92011", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0043MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92012", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92012", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0044MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92013", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92013", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0045MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92014", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92014", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0046MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92015", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92015", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0047MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92016", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92016", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0048MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92017", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92017", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0081MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92018", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92018", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0082MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92019", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92019", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0083MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92020", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92020", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0084MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92021", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92021", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0085MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92022", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92022", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0086MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92023", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92023", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0087MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92024", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92024", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0101MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92025", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92025", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0102MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92026", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92026", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0103MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92027", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92027", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0104MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92028", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92028", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0105MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92029", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92029", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0106MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92030", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92030", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0107MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92031", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92031", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0191MK.Text = "ERR"
             End If
-            If fs.Exist(1, "EH92032", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
+            If chk.Exist(1, "EH92032", "HJERR", "ERRCD", "正誤 = '×' ") = True Then 'ワーク内にエラーが存在する時
                 H0192MK.Text = "ERR"
             End If
             '項目チェックの時は、エラーリスト発行
@@ -328,7 +328,7 @@ Partial Public Class H0902画
             Call JMsgBox("Data_Check", oExcept.Message)
         Finally
             ' Close runs on both the success and the error path once the Try has been entered.
-            fs.Close()
+            chk.Close()
         End Try
     End Function
     ''' <summary>

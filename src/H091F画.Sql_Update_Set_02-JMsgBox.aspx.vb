@@ -96,12 +96,12 @@ Partial Public Class H091F画
                 'ﾀｰｹﾞｯﾄ削除
 
                 '更新処理
-                Dim bn As New ClsKousin(Db) _
+                Dim kousin As New ClsKousin(Db) _
                     With {.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ, _
                     .gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, _
                     .gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ}
-                bn.H091F更1(0)
-                bn.H091F更2(0)
+                kousin.H091F更1(0)
+                kousin.H091F更2(0)
 
                 Call Data_Set(Db)
                 Db.CommitTransaction()

@@ -260,15 +260,15 @@ Partial Public Class H093F画
     Private Function Data_Check() As Boolean
         Data_Check = False
 
-        ' C is given the same prefecture, insurer, month, year and division values as the page, so
+        ' chk is given the same prefecture, insurer, month, year and division values as the page, so
         ' the check runs against the record on screen.
-        Dim C As New ClsCheck
-        C.Open()
-        C.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-        C.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-        C.gﾈﾝｹﾞﾂ = gﾈﾝｹﾞﾂ
-        C.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-        C.gdiv = gdiv
+        Dim chk As New ClsCheck
+        chk.Open()
+        chk.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+        chk.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+        chk.gﾈﾝｹﾞﾂ = gﾈﾝｹﾞﾂ
+        chk.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+        chk.gdiv = gdiv
         Try
             ' All 56 mark labels are cleared first so that marks from an earlier check on this
             ' page do not remain on rows that now pass.
@@ -339,14 +339,14 @@ Partial Public Class H093F画
             'ERRマーク、CHKマーク文字をクリア
 
             'エラーファイル削除
-            C.HJERR削()
-            C.HJERRW削()
+            chk.HJERR削()
+            chk.HJERRW削()
 
             'データのチェック
-            C.H093FCHK(0)
+            chk.H093FCHK(0)
 
             'ERRを設定
-            C.HJERR作(1)
+            chk.HJERR作(1)
             'エラー時は該当の所で止める
 
             TUKI = gﾈﾝﾄﾞ
@@ -358,7 +358,7 @@ Partial Public Class H093F画
                 ' Rows whose 正誤 is '×' for this offset date are marked ERR on both labels of the
                 ' matching group and row. The first label digit is the group (1–4), the next digit
                 ' is the row (1–7).
-                If C.Exist(1, "EH93F01", "HJERR", "ERRCD", "正誤 = '×' And TUKI ='" & KENSABI & "'") = True Then
+                If chk.Exist(1, "EH93F01", "HJERR", "ERRCD", "正誤 = '×' And TUKI ='" & KENSABI & "'") = True Then
                     Select Case KENSA
                         Case 1
                             H1010MK.Text = "ERR"
@@ -474,7 +474,7 @@ Partial Public Class H093F画
                 ' This pass runs after the error pass and writes to the same labels. A row that
                 ' has both a '×' entry and a '△' entry therefore ends up showing CHK, and swapping
                 ' the two loops would change which mark is shown.
-                If C.Exist(1, "EH93F01", "HJERR", "ERRCD", "正誤 = '△' And TUKI ='" & KENSABI & "'") = True Then
+                If chk.Exist(1, "EH93F01", "HJERR", "ERRCD", "正誤 = '△' And TUKI ='" & KENSABI & "'") = True Then
                     Select Case KENSA
                         Case 1
                             H1010MK.Text = "CHK"
@@ -604,8 +604,8 @@ Partial Public Class H093F画
             JMsgBox("Data_Check", ex.Message)
             Exit Function
         Finally
-            ' C is closed whether or not the check failed.
-            C.Close()
+            ' chk is closed whether or not the check failed.
+            chk.Close()
         End Try
 
 

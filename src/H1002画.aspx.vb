@@ -421,14 +421,14 @@ Public Class H1002画
     Private Function Data_Check() As Boolean
 
         Data_Check = False
-        Dim cf As New ClsCheck
-        cf.Open()
+        Dim chk As New ClsCheck
+        chk.Open()
 
-        cf.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-        cf.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-        cf.gﾈﾝｹﾞﾂ = gﾈﾝｹﾞﾂ
-        cf.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-        cf.gdiv = gdiv
+        chk.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+        chk.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+        chk.gﾈﾝｹﾞﾂ = gﾈﾝｹﾞﾂ
+        chk.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+        chk.gdiv = gdiv
 
         Try
 
@@ -450,56 +450,56 @@ Public Class H1002画
 
             ' エラーシート事前処理
 
-            cf.HJERR削()   ' エラーシート削除
-            cf.HJERRW削()  ' 保留エラーシート削除
+            chk.HJERR削()   ' エラーシート削除
+            chk.HJERRW削()  ' 保留エラーシート削除
 
             ' エラーチェック処理呼出し
-            cf.H1002CHK(0)     ' 療養給付費等算出表１エラーチェック
+            chk.H1002CHK(0)     ' 療養給付費等算出表１エラーチェック
 
             ' エラーシート書込処理呼出し
-            cf.HJERR作(14)     '療養給付費算出表１エラー時 
+            chk.HJERR作(14)     '療養給付費算出表１エラー時 
 
             ' エラーがある場合、エラーシートに書込
-            If cf.Exist(1, "EH10201", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
+            If chk.Exist(1, "EH10201", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
                 H0111MK.Text = "ERR"
             End If
-            If cf.Exist(1, "EH10202", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
+            If chk.Exist(1, "EH10202", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
                 H0121MK.Text = "ERR"
             End If
-            If cf.Exist(1, "EH10204", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
+            If chk.Exist(1, "EH10204", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
                 H0134MK.Text = "ERR"
             End If
-            If cf.Exist(1, "EH10206", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
+            If chk.Exist(1, "EH10206", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
                 H0211MK.Text = "ERR"
             End If
-            If cf.Exist(1, "EH10207", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
+            If chk.Exist(1, "EH10207", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
                 H0221MK.Text = "ERR"
             End If
-            If cf.Exist(1, "EH10208", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
+            If chk.Exist(1, "EH10208", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
                 H0234MK.Text = "ERR"
             End If
-            If cf.Exist(1, "EH10209", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
+            If chk.Exist(1, "EH10209", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
                 H0311MK.Text = "ERR"
             End If
-            If cf.Exist(1, "EH10210", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
+            If chk.Exist(1, "EH10210", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
                 H0321MK.Text = "ERR"
             End If
-            If cf.Exist(1, "EH10211", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
+            If chk.Exist(1, "EH10211", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
                 H0334MK.Text = "ERR"
             End If
-            If cf.Exist(1, "EH10212", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
+            If chk.Exist(1, "EH10212", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
                 H0411MK.Text = "ERR"
             End If
-            If cf.Exist(1, "EH10213", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
+            If chk.Exist(1, "EH10213", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
                 H0421MK.Text = "ERR"
             End If
-            If cf.Exist(1, "EH10214", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
+            If chk.Exist(1, "EH10214", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
                 H0434MK.Text = "ERR"
             End If
-            If cf.Exist(1, "EH10215", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
+            If chk.Exist(1, "EH10215", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
                 H0511MK.Text = "ERR"
             End If
-            If cf.Exist(1, "EH10216", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
+            If chk.Exist(1, "EH10216", "HJERR", "ERRCD", "正誤 = '×' ") = True Then
                 H0521MK.Text = "ERR"
             End If
 
@@ -515,8 +515,8 @@ Public Class H1002画
             JMsgBox("Data_Check", ex.Message)
 
         Finally
-            ' cf is closed whether or not the check succeeded.
-            cf.Close()
+            ' chk is closed whether or not the check succeeded.
+            chk.Close()
         End Try
 
     End Function
@@ -882,13 +882,13 @@ Public Class H1002画
             '全ＤＢ登録処理
             Call Data_Update(db)        '更新時のユーザチェックは中でやっている
 
-            Dim cp As New ClsKousin(db)
-            cp.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
-            cp.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-            cp.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+            Dim kousin As New ClsKousin(db)
+            kousin.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+            kousin.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+            kousin.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
             ' This runs in the same transaction as the update, so it is committed or rolled back
             ' together with it.
-            cp.H1002更(0)               '退避(H1002->更新依頼H)
+            kousin.H1002更(0)               '退避(H1002->更新依頼H)
 
             ' This re-reads the row inside the same transaction. Gamen_Set then refreshes the
             ' screen and puts the newly written UPDCHK into gupdchk(1).

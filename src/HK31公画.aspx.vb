@@ -540,8 +540,8 @@ Public Class HK31公画
             ' An empty OnClientClick marks that a save succeeded during this visit, because the
             ' save handler clears the prompt. Only then is the filing imported and logged as done.
             ' Otherwise the visit is logged as cancelled.
-            Dim H As New ClsHan
-            H.HSK画(gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾈﾝﾄﾞ)
+            Dim han As New ClsHan
+            han.HSK画(gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾈﾝﾄﾞ)
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, "都道府県計", "変更申請", "入力処理　交付３－１", "")
 
         Else

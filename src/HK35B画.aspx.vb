@@ -536,9 +536,9 @@ Public Class HK35B画
         End If
 
         If 戻るボタン.OnClientClick = "" Then
-            Dim c As New ClsHan
+            Dim han As New ClsHan
             ' The bounds 300 and 887 are the same HCD range the select and update queries use.
-            c.HS画(gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 1, 0, 300, 887)
+            han.HS画(gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 1, 0, 300, 887)
 
             cm.Log_Put(guserid _
                 , gﾈﾝﾄﾞ, gﾈﾝﾄﾞ _

@@ -74,7 +74,7 @@ Partial Public Class H082FZ画
     Protected Sub 登録ボタン_Click(sender As Object, e As EventArgs) Handles 登録ボタン.Click
         Dim odb As New OdbcDbIf
         Dim updchk() As String = {String.Empty, String.Empty, String.Empty}
-        Dim crt As String = MethodBase.GetCurrentMethod.Name
+        Dim methodName As String = MethodBase.GetCurrentMethod.Name
 
         If Gamen_Check() = True Then                     '入力チェック
 
@@ -114,9 +114,9 @@ Partial Public Class H082FZ画
                 Dim brws As String = Request.Browser.Browser & Request.Browser.Version
                 cm.LogWrite(
                     String.Format(cm.ErrorLogMessageFormat,
-                                  addr, brws, guserid, "H082FZ画", crt, ex.Source, ex.Message))
+                                  addr, brws, guserid, "H082FZ画", methodName, ex.Source, ex.Message))
 
-                JMsgBox(crt, ex.Message)
+                JMsgBox(methodName, ex.Message)
 
             Finally
                 odb.Disconnect()                             'データボースとの接続開放

@@ -80,7 +80,7 @@ Partial Public Class H082F画
 
         ' Copy of the tokens taken before the save, so Catch can put the old values back.
         Dim wupdchk() As String = {String.Empty, String.Empty, String.Empty}
-        Dim ss As String = System.Reflection.MethodBase.GetCurrentMethod.Name
+        Dim methodName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
 
         '****************************
         '画面データチェック
@@ -133,9 +133,9 @@ Partial Public Class H082F画
 
             Dim strAddr As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim strBrow As String = Me.Request.Browser.Browser + Me.Request.Browser.Version
-            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, strAddr, strBrow, guserid, "H082F画", ss, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, strAddr, strBrow, guserid, "H082F画", methodName, ex.Source, ex.Message))
 
-            JMsgBox(ss, ex.Message)
+            JMsgBox(methodName, ex.Message)
 
         Finally
             dbn.Disconnect()

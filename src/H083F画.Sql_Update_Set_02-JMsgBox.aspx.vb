@@ -96,16 +96,16 @@ Partial Public Class H083F画
         Dim odbObj As New OdbcDbIf
         ' This is a copy of gupdchk taken before the transaction, so a failed save can put entries
         ' 1 and 2 back to their values from before the attempt.
-        Dim c() As String = {String.Empty, String.Empty, String.Empty}
+        Dim wUpdChk() As String = {String.Empty, String.Empty, String.Empty}
         Dim csFuncName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
 
         ' A failed screen check returns before any connection is opened.
         If Gamen_Check() = False Then
             Exit Sub
         End If
-        c(0) = gupdchk(0)
-        c(1) = gupdchk(1)
-        c(2) = gupdchk(2)
+        wUpdChk(0) = gupdchk(0)
+        wUpdChk(1) = gupdchk(1)
+        wUpdChk(2) = gupdchk(2)
         Try
             odbObj.Connect()
             'トランザクション開始
@@ -133,8 +133,8 @@ Partial Public Class H083F画
         Catch ex As Exception
             ' ロールバック
             gupdchk(0) = String.Empty
-            gupdchk(1) = c(1)
-            gupdchk(2) = c(2)
+            gupdchk(1) = wUpdChk(1)
+            gupdchk(2) = wUpdChk(2)
 
             Session("UpdChk") = gupdchk
             ' The session is written before the rollback, so the restored values are kept even if

@@ -64,7 +64,7 @@ Partial Public Class H0902画
         ' False instead of throwing.
         Dim updDB As String = ""
         Dim db2 As New OdbcDbIf        'インスタンス生成
-        Dim bt As Boolean = False
+        Dim beginFlg As Boolean = False
         Data_Update = False
         '----------------------------
         'HJMSTのキー情報に排他情報設定
@@ -85,7 +85,7 @@ Partial Public Class H0902画
             ' The flag is set after Connect succeeds, so the catch block rolls back and
             ' disconnects only when a connection was opened. If Connect itself fails, there is
             ' nothing to undo.
-            bt = True '開始フラグTrue
+            beginFlg = True '開始フラグTrue
             db2.BeginTransaction() 'トランザクション開始
             '-----------------------
             'UPDATE　UPDCHECK
@@ -104,7 +104,7 @@ Partial Public Class H0902画
             Session("UpdChk") = gupdchk
             Data_Update = True
         Catch ex As Exception
-            If bt = True Then
+            If beginFlg = True Then
                 db2.RollbackTransaction() 'ロールバック
                 db2.Disconnect()
             End If

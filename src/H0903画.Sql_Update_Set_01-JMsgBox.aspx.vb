@@ -179,7 +179,7 @@ Partial Public Class H0903画
     Protected Sub 登録ボタン_Click(sender As Object, e As EventArgs) Handles 登録ボタン.Click
         Dim cn As New OdbcDbIf()
         ' Keeps the stamps from when the screen was opened, so a failed save can put them back.
-        Dim upjbl As String() = {String.Empty, String.Empty, String.Empty}
+        Dim wUpdChk As String() = {String.Empty, String.Empty, String.Empty}
 
         ' The method name serves as both the log label and the alert title.
         Dim ErrorMessage As String = Reflection.MethodBase.GetCurrentMethod().Name
@@ -188,9 +188,9 @@ Partial Public Class H0903画
             '--------------------------------------------------------
             '画面表示時の更新日時を取得
             '--------------------------------------------------------
-            upjbl(0) = gupdchk(0)   '開き中データを取得
-            upjbl(1) = gupdchk(1)   '開き中データを取得
-            upjbl(2) = gupdchk(2)   '開き中データを取得
+            wUpdChk(0) = gupdchk(0)   '開き中データを取得
+            wUpdChk(1) = gupdchk(1)   '開き中データを取得
+            wUpdChk(2) = gupdchk(2)   '開き中データを取得
             Try
                 cn.Connect("kokuho", "kokuho", "kokuho", -1)
                 ' The row update, the update-date write and the re-read all share this
@@ -227,8 +227,8 @@ Partial Public Class H0903画
                 ' Slots 1 and 2 get back their values from before the save, and slot 0 is cleared.
                 ' Writing the array back to Session("UpdChk") means a retry is checked against the
                 ' stamp still stored in the table.
-                gupdchk(1) = upjbl(1)     '取得前の更新を元に戻す
-                gupdchk(2) = upjbl(2)     '取得前の更新を元に戻す
+                gupdchk(1) = wUpdChk(1)     '取得前の更新を元に戻す
+                gupdchk(2) = wUpdChk(2)     '取得前の更新を元に戻す
                 Session("UpdChk") = gupdchk   '取得前の更新を元に戻す
 
                 'ロールバック

@@ -174,9 +174,9 @@ Partial Public Class H094F画
         ' discards the draft rows.
         If 戻るボタン.OnClientClick = "" Then
 
-            Dim pAccess As New ClsHan
+            Dim han As New ClsHan
             ' Passes the same HCD bounds, 300 to 887, that the update uses.
-            pAccess.HS画(gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, 0, 300, 887)
+            han.HS画(gﾈﾝﾄﾞ, gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, 0, 0, 300, 887)
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－４附表", "")
 
         Else

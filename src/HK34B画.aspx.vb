@@ -235,7 +235,7 @@ Public Class HK34B画
 
         Dim db As New OdbcDbIf
 
-        Dim CountRowTran As Boolean = False
+        Dim connected As Boolean = False
         Dim ret As Boolean = False
 
         Dim upddt As DateTime = DateTime.Now
@@ -250,7 +250,7 @@ Public Class HK34B画
             'データベースへ接続
             db.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
 
-            CountRowTran = True
+            connected = True
 
             'トランザクションの開始
             db.BeginTransaction()
@@ -276,7 +276,7 @@ Public Class HK34B画
 
         Catch ex As Exception
             'リードバック
-            If CountRowTran Then
+            If connected Then
                 db.RollbackTransaction()
                 'コネクションのクローズ
                 db.Disconnect()

@@ -371,7 +371,7 @@ Partial Public Class H0801画
         Data_Set = False
 
         ' The method name is recorded so the log line shows which step failed.
-        Dim usercontrolid As String = System.Reflection.MethodBase.GetCurrentMethod.Name
+        Dim methodName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
         SqlSel = Sql_Select_Set()
         Try
             dr = db.ExecuteSql2(SqlSel, -1)
@@ -386,7 +386,7 @@ Partial Public Class H0801画
         Catch ex As Exception
             Dim client_ip = Web.HttpContext.Current.Request.UserHostAddress
             Dim client_name = Request.Browser.Browser & Request.Browser.Version
-            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, client_ip, client_name, guserid, "H0801画", usercontrolid, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, client_ip, client_name, guserid, "H0801画", methodName, ex.Source, ex.Message))
             If dr IsNot Nothing Then dr.Dispose()
             Throw ex
         End Try
@@ -453,7 +453,7 @@ Partial Public Class H0801画
 
         Dim SqlUp As String = ""
         Data_Update = False
-        Dim usercontrolid As String = System.Reflection.MethodBase.GetCurrentMethod.Name
+        Dim methodName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
         Dim d As DateTime = DateTime.Now
         gupdchk(0) = d.ToString("yyyy/MM/dd HH:mm:ss") & d.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
@@ -470,7 +470,7 @@ Partial Public Class H0801画
         Catch ex As Exception
             Dim client_ip = Web.HttpContext.Current.Request.UserHostAddress
             Dim client_name = Request.Browser.Browser & Request.Browser.Version
-            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, client_ip, client_name, guserid, "H0801画", usercontrolid, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, client_ip, client_name, guserid, "H0801画", methodName, ex.Source, ex.Message))
             Throw ex
         End Try
 

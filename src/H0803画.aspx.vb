@@ -339,7 +339,7 @@ Partial Public Class H0803画
 
         Dim ErrRoutine As String = MethodBase.GetCurrentMethod().Name
         Dim curr As HttpContext = HttpContext.Current
-        Dim ErrStr As String = ""
+        Dim ErrAddress As String = ""
         Dim ErrBrowser As String = ""
 
         '取得SQL文の生成
@@ -356,9 +356,9 @@ Partial Public Class H0803画
             Data_Set = True
 
         Catch ex As Exception
-            ErrStr = curr.Request.UserHostAddress
+            ErrAddress = curr.Request.UserHostAddress
             ErrBrowser = Request.Browser.Browser & Request.Browser.Version
-            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ErrStr, ErrBrowser, guserid, "H0803画", ErrRoutine, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ErrAddress, ErrBrowser, guserid, "H0803画", ErrRoutine, ex.Source, ex.Message))
             ' Throw ex restarts the stack trace at this line. The logged message keeps the source
             ' and the text.
             If dbreader IsNot Nothing Then dbreader.Dispose()
@@ -442,7 +442,7 @@ Partial Public Class H0803画
         'エラールーチン等設定
         Dim ErrRoutine As String = MethodBase.GetCurrentMethod().Name
         Dim curr As HttpContext = HttpContext.Current
-        Dim ErrStr As String = ""
+        Dim ErrAddress As String = ""
         Dim ErrBrowser As String = ""
 
 
@@ -473,11 +473,11 @@ Partial Public Class H0803画
             Data_Update = True
 
         Catch ex As Exception
-            ErrStr = curr.Request.UserHostAddress
+            ErrAddress = curr.Request.UserHostAddress
             ErrBrowser = Request.Browser.Browser & Request.Browser.Version
 
             '処理系でなくシステム側に戻す
-            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ErrStr, ErrBrowser, guserid, "H0803画", ErrRoutine, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ErrAddress, ErrBrowser, guserid, "H0803画", ErrRoutine, ex.Source, ex.Message))
             Throw ex
 
         End Try

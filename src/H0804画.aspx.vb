@@ -342,7 +342,7 @@ Partial Public Class H0804画
 
         Dim ErrRoutine As String = MethodBase.GetCurrentMethod().Name
         Dim curr As HttpContext = HttpContext.Current
-        Dim ErrStr As String = ""
+        Dim ErrAddress As String = ""
         Dim ErrBrowser As String = ""
 
         '取得SQL文の生成
@@ -359,9 +359,9 @@ Partial Public Class H0804画
             Data_Set = True
 
         Catch ex As Exception
-            ErrStr = curr.Request.UserHostAddress
+            ErrAddress = curr.Request.UserHostAddress
             ErrBrowser = Request.Browser.Browser & Request.Browser.Version
-            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ErrStr, ErrBrowser, guserid, "H0804画", ErrRoutine, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ErrAddress, ErrBrowser, guserid, "H0804画", ErrRoutine, ex.Source, ex.Message))
             ' Throw ex restarts the stack trace at this line. The logged message keeps the source
             ' and the text.
             If dbreader IsNot Nothing Then dbreader.Dispose()
@@ -386,7 +386,7 @@ Partial Public Class H0804画
         'エラールーチン等設定
         Dim ErrRoutine As String = MethodBase.GetCurrentMethod().Name
         Dim curr As HttpContext = HttpContext.Current
-        Dim ErrStr As String = ""
+        Dim ErrAddress As String = ""
         Dim ErrBrowser As String = ""
 
 
@@ -417,11 +417,11 @@ Partial Public Class H0804画
             Data_Update = True
 
         Catch ex As Exception
-            ErrStr = curr.Request.UserHostAddress
+            ErrAddress = curr.Request.UserHostAddress
             ErrBrowser = Request.Browser.Browser & Request.Browser.Version
 
             '処理系でなくシステム側に戻す
-            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ErrStr, ErrBrowser, guserid, "H0804画", ErrRoutine, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ErrAddress, ErrBrowser, guserid, "H0804画", ErrRoutine, ex.Source, ex.Message))
             Throw ex
 
         End Try

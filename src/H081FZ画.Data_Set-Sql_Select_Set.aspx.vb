@@ -47,7 +47,7 @@ Partial Class H081FZ画
         Dim SQLcmd As String = ""                               ' SQLコマンド文字列用
         Dim flag As Boolean = False
 
-        Dim msg As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+        Dim methodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
 
         SQLcmd = Sql_Select_Set()
         Try
@@ -66,7 +66,7 @@ Partial Class H081FZ画
         Catch ex As Exception
             Dim host As String = Web.HttpContext.Current.Request.UserHostAddress
             Dim JBrowser As String = Request.Browser.Browser + Request.Browser.Version
-            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, host, JBrowser, guserid, "H081FZ画", msg, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, host, JBrowser, guserid, "H081FZ画", methodName, ex.Source, ex.Message))
             If dr IsNot Nothing Then dr.Dispose()
             Throw ex
         End Try
@@ -136,7 +136,7 @@ Partial Class H081FZ画
         Dim SQLcmd As String = ""                               ' SQLコマンド文字列用
         Dim flag As Boolean = False
 
-        Dim msg As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+        Dim methodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
 
         Dim tempdt As Date = Date.Now
         gupdchk(0) = tempdt.ToString("yyyy/MM/dd HH:mm:ss") & tempdt.Millisecond.ToString("000")          ' UPDCHK取得用
@@ -166,7 +166,7 @@ Partial Class H081FZ画
         Catch ex As Exception
             Dim host As String = Web.HttpContext.Current.Request.UserHostAddress
             Dim JBrowser As String = Request.Browser.Browser + Request.Browser.Version
-            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, host, JBrowser, guserid, "H081FZ画", msg, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, host, JBrowser, guserid, "H081FZ画", methodName, ex.Source, ex.Message))
             Throw ex
         End Try
         Return flag

@@ -59,9 +59,9 @@ Partial Public Class H081F画
             dbReader.Dispose()
             WW_RtnCode = True
         Catch ex As Exception
-            Dim WW_UserID As String = Web.HttpContext.Current.Request.UserHostAddress
+            Dim WW_UserIP As String = Web.HttpContext.Current.Request.UserHostAddress
             Dim WW_Browser As String = Page.Request.Browser.Browser & Page.Request.Browser.Version
-            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, WW_UserID, WW_Browser, guserid, "H081F画", WW_MyName, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, WW_UserIP, WW_Browser, guserid, "H081F画", WW_MyName, ex.Source, ex.Message))
             If dbReader IsNot Nothing Then dbReader.Dispose()
             Throw ex
         Finally
@@ -148,9 +148,9 @@ Partial Public Class H081F画
             Session("UpdChk") = gupdchk
             Data_Update = True
         Catch ex As Exception
-            Dim WW_UserID As String = Web.HttpContext.Current.Request.UserHostAddress
+            Dim WW_UserIP As String = Web.HttpContext.Current.Request.UserHostAddress
             Dim WW_Browser As String = Page.Request.Browser.Browser & Page.Request.Browser.Version
-            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, WW_UserID, WW_Browser, guserid, "H081F画", WW_MyName, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, WW_UserIP, WW_Browser, guserid, "H081F画", WW_MyName, ex.Source, ex.Message))
             Throw ex
         Finally
         End Try

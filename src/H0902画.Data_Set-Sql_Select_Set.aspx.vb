@@ -21,7 +21,7 @@ Partial Public Class H0902画
         Dim dr As OdbcDataReader = Nothing
         Dim selDB As String = ""
         Data_Set = False
-        Dim thisClassName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+        Dim methodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
 
         '-----------------------
         'SELECT
@@ -42,7 +42,7 @@ Partial Public Class H0902画
             Dim useragent As String = Request.Browser.Browser + Request.Browser.Version
             ' The logged name is the current method's name. The exception is rethrown after
             ' logging, so the caller's handler decides what the user sees.
-            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ipaddr, useragent, guserid, "H0902画", thisClassName, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ipaddr, useragent, guserid, "H0902画", methodName, ex.Source, ex.Message))
             If dr IsNot Nothing Then dr.Dispose()
             Throw ex
         End Try
@@ -129,7 +129,7 @@ Partial Public Class H0902画
         ' shown to the user.
         Dim updDB As String = ""
         Data_Update = False
-        Dim thisClassName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+        Dim methodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
 
         '----------------------------
         'HJMSTのキー情報に排他情報設定
@@ -156,7 +156,7 @@ Partial Public Class H0902画
         Catch ex As Exception
             Dim ipaddr As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim useragent As String = Request.Browser.Browser + Request.Browser.Version
-            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ipaddr, useragent, guserid, "H0902画", thisClassName, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, ipaddr, useragent, guserid, "H0902画", methodName, ex.Source, ex.Message))
             Throw ex
         End Try
     End Function

@@ -182,7 +182,7 @@ Partial Public Class H0903画
         Dim wUpdChk As String() = {String.Empty, String.Empty, String.Empty}
 
         ' The method name serves as both the log label and the alert title.
-        Dim ErrorMessage As String = Reflection.MethodBase.GetCurrentMethod().Name
+        Dim methodName As String = Reflection.MethodBase.GetCurrentMethod().Name
 
         If Gamen_Check() Then
             '--------------------------------------------------------
@@ -238,9 +238,9 @@ Partial Public Class H0903画
                 Dim browse As String = Request.Browser.Browser + Request.Browser.Version
                 ' The log line records client address, browser, user, screen ID, method and
                 ' exception text.
-                cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, userip, browse, guserid, "H0903画", ErrorMessage, ex.Source, ex.Message))
+                cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, userip, browse, guserid, "H0903画", methodName, ex.Source, ex.Message))
 
-                JMsgBox(ErrorMessage, ex.Message)
+                JMsgBox(methodName, ex.Message)
             Finally
                 ' Runs on both success and failure, so the connection is always released.
                 cn.Disconnect()

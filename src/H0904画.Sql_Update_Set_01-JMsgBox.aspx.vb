@@ -176,7 +176,7 @@ Partial Public Class H0904画
     Protected Sub 登録ボタン_Click(sender As Object, e As EventArgs) Handles 登録ボタン.Click
         Dim db_access As New OdbcDbIf
         Dim SaveUpdChk(2) As String
-        Dim errLineNo As String = MethodBase.GetCurrentMethod().Name
+        Dim methodName As String = MethodBase.GetCurrentMethod().Name
 
         '画面入力情報チェック
         If Gamen_Check() = False Then
@@ -223,8 +223,8 @@ Partial Public Class H0904画
 
             ' The log line carries the client address, browser name and version, and the method
             ' name captured at the top of this handler.
-            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, remoteAdd, remoteUA, guserid, "H0904画", errLineNo, ex.Source, ex.Message))
-            JMsgBox(errLineNo, ex.Message)
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, remoteAdd, remoteUA, guserid, "H0904画", methodName, ex.Source, ex.Message))
+            JMsgBox(methodName, ex.Message)
 
         Finally
             db_access.Disconnect()

@@ -74,7 +74,7 @@ Partial Public Class H092FZ画
         Dim objR As OdbcDataReader = Nothing
         Dim strSQL As String = ""
         Dim returnFlg As Boolean = False
-        Dim strerr As String = System.Reflection.MethodBase.GetCurrentMethod.Name
+        Dim methodName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
 
         'SQL文の設定()
         strSQL = Sql_Select_Set()           'SELECT文設定
@@ -101,7 +101,7 @@ Partial Public Class H092FZ画
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, _
                     System.Web.HttpContext.Current.Request.UserHostAddress, _
                     Request.Browser.Browser + Request.Browser.Version, _
-                    guserid, "H092FZ画", strerr, ex.Source, ex.Message))
+                    guserid, "H092FZ画", methodName, ex.Source, ex.Message))
             If objR IsNot Nothing Then objR.Dispose()
             Throw ex
 
@@ -195,7 +195,7 @@ Partial Public Class H092FZ画
     Private Function Data_Update(ByVal db As OdbcDbIf) As Boolean
         Dim strSQL As String = ""
         Dim returnFlg As Boolean = False        '2017/03/13
-        Dim strerr As String = System.Reflection.MethodBase.GetCurrentMethod.Name
+        Dim methodName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
 
         ' This overload neither begins, commits nor closes anything. The caller owns the
         ' transaction on db and must roll it back when this throws.
@@ -233,7 +233,7 @@ Partial Public Class H092FZ画
             cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, _
                     System.Web.HttpContext.Current.Request.UserHostAddress, _
                     Request.Browser.Browser + Request.Browser.Version, _
-                    guserid, "H092FZ画", strerr, ex.Source, ex.Message))
+                    guserid, "H092FZ画", methodName, ex.Source, ex.Message))
             ' Rethrown after logging instead of shown, so the caller decides how to report it and
             ' whether to roll back.
             Throw ex

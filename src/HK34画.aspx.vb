@@ -217,7 +217,7 @@ Public Class HK34画
         Dim Rd As Odbc.OdbcDataReader = Nothing     'OdbcDataReaderクラス
         Dim sql As String = ""                      'SQL文
         Dim blnRtn As Boolean = False               '関数戻り値
-        Dim StrMessage As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+        Dim StrMethodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
         'SQL文のセット
         sql = Sql_Select_Set()
 
@@ -243,7 +243,7 @@ Public Class HK34画
 
             Dim IPADDR As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim Browser As String = Request.Browser.Browser + Request.Browser.Version
-            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, IPADDR, Browser, guserid, "HK34画", StrMessage, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, IPADDR, Browser, guserid, "HK34画", StrMethodName, ex.Source, ex.Message))
             If Rd IsNot Nothing Then Rd.Dispose()
             Throw ex
 
@@ -308,7 +308,7 @@ Public Class HK34画
     Private Function Data_Update(db As OdbcDbIf) As Boolean
         Dim sql As String = ""  'SQL文
         Dim blnRtn As Boolean = False               '関数戻り値
-        Dim StrMessage As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+        Dim StrMethodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
 
         '更新チェック用
         Dim ws As Date = Date.Now
@@ -330,7 +330,7 @@ Public Class HK34画
         Catch ex As Exception
             Dim IPADDR As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim Browser As String = Request.Browser.Browser + Request.Browser.Version
-            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, IPADDR, Browser, guserid, "HK34画", StrMessage, ex.Source, ex.Message))
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, IPADDR, Browser, guserid, "HK34画", StrMethodName, ex.Source, ex.Message))
             Throw ex
 
         End Try
@@ -546,7 +546,7 @@ Public Class HK34画
     Protected Sub 登録ボタン_Click(sender As Object, e As EventArgs) Handles 登録ボタン.Click
         Dim db As New OdbcDbIf
         Dim StrUpdChk() As String = {String.Empty, String.Empty, String.Empty}
-        Dim StrMessage As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+        Dim StrMethodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
         'チェック処理
         If Gamen_Check() = False Then
             Exit Sub
@@ -593,8 +593,8 @@ Public Class HK34画
             db.RollbackTransaction()
             Dim IPADDR As String = System.Web.HttpContext.Current.Request.UserHostAddress
             Dim Browser As String = Request.Browser.Browser + Request.Browser.Version
-            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, IPADDR, Browser, guserid, "HK34画", StrMessage, ex.Source, ex.Message))
-            JMsgBox(StrMessage, ex.Message)
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, IPADDR, Browser, guserid, "HK34画", StrMethodName, ex.Source, ex.Message))
+            JMsgBox(StrMethodName, ex.Message)
         Finally
 
             db.Disconnect()

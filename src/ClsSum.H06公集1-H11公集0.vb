@@ -158,18 +158,18 @@ Partial Public Class ClsSum
                 ' This is a total divided by the rounded eighth of its count. For example,
                 ' ha0011=80 and ha0012=500 give 80/8=10, then 500/10=50. The zero guard checks
                 ' only ha0011, not the rounded divisor.
-                ha0013 = cm.Round(If(ha0011 = 0, 0, ha0012 / cm.Round(ha0011 / 8, 0, 1)), 0, 1)
+                ha0013 = cm.Round(If(ha0011 = 0, 0, ha0012 / cm.Round(ha0011 / 8, 0, MidpointRounding.AwayFromZero)), 0, MidpointRounding.AwayFromZero)
                 ha0031 = ha0011 + ha0021
                 ' This uses the same pattern as above with a divisor of twelve instead of eight.
-                ha0033 = cm.Round(If(ha0031 = 0, 0, ha0032 / cm.Round(ha0031 / 12, 0, 1)), 0, 1)
+                ha0033 = cm.Round(If(ha0031 = 0, 0, ha0032 / cm.Round(ha0031 / 12, 0, MidpointRounding.AwayFromZero)), 0, MidpointRounding.AwayFromZero)
                 ' This ratio is kept to three decimals. For example, ha0011=80 and ha0021=20 give
                 ' ha0031=100, and 100/80=1.250.
-                ha0041 = cm.Round(If(ha0011 = 0, 0, ha0031 / ha0011), 3, 1)
-                ha0043 = cm.Round(If(ha0013 = 0, 0, ha0033 / ha0013), 3, 1)
-                ha0053 = cm.Round(If(ha0051 = 0, 0, ha0052 / cm.Round(ha0051 / 8, 0, 1)), 0, 1)
-                ha0071 = cm.Round(ha0041 * ha0051, 0, 1)
-                ha0073 = cm.Round(ha0043 * ha0053, 0, 1)
-                ha0081a = cm.Round(ha0071 / 12, 0, 1)
+                ha0041 = cm.Round(If(ha0011 = 0, 0, ha0031 / ha0011), 3, MidpointRounding.AwayFromZero)
+                ha0043 = cm.Round(If(ha0013 = 0, 0, ha0033 / ha0013), 3, MidpointRounding.AwayFromZero)
+                ha0053 = cm.Round(If(ha0051 = 0, 0, ha0052 / cm.Round(ha0051 / 8, 0, MidpointRounding.AwayFromZero)), 0, MidpointRounding.AwayFromZero)
+                ha0071 = cm.Round(ha0041 * ha0051, 0, MidpointRounding.AwayFromZero)
+                ha0073 = cm.Round(ha0043 * ha0053, 0, MidpointRounding.AwayFromZero)
+                ha0081a = cm.Round(ha0071 / 12, 0, MidpointRounding.AwayFromZero)
 
                 ha0122 = H0122(ha0092, ha0102, ha0372)
                 ' Only the first projected step is clamped at zero. Each later step adds ha0122
@@ -191,15 +191,15 @@ Partial Public Class ClsSum
 
                 ' This repeats the ha0053/ha0071/ha0081a pattern on the H029x figures, reusing the
                 ' ratios ha0041 and ha0043.
-                ha0293 = cm.Round(If(ha0291 = 0, 0, ha0292 / cm.Round(ha0291 / 8, 0, 1)), 0, 1)
-                ha0311 = cm.Round(ha0041 * ha0291, 0, 1)
-                ha0313 = cm.Round(ha0043 * ha0293, 0, 1)
-                ha0321 = cm.Round(ha0311 / 12, 0, 1)
+                ha0293 = cm.Round(If(ha0291 = 0, 0, ha0292 / cm.Round(ha0291 / 8, 0, MidpointRounding.AwayFromZero)), 0, MidpointRounding.AwayFromZero)
+                ha0311 = cm.Round(ha0041 * ha0291, 0, MidpointRounding.AwayFromZero)
+                ha0313 = cm.Round(ha0043 * ha0293, 0, MidpointRounding.AwayFromZero)
+                ha0321 = cm.Round(ha0311 / 12, 0, MidpointRounding.AwayFromZero)
 
-                ha0341 = cm.Round(ha0331 * 4 / 8, 0, 1)
-                ha0342 = cm.Round(ha0332 * 4 / 8, 0, 1)
-                ha0343 = cm.Round(ha0333 * 4 / 8, 0, 1)
-                ha0344 = cm.Round(ha0334 * 4 / 8, 0, 1)
+                ha0341 = cm.Round(ha0331 * 4 / 8, 0, MidpointRounding.AwayFromZero)
+                ha0342 = cm.Round(ha0332 * 4 / 8, 0, MidpointRounding.AwayFromZero)
+                ha0343 = cm.Round(ha0333 * 4 / 8, 0, MidpointRounding.AwayFromZero)
+                ha0344 = cm.Round(ha0334 * 4 / 8, 0, MidpointRounding.AwayFromZero)
 
                 '''' 登録処理
                 Sql2 = "insert into HENY071公("
@@ -328,7 +328,7 @@ Partial Public Class ClsSum
 
                 Sql2 += "," & ha0073
 
-                Sql2 += "," & cm.Round(ha0073 * ha0081a, 0, 1)
+                Sql2 += "," & cm.Round(ha0073 * ha0081a, 0, MidpointRounding.AwayFromZero)
 
                 Sql2 += "," & ha0081a
 
@@ -367,7 +367,7 @@ Partial Public Class ClsSum
                 Sql2 += "," & ha0311
 
                 Sql2 += "," & ha0313
-                Sql2 += "," & cm.Round(ha0313 * ha0321, 0, 1)
+                Sql2 += "," & cm.Round(ha0313 * ha0321, 0, MidpointRounding.AwayFromZero)
                 Sql2 += "," & ha0321
 
                 Sql2 += "," & myReader("tb1_H0331")

@@ -178,29 +178,29 @@ Partial Public Class ClsSum
                 ' whatever Refer2 returns.
                 H0134 = Refer2("HENY091公", "H0193", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rs("tb1_TCD") & " And " & "HCD" & " = " & HCD, "")
                 ' Share = difference total × ratio, rounded to a whole number with cm.Round mode
-                ' 1. Example: 120 × 0.5 = 60.
-                H0135 = cm.Round(H0133 * H0134, 0, 1)
+                ' AwayFromZero. Example: 120 × 0.5 = 60.
+                H0135 = cm.Round(H0133 * H0134, 0, MidpointRounding.AwayFromZero)
                 ' A fixed 32 percent share, rounded to a whole number. Example: 250 × 32 / 100 =
                 ' 80.
-                H0162 = cm.Round(H0161 * 32 / 100, 0, 1)
+                H0162 = cm.Round(H0161 * 32 / 100, 0, MidpointRounding.AwayFromZero)
                 H0213 = H0211 - H0212
                 H0223 = H0221 - H0222
                 H0233 = H0213 + H0223
                 H0234 = Refer2("HENY0912公", "H0193", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rs("tb1_TCD") & " And " & "HCD" & " = " & HCD, "")
-                H0235 = cm.Round(H0233 * H0234, 0, 1)
-                H0262 = cm.Round(H0261 * 32 / 100, 0, 1)
+                H0235 = cm.Round(H0233 * H0234, 0, MidpointRounding.AwayFromZero)
+                H0262 = cm.Round(H0261 * 32 / 100, 0, MidpointRounding.AwayFromZero)
                 H0313 = H0311 - H0312
                 H0323 = H0321 - H0322
                 H0333 = H0313 + H0323
                 H0334 = Refer2("HENY0913公", "H0193", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rs("tb1_TCD") & " And " & "HCD" & " = " & HCD, "")
-                H0335 = cm.Round(H0333 * H0334, 0, 1)
-                H0362 = cm.Round(H0361 * 32 / 100, 0, 1)
+                H0335 = cm.Round(H0333 * H0334, 0, MidpointRounding.AwayFromZero)
+                H0362 = cm.Round(H0361 * 32 / 100, 0, MidpointRounding.AwayFromZero)
                 H0413 = H0411 - H0412
                 H0423 = H0421 - H0422
                 H0433 = H0413 + H0423
                 H0434 = Refer2("HENY0914公", "H0193", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rs("tb1_TCD") & " And " & "HCD" & " = " & HCD, "")
-                H0435 = cm.Round(H0433 * H0434, 0, 1)
-                H0462 = cm.Round(H0461 * 32 / 100, 0, 1)
+                H0435 = cm.Round(H0433 * H0434, 0, MidpointRounding.AwayFromZero)
+                H0462 = cm.Round(H0461 * 32 / 100, 0, MidpointRounding.AwayFromZero)
                 ' Totals the four categories' second figures, so H0513 and H0523 are reported
                 ' minus these totals.
                 H0512 = H0112 + H0212 + H0312 + H0412
@@ -321,7 +321,7 @@ Partial Public Class ClsSum
                 x = x & "," & H0081
                 ' Half of the carried-over H0081, rounded to a whole number. Example: 75 gives
                 ' 37.5 before rounding.
-                x = x & "," & cm.Round(H0081 * 1 / 2, 0, 1)
+                x = x & "," & cm.Round(H0081 * 1 / 2, 0, MidpointRounding.AwayFromZero)
                 x = x & "," & rs("tb1_H0111")
                 x = x & "," & rs("tb1_H0112")
                 x = x & "," & H0113
@@ -385,7 +385,7 @@ Partial Public Class ClsSum
                 x = x & "," & H0533
                 ' Overall ratio H0535 / H0533 to four decimals, written as 0 when the denominator
                 ' is 0. Example: 300 / 1200 = 0.25.
-                x = x & "," & cm.Round(If(H0533 = 0, 0, H0535 / H0533), 4, 1)
+                x = x & "," & cm.Round(If(H0533 = 0, 0, H0535 / H0533), 4, MidpointRounding.AwayFromZero)
                 x = x & "," & H0535
                 ' H0561 and H0562 total the four categories' 32 percent bases and shares.
                 x = x & "," & H0161 + H0261 + H0361 + H0461

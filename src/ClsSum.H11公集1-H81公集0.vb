@@ -74,25 +74,25 @@ Partial Public Class ClsSum
                         Refer2("HENY08002公", "H5313", "NENDO = '" & rd("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rd("tb1_TCD") & " And " & "HCD" & " = " & tb1_HCD, "") -
                         Refer2("HENY11公", "H0082", "NENDO = '" & rd("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rd("tb1_TCD") & " And " & "HCD" & " = " & tb1_HCD, "")
                     ' For example, 12345 gives 12345 * 32 / 100 = 3950.4, which cm.Round then
-                    ' takes to 0 decimals in mode 1.
-                    H11_0531 = cm.Round((H11_0530 * 32) / 100, 0, 1)
+                    ' takes to 0 decimals in mode AwayFromZero.
+                    H11_0531 = cm.Round((H11_0530 * 32) / 100, 0, MidpointRounding.AwayFromZero)
 
                     H8002_0525 = Refer2("HENY11公", "H0073", "NENDO = '" & rd("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rd("tb1_TCD") & " And " & "HCD" & " = " & tb1_HCD, "")
 
                     ' The deduction uses 40 percent, while every other derived amount uses 32
                     ' percent.
-                    H11_0556 = cm.Round((H8002_0525 * 40) / 100, 0, 1)
+                    H11_0556 = cm.Round((H8002_0525 * 40) / 100, 0, MidpointRounding.AwayFromZero)
                     小計5051 = Refer2("HENY08002公", "H5211", "NENDO = '" & rd("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rd("tb1_TCD") & " And " & "HCD" & " = " & tb1_HCD, "")
-                    H8002_0522 = cm.Round((小計5051 * 32) / 100, 0, 1)
+                    H8002_0522 = cm.Round((小計5051 * 32) / 100, 0, MidpointRounding.AwayFromZero)
                     H8002_0523 = Refer2("HENY08002公", "H5272", "NENDO = '" & rd("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rd("tb1_TCD") & " And " & "HCD" & " = " & tb1_HCD, "")
-                    H11_0526 = cm.Round((H8002_0523 * 32) / 100, 0, 1)
+                    H11_0526 = cm.Round((H8002_0523 * 32) / 100, 0, MidpointRounding.AwayFromZero)
                     小計5152 = H8002_0522 + H11_0526
                     H11_0023 = Refer2("HENY08002公", "H5241", "NENDO = '" & rd("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rd("tb1_TCD") & " And " & "HCD" & " = " & tb1_HCD, "")
-                    H8002_0524 = cm.Round((H11_0023 * 32) / 100, 0, 1)
+                    H8002_0524 = cm.Round((H11_0023 * 32) / 100, 0, MidpointRounding.AwayFromZero)
                     H8002_0526 = Refer2("HENY08002公", "H5252", "NENDO = '" & rd("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rd("tb1_TCD") & " And " & "HCD" & " = " & tb1_HCD, "")
                     H8002_0521_2 = Refer2("HENY11公", "H0561", "NENDO = '" & rd("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rd("tb1_TCD") & " And " & "HCD" & " = " & tb1_HCD, "")
 
-                    H11_0527 = cm.Round((H8002_0526 * 32) / 100, 0, 1)
+                    H11_0527 = cm.Round((H8002_0526 * 32) / 100, 0, MidpointRounding.AwayFromZero)
                     小計5354 = H8002_0524 + H11_0527
 
                     見込納付額 = H11_0531 + 小計5354 + 小計5152
@@ -171,7 +171,7 @@ Partial Public Class ClsSum
                     strSQL += "," & CStr(H11_0527)
                     strSQL += "," & CStr(H8002_0521_2)
                     ' H0302 is 32 percent of H0561, computed inline and kept in no variable.
-                    strSQL += "," & CStr(cm.Round((H8002_0521_2 * 32) / 100, 0, 1))
+                    strSQL += "," & CStr(cm.Round((H8002_0521_2 * 32) / 100, 0, MidpointRounding.AwayFromZero))
                     strSQL += "," & CStr(0)
                     strSQL += ",'" & Now & "'"
                     strSQL += ");"

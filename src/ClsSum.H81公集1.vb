@@ -237,11 +237,11 @@ Partial Public Class ClsSum
 
                 Dim 受診率_分母 As Decimal = 999
                 ' The value for H0001 comes from the 基礎率 row for the same year with 区分コード 01, not
-                ' from the facility sums. It is rounded through cm.Round with 4 and 0 before it is
+                ' from the facility sums. It is rounded through cm.Round with 4 and ToEven before it is
                 ' written.
                 Dim 受診率_分子 As Decimal = cm.Round(Refer2("基礎率", "率", _
                                                           "年度 = '" & gﾈﾝﾄﾞ & "' " _
-                                                          & "And 区分コード = 01", ""), 4, 0)
+                                                          & "And 区分コード = 01", ""), 4, MidpointRounding.ToEven)
 
 
                 ' These fields are read here because they feed the subtotals below. They are also
@@ -581,10 +581,10 @@ Partial Public Class ClsSum
                 sql &= "," & 小計4_8 & ""
                 sql &= "," & 合計_7 & ""
                 sql &= "," & 合計_8 & ""
-                ' Ratio of the two grand totals, rounded through cm.Round with 4 and 1. With 合計_7
+                ' Ratio of the two grand totals, rounded through cm.Round with 4 and AwayFromZero. With 合計_7
                 ' = 400 and 合計_8 = 300 it is 0.75. If() evaluates only the chosen branch, so a
                 ' zero 合計_7 stores 0 instead of dividing by zero.
-                sql &= "," & cm.Round(If(合計_7 = 0, 0, 合計_8 / 合計_7), 4, 1) & ""
+                sql &= "," & cm.Round(If(合計_7 = 0, 0, 合計_8 / 合計_7), 4, MidpointRounding.AwayFromZero) & ""
                 sql &= "," & 0 & ""
                 ' CDATE receives Now as text in the current culture's date format, so the column
                 ' must accept that text. The value is the local time of the machine running the

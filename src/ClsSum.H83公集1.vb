@@ -308,11 +308,11 @@ Partial Public Class ClsSum
 
 
                 ' R is the 率 from 基礎率 for this year with 区分コード 1, passed through cm.Round and
-                ' written as H0001. It passes 0 as the last argument, while H0193 passes 1 with
+                ' written as H0001. It passes ToEven as the last argument, while H0193 passes AwayFromZero with
                 ' the same 4.
                 R = cm.Round(Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "'" & _
                                " And 区分コード = 01", ""), 4,
-                                  0)
+                                  MidpointRounding.ToEven)
                 Dim SUM6 As Decimal
                 Dim SUM7 As Decimal
                 Dim SUM21 As Decimal
@@ -803,7 +803,7 @@ Partial Public Class ClsSum
                 'H0191
                 sqlstr += "," + SUM102.ToString
                 'H0192
-                sqlstr += "," + cm.Round(If(SUM101 = 0, 0, SUM102 / SUM101), 4, 1).ToString
+                sqlstr += "," + cm.Round(If(SUM101 = 0, 0, SUM102 / SUM101), 4, MidpointRounding.AwayFromZero).ToString
                 'H0193
                 sqlstr += "," + 0.ToString
                 'SEL

@@ -393,15 +393,15 @@ Partial Public Class ClsSum
         H0122 = 0
 
         ''[H0122](6) < [H0102](7) --> 被保険者数(37) - 被保険者数(9) / 6   /  被保険者数(10) - 被保険者数(9) / 7
-        If (cm.Round((pH0372 - pH0092) / 6, 0, 1)) > (cm.Round((pH0102 - pH0092) / 7, 0, 1)) Then
-            If (cm.Round((pH0372 - pH0092) / 6, 0, 1)) > 0 Then
-                H0122 = cm.Round((pH0372 - pH0092) / 6, 0, 1) '0以上　Round(被保険者数(37) - 被保険者数(9) / 6 , 0)
+        If (cm.Round((pH0372 - pH0092) / 6, 0, MidpointRounding.AwayFromZero)) > (cm.Round((pH0102 - pH0092) / 7, 0, MidpointRounding.AwayFromZero)) Then
+            If (cm.Round((pH0372 - pH0092) / 6, 0, MidpointRounding.AwayFromZero)) > 0 Then
+                H0122 = cm.Round((pH0372 - pH0092) / 6, 0, MidpointRounding.AwayFromZero) '0以上　Round(被保険者数(37) - 被保険者数(9) / 6 , 0)
             Else
                 H0122 = 0 ' 0未満　0
             End If
         Else
-            If (cm.Round((pH0102 - pH0092) / 7, 0, 1)) > 0 Then
-                H0122 = cm.Round((pH0102 - pH0092) / 7, 0, 1) '0以上　Round(被保険者数(10) - 被保険者数(9) / 7 , 0)
+            If (cm.Round((pH0102 - pH0092) / 7, 0, MidpointRounding.AwayFromZero)) > 0 Then
+                H0122 = cm.Round((pH0102 - pH0092) / 7, 0, MidpointRounding.AwayFromZero) '0以上　Round(被保険者数(10) - 被保険者数(9) / 7 , 0)
             Else
                 H0122 = 0 ' 0未満　0
             End If
@@ -418,15 +418,15 @@ Partial Public Class ClsSum
         H0222 = 0
 
         ''被保険者数(38) - 被保険者数(19) / 6   /  被保険者数(20) - 被保険者数(19) / 7
-        If (cm.Round((pH0382 - pH0192) / 6, 0, 1)) > (cm.Round((pH0202 - pH0192) / 7, 0, 1)) Then
-            If (cm.Round((pH0382 - pH0192) / 6, 0, 1)) > 0 Then
-                H0222 = cm.Round((pH0382 - pH0192) / 6, 0, 1) '0以上　Round(被保険者数(38) - 被保険者数(19) / 6 , 0)
+        If (cm.Round((pH0382 - pH0192) / 6, 0, MidpointRounding.AwayFromZero)) > (cm.Round((pH0202 - pH0192) / 7, 0, MidpointRounding.AwayFromZero)) Then
+            If (cm.Round((pH0382 - pH0192) / 6, 0, MidpointRounding.AwayFromZero)) > 0 Then
+                H0222 = cm.Round((pH0382 - pH0192) / 6, 0, MidpointRounding.AwayFromZero) '0以上　Round(被保険者数(38) - 被保険者数(19) / 6 , 0)
             Else
                 H0222 = 0 ' 0未満　0
             End If
         Else
-            If (cm.Round((pH0202 - pH0192) / 7, 0, 1)) > 0 Then
-                H0222 = cm.Round((pH0202 - pH0192) / 7, 0, 1) '0以上　Round(被保険者数(20) - 被保険者数(19) / 7 , 0)
+            If (cm.Round((pH0202 - pH0192) / 7, 0, MidpointRounding.AwayFromZero)) > 0 Then
+                H0222 = cm.Round((pH0202 - pH0192) / 7, 0, MidpointRounding.AwayFromZero) '0以上　Round(被保険者数(20) - 被保険者数(19) / 7 , 0)
             Else
                 H0222 = 0 ' 0未満　0
             End If

@@ -107,7 +107,7 @@ Partial Public Class ClsCheck
                     ' Rows 0-5 identify the record. Each check uses four rows spaced 80 apart:
                     ' name at n, reported value at n+80, recomputed value at n+160, and ○/× at
                     ' n+240. For example, EH01K01 uses rows 6, 86, 166 and 246.
-                    HJERRW(4, OUTCNT) = CStr(98)
+                    HJERRW(4, OUTCNT) = "98"
                     HJERRW(5, OUTCNT) = "様式第１"
 
                     'チェック名称

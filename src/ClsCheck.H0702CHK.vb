@@ -338,7 +338,7 @@ Partial Public Class ClsCheck
                     HJERRW(2, OUTCNT) = CStr(odr("tb1_TCD"))
                     HJERRW(3, OUTCNT) = CStr(odr("tb1_HCD"))
 
-                    HJERRW(4, OUTCNT) = CStr(23)
+                    HJERRW(4, OUTCNT) = "23"
                     HJERRW(5, OUTCNT) = "様式第７－２"
 
                     HJERRW(6, OUTCNT) = "EH07201"

@@ -294,7 +294,7 @@ Partial Public Class ClsCheck
                     HJERRW(2, OUTCNT) = CStr(dbReader("tb1_TCD"))                 '都道府県コード
                     HJERRW(3, OUTCNT) = CStr(dbReader("tb1_HCD"))                 '保険者コード
                     ' The form type and form name are the same for every row this method writes.
-                    HJERRW(4, OUTCNT) = CStr(17)                                        '帳票種類
+                    HJERRW(4, OUTCNT) = "17"                                        '帳票種類
                     HJERRW(5, OUTCNT) = "様式第９－３"                                        '帳票名
                     HJERRW(6, OUTCNT) = "EH93001"                                       'エラーコード
                     ' The + 0 forces a late-bound numeric read of the column. A null tb1 value

@@ -222,7 +222,7 @@ Partial Public Class ClsCheck
                     ' Slots 0 to 5 hold the key and form label. Each item then uses four slots
                     ' spaced 80 apart: code at n, reported at n+80, computed at n+160 and mark at
                     ' n+240. For example, EH10201 uses 6, 86, 166 and 246.
-                    HJERRW(4, OUTCNT) = CStr(28)
+                    HJERRW(4, OUTCNT) = "28"
                     HJERRW(5, OUTCNT) = "様式第１０－２"
                     HJERRW(6, OUTCNT) = "EH10201"
                     ' The "#,0" format only affects display and adds thousands separators, e.g.

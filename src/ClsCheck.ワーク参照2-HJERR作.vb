@@ -112,13 +112,13 @@ Partial Public Class ClsCheck
                 ' A row is returned only when all JCNT conditions match, not just some of them.
                 If ans = JCNT Then
                     VAL = WK_DB(FPOS, i)
-                    ワーク参照2 = CStr(VAL)
+                    ワーク参照2 = VAL
                     Exit Function
                 End If
 
             Next
 
-            ワーク参照2 = CStr(VAL)
+            ワーク参照2 = VAL
 
         Catch exp As Exception
 

@@ -172,7 +172,7 @@ Partial Public Class ClsSum
                     strSQL += "," & CStr(H8002_0521_2)
                     ' H0302 is 32 percent of H0561, computed inline and kept in no variable.
                     strSQL += "," & CStr(cm.Round((H8002_0521_2 * 32) / 100, 0, MidpointRounding.AwayFromZero))
-                    strSQL += "," & CStr(0)
+                    strSQL += "," & "0"
                     strSQL += ",'" & Now & "'"
                     strSQL += ");"
 

@@ -48,7 +48,7 @@ Partial Public Class ClsSum
 
                     '全国データ
                     Dim DB_TCD As Decimal = CDec(OdbcDR("tb1_TCD")) '。
-                    Dim DB_HCD As Decimal = CDec(999) '。
+                    Dim DB_HCD As Decimal = 999 '。
                     '一般・退職・合計
                     Dim DB_一般_被保険者数 As Decimal = CDec(OdbcDR("tb1_H0081")) '。
                     Dim DB_一般_被保険者数_男 As Decimal = CDec(OdbcDR("tb1_H0082")) '。
@@ -288,7 +288,7 @@ Partial Public Class ClsSum
 
                     '全国データ
                     Dim DB_TCD As Decimal = CDec(OdbcDRT("tb1_TCD")) '。
-                    Dim DB_HCD As Decimal = CDec(999) '。
+                    Dim DB_HCD As Decimal = 999 '。
                     '一般・退職・合計
                     Dim DB_一般_被保険者数 As Decimal = CDec(OdbcDR("tb2_H0081")) '。
                     Dim DB_一般_被保険者数_男 As Decimal = CDec(OdbcDR("tb2_H0082")) '。

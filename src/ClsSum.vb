@@ -121,7 +121,6 @@ Partial Public Class ClsSum
     Public Function H01公集1() As Boolean
         Dim reader As OdbcDataReader = Nothing
         Dim sql As String
-        Dim targetReader
 
         H01公集1 = False
 
@@ -131,8 +130,7 @@ Partial Public Class ClsSum
         sql &= "  where tb1.TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & ";"
         Try
 
-            targetReader = db.ExecuteSql2(sql)
-            reader = CType(targetReader, OdbcDataReader)
+            reader = CType(db.ExecuteSql2(sql), OdbcDataReader)
             ' If the prefecture code is not in the master, nothing is inserted and the function
             ' still returns True.
             If reader.HasRows = True Then

@@ -69,14 +69,12 @@ Partial Public Class ClsCheck
         ' The 300 to 887 range applies in both selection modes, even to a single insurer given by
         ' number.
         SQLtxt &= " AND tb1.HCD between 300 AND 887 "
-        Dim WR1 As Object = Nothing
 
         H1002CHK = False
 
         Try
             '   SQL文の実行
-            WR1 = dbj.ExecuteSql2(SQLtxt)
-            RS = CType(WR1, Odbc.OdbcDataReader)
+            RS = CType(dbj.ExecuteSql2(SQLtxt), Odbc.OdbcDataReader)
             If RS.HasRows = True Then
                 While (RS.Read())
                     G1 = CDate(RS("tb1_NENDO"))

@@ -32,7 +32,6 @@ Partial Public Class ClsCheck
         Dim F_NM() As String
         Dim i As Integer
         Dim t As Integer
-        Dim ZZ As String
 
         Try
 
@@ -85,10 +84,9 @@ Partial Public Class ClsCheck
 
             Next
 
-            ZZ = 項目
             For t = 0 To F_NM.Length() - 1
 
-                If ZZ = F_NM(t) Then
+                If 項目 = F_NM(t) Then
                     FPOS = t
                     Exit For
                 End If

@@ -11,7 +11,7 @@ Partial Public Class ClsSum
     ''' </summary>
     Public Function H82公集1() As Boolean
         Dim adoR0 As OdbcDataReader = Nothing
-        Dim R0 As Boolean = False
+        Dim ret As Boolean = False
         Dim strSql As String = ""
 
         '************************************************************************
@@ -608,11 +608,11 @@ Partial Public Class ClsSum
             End If
 
             ' True means the method finished without error, whether or not a row was inserted.
-            R0 = True
+            ret = True
 
         Catch ex As Exception
             ' The message is prefixed with the method name and the inner exception is kept, so the
-            ' caller sees which step failed. Because of this rethrow, R0 is never returned as
+            ' caller sees which step failed. Because of this rethrow, ret is never returned as
             ' False.
             Throw New Exception("H82公集1 " & ex.Message, ex)
         Finally
@@ -622,7 +622,7 @@ Partial Public Class ClsSum
                 adoR0.Dispose()
             End If
         End Try
-        Return R0
+        Return ret
     End Function
 
 

@@ -6,7 +6,7 @@ Partial Public Class ClsSum
     ''' </summary>
     Public Function HB34集6() As Boolean
         Dim dr As Odbc.OdbcDataReader = Nothing
-        Dim r As Boolean = False
+        Dim ret As Boolean = False
         Dim sql As String
         Dim sqlInsert As String
         Dim utiH0044 As Decimal
@@ -90,7 +90,7 @@ Partial Public Class ClsSum
                 End While
             End If
 
-            r = True
+            ret = True
         Catch ex As System.Exception
             Throw New System.Exception("HB34集6 " & ex.Message, ex)
         Finally
@@ -99,7 +99,7 @@ Partial Public Class ClsSum
             End If
         End Try
 
-        Return r
+        Return ret
     End Function
 
     ''' <summary>
@@ -110,7 +110,7 @@ Partial Public Class ClsSum
     Public Function HB34集7() As Boolean
         Dim dr As Odbc.OdbcDataReader = Nothing
         Dim dr2 As Odbc.OdbcDataReader = Nothing
-        Dim r As Boolean = False
+        Dim ret As Boolean = False
         Dim Sql As String
         Dim sql2 As String
 
@@ -191,7 +191,7 @@ Partial Public Class ClsSum
                 End While
             End If
 
-            r = True
+            ret = True
         Catch ex As System.Exception
             Throw New System.Exception("HB34集7 " & ex.Message, ex)
         Finally
@@ -203,7 +203,7 @@ Partial Public Class ClsSum
             End If
         End Try
 
-        Return r
+        Return ret
     End Function
 
 End Class

@@ -284,7 +284,7 @@ Partial Public Class ClsSum
                 SDATE = pOdRd.Item("SDATE")
                 SDATE = SDATE.Substring(0, 4)
                 SDATE = (Int32.Parse(pDate.Substring(0, 4)) - Int32.Parse(SDATE) + 1)
-                GetWareki = GENGO & " " & SDATE.ToString         '文字を連結する
+                GetWareki = GENGO & " " & SDATE         '文字を連結する
             End If
             pOdRd.Dispose()                'リソースの解放
         Catch ex As Exception
@@ -321,7 +321,7 @@ Partial Public Class ClsSum
                 SDATE = Int32.Parse(pDate.Substring(0, 2)) + Int32.Parse(ADDNEN)
 
 
-                GetSeireki = SDATE.ToString & pDate.Substring(2)         '文字を連結する
+                GetSeireki = SDATE & pDate.Substring(2)         '文字を連結する
             End If
             pOdRd.Dispose()                'リソースの解放
 

@@ -557,9 +557,9 @@ Partial Public Class ClsSum
                 'TUKI
                 sqlstr += "," & reader.Item("tb1_TCD")
                 'TCD
-                sqlstr += "," + 999.ToString
+                sqlstr += "," + "999"
                 'HCD
-                sqlstr += "," + 0.ToString
+                sqlstr += "," + "0"
                 'DIV
                 sqlstr += ",'" + reader.Item("tb1_NENDO").ToString.Substring(0, 4) + "000000" + String.Format("{0:00}", reader.Item("tb1_TCD")) + "99900'"
                 'CHKKEY
@@ -805,7 +805,7 @@ Partial Public Class ClsSum
                 'H0192
                 sqlstr += "," + cm.Round(If(SUM101 = 0, 0, SUM102 / SUM101), 4, MidpointRounding.AwayFromZero).ToString
                 'H0193
-                sqlstr += "," + 0.ToString
+                sqlstr += "," + "0"
                 'SEL
                 sqlstr += ",'" & Now & "'"
                 'CDATE

@@ -410,7 +410,7 @@ Partial Public Class ClsSum
                 txt &= "," & dr("tb1_TCD")                  '"TCD				decimal(2,0)	,		登別支庁番号, "
                 txt &= "," & xHCD999.ToString()                     '"HCD				decimal(3,0)	,		報告番号, "
                 ' DIV is written as 0 for the summary row.
-                txt &= "," & 0.ToString()                   '"DIV				decimal(1,0)	,		公立（1）その他 0）, "
+                txt &= "," & "0"                   '"DIV				decimal(1,0)	,		公立（1）その他 0）, "
                 txt &= ",'" & dr("tb1_NENDO").ToString.Substring(0, 4) & "000000" & String.Format("{0:00}", dr("tb1_TCD")) & "99900'"            '"CHKKEY			char(17)	    NOT NULL,		年度(4)+月(2)+登別支庁(2)+報告(3)+確定(1)+連番(5), "
                 txt &= "," & x0001.ToString()               '"H0001			Char(200)		,	フオーマット, "
                 txt &= "," & dr("tb1_H0011")                '"H0011			decimal(15,0) ,	NULL	,	01_療養給付（医療給付分）（01）療養給付費の計（01＝61+01.62）, "
@@ -560,7 +560,7 @@ Partial Public Class ClsSum
                 ' written as 0.2550, and 0.12345 becomes 0.1235. A zero benefit total writes 0
                 ' instead of dividing by zero. A negative total gives a negative ratio.
                 txt &= "," & Math.Round(If(tH0081 = 0, 0D, tH0082 / tH0081), 4, MidpointRounding.AwayFromZero).ToString()    '"H0193			decimal(15,0) ,	NULL	,	空白, "
-                txt &= "," & 0.ToString                                      '"SEL				tinyint(4)		,		カーソル, "
+                txt &= "," & "0"                                      '"SEL				tinyint(4)		,		カーソル, "
                 txt &= ",'" & Now() & "'"                   '"CDATE			datetime			,	更新日 "
                 txt &= ");"
                 '

@@ -162,8 +162,8 @@ Partial Public Class ClsKousin
                     ' The averages come from the new totals divided by 12, then cm.Round to zero
                     ' places with mode argument 1. Example: a total of 100 gives 8.333… before
                     ' rounding.
-                    sql = sql & ",H0141 =  " & cm.Round(wH0131 / 12, 0, 1)
-                    sql = sql & ",H0142 =  " & cm.Round(wH0132 / 12, 0, 1)
+                    sql = sql & ",H0141 =  " & cm.Round(wH0131 / 12, 0, MidpointRounding.AwayFromZero)
+                    sql = sql & ",H0142 =  " & cm.Round(wH0132 / 12, 0, MidpointRounding.AwayFromZero)
                     ' Each row is updated by its own PKSEQ, so rows for different insurers never
                     ' overwrite each other.
                     sql += " where PKSEQ = " & MeisaiReader("tb1_PKSEQ") & ";"

@@ -128,25 +128,25 @@ Partial Public Class ClsKousin
                     ' The guard of 8 keeps the rounded divisor at 1 or more, which avoids division
                     ' by zero. For example, with H0011=80 and H0012=50, the divisor is 80/8=10 and
                     ' the result is 50/10=5.
-                    Dim numH0013 As Decimal = cm.Round(If(tb1_h0011 < 8, 0, tb1_h0012 / cm.Round(tb1_h0011 / 8, 0, 1)), 0, 1)
+                    Dim numH0013 As Decimal = cm.Round(If(tb1_h0011 < 8, 0, tb1_h0012 / cm.Round(tb1_h0011 / 8, 0, MidpointRounding.AwayFromZero)), 0, MidpointRounding.AwayFromZero)
                     ' H0031、（①入院延患者数＋②外来延日数）
                     Dim numH0031 As Decimal = tb1_h0011 + tb1_h0021
                     ' The same guard applies here with 12. For example, with H0031=120 and
                     ' H0032=30, the divisor is 10 and the result is 3.
-                    Dim numH0033 As Decimal = cm.Round(If(numH0031 < 12, 0, tb1_h0032 / cm.Round(numH0031 / 12, 0, 1)), 0, 1)
+                    Dim numH0033 As Decimal = cm.Round(If(numH0031 < 12, 0, tb1_h0032 / cm.Round(numH0031 / 12, 0, MidpointRounding.AwayFromZero)), 0, MidpointRounding.AwayFromZero)
                     ' H0041、（H0031／①入院延患者数）
-                    Dim numH0041 As Decimal = cm.Round(If(tb1_h0011 <> 0, numH0031 / tb1_h0011, 0), 3, 1)
+                    Dim numH0041 As Decimal = cm.Round(If(tb1_h0011 <> 0, numH0031 / tb1_h0011, 0), 3, MidpointRounding.AwayFromZero)
                     ' This ratio is kept to 3 decimals and falls back to 0 when H0013 is 0.
-                    Dim numH0043 As Decimal = cm.Round(If(numH0013 <> 0, numH0033 / numH0013, 0), 3, 1)
-                    Dim numH0053 As Decimal = cm.Round(If(tb1_h0051 < 8, 0, tb1_h0052 / cm.Round(tb1_h0051 / 8, 0, 1)), 0, 1)
-                    Dim numH0071 As Decimal = cm.Round(numH0041 * tb1_h0051, 0, 1)
-                    Dim numH0073 As Decimal = cm.Round(numH0043 * numH0053, 0, 1)
-                    Dim numH0081_A As Decimal = cm.Round(numH0071 / 12, 0, 1)
+                    Dim numH0043 As Decimal = cm.Round(If(numH0013 <> 0, numH0033 / numH0013, 0), 3, MidpointRounding.AwayFromZero)
+                    Dim numH0053 As Decimal = cm.Round(If(tb1_h0051 < 8, 0, tb1_h0052 / cm.Round(tb1_h0051 / 8, 0, MidpointRounding.AwayFromZero)), 0, MidpointRounding.AwayFromZero)
+                    Dim numH0071 As Decimal = cm.Round(numH0041 * tb1_h0051, 0, MidpointRounding.AwayFromZero)
+                    Dim numH0073 As Decimal = cm.Round(numH0043 * numH0053, 0, MidpointRounding.AwayFromZero)
+                    Dim numH0081_A As Decimal = cm.Round(numH0071 / 12, 0, MidpointRounding.AwayFromZero)
                     ' This takes the larger of (H0372−H0092)/6 and (H0102−H0092)/7, each rounded
                     ' first, and floors it at 0, so the yearly step is never negative. For
                     ' example, with H0092=100, H0372=130 and H0102=170, the two values are 5 and
                     ' 10, giving 10.
-                    Dim numH0122 As Decimal = cm.Round(If(cm.Round((tb1_h0372 - tb1_h0092) / 6, 0, 1) > cm.Round((tb1_h0102 - tb1_h0092) / 7, 0, 1), If(cm.Round((tb1_h0372 - tb1_h0092) / 6, 0, 1) > 0, cm.Round((tb1_h0372 - tb1_h0092) / 6, 0, 1), 0), If(cm.Round((tb1_h0102 - tb1_h0092) / 7, 0, 1) > 0, cm.Round((tb1_h0102 - tb1_h0092) / 7, 0, 1), 0)), 0, 1)
+                    Dim numH0122 As Decimal = cm.Round(If(cm.Round((tb1_h0372 - tb1_h0092) / 6, 0, MidpointRounding.AwayFromZero) > cm.Round((tb1_h0102 - tb1_h0092) / 7, 0, MidpointRounding.AwayFromZero), If(cm.Round((tb1_h0372 - tb1_h0092) / 6, 0, MidpointRounding.AwayFromZero) > 0, cm.Round((tb1_h0372 - tb1_h0092) / 6, 0, MidpointRounding.AwayFromZero), 0), If(cm.Round((tb1_h0102 - tb1_h0092) / 7, 0, MidpointRounding.AwayFromZero) > 0, cm.Round((tb1_h0102 - tb1_h0092) / 7, 0, MidpointRounding.AwayFromZero), 0)), 0, MidpointRounding.AwayFromZero)
                     ' Because the step is at least 0, this floor only takes effect when H0102
                     ' itself is negative.
                     Dim numH0134 As Decimal = If((tb1_h0102 + numH0122) < 0, 0, tb1_h0102 + numH0122)
@@ -157,68 +157,68 @@ Partial Public Class ClsKousin
                     Dim numH0154 As Decimal = numH0144 + numH0122
                     Dim numH0164 As Decimal = numH0154 + numH0122
                     Dim numH0174 As Decimal = numH0134 + numH0144 + numH0154 + numH0164
-                    Dim numH0222 As Decimal = cm.Round(If(cm.Round((tb1_h0382 - tb1_h0192) / 6, 0, 1) > cm.Round((tb1_h0202 - tb1_h0192) / 7, 0, 1), If(cm.Round((tb1_h0382 - tb1_h0192) / 6, 0, 1) > 0, cm.Round((tb1_h0382 - tb1_h0192) / 6, 0, 1), 0), If(cm.Round((tb1_h0202 - tb1_h0192) / 7, 0, 1) > 0, cm.Round((tb1_h0202 - tb1_h0192) / 7, 0, 1), 0)), 0, 1)
+                    Dim numH0222 As Decimal = cm.Round(If(cm.Round((tb1_h0382 - tb1_h0192) / 6, 0, MidpointRounding.AwayFromZero) > cm.Round((tb1_h0202 - tb1_h0192) / 7, 0, MidpointRounding.AwayFromZero), If(cm.Round((tb1_h0382 - tb1_h0192) / 6, 0, MidpointRounding.AwayFromZero) > 0, cm.Round((tb1_h0382 - tb1_h0192) / 6, 0, MidpointRounding.AwayFromZero), 0), If(cm.Round((tb1_h0202 - tb1_h0192) / 7, 0, MidpointRounding.AwayFromZero) > 0, cm.Round((tb1_h0202 - tb1_h0192) / 7, 0, MidpointRounding.AwayFromZero), 0)), 0, MidpointRounding.AwayFromZero)
                     'h0234 min(h0202+h0222) <0 then 0 else (h0202+h0222)
                     Dim numH0234 As Decimal = If((tb1_h0202 + numH0222) < 0, 0, tb1_h0202 + numH0222)
                     Dim numH0244 As Decimal = numH0234 + numH0222
                     Dim numH0254 As Decimal = numH0244 + numH0222
                     Dim numH0264 As Decimal = numH0254 + numH0222
                     Dim numH0274 As Decimal = numH0234 + numH0244 + numH0254 + numH0264
-                    Dim numH0293 As Decimal = cm.Round(If(tb1_h0291 < 8, 0, tb1_h0292 / cm.Round(tb1_h0291 / 8, 0, 1)), 0, 1)
-                    Dim numH0301 As Decimal = cm.Round(numH0041 * tb1_h0291, 0, 1)
+                    Dim numH0293 As Decimal = cm.Round(If(tb1_h0291 < 8, 0, tb1_h0292 / cm.Round(tb1_h0291 / 8, 0, MidpointRounding.AwayFromZero)), 0, MidpointRounding.AwayFromZero)
+                    Dim numH0301 As Decimal = cm.Round(numH0041 * tb1_h0291, 0, MidpointRounding.AwayFromZero)
                     '病床利用率(H0313)
-                    Dim numH0313 As Decimal = cm.Round(numH0043 * numH0293, 0, 1)
+                    Dim numH0313 As Decimal = cm.Round(numH0043 * numH0293, 0, MidpointRounding.AwayFromZero)
                     '在宅利用延患者数(H0321)
-                    Dim numH0321 As Decimal = cm.Round(numH0301 / 12, 0, 1)
+                    Dim numH0321 As Decimal = cm.Round(numH0301 / 12, 0, MidpointRounding.AwayFromZero)
                     '新規参入分算定-内科(H0341)
-                    Dim numH0341 As Decimal = cm.Round(tb1_h0331 * 4 / 8, 0, 1)
+                    Dim numH0341 As Decimal = cm.Round(tb1_h0331 * 4 / 8, 0, MidpointRounding.AwayFromZero)
                     '新規参入分算定-精神科(H0342)
-                    Dim numH0342 As Decimal = cm.Round(tb1_h0332 * 4 / 8, 0, 1)
+                    Dim numH0342 As Decimal = cm.Round(tb1_h0332 * 4 / 8, 0, MidpointRounding.AwayFromZero)
                     '新規参入分算定-結核科(H0343)
-                    Dim numH0343 As Decimal = cm.Round(tb1_h0333 * 4 / 8, 0, 1)
+                    Dim numH0343 As Decimal = cm.Round(tb1_h0333 * 4 / 8, 0, MidpointRounding.AwayFromZero)
                     '新規参入分算定-ﾘﾊﾋﾞﾘ科(H0344)
-                    Dim numH0344 As Decimal = cm.Round(tb1_h0334 * 4 / 8, 0, 1)
+                    Dim numH0344 As Decimal = cm.Round(tb1_h0334 * 4 / 8, 0, MidpointRounding.AwayFromZero)
 
                     sql = "UPDATE HENY071 SET "
-                    sql &= " H0013 =  " & cm.Round(numH0013, 0, 1)
+                    sql &= " H0013 =  " & cm.Round(numH0013, 0, MidpointRounding.AwayFromZero)
                     sql &= ",H0031 =  " & numH0031
-                    sql &= ",H0033 =  " & cm.Round(numH0033, 0, 1)
-                    sql &= ",H0041 =  " & cm.Round(numH0041, 3, 1)
-                    sql &= ",H0043 =  " & cm.Round(numH0043, 3, 1)
-                    sql &= ",H0053 =  " & cm.Round(numH0053, 0, 1)
+                    sql &= ",H0033 =  " & cm.Round(numH0033, 0, MidpointRounding.AwayFromZero)
+                    sql &= ",H0041 =  " & cm.Round(numH0041, 3, MidpointRounding.AwayFromZero)
+                    sql &= ",H0043 =  " & cm.Round(numH0043, 3, MidpointRounding.AwayFromZero)
+                    sql &= ",H0053 =  " & cm.Round(numH0053, 0, MidpointRounding.AwayFromZero)
                     ' H0061 stores the difference between H0071 and H0051, not H0071 itself.
                     sql &= ",H0061 =  " & numH0071 - tb1_h0051
-                    sql &= ",H0071 =  " & cm.Round(numH0071, 0, 1)
-                    sql &= ",H0073 =  " & cm.Round(numH0073, 0, 1)
+                    sql &= ",H0071 =  " & cm.Round(numH0071, 0, MidpointRounding.AwayFromZero)
+                    sql &= ",H0073 =  " & cm.Round(numH0073, 0, MidpointRounding.AwayFromZero)
                     ' H0074 is the product of the rounded H0073 and H0081_A values.
-                    sql &= ",H0074 =  " & cm.Round(numH0073 * numH0081_A, 0, 1)
-                    sql &= ",H0081_A =  " & cm.Round(numH0071 / 12, 0, 1)
-                    sql &= ",H0122 =  " & cm.Round(numH0122, 0, 1)
+                    sql &= ",H0074 =  " & cm.Round(numH0073 * numH0081_A, 0, MidpointRounding.AwayFromZero)
+                    sql &= ",H0081_A =  " & cm.Round(numH0071 / 12, 0, MidpointRounding.AwayFromZero)
+                    sql &= ",H0122 =  " & cm.Round(numH0122, 0, MidpointRounding.AwayFromZero)
                     sql &= ",H0134 =  " & numH0134
                     sql &= ",H0144 =  " & numH0144
                     sql &= ",H0154 =  " & numH0154
                     sql &= ",H0164 =  " & numH0164
                     sql &= ",H0174 =  " & numH0174
                     sql &= ",H0184 =  " & If((tb1_h0112 + numH0174) < 0, 0, tb1_h0112 + numH0174)
-                    sql &= ",H0222 =  " & cm.Round(numH0222, 0, 1)
+                    sql &= ",H0222 =  " & cm.Round(numH0222, 0, MidpointRounding.AwayFromZero)
                     sql &= ",H0234 =  " & numH0234
                     sql &= ",H0244 =  " & numH0244
                     sql &= ",H0254 =  " & numH0254
                     sql &= ",H0264 =  " & numH0264
                     sql &= ",H0274 =  " & numH0274
                     sql &= ",H0284 =  " & If((tb1_h0212 + numH0274) < 0, 0, tb1_h0212 + numH0274)
-                    sql &= ",H0293 =  " & cm.Round(numH0293, 0, 1)
+                    sql &= ",H0293 =  " & cm.Round(numH0293, 0, MidpointRounding.AwayFromZero)
                     ' H0301 receives the difference from H0291, while the computed value itself
                     ' goes to H0311.
                     sql &= ",H0301 =  " & numH0301 - tb1_h0291
-                    sql &= ",H0311 =  " & cm.Round(numH0301, 0, 1)
-                    sql &= ",H0313 =  " & cm.Round(numH0313, 0, 1)
-                    sql &= ",H0314 =  " & cm.Round(numH0313 * numH0321, 0, 1)
-                    sql &= ",H0321 =  " & cm.Round(numH0321, 0, 1)
-                    sql &= ",H0341 =  " & cm.Round(numH0341, 0, 1)
-                    sql &= ",H0342 =  " & cm.Round(numH0342, 0, 1)
-                    sql &= ",H0343 =  " & cm.Round(numH0343, 0, 1)
-                    sql &= ",H0344 =  " & cm.Round(numH0344, 0, 1)
+                    sql &= ",H0311 =  " & cm.Round(numH0301, 0, MidpointRounding.AwayFromZero)
+                    sql &= ",H0313 =  " & cm.Round(numH0313, 0, MidpointRounding.AwayFromZero)
+                    sql &= ",H0314 =  " & cm.Round(numH0313 * numH0321, 0, MidpointRounding.AwayFromZero)
+                    sql &= ",H0321 =  " & cm.Round(numH0321, 0, MidpointRounding.AwayFromZero)
+                    sql &= ",H0341 =  " & cm.Round(numH0341, 0, MidpointRounding.AwayFromZero)
+                    sql &= ",H0342 =  " & cm.Round(numH0342, 0, MidpointRounding.AwayFromZero)
+                    sql &= ",H0343 =  " & cm.Round(numH0343, 0, MidpointRounding.AwayFromZero)
+                    sql &= ",H0344 =  " & cm.Round(numH0344, 0, MidpointRounding.AwayFromZero)
                     sql &= ",H0351 =  " & tb1_h0331 + numH0341
                     sql &= ",H0352 =  " & tb1_h0332 + numH0342
                     sql &= ",H0353 =  " & tb1_h0333 + numH0343

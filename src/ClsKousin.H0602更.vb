@@ -94,12 +94,12 @@ Partial Public Class ClsKousin
                     Dim k0051 As Decimal = cm.Round(Refer2("HENY071", "H0041", "" _
                           & "NENDO = '" & dbDr("tb1_NENDO") & "'" _
                           & " And TCD" & " = " & dbDr("tb1_TCD") _
-                          & " And HCD" & " = " & dbDr("tb1_HCD"), ""), 3, 1)
+                          & " And HCD" & " = " & dbDr("tb1_HCD"), ""), 3, MidpointRounding.AwayFromZero)
 
                     Dim k0052 As Decimal = cm.Round(Refer2("HENY071", "H0043", "" _
                           & "NENDO = '" & dbDr("tb1_NENDO") & "'" _
                           & " And TCD" & " = " & dbDr("tb1_TCD") _
-                          & " And HCD" & " = " & dbDr("tb1_HCD"), ""), 3, 1)
+                          & " And HCD" & " = " & dbDr("tb1_HCD"), ""), 3, MidpointRounding.AwayFromZero)
 
                     ' A null in any of these columns cannot convert to Decimal, so it throws and
                     ' stops the whole run.
@@ -128,17 +128,17 @@ Partial Public Class ClsKousin
                     ' Below 8 the result is 0. From 8 up, h0051 / 8 rounds to at least 1, so the
                     ' divisor is never zero. For example, h0051 = 24 and h0052 = 300 give 300 / 3
                     ' = 100.
-                    Dim h0051_ As Decimal = cm.Round(If(h0051 < 8, 0, h0052 / cm.Round(h0051 / 8, 0, 1)), 0, 1) '1人当たり人数除数
+                    Dim h0051_ As Decimal = cm.Round(If(h0051 < 8, 0, h0052 / cm.Round(h0051 / 8, 0, MidpointRounding.AwayFromZero)), 0, MidpointRounding.AwayFromZero) '1人当たり人数除数
 
                     '06_当月対象世帯数******************************************************
-                    Dim h0061 As Decimal = cm.Round(h0051 * k0051, 0, 1)
-                    Dim h0073 As Decimal = cm.Round(k0052 * h0051_, 0, 1)
+                    Dim h0061 As Decimal = cm.Round(h0051 * k0051, 0, MidpointRounding.AwayFromZero)
+                    Dim h0073 As Decimal = cm.Round(k0052 * h0051_, 0, MidpointRounding.AwayFromZero)
 
                     '08_当月対象世帯数************************************
-                    Dim h0081 As Decimal = cm.Round(h0061 / 12, 0, 1)
+                    Dim h0081 As Decimal = cm.Round(h0061 / 12, 0, MidpointRounding.AwayFromZero)
 
                     '13_3月を超える予定の人数
-                    Dim h0122 As Decimal = cm.Round(If(cm.Round((h0372 - h0092) / 6, 0, 1) > cm.Round((h0102 - h0092) / 7, 0, 1), If(cm.Round((h0372 - h0092) / 6, 0, 1) > 0, cm.Round((h0372 - h0092) / 6, 0, 1), 0), If(cm.Round((h0102 - h0092) / 7, 0, 1) > 0, cm.Round((h0102 - h0092) / 7, 0, 1), 0)), 0, 1)
+                    Dim h0122 As Decimal = cm.Round(If(cm.Round((h0372 - h0092) / 6, 0, MidpointRounding.AwayFromZero) > cm.Round((h0102 - h0092) / 7, 0, MidpointRounding.AwayFromZero), If(cm.Round((h0372 - h0092) / 6, 0, MidpointRounding.AwayFromZero) > 0, cm.Round((h0372 - h0092) / 6, 0, MidpointRounding.AwayFromZero), 0), If(cm.Round((h0102 - h0092) / 7, 0, MidpointRounding.AwayFromZero) > 0, cm.Round((h0102 - h0092) / 7, 0, MidpointRounding.AwayFromZero), 0)), 0, MidpointRounding.AwayFromZero)
 
                     '14_4月
                     Dim h0134 As Decimal = If(h0102 + h0122 < 0, 0, h0102 + h0122)
@@ -156,7 +156,7 @@ Partial Public Class ClsKousin
                     Dim h0174 As Decimal = (h0134 + h0144 + h0154 + h0164)
 
                     '22_３月を超える予定の人数
-                    Dim h0222 As Decimal = cm.Round(If(cm.Round((h0382 - h0192) / 6, 0, 1) > cm.Round((h0202 - h0192) / 7, 0, 1), If(cm.Round((h0382 - h0192) / 6, 0, 1) > 0, cm.Round((h0382 - h0192) / 6, 0, 1), 0), If(cm.Round((h0202 - h0192) / 7, 0, 1) > 0, cm.Round((h0202 - h0192) / 7, 0, 1), 0)), 0, 1)
+                    Dim h0222 As Decimal = cm.Round(If(cm.Round((h0382 - h0192) / 6, 0, MidpointRounding.AwayFromZero) > cm.Round((h0202 - h0192) / 7, 0, MidpointRounding.AwayFromZero), If(cm.Round((h0382 - h0192) / 6, 0, MidpointRounding.AwayFromZero) > 0, cm.Round((h0382 - h0192) / 6, 0, MidpointRounding.AwayFromZero), 0), If(cm.Round((h0202 - h0192) / 7, 0, MidpointRounding.AwayFromZero) > 0, cm.Round((h0202 - h0192) / 7, 0, MidpointRounding.AwayFromZero), 0)), 0, MidpointRounding.AwayFromZero)
 
                     '23_4月
                     Dim h0234 As Decimal = If(h0202 + h0222 < 0, 0, h0202 + h0222)
@@ -172,36 +172,36 @@ Partial Public Class ClsKousin
                     Dim h0274 As Decimal = (h0234 + h0244 + h0254 + h0264)
 
                     '----------------------------------------------------------------------------------
-                    Dim h0291_ As Decimal = cm.Round(If(h0291 < 8, 0, h0292 / cm.Round(h0291 / 8, 0, 1)), 0, 1) '1人当たり人数除数
+                    Dim h0291_ As Decimal = cm.Round(If(h0291 < 8, 0, h0292 / cm.Round(h0291 / 8, 0, MidpointRounding.AwayFromZero)), 0, MidpointRounding.AwayFromZero) '1人当たり人数除数
 
                     '29_　　　　給付費（療養の給付等+（退職）家族療養給付費 ）※「③入院時食事療養費(歳出)から『③入院時食事療養費(一般被保険者)』を除く額」により保険者に支給された療養の給付等費用額（2）※２（円）
-                    Dim h0301 As Decimal = cm.Round(h0291 * k0051, 0, 1)
+                    Dim h0301 As Decimal = cm.Round(h0291 * k0051, 0, MidpointRounding.AwayFromZero)
 
                     '30_　　うち入院時食事療養費（一般被保険者）支給額　　（内書き）（決算額）　（円）
-                    Dim h0293 As Decimal = cm.Round(k0052 * h0291_, 0, 1)
+                    Dim h0293 As Decimal = cm.Round(k0052 * h0291_, 0, MidpointRounding.AwayFromZero)
 
                     '31_　　（内書き）　1人当たり給付額  　　　　　　　　　（　※２の（Ⅱ）の　「2.対象者１人当たり件数」の求め方は「0.月平均」と同じとする　）　（円）
-                    Dim h0311 As Decimal = cm.Round(h0301 / 12, 0, 1)
+                    Dim h0311 As Decimal = cm.Round(h0301 / 12, 0, MidpointRounding.AwayFromZero)
 
                     '36_　給付費（療養費等）　　（円）
-                    Dim h0331_ As Decimal = cm.Round(h0331 * 4 / 8, 0, 1)
+                    Dim h0331_ As Decimal = cm.Round(h0331 * 4 / 8, 0, MidpointRounding.AwayFromZero)
                     ' Like h0331_, each is half its source, rounded. H0351 to H0354 then store
                     ' source plus half, so 1000 gives 500 and 1500.
-                    Dim h0332_ As Decimal = cm.Round(h0332 * 4 / 8, 0, 1)
-                    Dim h0333_ As Decimal = cm.Round(h0333 * 4 / 8, 0, 1)
-                    Dim h0334_ As Decimal = cm.Round(h0334 * 4 / 8, 0, 1)
+                    Dim h0332_ As Decimal = cm.Round(h0332 * 4 / 8, 0, MidpointRounding.AwayFromZero)
+                    Dim h0333_ As Decimal = cm.Round(h0333 * 4 / 8, 0, MidpointRounding.AwayFromZero)
+                    Dim h0334_ As Decimal = cm.Round(h0334 * 4 / 8, 0, MidpointRounding.AwayFromZero)
 
                     strsql2 = "UPDATE HENY072 SET "
-                    strsql2 &= " H0053 =  " & cm.Round(h0051_, 0, 1)
+                    strsql2 &= " H0053 =  " & cm.Round(h0051_, 0, MidpointRounding.AwayFromZero)
                     ' This stores the increase, not the projection. h0051 = 24 with k0051 = 1.250
                     ' gives h0061 = 30, so H0061 = 6 while H0071 = 30.
                     strsql2 &= ",H0061 =  " & (h0061 - h0051)
-                    strsql2 &= ",H0071 =  " & cm.Round(h0061, 0, 1)
-                    strsql2 &= ",H0073 =  " & cm.Round(h0073, 0, 1)
+                    strsql2 &= ",H0071 =  " & cm.Round(h0061, 0, MidpointRounding.AwayFromZero)
+                    strsql2 &= ",H0073 =  " & cm.Round(h0073, 0, MidpointRounding.AwayFromZero)
                     ' h0081 is h0061 / 12 rounded, the same value written to H0081_A.
-                    strsql2 &= ",H0074 =  " & cm.Round(h0073 * h0081, 0, 1)
-                    strsql2 &= ",H0081_A =  " & cm.Round(h0061 / 12, 0, 1)
-                    strsql2 &= ",H0122 =  " & cm.Round(h0122, 0, 1)
+                    strsql2 &= ",H0074 =  " & cm.Round(h0073 * h0081, 0, MidpointRounding.AwayFromZero)
+                    strsql2 &= ",H0081_A =  " & cm.Round(h0061 / 12, 0, MidpointRounding.AwayFromZero)
+                    strsql2 &= ",H0122 =  " & cm.Round(h0122, 0, MidpointRounding.AwayFromZero)
                     strsql2 &= ",H0134 =  " & h0134
                     strsql2 &= ",H0144 =  " & h0144
                     strsql2 &= ",H0154 =  " & h0154
@@ -209,23 +209,23 @@ Partial Public Class ClsKousin
                     strsql2 &= ",H0174 =  " & h0174
                     ' This is floored at 0 when the year figure plus the four months is negative.
                     strsql2 &= ",H0184 =  " & If(h0112 + h0174 < 0, 0, h0112 + h0174)
-                    strsql2 &= ",H0222 =  " & cm.Round(h0222, 0, 1)
+                    strsql2 &= ",H0222 =  " & cm.Round(h0222, 0, MidpointRounding.AwayFromZero)
                     strsql2 &= ",H0234 =  " & h0234
                     strsql2 &= ",H0244 =  " & h0244
                     strsql2 &= ",H0254 =  " & h0254
                     strsql2 &= ",H0264 =  " & h0264
                     strsql2 &= ",H0274 =  " & h0274
                     strsql2 &= ",H0284 =  " & If(h0212 + h0274 < 0, 0, h0212 + h0274)
-                    strsql2 &= ",H0293 =  " & cm.Round(h0291_, 0, 1)
+                    strsql2 &= ",H0293 =  " & cm.Round(h0291_, 0, MidpointRounding.AwayFromZero)
                     strsql2 &= ",H0301 =  " & (h0301 - h0291)
-                    strsql2 &= ",H0311 =  " & cm.Round(h0301, 0, 1)
-                    strsql2 &= ",H0313 =  " & cm.Round(h0293, 0, 1)
-                    strsql2 &= ",H0314 =  " & cm.Round(h0293 * h0311, 0, 1)
-                    strsql2 &= ",H0321 =  " & cm.Round(h0311, 0, 1)
-                    strsql2 &= ",H0341 =  " & cm.Round(h0331_, 0, 1)
-                    strsql2 &= ",H0342 =  " & cm.Round(h0332_, 0, 1)
-                    strsql2 &= ",H0343 =  " & cm.Round(h0333_, 0, 1)
-                    strsql2 &= ",H0344 =  " & cm.Round(h0334_, 0, 1)
+                    strsql2 &= ",H0311 =  " & cm.Round(h0301, 0, MidpointRounding.AwayFromZero)
+                    strsql2 &= ",H0313 =  " & cm.Round(h0293, 0, MidpointRounding.AwayFromZero)
+                    strsql2 &= ",H0314 =  " & cm.Round(h0293 * h0311, 0, MidpointRounding.AwayFromZero)
+                    strsql2 &= ",H0321 =  " & cm.Round(h0311, 0, MidpointRounding.AwayFromZero)
+                    strsql2 &= ",H0341 =  " & cm.Round(h0331_, 0, MidpointRounding.AwayFromZero)
+                    strsql2 &= ",H0342 =  " & cm.Round(h0332_, 0, MidpointRounding.AwayFromZero)
+                    strsql2 &= ",H0343 =  " & cm.Round(h0333_, 0, MidpointRounding.AwayFromZero)
+                    strsql2 &= ",H0344 =  " & cm.Round(h0334_, 0, MidpointRounding.AwayFromZero)
                     strsql2 &= ",H0351 =  " & (h0331 + h0331_)
                     strsql2 &= ",H0352 =  " & (h0332 + h0332_)
                     strsql2 &= ",H0353 =  " & (h0333 + h0333_)

@@ -146,26 +146,26 @@ Partial Public Class ClsKousin
                     Dim wh0382 As Decimal = dr_1("tb1_H0382")
                     ' The result is forced to 0 below 8. Example: H0011 = 16 and H0012 = 400 give
                     ' 400 / 2 = 200.
-                    Dim w0013 As Decimal = cm.Round(If(wh0011 >= 8, wh0012 / cm.Round(wh0011 / 8, 0, 1), 0), 0, 1)
+                    Dim w0013 As Decimal = cm.Round(If(wh0011 >= 8, wh0012 / cm.Round(wh0011 / 8, 0, MidpointRounding.AwayFromZero), 0), 0, MidpointRounding.AwayFromZero)
                     ' Written back unrounded as H0031.
                     Dim wh0031 = wh0011 + wh0021
-                    Dim w0033 As Decimal = cm.Round(If(wh0031 >= 12, wh0032 / cm.Round(wh0031 / 12, 0, 1), 0), 0, 1)
+                    Dim w0033 As Decimal = cm.Round(If(wh0031 >= 12, wh0032 / cm.Round(wh0031 / 12, 0, MidpointRounding.AwayFromZero), 0), 0, MidpointRounding.AwayFromZero)
                     ' Ratio of H0031 to H0011, or 0 when H0011 is 0. Example: 125 / 100 = 1.250.
-                    Dim w0041 As Decimal = cm.Round(If(wh0011 <> 0, wh0031 / wh0011, 0), 3, 1)
-                    Dim w0043 As Decimal = cm.Round(If(w0013 <> 0, w0033 / w0013, 0), 3, 1)
-                    Dim w0053 As Decimal = cm.Round(If(wh0051 >= 8, wh0052 / cm.Round(wh0051 / 8, 0, 1), 0), 0, 1)
+                    Dim w0041 As Decimal = cm.Round(If(wh0011 <> 0, wh0031 / wh0011, 0), 3, MidpointRounding.AwayFromZero)
+                    Dim w0043 As Decimal = cm.Round(If(w0013 <> 0, w0033 / w0013, 0), 3, MidpointRounding.AwayFromZero)
+                    Dim w0053 As Decimal = cm.Round(If(wh0051 >= 8, wh0052 / cm.Round(wh0051 / 8, 0, MidpointRounding.AwayFromZero), 0), 0, MidpointRounding.AwayFromZero)
                     ' H0051 scaled by the same ratio. H0071 stores this value and H0061 stores
                     ' only the increase over H0051.
-                    Dim w0061 As Decimal = cm.Round(w0041 * wh0051, 0, 1)
-                    Dim w0073 As Decimal = cm.Round(w0043 * w0053, 0, 1)
+                    Dim w0061 As Decimal = cm.Round(w0041 * wh0051, 0, MidpointRounding.AwayFromZero)
+                    Dim w0073 As Decimal = cm.Round(w0043 * w0053, 0, MidpointRounding.AwayFromZero)
                     '20190419 
-                    Dim w0074 As Decimal = cm.Round((w0061 / 12), 0, 1)
+                    Dim w0074 As Decimal = cm.Round((w0061 / 12), 0, MidpointRounding.AwayFromZero)
                     ' Yearly step: the larger of (H0372 - H0092) / 6 and (H0102 - H0092) / 7, with
                     ' 0 when that is not positive. Example: H0092 = 1000, H0372 = 1600 and H0102 =
                     ' 1350 give max(100, 50) = 100.
-                    Dim w0122 As Decimal = cm.Round(If(cm.Round((wh0372 - wh0092) / 6, 0, 1) > cm.Round((wh0102 - wh0092) / 7, 0, 1), _
-                                                        If(cm.Round((wh0372 - wh0092) / 6, 0, 1) > 0, cm.Round((wh0372 - wh0092) / 6, 0, 1), 0), _
-                                                        If(cm.Round((wh0102 - wh0092) / 7, 0, 1) > 0, cm.Round((wh0102 - wh0092) / 7, 0, 1), 0)), 0, 1)
+                    Dim w0122 As Decimal = cm.Round(If(cm.Round((wh0372 - wh0092) / 6, 0, MidpointRounding.AwayFromZero) > cm.Round((wh0102 - wh0092) / 7, 0, MidpointRounding.AwayFromZero), _
+                                                        If(cm.Round((wh0372 - wh0092) / 6, 0, MidpointRounding.AwayFromZero) > 0, cm.Round((wh0372 - wh0092) / 6, 0, MidpointRounding.AwayFromZero), 0), _
+                                                        If(cm.Round((wh0102 - wh0092) / 7, 0, MidpointRounding.AwayFromZero) > 0, cm.Round((wh0102 - wh0092) / 7, 0, MidpointRounding.AwayFromZero), 0)), 0, MidpointRounding.AwayFromZero)
                     ' Four yearly projections. Only the first is floored at 0; each later year
                     ' adds the step again. Example: H0102 = 1700 and step 100 give 1800, 1900,
                     ' 2000 and 2100, for a total of 7800. H0184 is H0112 plus that total, floored
@@ -176,28 +176,28 @@ Partial Public Class ClsKousin
                     Dim w0164 As Decimal = w0154 + w0122
                     Dim w0174 As Decimal = w0134 + w0144 + w0154 + w0164
                     ' Same step and projection rules, applied to H0192, H0382, H0202 and H0212.
-                    Dim w0222 As Decimal = cm.Round(If(cm.Round((wh0382 - wh0192) / 6, 0, 1) > cm.Round((wh0202 - wh0192) / 7, 0, 1), _
-                                                        If(cm.Round((wh0382 - wh0192) / 6, 0, 1) > 0, cm.Round((wh0382 - wh0192) / 6, 0, 1), 0), _
-                                                        If(cm.Round((wh0202 - wh0192) / 7, 0, 1) > 0, cm.Round((wh0202 - wh0192) / 7, 0, 1), 0)), 0, 1)
+                    Dim w0222 As Decimal = cm.Round(If(cm.Round((wh0382 - wh0192) / 6, 0, MidpointRounding.AwayFromZero) > cm.Round((wh0202 - wh0192) / 7, 0, MidpointRounding.AwayFromZero), _
+                                                        If(cm.Round((wh0382 - wh0192) / 6, 0, MidpointRounding.AwayFromZero) > 0, cm.Round((wh0382 - wh0192) / 6, 0, MidpointRounding.AwayFromZero), 0), _
+                                                        If(cm.Round((wh0202 - wh0192) / 7, 0, MidpointRounding.AwayFromZero) > 0, cm.Round((wh0202 - wh0192) / 7, 0, MidpointRounding.AwayFromZero), 0)), 0, MidpointRounding.AwayFromZero)
                     Dim w0234 As Decimal = If((wh0202 + w0222) >= 0, wh0202 + w0222, 0)
                     Dim w0244 As Decimal = w0234 + w0222
                     Dim w0254 As Decimal = w0244 + w0222
                     Dim w0264 As Decimal = w0254 + w0222
                     Dim w0274 As Decimal = w0234 + w0244 + w0254 + w0264
                     ' Same rule as w0013, applied to H0291 and H0292.
-                    Dim w0293 As Decimal = cm.Round(If(wh0291 >= 8, wh0292 / cm.Round(wh0291 / 8, 0, 1), 0), 0, 1)
+                    Dim w0293 As Decimal = cm.Round(If(wh0291 >= 8, wh0292 / cm.Round(wh0291 / 8, 0, MidpointRounding.AwayFromZero), 0), 0, MidpointRounding.AwayFromZero)
                     ' Reuses the H0031/H0011 ratio. H0311 stores this value and H0301 stores only
                     ' the increase over H0291.
-                    Dim w0301 As Decimal = cm.Round(w0041 * wh0291, 0, 1)
-                    Dim w0313 As Decimal = cm.Round(w0043 * w0293, 0, 1)
+                    Dim w0301 As Decimal = cm.Round(w0041 * wh0291, 0, MidpointRounding.AwayFromZero)
+                    Dim w0313 As Decimal = cm.Round(w0043 * w0293, 0, MidpointRounding.AwayFromZero)
                     '20190419 
-                    Dim w0314 As Decimal = cm.Round((w0301 / 12), 0, 1)
+                    Dim w0314 As Decimal = cm.Round((w0301 / 12), 0, MidpointRounding.AwayFromZero)
 
                     ' Half of each value. Example: H0331 = 300 gives 150, and H0351 becomes 450.
-                    Dim w0341 As Decimal = cm.Round((wh0331 * 4) / 8, 0, 1)
-                    Dim w0342 As Decimal = cm.Round((wh0332 * 4) / 8, 0, 1)
-                    Dim w0343 As Decimal = cm.Round((wh0333 * 4) / 8, 0, 1)
-                    Dim w0344 As Decimal = cm.Round((wh0334 * 4) / 8, 0, 1)
+                    Dim w0341 As Decimal = cm.Round((wh0331 * 4) / 8, 0, MidpointRounding.AwayFromZero)
+                    Dim w0342 As Decimal = cm.Round((wh0332 * 4) / 8, 0, MidpointRounding.AwayFromZero)
+                    Dim w0343 As Decimal = cm.Round((wh0333 * 4) / 8, 0, MidpointRounding.AwayFromZero)
+                    Dim w0344 As Decimal = cm.Round((wh0334 * 4) / 8, 0, MidpointRounding.AwayFromZero)
 
                     wstr = "UPDATE HENY071 SET "
                     wstr = wstr & " H0013 =  " & cm.Round(w0013)

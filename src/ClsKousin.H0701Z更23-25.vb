@@ -132,41 +132,41 @@ Partial Public Class ClsKousin
 
                     ' A zero denominator yields a ratio of 0 instead of a Decimal
                     ' DivideByZeroException.
-                    Dim W_P3h1 As Decimal = cm.Round(If(W_H2021_H2031_H2171 = 0, 0, H02_1 / W_H2021_H2031_H2171), 4, 1)
-                    Dim W_P3h2 As Decimal = cm.Round(If(W_H2021_H2031_H2171 = 0, 0, H02_2 / W_H2021_H2031_H2171), 4, 1)
-                    Dim W_P3h3 As Decimal = cm.Round(If(W_H2021_H2031_H2171 = 0, 0, H02_3 / W_H2021_H2031_H2171), 4, 1)
-                    Dim W_P3h4 As Decimal = cm.Round(If(W_H2021_H2031_H2171 = 0, 0, H02_4 / W_H2021_H2031_H2171), 4, 1)
-                    Dim W_P3h5 As Decimal = cm.Round(If(W_H2021_H2031_H2171 = 0, 0, H02_5 / W_H2021_H2031_H2171), 4, 1)
-                    Dim W_P3h6 As Decimal = cm.Round(If(W_H2021_H2031_H2171 = 0, 0, H02_6 / W_H2021_H2031_H2171), 4, 1)
-                    Dim W_P3h7 As Decimal = cm.Round(If(W_H2021_H2031_H2171 = 0, 0, H02_7 / W_H2021_H2031_H2171), 4, 1)
-                    Dim W_P3h8 As Decimal = cm.Round(If(W_H2021_H2031_H2171 = 0, 0, H02_8 / W_H2021_H2031_H2171), 4, 1)
-                    Dim W_P3h9 As Decimal = cm.Round(If(W_H2021_H2031_H2171 = 0, 0, H02_9 / W_H2021_H2031_H2171), 4, 1)
+                    Dim W_P3h1 As Decimal = cm.Round(If(W_H2021_H2031_H2171 = 0, 0, H02_1 / W_H2021_H2031_H2171), 4, MidpointRounding.AwayFromZero)
+                    Dim W_P3h2 As Decimal = cm.Round(If(W_H2021_H2031_H2171 = 0, 0, H02_2 / W_H2021_H2031_H2171), 4, MidpointRounding.AwayFromZero)
+                    Dim W_P3h3 As Decimal = cm.Round(If(W_H2021_H2031_H2171 = 0, 0, H02_3 / W_H2021_H2031_H2171), 4, MidpointRounding.AwayFromZero)
+                    Dim W_P3h4 As Decimal = cm.Round(If(W_H2021_H2031_H2171 = 0, 0, H02_4 / W_H2021_H2031_H2171), 4, MidpointRounding.AwayFromZero)
+                    Dim W_P3h5 As Decimal = cm.Round(If(W_H2021_H2031_H2171 = 0, 0, H02_5 / W_H2021_H2031_H2171), 4, MidpointRounding.AwayFromZero)
+                    Dim W_P3h6 As Decimal = cm.Round(If(W_H2021_H2031_H2171 = 0, 0, H02_6 / W_H2021_H2031_H2171), 4, MidpointRounding.AwayFromZero)
+                    Dim W_P3h7 As Decimal = cm.Round(If(W_H2021_H2031_H2171 = 0, 0, H02_7 / W_H2021_H2031_H2171), 4, MidpointRounding.AwayFromZero)
+                    Dim W_P3h8 As Decimal = cm.Round(If(W_H2021_H2031_H2171 = 0, 0, H02_8 / W_H2021_H2031_H2171), 4, MidpointRounding.AwayFromZero)
+                    Dim W_P3h9 As Decimal = cm.Round(If(W_H2021_H2031_H2171 = 0, 0, H02_9 / W_H2021_H2031_H2171), 4, MidpointRounding.AwayFromZero)
 
                     ' When a ratio comes out 0, the raw H02_n amount is kept rather than a share
                     ' of W_H2183, so a zero denominator never zeroes the amount. Example: H02_1 =
                     ' 300, denominator = 1200, W_H2183 = 8000 gives a ratio of 0.25 and an amount
                     ' of 2000.
-                    Dim W_P3i1 As Decimal = cm.Round(If(W_P3h1 = 0, H02_1, W_H2183 * W_P3h1), 0, 1)
-                    Dim W_P3i2 As Decimal = cm.Round(If(W_P3h2 = 0, H02_2, W_H2183 * W_P3h2), 0, 1)
-                    Dim W_P3i3 As Decimal = cm.Round(If(W_P3h3 = 0, H02_3, W_H2183 * W_P3h3), 0, 1)
-                    Dim W_P3i4 As Decimal = cm.Round(If(W_P3h4 = 0, H02_4, W_H2183 * W_P3h4), 0, 1)
-                    Dim W_P3i5 As Decimal = cm.Round(If(W_P3h5 = 0, H02_5, W_H2183 * W_P3h5), 0, 1)
-                    Dim W_P3i6 As Decimal = cm.Round(If(W_P3h6 = 0, H02_6, W_H2183 * W_P3h6), 0, 1)
-                    Dim W_P3i7 As Decimal = cm.Round(If(W_P3h7 = 0, H02_7, W_H2183 * W_P3h7), 0, 1)
-                    Dim W_P3i8 As Decimal = cm.Round(If(W_P3h8 = 0, H02_8, W_H2183 * W_P3h8), 0, 1)
-                    Dim W_P3i9 As Decimal = cm.Round(If(W_P3h9 = 0, H02_9, W_H2183 * W_P3h9), 0, 1)
+                    Dim W_P3i1 As Decimal = cm.Round(If(W_P3h1 = 0, H02_1, W_H2183 * W_P3h1), 0, MidpointRounding.AwayFromZero)
+                    Dim W_P3i2 As Decimal = cm.Round(If(W_P3h2 = 0, H02_2, W_H2183 * W_P3h2), 0, MidpointRounding.AwayFromZero)
+                    Dim W_P3i3 As Decimal = cm.Round(If(W_P3h3 = 0, H02_3, W_H2183 * W_P3h3), 0, MidpointRounding.AwayFromZero)
+                    Dim W_P3i4 As Decimal = cm.Round(If(W_P3h4 = 0, H02_4, W_H2183 * W_P3h4), 0, MidpointRounding.AwayFromZero)
+                    Dim W_P3i5 As Decimal = cm.Round(If(W_P3h5 = 0, H02_5, W_H2183 * W_P3h5), 0, MidpointRounding.AwayFromZero)
+                    Dim W_P3i6 As Decimal = cm.Round(If(W_P3h6 = 0, H02_6, W_H2183 * W_P3h6), 0, MidpointRounding.AwayFromZero)
+                    Dim W_P3i7 As Decimal = cm.Round(If(W_P3h7 = 0, H02_7, W_H2183 * W_P3h7), 0, MidpointRounding.AwayFromZero)
+                    Dim W_P3i8 As Decimal = cm.Round(If(W_P3h8 = 0, H02_8, W_H2183 * W_P3h8), 0, MidpointRounding.AwayFromZero)
+                    Dim W_P3i9 As Decimal = cm.Round(If(W_P3h9 = 0, H02_9, W_H2183 * W_P3h9), 0, MidpointRounding.AwayFromZero)
 
                     ' Each H2047 value is the H2043 amount times the matching H2046 value, rounded
                     ' with the same arguments as the amounts.
-                    Dim W_P4i1 As Decimal = cm.Round(W_P3i1 * H06_1, 0, 1)
-                    Dim W_P4i2 As Decimal = cm.Round(W_P3i2 * H06_2, 0, 1)
-                    Dim W_P4i3 As Decimal = cm.Round(W_P3i3 * H06_3, 0, 1)
-                    Dim W_P4i4 As Decimal = cm.Round(W_P3i4 * H06_4, 0, 1)
-                    Dim W_P4i5 As Decimal = cm.Round(W_P3i5 * H06_5, 0, 1)
-                    Dim W_P4i6 As Decimal = cm.Round(W_P3i6 * H06_6, 0, 1)
-                    Dim W_P4i7 As Decimal = cm.Round(W_P3i7 * H06_7, 0, 1)
-                    Dim W_P4i8 As Decimal = cm.Round(W_P3i8 * H06_8, 0, 1)
-                    Dim W_P4i9 As Decimal = cm.Round(W_P3i9 * H06_9, 0, 1)
+                    Dim W_P4i1 As Decimal = cm.Round(W_P3i1 * H06_1, 0, MidpointRounding.AwayFromZero)
+                    Dim W_P4i2 As Decimal = cm.Round(W_P3i2 * H06_2, 0, MidpointRounding.AwayFromZero)
+                    Dim W_P4i3 As Decimal = cm.Round(W_P3i3 * H06_3, 0, MidpointRounding.AwayFromZero)
+                    Dim W_P4i4 As Decimal = cm.Round(W_P3i4 * H06_4, 0, MidpointRounding.AwayFromZero)
+                    Dim W_P4i5 As Decimal = cm.Round(W_P3i5 * H06_5, 0, MidpointRounding.AwayFromZero)
+                    Dim W_P4i6 As Decimal = cm.Round(W_P3i6 * H06_6, 0, MidpointRounding.AwayFromZero)
+                    Dim W_P4i7 As Decimal = cm.Round(W_P3i7 * H06_7, 0, MidpointRounding.AwayFromZero)
+                    Dim W_P4i8 As Decimal = cm.Round(W_P3i8 * H06_8, 0, MidpointRounding.AwayFromZero)
+                    Dim W_P4i9 As Decimal = cm.Round(W_P3i9 * H06_9, 0, MidpointRounding.AwayFromZero)
 
                     'チェックリスト
                     Uf_UpSql = "UPDATE HENY08011A SET "

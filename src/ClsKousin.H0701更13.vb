@@ -148,15 +148,15 @@ Partial Public Class ClsKousin
 
                     ' Ratios are rounded to 4 decimals, and a zero total gives 0 instead of
                     ' dividing by zero. Example: 30 / 100 gives 0.3.
-                    Dim w_乗率1 As Decimal = cm.Round(If(w_全体計 = 0, 0, w_被保険者1 / w_全体計), 4, 1)
-                    Dim w_乗率2 As Decimal = cm.Round(If(w_全体計 = 0, 0, w_被保険者2 / w_全体計), 4, 1)
-                    Dim w_乗率3 As Decimal = cm.Round(If(w_全体計 = 0, 0, w_被保険者3 / w_全体計), 4, 1)
-                    Dim w_乗率4 As Decimal = cm.Round(If(w_全体計 = 0, 0, w_被保険者4 / w_全体計), 4, 1)
-                    Dim w_乗率5 As Decimal = cm.Round(If(w_全体計 = 0, 0, w_被保険者5 / w_全体計), 4, 1)
-                    Dim w_乗率6 As Decimal = cm.Round(If(w_全体計 = 0, 0, w_被保険者6 / w_全体計), 4, 1)
-                    Dim w_乗率7 As Decimal = cm.Round(If(w_全体計 = 0, 0, w_被保険者7 / w_全体計), 4, 1)
-                    Dim w_乗率8 As Decimal = cm.Round(If(w_全体計 = 0, 0, w_被保険者8 / w_全体計), 4, 1)
-                    Dim w_乗率9 As Decimal = cm.Round(If(w_全体計 = 0, 0, w_被保険者9 / w_全体計), 4, 1)
+                    Dim w_乗率1 As Decimal = cm.Round(If(w_全体計 = 0, 0, w_被保険者1 / w_全体計), 4, MidpointRounding.AwayFromZero)
+                    Dim w_乗率2 As Decimal = cm.Round(If(w_全体計 = 0, 0, w_被保険者2 / w_全体計), 4, MidpointRounding.AwayFromZero)
+                    Dim w_乗率3 As Decimal = cm.Round(If(w_全体計 = 0, 0, w_被保険者3 / w_全体計), 4, MidpointRounding.AwayFromZero)
+                    Dim w_乗率4 As Decimal = cm.Round(If(w_全体計 = 0, 0, w_被保険者4 / w_全体計), 4, MidpointRounding.AwayFromZero)
+                    Dim w_乗率5 As Decimal = cm.Round(If(w_全体計 = 0, 0, w_被保険者5 / w_全体計), 4, MidpointRounding.AwayFromZero)
+                    Dim w_乗率6 As Decimal = cm.Round(If(w_全体計 = 0, 0, w_被保険者6 / w_全体計), 4, MidpointRounding.AwayFromZero)
+                    Dim w_乗率7 As Decimal = cm.Round(If(w_全体計 = 0, 0, w_被保険者7 / w_全体計), 4, MidpointRounding.AwayFromZero)
+                    Dim w_乗率8 As Decimal = cm.Round(If(w_全体計 = 0, 0, w_被保険者8 / w_全体計), 4, MidpointRounding.AwayFromZero)
+                    Dim w_乗率9 As Decimal = cm.Round(If(w_全体計 = 0, 0, w_被保険者9 / w_全体計), 4, MidpointRounding.AwayFromZero)
 
                     ' Group 1 takes whatever groups 2 to 9 leave, so the ratios add to exactly 1.
                     ' Example: groups 2 and 3 at 0.3333 each leave 0.3334.
@@ -188,15 +188,15 @@ Partial Public Class ClsKousin
                     ' A zero ratio stores the group's own H1041xx figure rather than a share of
                     ' the contribution. Amounts are rounded to whole units. Example: 1,000,000 ×
                     ' 0.3 gives 300,000.
-                    Dim w_按分額1 As Decimal = cm.Round(If(w_按分乗率1 = 0, w_被保険者1, w_拠出金額 * w_按分乗率1), 0, 1)
-                    Dim w_按分額2 As Decimal = cm.Round(If(w_按分乗率2 = 0, w_被保険者2, w_拠出金額 * w_按分乗率2), 0, 1)
-                    Dim w_按分額3 As Decimal = cm.Round(If(w_按分乗率3 = 0, w_被保険者3, w_拠出金額 * w_按分乗率3), 0, 1)
-                    Dim w_按分額4 As Decimal = cm.Round(If(w_按分乗率4 = 0, w_被保険者4, w_拠出金額 * w_按分乗率4), 0, 1)
-                    Dim w_按分額5 As Decimal = cm.Round(If(w_按分乗率5 = 0, w_被保険者5, w_拠出金額 * w_按分乗率5), 0, 1)
-                    Dim w_按分額6 As Decimal = cm.Round(If(w_按分乗率6 = 0, w_被保険者6, w_拠出金額 * w_按分乗率6), 0, 1)
-                    Dim w_按分額7 As Decimal = cm.Round(If(w_按分乗率7 = 0, w_被保険者7, w_拠出金額 * w_按分乗率7), 0, 1)
-                    Dim w_按分額8 As Decimal = cm.Round(If(w_按分乗率8 = 0, w_被保険者8, w_拠出金額 * w_按分乗率8), 0, 1)
-                    Dim w_按分額9 As Decimal = cm.Round(If(w_按分乗率9 = 0, w_被保険者9, w_拠出金額 * w_按分乗率9), 0, 1)
+                    Dim w_按分額1 As Decimal = cm.Round(If(w_按分乗率1 = 0, w_被保険者1, w_拠出金額 * w_按分乗率1), 0, MidpointRounding.AwayFromZero)
+                    Dim w_按分額2 As Decimal = cm.Round(If(w_按分乗率2 = 0, w_被保険者2, w_拠出金額 * w_按分乗率2), 0, MidpointRounding.AwayFromZero)
+                    Dim w_按分額3 As Decimal = cm.Round(If(w_按分乗率3 = 0, w_被保険者3, w_拠出金額 * w_按分乗率3), 0, MidpointRounding.AwayFromZero)
+                    Dim w_按分額4 As Decimal = cm.Round(If(w_按分乗率4 = 0, w_被保険者4, w_拠出金額 * w_按分乗率4), 0, MidpointRounding.AwayFromZero)
+                    Dim w_按分額5 As Decimal = cm.Round(If(w_按分乗率5 = 0, w_被保険者5, w_拠出金額 * w_按分乗率5), 0, MidpointRounding.AwayFromZero)
+                    Dim w_按分額6 As Decimal = cm.Round(If(w_按分乗率6 = 0, w_被保険者6, w_拠出金額 * w_按分乗率6), 0, MidpointRounding.AwayFromZero)
+                    Dim w_按分額7 As Decimal = cm.Round(If(w_按分乗率7 = 0, w_被保険者7, w_拠出金額 * w_按分乗率7), 0, MidpointRounding.AwayFromZero)
+                    Dim w_按分額8 As Decimal = cm.Round(If(w_按分乗率8 = 0, w_被保険者8, w_拠出金額 * w_按分乗率8), 0, MidpointRounding.AwayFromZero)
+                    Dim w_按分額9 As Decimal = cm.Round(If(w_按分乗率9 = 0, w_被保険者9, w_拠出金額 * w_按分乗率9), 0, MidpointRounding.AwayFromZero)
 
                     ' This is the same remainder rule as for the ratios. Group 1 absorbs the
                     ' rounding of groups 2 to 9 when there is no flat-rate share.
@@ -223,15 +223,15 @@ Partial Public Class ClsKousin
 
                     ' Each group's amount is multiplied by its 対象人数. Example: 300,000 × 2 gives
                     ' 600,000.
-                    Dim w_拠出金1 As Decimal = cm.Round(w_増減用按分額1 * w_対象人数1, 0, 1)
-                    Dim w_拠出金2 As Decimal = cm.Round(w_増減用按分額2 * w_対象人数2, 0, 1)
-                    Dim w_拠出金3 As Decimal = cm.Round(w_増減用按分額3 * w_対象人数3, 0, 1)
-                    Dim w_拠出金4 As Decimal = cm.Round(w_増減用按分額4 * w_対象人数4, 0, 1)
-                    Dim w_拠出金5 As Decimal = cm.Round(w_増減用按分額5 * w_対象人数5, 0, 1)
-                    Dim w_拠出金6 As Decimal = cm.Round(w_増減用按分額6 * w_対象人数6, 0, 1)
-                    Dim w_拠出金7 As Decimal = cm.Round(w_増減用按分額7 * w_対象人数7, 0, 1)
-                    Dim w_拠出金8 As Decimal = cm.Round(w_増減用按分額8 * w_対象人数8, 0, 1)
-                    Dim w_拠出金9 As Decimal = cm.Round(w_増減用按分額9 * w_対象人数9, 0, 1)
+                    Dim w_拠出金1 As Decimal = cm.Round(w_増減用按分額1 * w_対象人数1, 0, MidpointRounding.AwayFromZero)
+                    Dim w_拠出金2 As Decimal = cm.Round(w_増減用按分額2 * w_対象人数2, 0, MidpointRounding.AwayFromZero)
+                    Dim w_拠出金3 As Decimal = cm.Round(w_増減用按分額3 * w_対象人数3, 0, MidpointRounding.AwayFromZero)
+                    Dim w_拠出金4 As Decimal = cm.Round(w_増減用按分額4 * w_対象人数4, 0, MidpointRounding.AwayFromZero)
+                    Dim w_拠出金5 As Decimal = cm.Round(w_増減用按分額5 * w_対象人数5, 0, MidpointRounding.AwayFromZero)
+                    Dim w_拠出金6 As Decimal = cm.Round(w_増減用按分額6 * w_対象人数6, 0, MidpointRounding.AwayFromZero)
+                    Dim w_拠出金7 As Decimal = cm.Round(w_増減用按分額7 * w_対象人数7, 0, MidpointRounding.AwayFromZero)
+                    Dim w_拠出金8 As Decimal = cm.Round(w_増減用按分額8 * w_対象人数8, 0, MidpointRounding.AwayFromZero)
+                    Dim w_拠出金9 As Decimal = cm.Round(w_増減用按分額9 * w_対象人数9, 0, MidpointRounding.AwayFromZero)
 
                     ' This sums the per-group amounts, not the 拠出金 values multiplied by 対象人数.
                     Dim w_増減用按分額計 As Decimal = w_増減用按分額1 + w_増減用按分額2 + w_増減用按分額3 + w_増減用按分額4 + w_増減用按分額5 + w_増減用按分額6 + w_増減用按分額7 + w_増減用按分額8 + w_増減用按分額9
@@ -241,13 +241,13 @@ Partial Public Class ClsKousin
                     ' is non-zero, it takes 1 minus the group ratios. If both are zero, it is 0.
                     ' Example: 20 / 100 gives 0.2, or 1 − 0.9 gives 0.1.
                     Dim w_均等乗率 As Decimal = cm.Round(If(w_H11均等額 <> 0, If(w_全体計 <> 0, w_H12均等額 / w_全体計, 0),
-                                                   If(w_H12均等額 = 0, 0, 1 - (w_按分乗率1 + w_按分乗率2 + w_按分乗率3 + w_按分乗率4 + w_按分乗率5 + w_按分乗率6 + w_按分乗率7 + w_按分乗率8 + w_按分乗率9))), 4, 1)
+                                                   If(w_H12均等額 = 0, 0, 1 - (w_按分乗率1 + w_按分乗率2 + w_按分乗率3 + w_按分乗率4 + w_按分乗率5 + w_按分乗率6 + w_按分乗率7 + w_按分乗率8 + w_按分乗率9))), 4, MidpointRounding.AwayFromZero)
 
                     ' If H11 is non-zero, the H12 share is the contribution times its ratio, and a
                     ' zero ratio stores H12 itself. If only H12 is non-zero, it takes the
                     ' contribution minus the group amounts, absorbing their rounding.
                     Dim w_均等按分額 As Decimal = cm.Round(If(w_H11均等額 <> 0, If(w_均等乗率 = 0, w_H12均等額, w_拠出金額 * w_均等乗率),
-                                                   If(w_H12均等額 = 0, 0, w_拠出金額 - w_増減用按分額計)), 0, 1)
+                                                   If(w_H12均等額 = 0, 0, w_拠出金額 - w_増減用按分額計)), 0, MidpointRounding.AwayFromZero)
 
                     ' The H11 share is the remainder, so H11 share + H12 share + group amounts add
                     ' up to the contribution. It is 0 when H11 is zero.

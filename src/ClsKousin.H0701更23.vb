@@ -324,15 +324,15 @@ Partial Public Class ClsKousin
                     ' The zero test comes before the division so that an empty total gives 0 and
                     ' not a divide-by-zero. Results are kept to 4 places. Example: 50,000 /
                     ' 200,000 = 0.25.
-                    tqm0121_2_1_x2_to0_1 = cm.Round(If(tco2_1_1_x = 0, 0, tqm0121_2_1 / tco2_1_1_x), 4, 1)
-                    tqm0121_2_2_x2_to0_1 = cm.Round(If(tco2_1_1_x = 0, 0, tqm0121_2_2 / tco2_1_1_x), 4, 1)
-                    tqm0121_2_3_x2_to0_1 = cm.Round(If(tco2_1_1_x = 0, 0, tqm0121_2_3 / tco2_1_1_x), 4, 1)
-                    tqm0121_2_4_x2_to0_1 = cm.Round(If(tco2_1_1_x = 0, 0, tqm0121_2_4 / tco2_1_1_x), 4, 1)
-                    tqm0121_2_5_x2_to0_1 = cm.Round(If(tco2_1_1_x = 0, 0, tqm0121_2_5 / tco2_1_1_x), 4, 1)
-                    tqm0121_2_6_x2_to0_1 = cm.Round(If(tco2_1_1_x = 0, 0, tqm0121_2_6 / tco2_1_1_x), 4, 1)
-                    tqm0121_2_7_x2_to0_1 = cm.Round(If(tco2_1_1_x = 0, 0, tqm0121_2_7 / tco2_1_1_x), 4, 1)
-                    tqm0121_2_8_x2_to0_1 = cm.Round(If(tco2_1_1_x = 0, 0, tqm0121_2_8 / tco2_1_1_x), 4, 1)
-                    tqm0121_2_9_x2_to0_1 = cm.Round(If(tco2_1_1_x = 0, 0, tqm0121_2_9 / tco2_1_1_x), 4, 1)
+                    tqm0121_2_1_x2_to0_1 = cm.Round(If(tco2_1_1_x = 0, 0, tqm0121_2_1 / tco2_1_1_x), 4, MidpointRounding.AwayFromZero)
+                    tqm0121_2_2_x2_to0_1 = cm.Round(If(tco2_1_1_x = 0, 0, tqm0121_2_2 / tco2_1_1_x), 4, MidpointRounding.AwayFromZero)
+                    tqm0121_2_3_x2_to0_1 = cm.Round(If(tco2_1_1_x = 0, 0, tqm0121_2_3 / tco2_1_1_x), 4, MidpointRounding.AwayFromZero)
+                    tqm0121_2_4_x2_to0_1 = cm.Round(If(tco2_1_1_x = 0, 0, tqm0121_2_4 / tco2_1_1_x), 4, MidpointRounding.AwayFromZero)
+                    tqm0121_2_5_x2_to0_1 = cm.Round(If(tco2_1_1_x = 0, 0, tqm0121_2_5 / tco2_1_1_x), 4, MidpointRounding.AwayFromZero)
+                    tqm0121_2_6_x2_to0_1 = cm.Round(If(tco2_1_1_x = 0, 0, tqm0121_2_6 / tco2_1_1_x), 4, MidpointRounding.AwayFromZero)
+                    tqm0121_2_7_x2_to0_1 = cm.Round(If(tco2_1_1_x = 0, 0, tqm0121_2_7 / tco2_1_1_x), 4, MidpointRounding.AwayFromZero)
+                    tqm0121_2_8_x2_to0_1 = cm.Round(If(tco2_1_1_x = 0, 0, tqm0121_2_8 / tco2_1_1_x), 4, MidpointRounding.AwayFromZero)
+                    tqm0121_2_9_x2_to0_1 = cm.Round(If(tco2_1_1_x = 0, 0, tqm0121_2_9 / tco2_1_1_x), 4, MidpointRounding.AwayFromZero)
 
                     ' Remainder variant for category 1 only. It leaves out category 1's own ratio
                     ' and takes whatever is left of 1 after the other eight rounded ratios and the
@@ -367,15 +367,15 @@ Partial Public Class ClsKousin
                     ' A zero ratio falls back to the category's raw amount instead of producing 0.
                     ' Otherwise the amount is tqm0121_12 times the ratio, rounded to whole units.
                     ' Example: 1,000,000 × 0.25 = 250,000.
-                    tqm0121_2_1_x1_to1 = cm.Round(If(tqm0121_2_1_x2_to0 = 0, tqm0121_2_1, tqm0121_12 * tqm0121_2_1_x2_to0), 0, 1)
-                    tqm0121_2_2_x1_to1 = cm.Round(If(tqm0121_2_2_x2_to0 = 0, tqm0121_2_2, tqm0121_12 * tqm0121_2_2_x2_to0), 0, 1)
-                    tqm0121_2_3_x1_to1 = cm.Round(If(tqm0121_2_3_x2_to0 = 0, tqm0121_2_3, tqm0121_12 * tqm0121_2_3_x2_to0), 0, 1)
-                    tqm0121_2_4_x1_to1 = cm.Round(If(tqm0121_2_4_x2_to0 = 0, tqm0121_2_4, tqm0121_12 * tqm0121_2_4_x2_to0), 0, 1)
-                    tqm0121_2_5_x1_to1 = cm.Round(If(tqm0121_2_5_x2_to0 = 0, tqm0121_2_5, tqm0121_12 * tqm0121_2_5_x2_to0), 0, 1)
-                    tqm0121_2_6_x1_to1 = cm.Round(If(tqm0121_2_6_x2_to0 = 0, tqm0121_2_6, tqm0121_12 * tqm0121_2_6_x2_to0), 0, 1)
-                    tqm0121_2_7_x1_to1 = cm.Round(If(tqm0121_2_7_x2_to0 = 0, tqm0121_2_7, tqm0121_12 * tqm0121_2_7_x2_to0), 0, 1)
-                    tqm0121_2_8_x1_to1 = cm.Round(If(tqm0121_2_8_x2_to0 = 0, tqm0121_2_8, tqm0121_12 * tqm0121_2_8_x2_to0), 0, 1)
-                    tqm0121_2_9_x1_to1 = cm.Round(If(tqm0121_2_9_x2_to0 = 0, tqm0121_2_9, tqm0121_12 * tqm0121_2_9_x2_to0), 0, 1)
+                    tqm0121_2_1_x1_to1 = cm.Round(If(tqm0121_2_1_x2_to0 = 0, tqm0121_2_1, tqm0121_12 * tqm0121_2_1_x2_to0), 0, MidpointRounding.AwayFromZero)
+                    tqm0121_2_2_x1_to1 = cm.Round(If(tqm0121_2_2_x2_to0 = 0, tqm0121_2_2, tqm0121_12 * tqm0121_2_2_x2_to0), 0, MidpointRounding.AwayFromZero)
+                    tqm0121_2_3_x1_to1 = cm.Round(If(tqm0121_2_3_x2_to0 = 0, tqm0121_2_3, tqm0121_12 * tqm0121_2_3_x2_to0), 0, MidpointRounding.AwayFromZero)
+                    tqm0121_2_4_x1_to1 = cm.Round(If(tqm0121_2_4_x2_to0 = 0, tqm0121_2_4, tqm0121_12 * tqm0121_2_4_x2_to0), 0, MidpointRounding.AwayFromZero)
+                    tqm0121_2_5_x1_to1 = cm.Round(If(tqm0121_2_5_x2_to0 = 0, tqm0121_2_5, tqm0121_12 * tqm0121_2_5_x2_to0), 0, MidpointRounding.AwayFromZero)
+                    tqm0121_2_6_x1_to1 = cm.Round(If(tqm0121_2_6_x2_to0 = 0, tqm0121_2_6, tqm0121_12 * tqm0121_2_6_x2_to0), 0, MidpointRounding.AwayFromZero)
+                    tqm0121_2_7_x1_to1 = cm.Round(If(tqm0121_2_7_x2_to0 = 0, tqm0121_2_7, tqm0121_12 * tqm0121_2_7_x2_to0), 0, MidpointRounding.AwayFromZero)
+                    tqm0121_2_8_x1_to1 = cm.Round(If(tqm0121_2_8_x2_to0 = 0, tqm0121_2_8, tqm0121_12 * tqm0121_2_8_x2_to0), 0, MidpointRounding.AwayFromZero)
+                    tqm0121_2_9_x1_to1 = cm.Round(If(tqm0121_2_9_x2_to0 = 0, tqm0121_2_9, tqm0121_12 * tqm0121_2_9_x2_to0), 0, MidpointRounding.AwayFromZero)
 
                     ' Amount counterpart of the ratio remainder. Category 1 gets tqm0121_12 minus
                     ' the other eight rounded amounts and minus the nine stored H2043xx values
@@ -407,15 +407,15 @@ Partial Public Class ClsKousin
 
                     ' Each apportioned category amount is scaled by that category's H2046xx factor
                     ' and rounded to whole units. Example: 250,000 × 0.5 = 125,000.
-                    tqm0121_6_1_x1_to0 = cm.Round(tqm0121_2_1_x1_to0 * tqm0121_6_1, 0, 1)
-                    tqm0121_6_2_x1_to0 = cm.Round(tqm0121_2_2_x1_to0 * tqm0121_6_2, 0, 1)
-                    tqm0121_6_3_x1_to0 = cm.Round(tqm0121_2_3_x1_to0 * tqm0121_6_3, 0, 1)
-                    tqm0121_6_4_x1_to0 = cm.Round(tqm0121_2_4_x1_to0 * tqm0121_6_4, 0, 1)
-                    tqm0121_6_5_x1_to0 = cm.Round(tqm0121_2_5_x1_to0 * tqm0121_6_5, 0, 1)
-                    tqm0121_6_6_x1_to0 = cm.Round(tqm0121_2_6_x1_to0 * tqm0121_6_6, 0, 1)
-                    tqm0121_6_7_x1_to0 = cm.Round(tqm0121_2_7_x1_to0 * tqm0121_6_7, 0, 1)
-                    tqm0121_6_8_x1_to0 = cm.Round(tqm0121_2_8_x1_to0 * tqm0121_6_8, 0, 1)
-                    tqm0121_6_9_x1_to0 = cm.Round(tqm0121_2_9_x1_to0 * tqm0121_6_9, 0, 1)
+                    tqm0121_6_1_x1_to0 = cm.Round(tqm0121_2_1_x1_to0 * tqm0121_6_1, 0, MidpointRounding.AwayFromZero)
+                    tqm0121_6_2_x1_to0 = cm.Round(tqm0121_2_2_x1_to0 * tqm0121_6_2, 0, MidpointRounding.AwayFromZero)
+                    tqm0121_6_3_x1_to0 = cm.Round(tqm0121_2_3_x1_to0 * tqm0121_6_3, 0, MidpointRounding.AwayFromZero)
+                    tqm0121_6_4_x1_to0 = cm.Round(tqm0121_2_4_x1_to0 * tqm0121_6_4, 0, MidpointRounding.AwayFromZero)
+                    tqm0121_6_5_x1_to0 = cm.Round(tqm0121_2_5_x1_to0 * tqm0121_6_5, 0, MidpointRounding.AwayFromZero)
+                    tqm0121_6_6_x1_to0 = cm.Round(tqm0121_2_6_x1_to0 * tqm0121_6_6, 0, MidpointRounding.AwayFromZero)
+                    tqm0121_6_7_x1_to0 = cm.Round(tqm0121_2_7_x1_to0 * tqm0121_6_7, 0, MidpointRounding.AwayFromZero)
+                    tqm0121_6_8_x1_to0 = cm.Round(tqm0121_2_8_x1_to0 * tqm0121_6_8, 0, MidpointRounding.AwayFromZero)
+                    tqm0121_6_9_x1_to0 = cm.Round(tqm0121_2_9_x1_to0 * tqm0121_6_9, 0, MidpointRounding.AwayFromZero)
 
                     tqm0121_2_x1_to0 = tqm0121_2_1_x1_to0 + tqm0121_2_2_x1_to0 + tqm0121_2_3_x1_to0 + tqm0121_2_4_x1_to0 + tqm0121_2_5_x1_to0 + tqm0121_2_6_x1_to0 + tqm0121_2_7_x1_to0 + tqm0121_2_8_x1_to0 + tqm0121_2_9_x1_to0
 
@@ -438,14 +438,14 @@ Partial Public Class ClsKousin
                     tco2_1_2_x2 = cm.Round(If(tco2_1_1 <> 0,
                                               If(tco2_1_1_x <> 0, tco2_1_2 / tco2_1_1_x, 0),
                                               If(tco2_1_2 = 0, 0, 1 - (tqm0121_2_1_x2_to0 + tqm0121_2_2_x2_to0 + tqm0121_2_3_x2_to0 + tqm0121_2_4_x2_to0 + tqm0121_2_5_x2_to0 + tqm0121_2_6_x2_to0 + tqm0121_2_7_x2_to0 + tqm0121_2_8_x2_to0 + tqm0121_2_9_x2_to0) -
-                                                                      (tqm0121_2_1_x2 + tqm0121_2_2_x2 + tqm0121_2_3_x2 + tqm0121_2_4_x2 + tqm0121_2_5_x2 + tqm0121_2_6_x2 + tqm0121_2_7_x2 + tqm0121_2_8_x2 + tqm0121_2_9_x2))), 4, 1)
+                                                                      (tqm0121_2_1_x2 + tqm0121_2_2_x2 + tqm0121_2_3_x2 + tqm0121_2_4_x2 + tqm0121_2_5_x2 + tqm0121_2_6_x2 + tqm0121_2_7_x2 + tqm0121_2_8_x2 + tqm0121_2_9_x2))), 4, MidpointRounding.AwayFromZero)
                     ' Amount for tco2_1_2. When tco2_1_1 is nonzero it is tqm0121_12 times the
                     ' ratio above, or the raw tco2_1_2 if that ratio is 0. Otherwise it is the
                     ' remainder after the chosen category amounts and tqm0121_6_x. It therefore
                     ' needs both the category sum and tqm0121_6_x to be computed first.
                     tco2_1_2_x1 = cm.Round(If(tco2_1_1 <> 0,
                                               If(tco2_1_2_x2 = 0, tco2_1_2, tqm0121_12 * tco2_1_2_x2),
-                                              If(tco2_1_2 = 0, 0, tqm0121_12 - tqm0121_2_x1_to0 - tqm0121_6_x)), 0, 1)
+                                              If(tco2_1_2 = 0, 0, tqm0121_12 - tqm0121_2_x1_to0 - tqm0121_6_x)), 0, MidpointRounding.AwayFromZero)
                     ' Remainder with no rounding of its own. When tco2_1_1 is nonzero, this value
                     ' plus tco2_1_2_x1, the category amounts and tqm0121_6_x add up exactly to
                     ' tqm0121_12. When tco2_1_1 is zero it is 0.

@@ -124,13 +124,13 @@ Partial Public Class ClsKousin
                     gH0781 = Refer2("HENY071", "H0284", "NENDO = '" & Dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & Dr("tb1_TCD") & " And " & "HCD" & " = " & Dr("tb1_HCD"), "")
 
                     '所得額按分～5段階按分まで計算
-                    K11 = cm.Round(If(H0751 = 0, 0, H0721 / H0751), 4, 1)
-                    K12 = cm.Round(If(H0751 = 0, 0, H0722 / H0751), 4, 1)
-                    K13 = cm.Round(If(H0751 = 0, 0, H0723 / H0751), 4, 1)
-                    K14 = cm.Round(If(H0751 = 0, 0, H0724 / H0751), 4, 1)
-                    K15 = cm.Round(If(H0751 = 0, 0, H0725 / H0751), 4, 1)
-                    K16 = cm.Round(If(H0751 = 0, 0, H0726 / H0751), 4, 1)
-                    K17 = cm.Round(If(H0751 = 0, 0, H0727 / H0751), 4, 1)
+                    K11 = cm.Round(If(H0751 = 0, 0, H0721 / H0751), 4, MidpointRounding.AwayFromZero)
+                    K12 = cm.Round(If(H0751 = 0, 0, H0722 / H0751), 4, MidpointRounding.AwayFromZero)
+                    K13 = cm.Round(If(H0751 = 0, 0, H0723 / H0751), 4, MidpointRounding.AwayFromZero)
+                    K14 = cm.Round(If(H0751 = 0, 0, H0724 / H0751), 4, MidpointRounding.AwayFromZero)
+                    K15 = cm.Round(If(H0751 = 0, 0, H0725 / H0751), 4, MidpointRounding.AwayFromZero)
+                    K16 = cm.Round(If(H0751 = 0, 0, H0726 / H0751), 4, MidpointRounding.AwayFromZero)
+                    K17 = cm.Round(If(H0751 = 0, 0, H0727 / H0751), 4, MidpointRounding.AwayFromZero)
 
                     ' K7 is one minus the rounded shares of columns 2 to 7, so K7 and K12 to K17
                     ' add to exactly 1. For example, shares of 0.3333 and 0.3333 give K7 = 0.3334.
@@ -155,13 +155,13 @@ Partial Public Class ClsKousin
 
                     ' A zero share does not give a zero amount: the raw insured count for that
                     ' column is used instead of gH0781 times the share.
-                    K41 = cm.Round(If(K31 = 0, H0721, gH0781 * K31), 0, 1)
-                    K42 = cm.Round(If(K32 = 0, H0722, gH0781 * K32), 0, 1)
-                    K43 = cm.Round(If(K33 = 0, H0723, gH0781 * K33), 0, 1)
-                    K44 = cm.Round(If(K34 = 0, H0724, gH0781 * K34), 0, 1)
-                    K45 = cm.Round(If(K35 = 0, H0725, gH0781 * K35), 0, 1)
-                    K46 = cm.Round(If(K36 = 0, H0726, gH0781 * K36), 0, 1)
-                    K47 = cm.Round(If(K37 = 0, H0727, gH0781 * K37), 0, 1)
+                    K41 = cm.Round(If(K31 = 0, H0721, gH0781 * K31), 0, MidpointRounding.AwayFromZero)
+                    K42 = cm.Round(If(K32 = 0, H0722, gH0781 * K32), 0, MidpointRounding.AwayFromZero)
+                    K43 = cm.Round(If(K33 = 0, H0723, gH0781 * K33), 0, MidpointRounding.AwayFromZero)
+                    K44 = cm.Round(If(K34 = 0, H0724, gH0781 * K34), 0, MidpointRounding.AwayFromZero)
+                    K45 = cm.Round(If(K35 = 0, H0725, gH0781 * K35), 0, MidpointRounding.AwayFromZero)
+                    K46 = cm.Round(If(K36 = 0, H0726, gH0781 * K36), 0, MidpointRounding.AwayFromZero)
+                    K47 = cm.Round(If(K37 = 0, H0727, gH0781 * K37), 0, MidpointRounding.AwayFromZero)
 
                     ' H0753 absorbs the rounding of columns 2 to 7, so it and K42 to K47 add to
                     ' exactly gH0781. Column 1 uses it only when H0711 and H0713 are both zero.
@@ -182,21 +182,21 @@ Partial Public Class ClsKousin
                     K66 = If(H0711 <> 0 Or H0713 <> 0, K46, K56)
                     K67 = If(H0711 <> 0 Or H0713 <> 0, K47, K57)
 
-                    K71 = cm.Round(K61 * h4601, 0, 1)
-                    K72 = cm.Round(K62 * h4602, 0, 1)
-                    K73 = cm.Round(K63 * h4603, 0, 1)
-                    K74 = cm.Round(K64 * h4604, 0, 1)
-                    K75 = cm.Round(K65 * h4605, 0, 1)
-                    K76 = cm.Round(K66 * h4606, 0, 1)
-                    K77 = cm.Round(K67 * h4607, 0, 1)
+                    K71 = cm.Round(K61 * h4601, 0, MidpointRounding.AwayFromZero)
+                    K72 = cm.Round(K62 * h4602, 0, MidpointRounding.AwayFromZero)
+                    K73 = cm.Round(K63 * h4603, 0, MidpointRounding.AwayFromZero)
+                    K74 = cm.Round(K64 * h4604, 0, MidpointRounding.AwayFromZero)
+                    K75 = cm.Round(K65 * h4605, 0, MidpointRounding.AwayFromZero)
+                    K76 = cm.Round(K66 * h4606, 0, MidpointRounding.AwayFromZero)
+                    K77 = cm.Round(K67 * h4607, 0, MidpointRounding.AwayFromZero)
 
                     H0762 = K61 + K62 + K63 + K64 + K65 + K66 + K67
                     H0763 = K71 + K72 + K73 + K74 + K75 + K76 + K77
 
                     ' With H0711 nonzero, H0771 is H0713's share of H0751. Otherwise, when H0713
                     ' is nonzero, H0771 is whatever the column shares leave of 1.
-                    H0771 = cm.Round(If(H0711 <> 0, If(H0751 <> 0, H0713 / H0751, 0), If(H0713 = 0, 0, 1 - (K31 + K32 + K33 + K34 + K35 + K36 + K37))), 4, 1)
-                    H0773 = cm.Round(If(H0711 <> 0, If(H0771 = 0, H0713, gH0781 * H0771), If(H0713 = 0, 0, gH0781 - H0762)), 0, 1)
+                    H0771 = cm.Round(If(H0711 <> 0, If(H0751 <> 0, H0713 / H0751, 0), If(H0713 = 0, 0, 1 - (K31 + K32 + K33 + K34 + K35 + K36 + K37))), 4, MidpointRounding.AwayFromZero)
+                    H0773 = cm.Round(If(H0711 <> 0, If(H0771 = 0, H0713, gH0781 * H0771), If(H0713 = 0, 0, gH0781 - H0762)), 0, MidpointRounding.AwayFromZero)
                     ' H0774 is the remainder that makes H0773 + H0762 + H0774 equal gH0781
                     ' exactly. It is zero when H0711 is zero.
                     H0774 = If(H0711 = 0, 0, gH0781 - H0773 - H0762)

@@ -101,13 +101,13 @@ Partial Public Class ClsKousin
                     Dim 年度の一部負担金療養給付費床数 As Decimal = Refer2("HENY071", "H0314", "NENDO = '" & dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD"), "")
                     ' Ratios are rounded to 4 decimals and are 0 for a zero denominator, which
                     ' avoids division by zero. Example: 250 over 1000 gives 0.2500.
-                    Dim 同月同定入院外_ As Decimal = cm.Round(If(国庫負_分案不能分母 = 0, 0, 同月同定入院外_分子 / 国庫負_分案不能分母), 4, 1)
-                    Dim 同月同定入院_ As Decimal = cm.Round(If(国庫負_分案不能分母 = 0, 0, 同月同定入院_分子 / 国庫負_分案不能分母), 4, 1)
-                    Dim 同月同定食事_ As Decimal = cm.Round(If(国庫負_分案不能分母 = 0, 0, 同月同定食事_分子 / 国庫負_分案不能分母), 4, 1)
-                    Dim 同月同定入院時食事療養費_ As Decimal = cm.Round(If(国庫負_分案不能分母 = 0, 0, 同月同定入院時食事療養費_分子 / 国庫負_分案不能分母), 4, 1)
-                    Dim 同月同定入院外時食事療養費_ As Decimal = cm.Round(If(国庫負_分案不能分母 = 0, 0, 同月同定入院外時食事療養費_分子 / 国庫負_分案不能分母), 4, 1)
-                    Dim 同月同定居住費_ As Decimal = cm.Round(If(国庫負_分案不能分母 = 0, 0, 同月同定居住費_分子 / 国庫負_分案不能分母), 4, 1)
-                    Dim 同月同定入院時生活療養費_ As Decimal = cm.Round(If(国庫負_分案不能分母 = 0, 0, 同月同定入院時生活療養費_分子 / 国庫負_分案不能分母), 4, 1)
+                    Dim 同月同定入院外_ As Decimal = cm.Round(If(国庫負_分案不能分母 = 0, 0, 同月同定入院外_分子 / 国庫負_分案不能分母), 4, MidpointRounding.AwayFromZero)
+                    Dim 同月同定入院_ As Decimal = cm.Round(If(国庫負_分案不能分母 = 0, 0, 同月同定入院_分子 / 国庫負_分案不能分母), 4, MidpointRounding.AwayFromZero)
+                    Dim 同月同定食事_ As Decimal = cm.Round(If(国庫負_分案不能分母 = 0, 0, 同月同定食事_分子 / 国庫負_分案不能分母), 4, MidpointRounding.AwayFromZero)
+                    Dim 同月同定入院時食事療養費_ As Decimal = cm.Round(If(国庫負_分案不能分母 = 0, 0, 同月同定入院時食事療養費_分子 / 国庫負_分案不能分母), 4, MidpointRounding.AwayFromZero)
+                    Dim 同月同定入院外時食事療養費_ As Decimal = cm.Round(If(国庫負_分案不能分母 = 0, 0, 同月同定入院外時食事療養費_分子 / 国庫負_分案不能分母), 4, MidpointRounding.AwayFromZero)
+                    Dim 同月同定居住費_ As Decimal = cm.Round(If(国庫負_分案不能分母 = 0, 0, 同月同定居住費_分子 / 国庫負_分案不能分母), 4, MidpointRounding.AwayFromZero)
+                    Dim 同月同定入院時生活療養費_ As Decimal = cm.Round(If(国庫負_分案不能分母 = 0, 0, 同月同定入院時生活療養費_分子 / 国庫負_分案不能分母), 4, MidpointRounding.AwayFromZero)
                     ' Outpatient is left out: this is 1 minus the six other rounded ratios.
                     ' Example: six ratios summing to 0.6667 give 0.3333.
                     Dim 同月他の医療費 As Decimal = 1 - (同月同定入院_ + 同月同定食事_ + 同月同定入院時食事療養費_ + 同月同定入院外時食事療養費_ + 同月同定居住費_ + 同月同定入院時生活療養費_)
@@ -130,13 +130,13 @@ Partial Public Class ClsKousin
                     Dim 同月率_入院時生活療養費 As Decimal = If(国庫負_分案不能分母 = 0, 0, If(同月同定総数_CHECKKEY一致 <> 0 Or 療養給付費non <> 0, 同月同定入院時生活療養費_, 総数のうちCHECKKEYが一致するもの_入院時生活療養費))
                     ' A zero rate keeps the raw numerator instead of a share of H0314. Example:
                     ' H0314 of 1,000,000 at a rate of 0.2500 gives 250000.
-                    Dim 同月同定入院外 As Decimal = cm.Round(If(同月率_入院外 = 0, 同月同定入院外_分子, 年度の一部負担金療養給付費床数 * 同月率_入院外), 0, 1)
-                    Dim 同月同定入院 As Decimal = cm.Round(If(同月率_入院 = 0, 同月同定入院_分子, 年度の一部負担金療養給付費床数 * 同月率_入院), 0, 1)
-                    Dim 同月同定食事 As Decimal = cm.Round(If(同月率_食事 = 0, 同月同定食事_分子, 年度の一部負担金療養給付費床数 * 同月率_食事), 0, 1)
-                    Dim 同月同定入院時食事療養費 As Decimal = cm.Round(If(同月率_入院時食事療養費 = 0, 同月同定入院時食事療養費_分子, 年度の一部負担金療養給付費床数 * 同月率_入院時食事療養費), 0, 1)
-                    Dim 同月同定入院外時食事療養費 As Decimal = cm.Round(If(同月率_入院外時食事療養費 = 0, 同月同定入院外時食事療養費_分子, 年度の一部負担金療養給付費床数 * 同月率_入院外時食事療養費), 0, 1)
-                    Dim 同月同定居住費 As Decimal = cm.Round(If(同月率_居住費 = 0, 同月同定居住費_分子, 年度の一部負担金療養給付費床数 * 同月率_居住費), 0, 1)
-                    Dim 同月同定入院時生活療養費 As Decimal = cm.Round(If(同月率_入院時生活療養費 = 0, 同月同定入院時生活療養費_分子, 年度の一部負担金療養給付費床数 * 同月率_入院時生活療養費), 0, 1)
+                    Dim 同月同定入院外 As Decimal = cm.Round(If(同月率_入院外 = 0, 同月同定入院外_分子, 年度の一部負担金療養給付費床数 * 同月率_入院外), 0, MidpointRounding.AwayFromZero)
+                    Dim 同月同定入院 As Decimal = cm.Round(If(同月率_入院 = 0, 同月同定入院_分子, 年度の一部負担金療養給付費床数 * 同月率_入院), 0, MidpointRounding.AwayFromZero)
+                    Dim 同月同定食事 As Decimal = cm.Round(If(同月率_食事 = 0, 同月同定食事_分子, 年度の一部負担金療養給付費床数 * 同月率_食事), 0, MidpointRounding.AwayFromZero)
+                    Dim 同月同定入院時食事療養費 As Decimal = cm.Round(If(同月率_入院時食事療養費 = 0, 同月同定入院時食事療養費_分子, 年度の一部負担金療養給付費床数 * 同月率_入院時食事療養費), 0, MidpointRounding.AwayFromZero)
+                    Dim 同月同定入院外時食事療養費 As Decimal = cm.Round(If(同月率_入院外時食事療養費 = 0, 同月同定入院外時食事療養費_分子, 年度の一部負担金療養給付費床数 * 同月率_入院外時食事療養費), 0, MidpointRounding.AwayFromZero)
+                    Dim 同月同定居住費 As Decimal = cm.Round(If(同月率_居住費 = 0, 同月同定居住費_分子, 年度の一部負担金療養給付費床数 * 同月率_居住費), 0, MidpointRounding.AwayFromZero)
+                    Dim 同月同定入院時生活療養費 As Decimal = cm.Round(If(同月率_入院時生活療養費 = 0, 同月同定入院時生活療養費_分子, 年度の一部負担金療養給付費床数 * 同月率_入院時生活療養費), 0, MidpointRounding.AwayFromZero)
                     ' This is the remainder of H0314 after the six non-outpatient amounts. In the
                     ' fallback case it becomes the outpatient amount, so the seven amounts add up
                     ' exactly to H0314 despite rounding.
@@ -156,25 +156,25 @@ Partial Public Class ClsKousin
                     Dim 計_同定_入院時生活療養費 As Decimal = If(同月同定総数_CHECKKEY一致 <> 0 Or 療養給付費non <> 0, 同月同定入院時生活療養費, 同月他_入院時生活療養費)
 
                     '国庫負担額
-                    Dim 国庫負担額_入院外 As Decimal = cm.Round(計_同定_入院外 * 同月同定入院外_分母, 0, 1)
+                    Dim 国庫負担額_入院外 As Decimal = cm.Round(計_同定_入院外 * 同月同定入院外_分母, 0, MidpointRounding.AwayFromZero)
                     ' Like outpatient above, each subsidy amount is the category amount times that
                     ' category's 分母 column, rounded to a whole number.
-                    Dim 国庫負担額_入院 As Decimal = cm.Round(計_同定_入院 * 同月同定入院_分母, 0, 1)
-                    Dim 国庫負担額_食事 As Decimal = cm.Round(計_同定_食事 * 同月同定食事_分母, 0, 1)
-                    Dim 国庫負担額_入院時食事療養費 As Decimal = cm.Round(計_同定_入院時食事療養費 * 同月同定入院時食事療養費_分母, 0, 1)
-                    Dim 国庫負担額_入院外時食事療養費 As Decimal = cm.Round(計_同定_入院外時食事療養費 * 同月同定入院外時食事療養費_分母, 0, 1)
-                    Dim 国庫負担額_居住費 As Decimal = cm.Round(計_同定_居住費 * 同月同定居住費_分母, 0, 1)
-                    Dim 国庫負担額_入院時生活療養費 As Decimal = cm.Round(計_同定_入院時生活療養費 * 同月同定入院時生活療養費_分母, 0, 1)
+                    Dim 国庫負担額_入院 As Decimal = cm.Round(計_同定_入院 * 同月同定入院_分母, 0, MidpointRounding.AwayFromZero)
+                    Dim 国庫負担額_食事 As Decimal = cm.Round(計_同定_食事 * 同月同定食事_分母, 0, MidpointRounding.AwayFromZero)
+                    Dim 国庫負担額_入院時食事療養費 As Decimal = cm.Round(計_同定_入院時食事療養費 * 同月同定入院時食事療養費_分母, 0, MidpointRounding.AwayFromZero)
+                    Dim 国庫負担額_入院外時食事療養費 As Decimal = cm.Round(計_同定_入院外時食事療養費 * 同月同定入院外時食事療養費_分母, 0, MidpointRounding.AwayFromZero)
+                    Dim 国庫負担額_居住費 As Decimal = cm.Round(計_同定_居住費 * 同月同定居住費_分母, 0, MidpointRounding.AwayFromZero)
+                    Dim 国庫負担額_入院時生活療養費 As Decimal = cm.Round(計_同定_入院時生活療養費 * 同月同定入院時生活療養費_分母, 0, MidpointRounding.AwayFromZero)
                     Dim 計_同定_小計 As Decimal = 計_同定_入院外 + 計_同定_入院 + 計_同定_食事 + 計_同定_入院時食事療養費 + 計_同定_入院外時食事療養費 + 計_同定_居住費 + 計_同定_入院時生活療養費
                     Dim 国庫負担合計 As Decimal = 国庫負担額_入院外 + 国庫負担額_入院 + 国庫負担額_食事 + 国庫負担額_入院時食事療養費 + 国庫負担額_入院外時食事療養費 + 国庫負担額_居住費 + 国庫負担額_入院時生活療養費
                     ' With a nonzero CHECKKEY total, the benefit share is 療養給付費non over the common
                     ' denominator. Otherwise it is 0 when 療養給付費non is 0, or whatever is left of 1
                     ' after the seven rates.
-                    Dim 療養給付費_分案 As Decimal = cm.Round(If(同月同定総数_CHECKKEY一致 <> 0, If(国庫負_分案不能分母 <> 0, 療養給付費non / 国庫負_分案不能分母, 0), If(療養給付費non = 0, 0, 1 - (同月率_入院外 + 同月率_入院 + 同月率_食事 + 同月率_入院時食事療養費 + 同月率_入院外時食事療養費 + 同月率_居住費 + 同月率_入院時生活療養費))), 4, 1)
+                    Dim 療養給付費_分案 As Decimal = cm.Round(If(同月同定総数_CHECKKEY一致 <> 0, If(国庫負_分案不能分母 <> 0, 療養給付費non / 国庫負_分案不能分母, 0), If(療養給付費non = 0, 0, 1 - (同月率_入院外 + 同月率_入院 + 同月率_食事 + 同月率_入院時食事療養費 + 同月率_入院外時食事療養費 + 同月率_居住費 + 同月率_入院時生活療養費))), 4, MidpointRounding.AwayFromZero)
                     ' This follows the same split as the share. With a nonzero CHECKKEY total it
                     ' is H0314 times the share, or the raw 療養給付費non when the share is 0. Otherwise
                     ' it is the remainder of H0314 after the category subtotal.
-                    Dim 療養給付費_同定 As Decimal = cm.Round(If(同月同定総数_CHECKKEY一致 <> 0, If(療養給付費_分案 = 0, 療養給付費non, 年度の一部負担金療養給付費床数 * 療養給付費_分案), If(療養給付費non = 0, 0, 年度の一部負担金療養給付費床数 - 計_同定_小計)), 0, 1)
+                    Dim 療養給付費_同定 As Decimal = cm.Round(If(同月同定総数_CHECKKEY一致 <> 0, If(療養給付費_分案 = 0, 療養給付費non, 年度の一部負担金療養給付費床数 * 療養給付費_分案), If(療養給付費non = 0, 0, 年度の一部負担金療養給付費床数 - 計_同定_小計)), 0, MidpointRounding.AwayFromZero)
                     ' The co-payment takes what is left of H0314 after benefits and the subtotal,
                     ' so the three add up to H0314. It is 0 whenever the CHECKKEY total is 0.
                     Dim 一部負担金_同定 As Decimal = If(同月同定総数_CHECKKEY一致 = 0, 0, 年度の一部負担金療養給付費床数 - 療養給付費_同定 - 計_同定_小計)

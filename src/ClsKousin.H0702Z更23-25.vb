@@ -142,41 +142,41 @@ Partial Public Class ClsKousin
                     ' A zero H0702Z更23_param4 gives a ratio of 0 instead of dividing by zero. For
                     ' example, 30 / 400 = 0.075 before cm.Round is applied with 4 as its second
                     ' argument.
-                    Dim H204201 As Decimal = cm.Round(If(H0702Z更23_param4 = 0, 0, H204101 / H0702Z更23_param4), 4, 1)
-                    Dim H204202 As Decimal = cm.Round(If(H0702Z更23_param4 = 0, 0, H204102 / H0702Z更23_param4), 4, 1)
-                    Dim H204203 As Decimal = cm.Round(If(H0702Z更23_param4 = 0, 0, H204103 / H0702Z更23_param4), 4, 1)
-                    Dim H204204 As Decimal = cm.Round(If(H0702Z更23_param4 = 0, 0, H204104 / H0702Z更23_param4), 4, 1)
-                    Dim H204205 As Decimal = cm.Round(If(H0702Z更23_param4 = 0, 0, H204105 / H0702Z更23_param4), 4, 1)
-                    Dim H204206 As Decimal = cm.Round(If(H0702Z更23_param4 = 0, 0, H204106 / H0702Z更23_param4), 4, 1)
-                    Dim H204207 As Decimal = cm.Round(If(H0702Z更23_param4 = 0, 0, H204107 / H0702Z更23_param4), 4, 1)
-                    Dim H204208 As Decimal = cm.Round(If(H0702Z更23_param4 = 0, 0, H204108 / H0702Z更23_param4), 4, 1)
-                    Dim H204209 As Decimal = cm.Round(If(H0702Z更23_param4 = 0, 0, H204109 / H0702Z更23_param4), 4, 1)
+                    Dim H204201 As Decimal = cm.Round(If(H0702Z更23_param4 = 0, 0, H204101 / H0702Z更23_param4), 4, MidpointRounding.AwayFromZero)
+                    Dim H204202 As Decimal = cm.Round(If(H0702Z更23_param4 = 0, 0, H204102 / H0702Z更23_param4), 4, MidpointRounding.AwayFromZero)
+                    Dim H204203 As Decimal = cm.Round(If(H0702Z更23_param4 = 0, 0, H204103 / H0702Z更23_param4), 4, MidpointRounding.AwayFromZero)
+                    Dim H204204 As Decimal = cm.Round(If(H0702Z更23_param4 = 0, 0, H204104 / H0702Z更23_param4), 4, MidpointRounding.AwayFromZero)
+                    Dim H204205 As Decimal = cm.Round(If(H0702Z更23_param4 = 0, 0, H204105 / H0702Z更23_param4), 4, MidpointRounding.AwayFromZero)
+                    Dim H204206 As Decimal = cm.Round(If(H0702Z更23_param4 = 0, 0, H204106 / H0702Z更23_param4), 4, MidpointRounding.AwayFromZero)
+                    Dim H204207 As Decimal = cm.Round(If(H0702Z更23_param4 = 0, 0, H204107 / H0702Z更23_param4), 4, MidpointRounding.AwayFromZero)
+                    Dim H204208 As Decimal = cm.Round(If(H0702Z更23_param4 = 0, 0, H204108 / H0702Z更23_param4), 4, MidpointRounding.AwayFromZero)
+                    Dim H204209 As Decimal = cm.Round(If(H0702Z更23_param4 = 0, 0, H204109 / H0702Z更23_param4), 4, MidpointRounding.AwayFromZero)
 
                     ' When the ratio is zero, the raw count is kept instead of H0702Z更23_param5
                     ' times the ratio. For example, with param5 = 1000 and a ratio of 0.075, the
                     ' expected count is 75. A zero ratio from a zero denominator also falls back
                     ' to the raw count.
-                    Dim H204301 As Decimal = cm.Round(If(H204201 = 0, H204101, H0702Z更23_param5 * H204201), 0, 1)
-                    Dim H204302 As Decimal = cm.Round(If(H204202 = 0, H204102, H0702Z更23_param5 * H204202), 0, 1)
-                    Dim H204303 As Decimal = cm.Round(If(H204203 = 0, H204103, H0702Z更23_param5 * H204203), 0, 1)
-                    Dim H204304 As Decimal = cm.Round(If(H204204 = 0, H204104, H0702Z更23_param5 * H204204), 0, 1)
-                    Dim H204305 As Decimal = cm.Round(If(H204205 = 0, H204105, H0702Z更23_param5 * H204205), 0, 1)
-                    Dim H204306 As Decimal = cm.Round(If(H204206 = 0, H204106, H0702Z更23_param5 * H204206), 0, 1)
-                    Dim H204307 As Decimal = cm.Round(If(H204207 = 0, H204107, H0702Z更23_param5 * H204207), 0, 1)
-                    Dim H204308 As Decimal = cm.Round(If(H204208 = 0, H204108, H0702Z更23_param5 * H204208), 0, 1)
-                    Dim H204309 As Decimal = cm.Round(If(H204209 = 0, H204109, H0702Z更23_param5 * H204209), 0, 1)
+                    Dim H204301 As Decimal = cm.Round(If(H204201 = 0, H204101, H0702Z更23_param5 * H204201), 0, MidpointRounding.AwayFromZero)
+                    Dim H204302 As Decimal = cm.Round(If(H204202 = 0, H204102, H0702Z更23_param5 * H204202), 0, MidpointRounding.AwayFromZero)
+                    Dim H204303 As Decimal = cm.Round(If(H204203 = 0, H204103, H0702Z更23_param5 * H204203), 0, MidpointRounding.AwayFromZero)
+                    Dim H204304 As Decimal = cm.Round(If(H204204 = 0, H204104, H0702Z更23_param5 * H204204), 0, MidpointRounding.AwayFromZero)
+                    Dim H204305 As Decimal = cm.Round(If(H204205 = 0, H204105, H0702Z更23_param5 * H204205), 0, MidpointRounding.AwayFromZero)
+                    Dim H204306 As Decimal = cm.Round(If(H204206 = 0, H204106, H0702Z更23_param5 * H204206), 0, MidpointRounding.AwayFromZero)
+                    Dim H204307 As Decimal = cm.Round(If(H204207 = 0, H204107, H0702Z更23_param5 * H204207), 0, MidpointRounding.AwayFromZero)
+                    Dim H204308 As Decimal = cm.Round(If(H204208 = 0, H204108, H0702Z更23_param5 * H204208), 0, MidpointRounding.AwayFromZero)
+                    Dim H204309 As Decimal = cm.Round(If(H204209 = 0, H204109, H0702Z更23_param5 * H204209), 0, MidpointRounding.AwayFromZero)
 
                     ' H20460x is read from the row and written back unchanged. Only the expected
                     ' counts recomputed above change these products.
-                    Dim H204701 As Decimal = cm.Round(H204301 * H204601, 0, 1)
-                    Dim H204702 As Decimal = cm.Round(H204302 * H204602, 0, 1)
-                    Dim H204703 As Decimal = cm.Round(H204303 * H204603, 0, 1)
-                    Dim H204704 As Decimal = cm.Round(H204304 * H204604, 0, 1)
-                    Dim H204705 As Decimal = cm.Round(H204305 * H204605, 0, 1)
-                    Dim H204706 As Decimal = cm.Round(H204306 * H204606, 0, 1)
-                    Dim H204707 As Decimal = cm.Round(H204307 * H204607, 0, 1)
-                    Dim H204708 As Decimal = cm.Round(H204308 * H204608, 0, 1)
-                    Dim H204709 As Decimal = cm.Round(H204309 * H204609, 0, 1)
+                    Dim H204701 As Decimal = cm.Round(H204301 * H204601, 0, MidpointRounding.AwayFromZero)
+                    Dim H204702 As Decimal = cm.Round(H204302 * H204602, 0, MidpointRounding.AwayFromZero)
+                    Dim H204703 As Decimal = cm.Round(H204303 * H204603, 0, MidpointRounding.AwayFromZero)
+                    Dim H204704 As Decimal = cm.Round(H204304 * H204604, 0, MidpointRounding.AwayFromZero)
+                    Dim H204705 As Decimal = cm.Round(H204305 * H204605, 0, MidpointRounding.AwayFromZero)
+                    Dim H204706 As Decimal = cm.Round(H204306 * H204606, 0, MidpointRounding.AwayFromZero)
+                    Dim H204707 As Decimal = cm.Round(H204307 * H204607, 0, MidpointRounding.AwayFromZero)
+                    Dim H204708 As Decimal = cm.Round(H204308 * H204608, 0, MidpointRounding.AwayFromZero)
+                    Dim H204709 As Decimal = cm.Round(H204309 * H204609, 0, MidpointRounding.AwayFromZero)
 
                     ' Key and input columns are rewritten with the values just read. Only the
                     ' ratios, the expected counts, the products and the three totals actually

@@ -222,15 +222,15 @@ Partial Public Class ClsKousin
                     ' Each share is the group amount divided by the grand total, rounded to 4
                     ' places. For example, 2500 / 8000 = 0.3125. A zero total yields 0 instead of
                     ' dividing by zero.
-                    wh104201A = cm.Round(If(wH1181 = 0, 0, wh104101 / wH1181), 4, 1)
-                    wh104202A = cm.Round(If(wH1181 = 0, 0, wh104102 / wH1181), 4, 1)
-                    wh104203A = cm.Round(If(wH1181 = 0, 0, wh104103 / wH1181), 4, 1)
-                    wh104204A = cm.Round(If(wH1181 = 0, 0, wh104104 / wH1181), 4, 1)
-                    wh104205A = cm.Round(If(wH1181 = 0, 0, wh104105 / wH1181), 4, 1)
-                    wh104206A = cm.Round(If(wH1181 = 0, 0, wh104106 / wH1181), 4, 1)
-                    wh104207A = cm.Round(If(wH1181 = 0, 0, wh104107 / wH1181), 4, 1)
-                    wh104208A = cm.Round(If(wH1181 = 0, 0, wh104108 / wH1181), 4, 1)
-                    wh104209A = cm.Round(If(wH1181 = 0, 0, wh104109 / wH1181), 4, 1)
+                    wh104201A = cm.Round(If(wH1181 = 0, 0, wh104101 / wH1181), 4, MidpointRounding.AwayFromZero)
+                    wh104202A = cm.Round(If(wH1181 = 0, 0, wh104102 / wH1181), 4, MidpointRounding.AwayFromZero)
+                    wh104203A = cm.Round(If(wH1181 = 0, 0, wh104103 / wH1181), 4, MidpointRounding.AwayFromZero)
+                    wh104204A = cm.Round(If(wH1181 = 0, 0, wh104104 / wH1181), 4, MidpointRounding.AwayFromZero)
+                    wh104205A = cm.Round(If(wH1181 = 0, 0, wh104105 / wH1181), 4, MidpointRounding.AwayFromZero)
+                    wh104206A = cm.Round(If(wH1181 = 0, 0, wh104106 / wH1181), 4, MidpointRounding.AwayFromZero)
+                    wh104207A = cm.Round(If(wH1181 = 0, 0, wh104107 / wH1181), 4, MidpointRounding.AwayFromZero)
+                    wh104208A = cm.Round(If(wH1181 = 0, 0, wh104108 / wH1181), 4, MidpointRounding.AwayFromZero)
+                    wh104209A = cm.Round(If(wH1181 = 0, 0, wh104109 / wH1181), 4, MidpointRounding.AwayFromZero)
                     ' The first group takes whatever the other eight rounded shares leave, which
                     ' absorbs the rounding. For example, if the other eight sum to 0.6667, the
                     ' first group gets 0.3333.
@@ -262,15 +262,15 @@ Partial Public Class ClsKousin
                     ' The reference amount is split by share and rounded to whole units. For
                     ' example, 1000000 × 0.3125 = 312500. A group whose share is 0 keeps its
                     ' stored amount H10410n instead.
-                    wh104301A = cm.Round(If(wh104201 = 0, wh104101, wH1183 * wh104201), 0, 1)
-                    wh104302A = cm.Round(If(wh104202 = 0, wh104102, wH1183 * wh104202), 0, 1)
-                    wh104303A = cm.Round(If(wh104203 = 0, wh104103, wH1183 * wh104203), 0, 1)
-                    wh104304A = cm.Round(If(wh104204 = 0, wh104104, wH1183 * wh104204), 0, 1)
-                    wh104305A = cm.Round(If(wh104205 = 0, wh104105, wH1183 * wh104205), 0, 1)
-                    wh104306A = cm.Round(If(wh104206 = 0, wh104106, wH1183 * wh104206), 0, 1)
-                    wh104307A = cm.Round(If(wh104207 = 0, wh104107, wH1183 * wh104207), 0, 1)
-                    wh104308A = cm.Round(If(wh104208 = 0, wh104108, wH1183 * wh104208), 0, 1)
-                    wh104309A = cm.Round(If(wh104209 = 0, wh104109, wH1183 * wh104209), 0, 1)
+                    wh104301A = cm.Round(If(wh104201 = 0, wh104101, wH1183 * wh104201), 0, MidpointRounding.AwayFromZero)
+                    wh104302A = cm.Round(If(wh104202 = 0, wh104102, wH1183 * wh104202), 0, MidpointRounding.AwayFromZero)
+                    wh104303A = cm.Round(If(wh104203 = 0, wh104103, wH1183 * wh104203), 0, MidpointRounding.AwayFromZero)
+                    wh104304A = cm.Round(If(wh104204 = 0, wh104104, wH1183 * wh104204), 0, MidpointRounding.AwayFromZero)
+                    wh104305A = cm.Round(If(wh104205 = 0, wh104105, wH1183 * wh104205), 0, MidpointRounding.AwayFromZero)
+                    wh104306A = cm.Round(If(wh104206 = 0, wh104106, wH1183 * wh104206), 0, MidpointRounding.AwayFromZero)
+                    wh104307A = cm.Round(If(wh104207 = 0, wh104107, wH1183 * wh104207), 0, MidpointRounding.AwayFromZero)
+                    wh104308A = cm.Round(If(wh104208 = 0, wh104108, wH1183 * wh104208), 0, MidpointRounding.AwayFromZero)
+                    wh104309A = cm.Round(If(wh104209 = 0, wh104109, wH1183 * wh104209), 0, MidpointRounding.AwayFromZero)
                     ' The first group again takes the remainder, so the nine amounts sum exactly
                     ' to H1183. This includes any stored amounts kept through the zero-share
                     ' fallback.
@@ -297,20 +297,20 @@ Partial Public Class ClsKousin
 
                     ' Each apportioned amount is multiplied by that group's unit rate H10460n and
                     ' rounded to whole units.
-                    wh104701 = cm.Round(wh104301 * wh104601, 0, 1)
-                    wh104702 = cm.Round(wh104302 * wh104602, 0, 1)
-                    wh104703 = cm.Round(wh104303 * wh104603, 0, 1)
-                    wh104704 = cm.Round(wh104304 * wh104604, 0, 1)
-                    wh104705 = cm.Round(wh104305 * wh104605, 0, 1)
-                    wh104706 = cm.Round(wh104306 * wh104606, 0, 1)
-                    wh104707 = cm.Round(wh104307 * wh104607, 0, 1)
-                    wh104708 = cm.Round(wh104308 * wh104608, 0, 1)
-                    wh104709 = cm.Round(wh104309 * wh104609, 0, 1)
+                    wh104701 = cm.Round(wh104301 * wh104601, 0, MidpointRounding.AwayFromZero)
+                    wh104702 = cm.Round(wh104302 * wh104602, 0, MidpointRounding.AwayFromZero)
+                    wh104703 = cm.Round(wh104303 * wh104603, 0, MidpointRounding.AwayFromZero)
+                    wh104704 = cm.Round(wh104304 * wh104604, 0, MidpointRounding.AwayFromZero)
+                    wh104705 = cm.Round(wh104305 * wh104605, 0, MidpointRounding.AwayFromZero)
+                    wh104706 = cm.Round(wh104306 * wh104606, 0, MidpointRounding.AwayFromZero)
+                    wh104707 = cm.Round(wh104307 * wh104607, 0, MidpointRounding.AwayFromZero)
+                    wh104708 = cm.Round(wh104308 * wh104608, 0, MidpointRounding.AwayFromZero)
+                    wh104709 = cm.Round(wh104309 * wh104609, 0, MidpointRounding.AwayFromZero)
 
                     ' When the H1021 amount is nonzero, the H1032 share is H1031 / H1181, or 0 on
                     ' a zero total. Otherwise it is 0 when H1031 is zero, or else it is 1 minus
                     ' the nine group shares, so that the shares add up to 1.
-                    wh10132A = cm.Round(If((wH0011_0014_h1021 <> 0), If((wH1181 <> 0), (wH0311_0314_h1031 / wH1181), 0), If((wH0311_0314_h1031 = 0), 0, 1 - (wh104201 + wh104202 + wh104203 + wh104204 + wh104205 + wh104206 + wh104207 + wh104208 + wh104209))), 4, 1)
+                    wh10132A = cm.Round(If((wH0011_0014_h1021 <> 0), If((wH1181 <> 0), (wH0311_0314_h1031 / wH1181), 0), If((wH0311_0314_h1031 = 0), 0, 1 - (wh104201 + wh104202 + wh104203 + wh104204 + wh104205 + wh104206 + wh104207 + wh104208 + wh104209))), 4, MidpointRounding.AwayFromZero)
                     wH1177 = wh104701 + wh104702 + wh104703 + wh104704 + wh104705 + wh104706 + wh104707 + wh104708 + wh104709
                     ' This must be computed before H1033, which uses it.
                     wH1173 = wh104301 + wh104302 + wh104303 + wh104304 + wh104305 + wh104306 + wh104307 + wh104308 + wh104309
@@ -318,7 +318,7 @@ Partial Public Class ClsKousin
                     ' This needs H1173 from the line above. When H1021 is nonzero, the amount is
                     ' H1183 × H1032, or the stored H1031 amount when that share is 0. When H1021
                     ' is zero, it is the remainder H1183 − H1173, or 0 when H1031 is zero.
-                    wh10132B = cm.Round(If((wH0011_0014_h1021 <> 0), If((wh10132A = 0), wH0311_0314_h1031, wH1183 * wh10132A), If((wH0311_0314_h1031 = 0), 0, wH1183 - wH1173)), 0, 1)
+                    wh10132B = cm.Round(If((wH0011_0014_h1021 <> 0), If((wh10132A = 0), wH0311_0314_h1031, wH1183 * wh10132A), If((wH0311_0314_h1031 = 0), 0, wH1183 - wH1173)), 0, MidpointRounding.AwayFromZero)
                     ' H1023 takes what is left of H1183 after H1033 and the group amounts. So
                     ' H1023 + H1033 + H1173 = H1183 whenever H1021 is nonzero.
                     wH1187B = If(wH0011_0014_h1021 = 0, 0, wH1183 - wh10132B - wH1173)

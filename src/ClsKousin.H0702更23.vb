@@ -153,15 +153,15 @@ Partial Public Class ClsKousin
 
                     ' This is each amount's share of the project total, guarded against division
                     ' by zero and rounded to 4 places, e.g. 750,000 / 3,000,000 = 0.25.
-                    Dim ritsu1 As Decimal = cm.Round(If(事業費合計 = 0, 0, kokuhi_g_spa1 / 事業費合計), 4, 1)
-                    Dim ritsu2 As Decimal = cm.Round(If(事業費合計 = 0, 0, kokuhi_g_yu1a / 事業費合計), 4, 1)
-                    Dim ritsu3 As Decimal = cm.Round(If(事業費合計 = 0, 0, kokuhi_g_koukak1 / 事業費合計), 4, 1)
-                    Dim ritsu4 As Decimal = cm.Round(If(事業費合計 = 0, 0, kokuhi_h_a1 / 事業費合計), 4, 1)
-                    Dim ritsu5 As Decimal = cm.Round(If(事業費合計 = 0, 0, kokuhi_h_b1 / 事業費合計), 4, 1)
-                    Dim ritsu6 As Decimal = cm.Round(If(事業費合計 = 0, 0, kokuhi_h_koukak1 / 事業費合計), 4, 1)
-                    Dim ritsu7 As Decimal = cm.Round(If(事業費合計 = 0, 0, kokuhi_h_kouzai1 / 事業費合計), 4, 1)
-                    Dim ritsu8 As Decimal = cm.Round(If(事業費合計 = 0, 0, kokuhi_h_koukak2 / 事業費合計), 4, 1)
-                    Dim ritsu9 As Decimal = cm.Round(If(事業費合計 = 0, 0, kokuhi_h_kouzai2 / 事業費合計), 4, 1)
+                    Dim ritsu1 As Decimal = cm.Round(If(事業費合計 = 0, 0, kokuhi_g_spa1 / 事業費合計), 4, MidpointRounding.AwayFromZero)
+                    Dim ritsu2 As Decimal = cm.Round(If(事業費合計 = 0, 0, kokuhi_g_yu1a / 事業費合計), 4, MidpointRounding.AwayFromZero)
+                    Dim ritsu3 As Decimal = cm.Round(If(事業費合計 = 0, 0, kokuhi_g_koukak1 / 事業費合計), 4, MidpointRounding.AwayFromZero)
+                    Dim ritsu4 As Decimal = cm.Round(If(事業費合計 = 0, 0, kokuhi_h_a1 / 事業費合計), 4, MidpointRounding.AwayFromZero)
+                    Dim ritsu5 As Decimal = cm.Round(If(事業費合計 = 0, 0, kokuhi_h_b1 / 事業費合計), 4, MidpointRounding.AwayFromZero)
+                    Dim ritsu6 As Decimal = cm.Round(If(事業費合計 = 0, 0, kokuhi_h_koukak1 / 事業費合計), 4, MidpointRounding.AwayFromZero)
+                    Dim ritsu7 As Decimal = cm.Round(If(事業費合計 = 0, 0, kokuhi_h_kouzai1 / 事業費合計), 4, MidpointRounding.AwayFromZero)
+                    Dim ritsu8 As Decimal = cm.Round(If(事業費合計 = 0, 0, kokuhi_h_koukak2 / 事業費合計), 4, MidpointRounding.AwayFromZero)
+                    Dim ritsu9 As Decimal = cm.Round(If(事業費合計 = 0, 0, kokuhi_h_kouzai2 / 事業費合計), 4, MidpointRounding.AwayFromZero)
                     ' Category 1 takes the remainder: 1 minus the other eight rates and the nine
                     ' rates already stored in HENY08021A (H204201 to H204209). This makes all
                     ' shares add up to 1. It is used only when chihouTandoku1 and kokuho1 are both
@@ -191,15 +191,15 @@ Partial Public Class ClsKousin
                     ' A zero rate keeps the category's own amount instead of kokuhi_f × 0. Every
                     ' rate is zero when 事業費合計 is 0. Otherwise the amount is, for example, kokuhi_f
                     ' 2,000,000 × 0.25 = 500,000, rounded to whole units.
-                    Dim futanGaku1 As Decimal = cm.Round(If(futanRitsu1 = 0, kokuhi_g_spa1, kokuhi_f * futanRitsu1), 0, 1)
-                    Dim futanGaku2 As Decimal = cm.Round(If(futanRitsu2 = 0, kokuhi_g_yu1a, kokuhi_f * futanRitsu2), 0, 1)
-                    Dim futanGaku3 As Decimal = cm.Round(If(futanRitsu3 = 0, kokuhi_g_koukak1, kokuhi_f * futanRitsu3), 0, 1)
-                    Dim futanGaku4 As Decimal = cm.Round(If(futanRitsu4 = 0, kokuhi_h_a1, kokuhi_f * futanRitsu4), 0, 1)
-                    Dim futanGaku5 As Decimal = cm.Round(If(futanRitsu5 = 0, kokuhi_h_b1, kokuhi_f * futanRitsu5), 0, 1)
-                    Dim futanGaku6 As Decimal = cm.Round(If(futanRitsu6 = 0, kokuhi_h_koukak1, kokuhi_f * futanRitsu6), 0, 1)
-                    Dim futanGaku7 As Decimal = cm.Round(If(futanRitsu7 = 0, kokuhi_h_kouzai1, kokuhi_f * futanRitsu7), 0, 1)
-                    Dim futanGaku8 As Decimal = cm.Round(If(futanRitsu8 = 0, kokuhi_h_koukak2, kokuhi_f * futanRitsu8), 0, 1)
-                    Dim futanGaku9 As Decimal = cm.Round(If(futanRitsu9 = 0, kokuhi_h_kouzai2, kokuhi_f * futanRitsu9), 0, 1)
+                    Dim futanGaku1 As Decimal = cm.Round(If(futanRitsu1 = 0, kokuhi_g_spa1, kokuhi_f * futanRitsu1), 0, MidpointRounding.AwayFromZero)
+                    Dim futanGaku2 As Decimal = cm.Round(If(futanRitsu2 = 0, kokuhi_g_yu1a, kokuhi_f * futanRitsu2), 0, MidpointRounding.AwayFromZero)
+                    Dim futanGaku3 As Decimal = cm.Round(If(futanRitsu3 = 0, kokuhi_g_koukak1, kokuhi_f * futanRitsu3), 0, MidpointRounding.AwayFromZero)
+                    Dim futanGaku4 As Decimal = cm.Round(If(futanRitsu4 = 0, kokuhi_h_a1, kokuhi_f * futanRitsu4), 0, MidpointRounding.AwayFromZero)
+                    Dim futanGaku5 As Decimal = cm.Round(If(futanRitsu5 = 0, kokuhi_h_b1, kokuhi_f * futanRitsu5), 0, MidpointRounding.AwayFromZero)
+                    Dim futanGaku6 As Decimal = cm.Round(If(futanRitsu6 = 0, kokuhi_h_koukak1, kokuhi_f * futanRitsu6), 0, MidpointRounding.AwayFromZero)
+                    Dim futanGaku7 As Decimal = cm.Round(If(futanRitsu7 = 0, kokuhi_h_kouzai1, kokuhi_f * futanRitsu7), 0, MidpointRounding.AwayFromZero)
+                    Dim futanGaku8 As Decimal = cm.Round(If(futanRitsu8 = 0, kokuhi_h_koukak2, kokuhi_f * futanRitsu8), 0, MidpointRounding.AwayFromZero)
+                    Dim futanGaku9 As Decimal = cm.Round(If(futanRitsu9 = 0, kokuhi_h_kouzai2, kokuhi_f * futanRitsu9), 0, MidpointRounding.AwayFromZero)
                     ' Amounts follow the same remainder rule. Category 1 gets whatever is left of
                     ' kokuhi_f after the other eight rounded amounts and the nine HENY08021A
                     ' amounts, so rounding never pulls the total away from kokuhi_f. For example,
@@ -228,15 +228,15 @@ Partial Public Class ClsKousin
                     ' Each burden amount is multiplied by its H2046xx factor and rounded to whole
                     ' units. kakeGokei sums the rounded values, so it can differ from rounding the
                     ' total once.
-                    Dim kake1 As Decimal = cm.Round(futan1 * kokuhi_t_cha1a, 0, 1)
-                    Dim kake2 As Decimal = cm.Round(futan2 * kokuhi_t_cha2a, 0, 1)
-                    Dim kake3 As Decimal = cm.Round(futan3 * kokuhi_t_kaku1b, 0, 1)
-                    Dim kake4 As Decimal = cm.Round(futan4 * kokuhi_t_kaku2b, 0, 1)
-                    Dim kake5 As Decimal = cm.Round(futan5 * kokuhi_t_kai1c, 0, 1)
-                    Dim kake6 As Decimal = cm.Round(futan6 * kokuhi_t_kai2c, 0, 1)
-                    Dim kake7 As Decimal = cm.Round(futan7 * kokuhi_t_cha1d, 0, 1)
-                    Dim kake8 As Decimal = cm.Round(futan8 * kokuhi_t_cha2d, 0, 1)
-                    Dim kake9 As Decimal = cm.Round(futan9 * kokuhi_t_kaku1e, 0, 1)
+                    Dim kake1 As Decimal = cm.Round(futan1 * kokuhi_t_cha1a, 0, MidpointRounding.AwayFromZero)
+                    Dim kake2 As Decimal = cm.Round(futan2 * kokuhi_t_cha2a, 0, MidpointRounding.AwayFromZero)
+                    Dim kake3 As Decimal = cm.Round(futan3 * kokuhi_t_kaku1b, 0, MidpointRounding.AwayFromZero)
+                    Dim kake4 As Decimal = cm.Round(futan4 * kokuhi_t_kaku2b, 0, MidpointRounding.AwayFromZero)
+                    Dim kake5 As Decimal = cm.Round(futan5 * kokuhi_t_kai1c, 0, MidpointRounding.AwayFromZero)
+                    Dim kake6 As Decimal = cm.Round(futan6 * kokuhi_t_kai2c, 0, MidpointRounding.AwayFromZero)
+                    Dim kake7 As Decimal = cm.Round(futan7 * kokuhi_t_cha1d, 0, MidpointRounding.AwayFromZero)
+                    Dim kake8 As Decimal = cm.Round(futan8 * kokuhi_t_cha2d, 0, MidpointRounding.AwayFromZero)
+                    Dim kake9 As Decimal = cm.Round(futan9 * kokuhi_t_kaku1e, 0, MidpointRounding.AwayFromZero)
 
                     Dim futanGokei As Decimal = futan1 + futan2 + futan3 + futan4 + futan5 + futan6 + futan7 + futan8 + futan9
                     Dim kakeGokei As Decimal = kake1 + kake2 + kake3 + kake4 + kake5 + kake6 + kake7 + kake8 + kake9
@@ -245,10 +245,10 @@ Partial Public Class ClsKousin
                     ' project total. Otherwise, if kokuho1 is nonzero, it is what remains of 1
                     ' after the nine burden rates and the nine HENY08021A rates. It must be
                     ' computed after futanRitsu1 to futanRitsu9.
-                    Dim 市区町村負担率 As Decimal = cm.Round(If(chihouTandoku1 <> 0, If(事業費合計 <> 0, kokuho1 / 事業費合計, 0), If(kokuho1 = 0, 0, 1 - (futanRitsu1 + futanRitsu2 + futanRitsu3 + futanRitsu4 + futanRitsu5 + futanRitsu6 + futanRitsu7 + futanRitsu8 + futanRitsu9) - (sisyutukin6 + sisyutukin7 + sisyutukin8 + sisyutukin9 + sisyutukin10 + sisyutukin11 + sisyutukin12 + sisyutukin13 + sisyutukin14))), 4, 1)
+                    Dim 市区町村負担率 As Decimal = cm.Round(If(chihouTandoku1 <> 0, If(事業費合計 <> 0, kokuho1 / 事業費合計, 0), If(kokuho1 = 0, 0, 1 - (futanRitsu1 + futanRitsu2 + futanRitsu3 + futanRitsu4 + futanRitsu5 + futanRitsu6 + futanRitsu7 + futanRitsu8 + futanRitsu9) - (sisyutukin6 + sisyutukin7 + sisyutukin8 + sisyutukin9 + sisyutukin10 + sisyutukin11 + sisyutukin12 + sisyutukin13 + sisyutukin14))), 4, MidpointRounding.AwayFromZero)
                     ' A zero rate here falls back to kokuho1 itself. Without chihouTandoku1, the
                     ' municipal amount is what is left of kokuhi_f after futanGokei and 他財源.
-                    Dim F市区町村負担金 As Decimal = cm.Round(If(chihouTandoku1 <> 0, If(市区町村負担率 = 0, kokuho1, kokuhi_f * 市区町村負担率), If(kokuho1 = 0, 0, kokuhi_f - futanGokei - 他財源)), 0, 1)
+                    Dim F市区町村負担金 As Decimal = cm.Round(If(chihouTandoku1 <> 0, If(市区町村負担率 = 0, kokuho1, kokuhi_f * 市区町村負担率), If(kokuho1 = 0, 0, kokuhi_f - futanGokei - 他財源)), 0, MidpointRounding.AwayFromZero)
                     ' The special grant exists only when chihouTandoku1 is nonzero. It is the
                     ' remainder, so special grant + municipal + futanGokei + 他財源 equals kokuhi_f.
                     ' It depends on F市区町村負担金 and futanGokei and must stay after them. It is not

@@ -142,15 +142,15 @@ Partial Public Class ClsKousin
                     Dim H0021_H303431 As Decimal = Refer2("HENY072", "H0284", "NENDO = '" & MyReader.Item("tb1_NENDO") & "'" & " And " & "TCD" & " = " & MyReader.Item("tb1_TCD") & " And " & "HCD" & " = " & MyReader.Item("tb1_HCD"), "")
 
                     '比率計算
-                    Dim H304101_K As Decimal = cm.Round(If(H0021_H303431_1 = 0, 0, H304101 / H0021_H303431_1), 4, 1)
+                    Dim H304101_K As Decimal = cm.Round(If(H0021_H303431_1 = 0, 0, H304101 / H0021_H303431_1), 4, MidpointRounding.AwayFromZero)
                     ' Each ratio is rounded to 4 places. A zero total gives 0 instead of dividing
                     ' by zero.
-                    Dim H304102_K As Decimal = cm.Round(If(H0021_H303431_1 = 0, 0, H304102 / H0021_H303431_1), 4, 1)
-                    Dim H304103_K As Decimal = cm.Round(If(H0021_H303431_1 = 0, 0, H304103 / H0021_H303431_1), 4, 1)
-                    Dim H304104_K As Decimal = cm.Round(If(H0021_H303431_1 = 0, 0, H304104 / H0021_H303431_1), 4, 1)
-                    Dim H304105_K As Decimal = cm.Round(If(H0021_H303431_1 = 0, 0, H304105 / H0021_H303431_1), 4, 1)
-                    Dim H304106_K As Decimal = cm.Round(If(H0021_H303431_1 = 0, 0, H304106 / H0021_H303431_1), 4, 1)
-                    Dim H304107_K As Decimal = cm.Round(If(H0021_H303431_1 = 0, 0, H304107 / H0021_H303431_1), 4, 1)
+                    Dim H304102_K As Decimal = cm.Round(If(H0021_H303431_1 = 0, 0, H304102 / H0021_H303431_1), 4, MidpointRounding.AwayFromZero)
+                    Dim H304103_K As Decimal = cm.Round(If(H0021_H303431_1 = 0, 0, H304103 / H0021_H303431_1), 4, MidpointRounding.AwayFromZero)
+                    Dim H304104_K As Decimal = cm.Round(If(H0021_H303431_1 = 0, 0, H304104 / H0021_H303431_1), 4, MidpointRounding.AwayFromZero)
+                    Dim H304105_K As Decimal = cm.Round(If(H0021_H303431_1 = 0, 0, H304105 / H0021_H303431_1), 4, MidpointRounding.AwayFromZero)
+                    Dim H304106_K As Decimal = cm.Round(If(H0021_H303431_1 = 0, 0, H304106 / H0021_H303431_1), 4, MidpointRounding.AwayFromZero)
+                    Dim H304107_K As Decimal = cm.Round(If(H0021_H303431_1 = 0, 0, H304107 / H0021_H303431_1), 4, MidpointRounding.AwayFromZero)
 
                     ' This is the residual ratio for category 1, which makes the seven ratios add
                     ' to exactly 1. Example: 1, 1, 1 over a total of 3 gives 0.3333 each, and this
@@ -178,16 +178,16 @@ Partial Public Class ClsKousin
                     Dim H3041_K7 As Decimal = If(H0021_H303431_1 = 0, 0, If(H0021_H0041_H0081_H0611_H0811 <> 0 Or H0031_H0051_H0091_H0111_H1061 <> 0, H304107_K, H3041_K6_1))
 
                     '負担金額を計算する。（ここが調整金額）
-                    Dim H304101_2 As Decimal = cm.Round(If(H3041_K1 = 0, H304101, H0021_H303431 * H3041_K1), 0, 1)
+                    Dim H304101_2 As Decimal = cm.Round(If(H3041_K1 = 0, H304101, H0021_H303431 * H3041_K1), 0, MidpointRounding.AwayFromZero)
                     ' Each amount is the distributable total times its ratio, rounded to whole
                     ' units. A zero ratio keeps the raw amount unscaled. Example: 100000 × 0.2500
                     ' = 25000.
-                    Dim H304102_2 As Decimal = cm.Round(If(H3041_K2 = 0, H304102, H0021_H303431 * H3041_K2), 0, 1)
-                    Dim H304103_2 As Decimal = cm.Round(If(H3041_K3 = 0, H304103, H0021_H303431 * H3041_K3), 0, 1)
-                    Dim H304104_2 As Decimal = cm.Round(If(H3041_K4 = 0, H304104, H0021_H303431 * H3041_K4), 0, 1)
-                    Dim H304105_2 As Decimal = cm.Round(If(H3041_K5 = 0, H304105, H0021_H303431 * H3041_K5), 0, 1)
-                    Dim H304106_2 As Decimal = cm.Round(If(H3041_K6 = 0, H304106, H0021_H303431 * H3041_K6), 0, 1)
-                    Dim H304107_2 As Decimal = cm.Round(If(H3041_K7 = 0, H304107, H0021_H303431 * H3041_K7), 0, 1)
+                    Dim H304102_2 As Decimal = cm.Round(If(H3041_K2 = 0, H304102, H0021_H303431 * H3041_K2), 0, MidpointRounding.AwayFromZero)
+                    Dim H304103_2 As Decimal = cm.Round(If(H3041_K3 = 0, H304103, H0021_H303431 * H3041_K3), 0, MidpointRounding.AwayFromZero)
+                    Dim H304104_2 As Decimal = cm.Round(If(H3041_K4 = 0, H304104, H0021_H303431 * H3041_K4), 0, MidpointRounding.AwayFromZero)
+                    Dim H304105_2 As Decimal = cm.Round(If(H3041_K5 = 0, H304105, H0021_H303431 * H3041_K5), 0, MidpointRounding.AwayFromZero)
+                    Dim H304106_2 As Decimal = cm.Round(If(H3041_K6 = 0, H304106, H0021_H303431 * H3041_K6), 0, MidpointRounding.AwayFromZero)
+                    Dim H304107_2 As Decimal = cm.Round(If(H3041_K7 = 0, H304107, H0021_H303431 * H3041_K7), 0, MidpointRounding.AwayFromZero)
 
                     ' This is the residual amount for category 1, so that rounding differences
                     ' land on category 1 and the seven amounts add up to H0021_H303431.
@@ -212,13 +212,13 @@ Partial Public Class ClsKousin
 
                     ' Each product of an adjusted amount and its 6-x value is rounded to whole
                     ' units before summing.
-                    Dim H304601_0 As Decimal = cm.Round(H1031_2 * H304601, 0, 1)
-                    Dim H304602_0 As Decimal = cm.Round(H1032_2 * H304602, 0, 1)
-                    Dim H304603_0 As Decimal = cm.Round(H1033_2 * H304603, 0, 1)
-                    Dim H304604_0 As Decimal = cm.Round(H1034_2 * H304604, 0, 1)
-                    Dim H304605_0 As Decimal = cm.Round(H1035_2 * H304605, 0, 1)
-                    Dim H304606_0 As Decimal = cm.Round(H1036_2 * H304606, 0, 1)
-                    Dim H304607_0 As Decimal = cm.Round(H1037_2 * H304607, 0, 1)
+                    Dim H304601_0 As Decimal = cm.Round(H1031_2 * H304601, 0, MidpointRounding.AwayFromZero)
+                    Dim H304602_0 As Decimal = cm.Round(H1032_2 * H304602, 0, MidpointRounding.AwayFromZero)
+                    Dim H304603_0 As Decimal = cm.Round(H1033_2 * H304603, 0, MidpointRounding.AwayFromZero)
+                    Dim H304604_0 As Decimal = cm.Round(H1034_2 * H304604, 0, MidpointRounding.AwayFromZero)
+                    Dim H304605_0 As Decimal = cm.Round(H1035_2 * H304605, 0, MidpointRounding.AwayFromZero)
+                    Dim H304606_0 As Decimal = cm.Round(H1036_2 * H304606, 0, MidpointRounding.AwayFromZero)
+                    Dim H304607_0 As Decimal = cm.Round(H1037_2 * H304607, 0, MidpointRounding.AwayFromZero)
 
                     ' This sum is reused for H3033, H3402 and H3173, so it has to be computed
                     ' before them.
@@ -228,10 +228,10 @@ Partial Public Class ClsKousin
                     ' When the first sum is non-zero, this ratio is the second sum over the total,
                     ' 0 when the total is 0. Otherwise it is 1 minus the seven ratios, or 0 when
                     ' the second sum is also zero.
-                    Dim H031 As Decimal = cm.Round(If(H0021_H0041_H0081_H0611_H0811 <> 0, If(H0021_H303431_1 <> 0, H0031_H0051_H0091_H0111_H1061 / H0021_H303431_1, 0), If(H0031_H0051_H0091_H0111_H1061 = 0, 0, 1 - (H3041_K1 + H3041_K2 + H3041_K3 + H3041_K4 + H3041_K5 + H3041_K6 + H3041_K7))), 4, 1)
+                    Dim H031 As Decimal = cm.Round(If(H0021_H0041_H0081_H0611_H0811 <> 0, If(H0021_H303431_1 <> 0, H0031_H0051_H0091_H0111_H1061 / H0021_H303431_1, 0), If(H0031_H0051_H0091_H0111_H1061 = 0, 0, 1 - (H3041_K1 + H3041_K2 + H3041_K3 + H3041_K4 + H3041_K5 + H3041_K6 + H3041_K7))), 4, MidpointRounding.AwayFromZero)
                     ' When the first sum is zero, this group takes whatever the seven amounts
                     ' leave of H0021_H303431. A zero ratio keeps the raw second sum.
-                    Dim H3033 As Decimal = cm.Round(If(H0021_H0041_H0081_H0611_H0811 <> 0, If(H031 = 0, H0031_H0051_H0091_H0111_H1061, H0021_H303431 * H031), If(H0031_H0051_H0091_H0111_H1061 = 0, 0, H0021_H303431 - H03_H1032)), 0, 1)
+                    Dim H3033 As Decimal = cm.Round(If(H0021_H0041_H0081_H0611_H0811 <> 0, If(H031 = 0, H0031_H0051_H0091_H0111_H1061, H0021_H303431 * H031), If(H0031_H0051_H0091_H0111_H1061 = 0, 0, H0021_H303431 - H03_H1032)), 0, MidpointRounding.AwayFromZero)
                     ' This is the residual for the first group. When the first sum is non-zero,
                     ' H3402 + H3033 + H03_H1032 equals H0021_H303431.
                     Dim H3402 As Decimal = If(H0021_H0041_H0081_H0611_H0811 = 0, 0, H0021_H303431 - H3033 - H03_H1032)

@@ -126,25 +126,25 @@ Partial Public Class ClsKousin
 
                     Dim wk1 As Decimal
                     ' A zero H4181 gives a share of 0 instead of dividing by zero.
-                    wk1 = cm.Round(If(H4181 = 0, 0, tb1_H404101 / H4181), 4, 1)
+                    wk1 = cm.Round(If(H4181 = 0, 0, tb1_H404101 / H4181), 4, MidpointRounding.AwayFromZero)
 
                     Dim wk2 As Decimal
-                    wk2 = cm.Round(If(H4181 = 0, 0, tb1_H404102 / H4181), 4, 1)
+                    wk2 = cm.Round(If(H4181 = 0, 0, tb1_H404102 / H4181), 4, MidpointRounding.AwayFromZero)
 
                     Dim wk3 As Decimal
-                    wk3 = cm.Round(If(H4181 = 0, 0, tb1_H404103 / H4181), 4, 1)
+                    wk3 = cm.Round(If(H4181 = 0, 0, tb1_H404103 / H4181), 4, MidpointRounding.AwayFromZero)
 
                     Dim wk4 As Decimal
-                    wk4 = cm.Round(If(H4181 = 0, 0, tb1_H404104 / H4181), 4, 1)
+                    wk4 = cm.Round(If(H4181 = 0, 0, tb1_H404104 / H4181), 4, MidpointRounding.AwayFromZero)
 
                     Dim wk5 As Decimal
-                    wk5 = cm.Round(If(H4181 = 0, 0, tb1_H404105 / H4181), 4, 1)
+                    wk5 = cm.Round(If(H4181 = 0, 0, tb1_H404105 / H4181), 4, MidpointRounding.AwayFromZero)
 
                     Dim wk6 As Decimal
-                    wk6 = cm.Round(If(H4181 = 0, 0, tb1_H404106 / H4181), 4, 1)
+                    wk6 = cm.Round(If(H4181 = 0, 0, tb1_H404106 / H4181), 4, MidpointRounding.AwayFromZero)
 
                     Dim wk7 As Decimal
-                    wk7 = cm.Round(If(H4181 = 0, 0, tb1_H404107 / H4181), 4, 1)
+                    wk7 = cm.Round(If(H4181 = 0, 0, tb1_H404107 / H4181), 4, MidpointRounding.AwayFromZero)
 
                     Dim wk8 As Decimal
                     ' Category 1 takes the remainder, so the seven shares sum to exactly 1 despite
@@ -197,25 +197,25 @@ Partial Public Class ClsKousin
                     Dim wk51 As Decimal
                     ' A zero share falls back to the category's own amount rather than a portion
                     ' of H4183. A category whose share rounds to 0.0000 keeps its raw figure.
-                    wk51 = cm.Round(If(wk41 = 0, tb1_H404101, H4183 * wk41), 0, 1)
+                    wk51 = cm.Round(If(wk41 = 0, tb1_H404101, H4183 * wk41), 0, MidpointRounding.AwayFromZero)
 
                     Dim wk52 As Decimal
-                    wk52 = cm.Round(If(wk42 = 0, tb1_H404102, H4183 * wk42), 0, 1)
+                    wk52 = cm.Round(If(wk42 = 0, tb1_H404102, H4183 * wk42), 0, MidpointRounding.AwayFromZero)
 
                     Dim wk53 As Decimal
-                    wk53 = cm.Round(If(wk43 = 0, tb1_H404103, H4183 * wk43), 0, 1)
+                    wk53 = cm.Round(If(wk43 = 0, tb1_H404103, H4183 * wk43), 0, MidpointRounding.AwayFromZero)
 
                     Dim wk54 As Decimal
-                    wk54 = cm.Round(If(wk44 = 0, tb1_H404104, H4183 * wk44), 0, 1)
+                    wk54 = cm.Round(If(wk44 = 0, tb1_H404104, H4183 * wk44), 0, MidpointRounding.AwayFromZero)
 
                     Dim wk55 As Decimal
-                    wk55 = cm.Round(If(wk45 = 0, tb1_H404105, H4183 * wk45), 0, 1)
+                    wk55 = cm.Round(If(wk45 = 0, tb1_H404105, H4183 * wk45), 0, MidpointRounding.AwayFromZero)
 
                     Dim wk56 As Decimal
-                    wk56 = cm.Round(If(wk46 = 0, tb1_H404106, H4183 * wk46), 0, 1)
+                    wk56 = cm.Round(If(wk46 = 0, tb1_H404106, H4183 * wk46), 0, MidpointRounding.AwayFromZero)
 
                     Dim wk57 As Decimal
-                    wk57 = cm.Round(If(wk47 = 0, tb1_H404107, H4183 * wk47), 0, 1)
+                    wk57 = cm.Round(If(wk47 = 0, tb1_H404107, H4183 * wk47), 0, MidpointRounding.AwayFromZero)
 
                     Dim wk58 As Decimal '単価差額
                     ' Category 1 also takes the remainder of the money. With no prior-year or
@@ -270,25 +270,25 @@ Partial Public Class ClsKousin
                     Dim wk101 As Decimal
                     ' Each benefit cost is the allocated sum times that category's unit from
                     ' H40460x, rounded to a whole number. H4177 totals them.
-                    wk101 = cm.Round(wk71 * tb1_H404601, 0, 1)
+                    wk101 = cm.Round(wk71 * tb1_H404601, 0, MidpointRounding.AwayFromZero)
 
                     Dim wk102 As Decimal
-                    wk102 = cm.Round(wk72 * tb1_H404602, 0, 1)
+                    wk102 = cm.Round(wk72 * tb1_H404602, 0, MidpointRounding.AwayFromZero)
 
                     Dim wk103 As Decimal
-                    wk103 = cm.Round(wk73 * tb1_H404603, 0, 1)
+                    wk103 = cm.Round(wk73 * tb1_H404603, 0, MidpointRounding.AwayFromZero)
 
                     Dim wk104 As Decimal
-                    wk104 = cm.Round(wk74 * tb1_H404604, 0, 1)
+                    wk104 = cm.Round(wk74 * tb1_H404604, 0, MidpointRounding.AwayFromZero)
 
                     Dim wk105 As Decimal
-                    wk105 = cm.Round(wk75 * tb1_H404605, 0, 1)
+                    wk105 = cm.Round(wk75 * tb1_H404605, 0, MidpointRounding.AwayFromZero)
 
                     Dim wk106 As Decimal
-                    wk106 = cm.Round(wk76 * tb1_H404606, 0, 1)
+                    wk106 = cm.Round(wk76 * tb1_H404606, 0, MidpointRounding.AwayFromZero)
 
                     Dim wk107 As Decimal
-                    wk107 = cm.Round(wk77 * tb1_H404607, 0, 1)
+                    wk107 = cm.Round(wk77 * tb1_H404607, 0, MidpointRounding.AwayFromZero)
 
                     Dim H4177 As Decimal '給付費
                     H4177 = wk101 + wk102 + wk103 + wk104 + wk105 + wk106 + wk107
@@ -296,13 +296,13 @@ Partial Public Class ClsKousin
                     Dim wk111 As Decimal
                     ' The current-year share is H4031 over H4181 when H4021 is nonzero. Otherwise
                     ' it is what the category shares leave of 1, or 0 when H4031 is also 0.
-                    wk111 = cm.Round(If(H4021 <> 0, If(H4181 <> 0, H4031 / H4181, 0), If(H4031 = 0, 0, 1 - (wk41 + wk42 + wk43 + wk44 + wk45 + wk46 + wk47))), 4, 1)
+                    wk111 = cm.Round(If(H4021 <> 0, If(H4181 <> 0, H4031 / H4181, 0), If(H4031 = 0, 0, 1 - (wk41 + wk42 + wk43 + wk44 + wk45 + wk46 + wk47))), 4, MidpointRounding.AwayFromZero)
 
                     Dim H4187 As Decimal
                     ' With H4021 nonzero and wk111 rounded to 0, the raw H4031 is kept instead of
                     ' a portion of H4183. Without H4021, the current-year figure is what H4183
                     ' leaves after the category sums.
-                    H4187 = cm.Round(If(H4021 <> 0, If(wk111 = 0, H4031, H4183 * wk111), If(H4031 = 0, 0, H4183 - H4173)), 0, 1)
+                    H4187 = cm.Round(If(H4021 <> 0, If(wk111 = 0, H4031, H4183 * wk111), If(H4031 = 0, 0, H4183 - H4173)), 0, MidpointRounding.AwayFromZero)
 
                     Dim H4023 As Decimal '差引未使用額
                     ' The unused prior-year amount is the remainder after the current-year figure

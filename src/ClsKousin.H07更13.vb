@@ -299,21 +299,21 @@ Partial Public Class ClsKousin
 
                     ' Each slot share is its H1041xx amount over H1211, rounded to 4 decimals, and
                     ' 0 when H1211 is 0. Example: 750 over 3,000 gives 0.2500.
-                    Dim H104201_R As Decimal = cm.Round(If(H1211 = 0, 0, H104101 / H1211), 4, 1)
-                    Dim H104202_R As Decimal = cm.Round(If(H1211 = 0, 0, H104102 / H1211), 4, 1)
-                    Dim H104203_R As Decimal = cm.Round(If(H1211 = 0, 0, H104103 / H1211), 4, 1)
-                    Dim H104204_R As Decimal = cm.Round(If(H1211 = 0, 0, H104104 / H1211), 4, 1)
-                    Dim H104205_R As Decimal = cm.Round(If(H1211 = 0, 0, H104105 / H1211), 4, 1)
-                    Dim H104206_R As Decimal = cm.Round(If(H1211 = 0, 0, H104106 / H1211), 4, 1)
-                    Dim H104207_R As Decimal = cm.Round(If(H1211 = 0, 0, H104107 / H1211), 4, 1)
-                    Dim H104208_R As Decimal = cm.Round(If(H1211 = 0, 0, H104108 / H1211), 4, 1)
-                    Dim H104209_R As Decimal = cm.Round(If(H1211 = 0, 0, H104109 / H1211), 4, 1)
-                    Dim H104210_R As Decimal = cm.Round(If(H1211 = 0, 0, H104110 / H1211), 4, 1)
-                    Dim H104211_R As Decimal = cm.Round(If(H1211 = 0, 0, H104111 / H1211), 4, 1)
-                    Dim H104212_R As Decimal = cm.Round(If(H1211 = 0, 0, H104112 / H1211), 4, 1)
-                    Dim H104213_R As Decimal = cm.Round(If(H1211 = 0, 0, H104113 / H1211), 4, 1)
-                    Dim H104214_R As Decimal = cm.Round(If(H1211 = 0, 0, H104114 / H1211), 4, 1)
-                    Dim H104215_R As Decimal = cm.Round(If(H1211 = 0, 0, H104115 / H1211), 4, 1)
+                    Dim H104201_R As Decimal = cm.Round(If(H1211 = 0, 0, H104101 / H1211), 4, MidpointRounding.AwayFromZero)
+                    Dim H104202_R As Decimal = cm.Round(If(H1211 = 0, 0, H104102 / H1211), 4, MidpointRounding.AwayFromZero)
+                    Dim H104203_R As Decimal = cm.Round(If(H1211 = 0, 0, H104103 / H1211), 4, MidpointRounding.AwayFromZero)
+                    Dim H104204_R As Decimal = cm.Round(If(H1211 = 0, 0, H104104 / H1211), 4, MidpointRounding.AwayFromZero)
+                    Dim H104205_R As Decimal = cm.Round(If(H1211 = 0, 0, H104105 / H1211), 4, MidpointRounding.AwayFromZero)
+                    Dim H104206_R As Decimal = cm.Round(If(H1211 = 0, 0, H104106 / H1211), 4, MidpointRounding.AwayFromZero)
+                    Dim H104207_R As Decimal = cm.Round(If(H1211 = 0, 0, H104107 / H1211), 4, MidpointRounding.AwayFromZero)
+                    Dim H104208_R As Decimal = cm.Round(If(H1211 = 0, 0, H104108 / H1211), 4, MidpointRounding.AwayFromZero)
+                    Dim H104209_R As Decimal = cm.Round(If(H1211 = 0, 0, H104109 / H1211), 4, MidpointRounding.AwayFromZero)
+                    Dim H104210_R As Decimal = cm.Round(If(H1211 = 0, 0, H104110 / H1211), 4, MidpointRounding.AwayFromZero)
+                    Dim H104211_R As Decimal = cm.Round(If(H1211 = 0, 0, H104111 / H1211), 4, MidpointRounding.AwayFromZero)
+                    Dim H104212_R As Decimal = cm.Round(If(H1211 = 0, 0, H104112 / H1211), 4, MidpointRounding.AwayFromZero)
+                    Dim H104213_R As Decimal = cm.Round(If(H1211 = 0, 0, H104113 / H1211), 4, MidpointRounding.AwayFromZero)
+                    Dim H104214_R As Decimal = cm.Round(If(H1211 = 0, 0, H104114 / H1211), 4, MidpointRounding.AwayFromZero)
+                    Dim H104215_R As Decimal = cm.Round(If(H1211 = 0, 0, H104115 / H1211), 4, MidpointRounding.AwayFromZero)
 
                     ' H1203 and H1207 here come from HENY08001A and feed the remainder amounts and
                     ' H1217. They are not the values this method writes to the H1203 and H1207
@@ -367,21 +367,21 @@ Partial Public Class ClsKousin
                     ' When the share is 0 the slot keeps its own H1041xx amount instead, so a zero
                     ' H1211 does not wipe the amounts out. Example: H0074 1,000,000 at share
                     ' 0.2500 gives 250,000.
-                    Dim H104301_2 As Decimal = cm.Round(If(H104201_R_0 = 0, H104101, H0074 * H104201_R_0), 0, 1)
-                    Dim H104302_2 As Decimal = cm.Round(If(H104202_R_0 = 0, H104102, H0074 * H104202_R_0), 0, 1)
-                    Dim H104303_2 As Decimal = cm.Round(If(H104203_R_0 = 0, H104103, H0074 * H104203_R_0), 0, 1)
-                    Dim H104304_2 As Decimal = cm.Round(If(H104204_R_0 = 0, H104104, H0074 * H104204_R_0), 0, 1)
-                    Dim H104305_2 As Decimal = cm.Round(If(H104205_R_0 = 0, H104105, H0074 * H104205_R_0), 0, 1)
-                    Dim H104306_2 As Decimal = cm.Round(If(H104206_R_0 = 0, H104106, H0074 * H104206_R_0), 0, 1)
-                    Dim H104307_2 As Decimal = cm.Round(If(H104207_R_0 = 0, H104107, H0074 * H104207_R_0), 0, 1)
-                    Dim H104308_2 As Decimal = cm.Round(If(H104208_R_0 = 0, H104108, H0074 * H104208_R_0), 0, 1)
-                    Dim H104309_2 As Decimal = cm.Round(If(H104209_R_0 = 0, H104109, H0074 * H104209_R_0), 0, 1)
-                    Dim H104310_2 As Decimal = cm.Round(If(H104210_R_0 = 0, H104110, H0074 * H104210_R_0), 0, 1)
-                    Dim H104311_2 As Decimal = cm.Round(If(H104211_R_0 = 0, H104111, H0074 * H104211_R_0), 0, 1)
-                    Dim H104312_2 As Decimal = cm.Round(If(H104212_R_0 = 0, H104112, H0074 * H104212_R_0), 0, 1)
-                    Dim H104313_2 As Decimal = cm.Round(If(H104213_R_0 = 0, H104113, H0074 * H104213_R_0), 0, 1)
-                    Dim H104314_2 As Decimal = cm.Round(If(H104214_R_0 = 0, H104114, H0074 * H104214_R_0), 0, 1)
-                    Dim H104315_2 As Decimal = cm.Round(If(H104215_R_0 = 0, H104115, H0074 * H104215_R_0), 0, 1)
+                    Dim H104301_2 As Decimal = cm.Round(If(H104201_R_0 = 0, H104101, H0074 * H104201_R_0), 0, MidpointRounding.AwayFromZero)
+                    Dim H104302_2 As Decimal = cm.Round(If(H104202_R_0 = 0, H104102, H0074 * H104202_R_0), 0, MidpointRounding.AwayFromZero)
+                    Dim H104303_2 As Decimal = cm.Round(If(H104203_R_0 = 0, H104103, H0074 * H104203_R_0), 0, MidpointRounding.AwayFromZero)
+                    Dim H104304_2 As Decimal = cm.Round(If(H104204_R_0 = 0, H104104, H0074 * H104204_R_0), 0, MidpointRounding.AwayFromZero)
+                    Dim H104305_2 As Decimal = cm.Round(If(H104205_R_0 = 0, H104105, H0074 * H104205_R_0), 0, MidpointRounding.AwayFromZero)
+                    Dim H104306_2 As Decimal = cm.Round(If(H104206_R_0 = 0, H104106, H0074 * H104206_R_0), 0, MidpointRounding.AwayFromZero)
+                    Dim H104307_2 As Decimal = cm.Round(If(H104207_R_0 = 0, H104107, H0074 * H104207_R_0), 0, MidpointRounding.AwayFromZero)
+                    Dim H104308_2 As Decimal = cm.Round(If(H104208_R_0 = 0, H104108, H0074 * H104208_R_0), 0, MidpointRounding.AwayFromZero)
+                    Dim H104309_2 As Decimal = cm.Round(If(H104209_R_0 = 0, H104109, H0074 * H104209_R_0), 0, MidpointRounding.AwayFromZero)
+                    Dim H104310_2 As Decimal = cm.Round(If(H104210_R_0 = 0, H104110, H0074 * H104210_R_0), 0, MidpointRounding.AwayFromZero)
+                    Dim H104311_2 As Decimal = cm.Round(If(H104211_R_0 = 0, H104111, H0074 * H104211_R_0), 0, MidpointRounding.AwayFromZero)
+                    Dim H104312_2 As Decimal = cm.Round(If(H104212_R_0 = 0, H104112, H0074 * H104212_R_0), 0, MidpointRounding.AwayFromZero)
+                    Dim H104313_2 As Decimal = cm.Round(If(H104213_R_0 = 0, H104113, H0074 * H104213_R_0), 0, MidpointRounding.AwayFromZero)
+                    Dim H104314_2 As Decimal = cm.Round(If(H104214_R_0 = 0, H104114, H0074 * H104214_R_0), 0, MidpointRounding.AwayFromZero)
+                    Dim H104315_2 As Decimal = cm.Round(If(H104215_R_0 = 0, H104115, H0074 * H104215_R_0), 0, MidpointRounding.AwayFromZero)
 
                     ' Remainder amount for slot 01. It is H0074 minus this row's slot 02–15
                     ' amounts and the fifteen H1043xx amounts from HENY08001A. Example: H0074
@@ -426,21 +426,21 @@ Partial Public Class ClsKousin
 
                     ' H1047xx is the allocated amount times the slot's H1046xx rate, rounded to a
                     ' whole number. Example: 250,000 × 0.3 = 75,000.
-                    Dim H104701 As Decimal = cm.Round(H104301_0 * H104601, 0, 1)
-                    Dim H104702 As Decimal = cm.Round(H104302_0 * H104602, 0, 1)
-                    Dim H104703 As Decimal = cm.Round(H104303_0 * H104603, 0, 1)
-                    Dim H104704 As Decimal = cm.Round(H104304_0 * H104604, 0, 1)
-                    Dim H104705 As Decimal = cm.Round(H104305_0 * H104605, 0, 1)
-                    Dim H104706 As Decimal = cm.Round(H104306_0 * H104606, 0, 1)
-                    Dim H104707 As Decimal = cm.Round(H104307_0 * H104607, 0, 1)
-                    Dim H104708 As Decimal = cm.Round(H104308_0 * H104608, 0, 1)
-                    Dim H104709 As Decimal = cm.Round(H104309_0 * H104609, 0, 1)
-                    Dim H104710 As Decimal = cm.Round(H104310_0 * H104610, 0, 1)
-                    Dim H104711 As Decimal = cm.Round(H104311_0 * H104611, 0, 1)
-                    Dim H104712 As Decimal = cm.Round(H104312_0 * H104612, 0, 1)
-                    Dim H104713 As Decimal = cm.Round(H104313_0 * H104613, 0, 1)
-                    Dim H104714 As Decimal = cm.Round(H104314_0 * H104614, 0, 1)
-                    Dim H104715 As Decimal = cm.Round(H104315_0 * H104615, 0, 1)
+                    Dim H104701 As Decimal = cm.Round(H104301_0 * H104601, 0, MidpointRounding.AwayFromZero)
+                    Dim H104702 As Decimal = cm.Round(H104302_0 * H104602, 0, MidpointRounding.AwayFromZero)
+                    Dim H104703 As Decimal = cm.Round(H104303_0 * H104603, 0, MidpointRounding.AwayFromZero)
+                    Dim H104704 As Decimal = cm.Round(H104304_0 * H104604, 0, MidpointRounding.AwayFromZero)
+                    Dim H104705 As Decimal = cm.Round(H104305_0 * H104605, 0, MidpointRounding.AwayFromZero)
+                    Dim H104706 As Decimal = cm.Round(H104306_0 * H104606, 0, MidpointRounding.AwayFromZero)
+                    Dim H104707 As Decimal = cm.Round(H104307_0 * H104607, 0, MidpointRounding.AwayFromZero)
+                    Dim H104708 As Decimal = cm.Round(H104308_0 * H104608, 0, MidpointRounding.AwayFromZero)
+                    Dim H104709 As Decimal = cm.Round(H104309_0 * H104609, 0, MidpointRounding.AwayFromZero)
+                    Dim H104710 As Decimal = cm.Round(H104310_0 * H104610, 0, MidpointRounding.AwayFromZero)
+                    Dim H104711 As Decimal = cm.Round(H104311_0 * H104611, 0, MidpointRounding.AwayFromZero)
+                    Dim H104712 As Decimal = cm.Round(H104312_0 * H104612, 0, MidpointRounding.AwayFromZero)
+                    Dim H104713 As Decimal = cm.Round(H104313_0 * H104613, 0, MidpointRounding.AwayFromZero)
+                    Dim H104714 As Decimal = cm.Round(H104314_0 * H104614, 0, MidpointRounding.AwayFromZero)
+                    Dim H104715 As Decimal = cm.Round(H104315_0 * H104615, 0, MidpointRounding.AwayFromZero)
 
                     Dim H1047_SUM As Decimal = H104701 + H104702 + H104703 + H104704 + H104705 + H104706 + H104707 + H104708 + H104709 + H104710 + H104711 + H104712 + H104713 + H104714 + H104715
                     ' Written as H1203 and subtracted in the remainder amounts above.
@@ -452,12 +452,12 @@ Partial Public Class ClsKousin
                     ' the HENY08001A shares. Example: second total 600 over H1211 3,000 gives
                     ' 0.2000.
                     Dim H1032 As Decimal = cm.Round(If(H0011_0014__0071_0074__0171_0174 <> 0, If(H1211 <> 0, H0031_0034__0051_0054__0091_0094__0111_0114__0161_0164 / H1211, 0), If(H0031_0034__0051_0054__0091_0094__0111_0114__0161_0164 = 0, 0, 1 - (H104201_R_0 + H104202_R_0 + H104203_R_0 + H104204_R_0 + H104205_R_0 + H104206_R_0 + H104207_R_0 + H104208_R_0 + H104209_R_0 + H104210_R_0 + H104211_R_0 + H104212_R_0 + H104213_R_0 + H104214_R_0 + H104215_R_0) _
-                                                    - (H104201 + H104202 + H104203 + H104204 + H104205 + H104206 + H104207 + H104208 + H104209 + H104210 + H104211 + H104212 + H104213 + H104214 + H104215))), 4, 1)
+                                                    - (H104201 + H104202 + H104203 + H104204 + H104205 + H104206 + H104207 + H104208 + H104209 + H104210 + H104211 + H104212 + H104213 + H104214 + H104215))), 4, MidpointRounding.AwayFromZero)
                     ' Amount for the second component. With a nonzero first component it is H0074
                     ' times H1032, or the raw second total when H1032 is 0. Otherwise it is the
                     ' remainder H0074 minus slot amounts minus the H1203 read from HENY08001A.
                     ' Example: 1,000,000 × 0.2000 = 200,000.
-                    Dim H1033 As Decimal = cm.Round(If(H0011_0014__0071_0074__0171_0174 <> 0, If(H1032 = 0, H0031_0034__0051_0054__0091_0094__0111_0114__0161_0164, H0074 * H1032), If(H0031_0034__0051_0054__0091_0094__0111_0114__0161_0164 = 0, 0, H0074 - H1043_SUM - H1203)), 0, 1)
+                    Dim H1033 As Decimal = cm.Round(If(H0011_0014__0071_0074__0171_0174 <> 0, If(H1032 = 0, H0031_0034__0051_0054__0091_0094__0111_0114__0161_0164, H0074 * H1032), If(H0031_0034__0051_0054__0091_0094__0111_0114__0161_0164 = 0, 0, H0074 - H1043_SUM - H1203)), 0, MidpointRounding.AwayFromZero)
                     ' Amount left for the first component, so that all parts add up to H0074.
                     ' Example: 1,000,000 − 200,000 − 500,000 slot amounts − 100,000 HENY08001A
                     ' H1203 = 200,000. It is 0 whenever the first component total is 0.

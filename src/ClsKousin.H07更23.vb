@@ -311,21 +311,21 @@ Partial Public Class ClsKousin
                     ' is guarded against a zero 合計, because Decimal division by zero throws.
                     Dim 合計 As Decimal = 健診時負担 + 結果時負担 + 主食計 + 療養費給付費計
                     ' Example: 主食医科入院 300 with 合計 1,200 gives 0.25 before cm.Round.
-                    Dim 主食医科入院構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食医科入院 / 合計), 4, 1)
-                    Dim 主食医科入院外構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食医科入院外 / 合計), 4, 1)
-                    Dim 主食医科調剤構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食医科調剤 / 合計), 4, 1)
-                    Dim 主食医科訪問看護構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食医科訪問看護 / 合計), 4, 1)
-                    Dim 主食特定薬剤構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食特定薬剤 / 合計), 4, 1)
-                    Dim 主食歯科構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食歯科 / 合計), 4, 1)
-                    Dim 主食歯科訪問看護構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食歯科訪問看護 / 合計), 4, 1)
-                    Dim 主食柔整構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食柔整 / 合計), 4, 1)
-                    Dim 主食鍼灸構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食鍼灸 / 合計), 4, 1)
-                    Dim 主食あんま構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食あんま / 合計), 4, 1)
-                    Dim 主食訪問リハ構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食訪問リハ / 合計), 4, 1)
-                    Dim 主食療養構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食療養 / 合計), 4, 1)
-                    Dim 主食移送構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食移送 / 合計), 4, 1)
-                    Dim 主食出産育児一時金構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食出産育児一時金 / 合計), 4, 1)
-                    Dim 主食葬祭費構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食葬祭費 / 合計), 4, 1)
+                    Dim 主食医科入院構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食医科入院 / 合計), 4, MidpointRounding.AwayFromZero)
+                    Dim 主食医科入院外構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食医科入院外 / 合計), 4, MidpointRounding.AwayFromZero)
+                    Dim 主食医科調剤構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食医科調剤 / 合計), 4, MidpointRounding.AwayFromZero)
+                    Dim 主食医科訪問看護構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食医科訪問看護 / 合計), 4, MidpointRounding.AwayFromZero)
+                    Dim 主食特定薬剤構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食特定薬剤 / 合計), 4, MidpointRounding.AwayFromZero)
+                    Dim 主食歯科構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食歯科 / 合計), 4, MidpointRounding.AwayFromZero)
+                    Dim 主食歯科訪問看護構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食歯科訪問看護 / 合計), 4, MidpointRounding.AwayFromZero)
+                    Dim 主食柔整構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食柔整 / 合計), 4, MidpointRounding.AwayFromZero)
+                    Dim 主食鍼灸構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食鍼灸 / 合計), 4, MidpointRounding.AwayFromZero)
+                    Dim 主食あんま構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食あんま / 合計), 4, MidpointRounding.AwayFromZero)
+                    Dim 主食訪問リハ構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食訪問リハ / 合計), 4, MidpointRounding.AwayFromZero)
+                    Dim 主食療養構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食療養 / 合計), 4, MidpointRounding.AwayFromZero)
+                    Dim 主食移送構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食移送 / 合計), 4, MidpointRounding.AwayFromZero)
+                    Dim 主食出産育児一時金構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食出産育児一時金 / 合計), 4, MidpointRounding.AwayFromZero)
+                    Dim 主食葬祭費構成割合健診時有 As Decimal = cm.Round(If(合計 = 0, 0, 主食葬祭費 / 合計), 4, MidpointRounding.AwayFromZero)
 
                     Dim 参照後医療費計 As Decimal = Refer2("HENY08003A", "H2203", "NENDO = '" & dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD"), "")
                     Dim 参照所食後医療費計 As Decimal = Refer2("HENY08003A", "H2207", "NENDO = '" & dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD"), "")
@@ -376,21 +376,21 @@ Partial Public Class ClsKousin
                     ' A nonzero share spreads the base as base × share. Example: 1,000,000 × 0.25
                     ' = 250,000. A zero share, including every share when 合計 is 0, passes the
                     ' original 主食 amount from the row through unchanged.
-                    Dim 所食医科入院額 As Decimal = cm.Round(If(構成割合医科入院 = 0, 主食医科入院, 主食補正率健診時有 * 構成割合医科入院), 0, 1)
-                    Dim 所食医科入院外額 As Decimal = cm.Round(If(構成割合医科入院外 = 0, 主食医科入院外, 主食補正率健診時有 * 構成割合医科入院外), 0, 1)
-                    Dim 所食医科調剤額 As Decimal = cm.Round(If(構成割合医科調剤 = 0, 主食医科調剤, 主食補正率健診時有 * 構成割合医科調剤), 0, 1)
-                    Dim 所食医科訪問看護額 As Decimal = cm.Round(If(構成割合医科訪問看護 = 0, 主食医科訪問看護, 主食補正率健診時有 * 構成割合医科訪問看護), 0, 1)
-                    Dim 所食特定薬剤額 As Decimal = cm.Round(If(構成割合特定薬剤 = 0, 主食特定薬剤, 主食補正率健診時有 * 構成割合特定薬剤), 0, 1)
-                    Dim 所食歯科額 As Decimal = cm.Round(If(構成割合歯科 = 0, 主食歯科, 主食補正率健診時有 * 構成割合歯科), 0, 1)
-                    Dim 所食歯科訪問看護額 As Decimal = cm.Round(If(構成割合歯科訪問看護 = 0, 主食歯科訪問看護, 主食補正率健診時有 * 構成割合歯科訪問看護), 0, 1)
-                    Dim 所食柔整額 As Decimal = cm.Round(If(構成割合柔整 = 0, 主食柔整, 主食補正率健診時有 * 構成割合柔整), 0, 1)
-                    Dim 所食鍼灸額 As Decimal = cm.Round(If(構成割合鍼灸 = 0, 主食鍼灸, 主食補正率健診時有 * 構成割合鍼灸), 0, 1)
-                    Dim 所食あんま額 As Decimal = cm.Round(If(構成割合あんま = 0, 主食あんま, 主食補正率健診時有 * 構成割合あんま), 0, 1)
-                    Dim 所食訪問リハ額 As Decimal = cm.Round(If(構成割合訪問リハ = 0, 主食訪問リハ, 主食補正率健診時有 * 構成割合訪問リハ), 0, 1)
-                    Dim 所食療養額 As Decimal = cm.Round(If(構成割合療養 = 0, 主食療養, 主食補正率健診時有 * 構成割合療養), 0, 1)
-                    Dim 所食移送額 As Decimal = cm.Round(If(構成割合移送 = 0, 主食移送, 主食補正率健診時有 * 構成割合移送), 0, 1)
-                    Dim 所食出産育児一時金額 As Decimal = cm.Round(If(構成割合出産育児一時金 = 0, 主食出産育児一時金, 主食補正率健診時有 * 構成割合出産育児一時金), 0, 1)
-                    Dim 所食葬祭費額 As Decimal = cm.Round(If(構成割合葬祭費 = 0, 主食葬祭費, 主食補正率健診時有 * 構成割合葬祭費), 0, 1)
+                    Dim 所食医科入院額 As Decimal = cm.Round(If(構成割合医科入院 = 0, 主食医科入院, 主食補正率健診時有 * 構成割合医科入院), 0, MidpointRounding.AwayFromZero)
+                    Dim 所食医科入院外額 As Decimal = cm.Round(If(構成割合医科入院外 = 0, 主食医科入院外, 主食補正率健診時有 * 構成割合医科入院外), 0, MidpointRounding.AwayFromZero)
+                    Dim 所食医科調剤額 As Decimal = cm.Round(If(構成割合医科調剤 = 0, 主食医科調剤, 主食補正率健診時有 * 構成割合医科調剤), 0, MidpointRounding.AwayFromZero)
+                    Dim 所食医科訪問看護額 As Decimal = cm.Round(If(構成割合医科訪問看護 = 0, 主食医科訪問看護, 主食補正率健診時有 * 構成割合医科訪問看護), 0, MidpointRounding.AwayFromZero)
+                    Dim 所食特定薬剤額 As Decimal = cm.Round(If(構成割合特定薬剤 = 0, 主食特定薬剤, 主食補正率健診時有 * 構成割合特定薬剤), 0, MidpointRounding.AwayFromZero)
+                    Dim 所食歯科額 As Decimal = cm.Round(If(構成割合歯科 = 0, 主食歯科, 主食補正率健診時有 * 構成割合歯科), 0, MidpointRounding.AwayFromZero)
+                    Dim 所食歯科訪問看護額 As Decimal = cm.Round(If(構成割合歯科訪問看護 = 0, 主食歯科訪問看護, 主食補正率健診時有 * 構成割合歯科訪問看護), 0, MidpointRounding.AwayFromZero)
+                    Dim 所食柔整額 As Decimal = cm.Round(If(構成割合柔整 = 0, 主食柔整, 主食補正率健診時有 * 構成割合柔整), 0, MidpointRounding.AwayFromZero)
+                    Dim 所食鍼灸額 As Decimal = cm.Round(If(構成割合鍼灸 = 0, 主食鍼灸, 主食補正率健診時有 * 構成割合鍼灸), 0, MidpointRounding.AwayFromZero)
+                    Dim 所食あんま額 As Decimal = cm.Round(If(構成割合あんま = 0, 主食あんま, 主食補正率健診時有 * 構成割合あんま), 0, MidpointRounding.AwayFromZero)
+                    Dim 所食訪問リハ額 As Decimal = cm.Round(If(構成割合訪問リハ = 0, 主食訪問リハ, 主食補正率健診時有 * 構成割合訪問リハ), 0, MidpointRounding.AwayFromZero)
+                    Dim 所食療養額 As Decimal = cm.Round(If(構成割合療養 = 0, 主食療養, 主食補正率健診時有 * 構成割合療養), 0, MidpointRounding.AwayFromZero)
+                    Dim 所食移送額 As Decimal = cm.Round(If(構成割合移送 = 0, 主食移送, 主食補正率健診時有 * 構成割合移送), 0, MidpointRounding.AwayFromZero)
+                    Dim 所食出産育児一時金額 As Decimal = cm.Round(If(構成割合出産育児一時金 = 0, 主食出産育児一時金, 主食補正率健診時有 * 構成割合出産育児一時金), 0, MidpointRounding.AwayFromZero)
+                    Dim 所食葬祭費額 As Decimal = cm.Round(If(構成割合葬祭費 = 0, 主食葬祭費, 主食補正率健診時有 * 構成割合葬祭費), 0, MidpointRounding.AwayFromZero)
                     ' This residual makes the amounts add up to 主食補正率健診時有. It subtracts the
                     ' fourteen other category amounts and the fifteen 老 values, but not 所食医科入院額,
                     ' so any rounding left over lands in 医科入院. Example: base 1,000,000, others
@@ -435,21 +435,21 @@ Partial Public Class ClsKousin
                     ' from 01 to 15. 医科入院 uses H204601 and 葬祭費 uses H204615. Example: 250,000 ×
                     ' 0.9 = 225,000. Keep the factor order aligned with the column suffixes when
                     ' adding or reordering categories.
-                    Dim 補正医科入院額 As Decimal = cm.Round(確定医科入院額 * 主食後鍼灸, 0, 1)
-                    Dim 補正医科入院外額 As Decimal = cm.Round(確定医科入院外額 * 主食後鍼灸容易, 0, 1)
-                    Dim 補正医科調剤額 As Decimal = cm.Round(確定医科調剤額 * 主食後あんま, 0, 1)
-                    Dim 補正医科訪問看護額 As Decimal = cm.Round(確定医科訪問看護額 * 主食後あんま容易, 0, 1)
-                    Dim 補正特定薬剤額 As Decimal = cm.Round(確定特定薬剤額 * 主食後訪問リハ, 0, 1)
-                    Dim 補正歯科額 As Decimal = cm.Round(確定歯科額 * 主食後訪問リハ容易, 0, 1)
-                    Dim 補正歯科訪問看護額 As Decimal = cm.Round(確定歯科訪問看護額 * 主食後療養, 0, 1)
-                    Dim 補正柔整額 As Decimal = cm.Round(確定柔整額 * 主食後療養容易, 0, 1)
-                    Dim 補正鍼灸額 As Decimal = cm.Round(確定鍼灸額 * 主食後移送, 0, 1)
-                    Dim 補正あんま額 As Decimal = cm.Round(確定あんま額 * 主食後移送容易, 0, 1)
-                    Dim 補正訪問リハ額 As Decimal = cm.Round(確定訪問リハ額 * 主食後出産育児一時金, 0, 1)
-                    Dim 補正療養額 As Decimal = cm.Round(確定療養額 * 主食後出産育児一時金容易, 0, 1)
-                    Dim 補正移送額 As Decimal = cm.Round(確定移送額 * 主食後葬祭費, 0, 1)
-                    Dim 補正出産育児一時金額 As Decimal = cm.Round(確定出産育児一時金額 * 主食後葬祭費容易, 0, 1)
-                    Dim 補正葬祭費額 As Decimal = cm.Round(確定葬祭費額 * 主食後情報提供分, 0, 1)
+                    Dim 補正医科入院額 As Decimal = cm.Round(確定医科入院額 * 主食後鍼灸, 0, MidpointRounding.AwayFromZero)
+                    Dim 補正医科入院外額 As Decimal = cm.Round(確定医科入院外額 * 主食後鍼灸容易, 0, MidpointRounding.AwayFromZero)
+                    Dim 補正医科調剤額 As Decimal = cm.Round(確定医科調剤額 * 主食後あんま, 0, MidpointRounding.AwayFromZero)
+                    Dim 補正医科訪問看護額 As Decimal = cm.Round(確定医科訪問看護額 * 主食後あんま容易, 0, MidpointRounding.AwayFromZero)
+                    Dim 補正特定薬剤額 As Decimal = cm.Round(確定特定薬剤額 * 主食後訪問リハ, 0, MidpointRounding.AwayFromZero)
+                    Dim 補正歯科額 As Decimal = cm.Round(確定歯科額 * 主食後訪問リハ容易, 0, MidpointRounding.AwayFromZero)
+                    Dim 補正歯科訪問看護額 As Decimal = cm.Round(確定歯科訪問看護額 * 主食後療養, 0, MidpointRounding.AwayFromZero)
+                    Dim 補正柔整額 As Decimal = cm.Round(確定柔整額 * 主食後療養容易, 0, MidpointRounding.AwayFromZero)
+                    Dim 補正鍼灸額 As Decimal = cm.Round(確定鍼灸額 * 主食後移送, 0, MidpointRounding.AwayFromZero)
+                    Dim 補正あんま額 As Decimal = cm.Round(確定あんま額 * 主食後移送容易, 0, MidpointRounding.AwayFromZero)
+                    Dim 補正訪問リハ額 As Decimal = cm.Round(確定訪問リハ額 * 主食後出産育児一時金, 0, MidpointRounding.AwayFromZero)
+                    Dim 補正療養額 As Decimal = cm.Round(確定療養額 * 主食後出産育児一時金容易, 0, MidpointRounding.AwayFromZero)
+                    Dim 補正移送額 As Decimal = cm.Round(確定移送額 * 主食後葬祭費, 0, MidpointRounding.AwayFromZero)
+                    Dim 補正出産育児一時金額 As Decimal = cm.Round(確定出産育児一時金額 * 主食後葬祭費容易, 0, MidpointRounding.AwayFromZero)
+                    Dim 補正葬祭費額 As Decimal = cm.Round(確定葬祭費額 * 主食後情報提供分, 0, MidpointRounding.AwayFromZero)
 
                     ' 確定額計 is written to H2203 and feeds the residuals at 403 and 404. 補正額計 is
                     ' written to H2207.
@@ -460,12 +460,12 @@ Partial Public Class ClsKousin
                     ' Otherwise it is 0 when there is no 結果時負担, or else the remainder after the
                     ' fifteen shares and the fifteen HENY08003A values. Example of the remainder:
                     ' shares 0.85, HENY08003A values 0.05, result 0.10.
-                    Dim 結果時構成割合 As Decimal = cm.Round(If(健診時負担 <> 0, If(合計 <> 0, 結果時負担 / 合計, 0), If(結果時負担 = 0, 0, (1 - (構成割合医科入院 + 構成割合医科入院外 + 構成割合医科調剤 + 構成割合医科訪問看護 + 構成割合特定薬剤 + 構成割合歯科 + 構成割合歯科訪問看護 + 構成割合柔整 + 構成割合鍼灸 + 構成割合あんま + 構成割合訪問リハ + 構成割合療養 + 構成割合移送 + 構成割合出産育児一時金 + 構成割合葬祭費)) - (自己負担額 + 医療給付費 + 移送給付費 + 出産育児一時金 + 葬祭費 + 合計1 + 葬祭費2 + 概算額療養 + 概算額移送 + 概算額後期療養 + 概算額葬祭費 + その他葬祭費 + その他葬祭費2 + 合計2 + 概算額合計))), 4, 1)
+                    Dim 結果時構成割合 As Decimal = cm.Round(If(健診時負担 <> 0, If(合計 <> 0, 結果時負担 / 合計, 0), If(結果時負担 = 0, 0, (1 - (構成割合医科入院 + 構成割合医科入院外 + 構成割合医科調剤 + 構成割合医科訪問看護 + 構成割合特定薬剤 + 構成割合歯科 + 構成割合歯科訪問看護 + 構成割合柔整 + 構成割合鍼灸 + 構成割合あんま + 構成割合訪問リハ + 構成割合療養 + 構成割合移送 + 構成割合出産育児一時金 + 構成割合葬祭費)) - (自己負担額 + 医療給付費 + 移送給付費 + 出産育児一時金 + 葬祭費 + 合計1 + 葬祭費2 + 概算額療養 + 概算額移送 + 概算額後期療養 + 概算額葬祭費 + その他葬祭費 + その他葬祭費2 + 合計2 + 概算額合計))), 4, MidpointRounding.AwayFromZero)
                     ' If 健診時負担 is present, the result amount is base × 結果時構成割合, or the raw 結果時負担
                     ' when that share is 0. If only 結果時負担 is present, it takes whatever the base
                     ' has left after 確定額計 and 参照後医療費計. If there is no 結果時負担, it is 0. This depends
                     ' on 確定額計, so it must stay after 399.
-                    Dim 結果時額 As Decimal = cm.Round(If(健診時負担 <> 0, If(結果時構成割合 = 0, 結果時負担, 主食補正率健診時有 * 結果時構成割合), If(結果時負担 = 0, 0, 主食補正率健診時有 - 確定額計 - 参照後医療費計)), 0, 1)
+                    Dim 結果時額 As Decimal = cm.Round(If(健診時負担 <> 0, If(結果時構成割合 = 0, 結果時負担, 主食補正率健診時有 * 結果時構成割合), If(結果時負担 = 0, 0, 主食補正率健診時有 - 確定額計 - 参照後医療費計)), 0, MidpointRounding.AwayFromZero)
                     ' This is a residual and must come after 403 and 399. Nothing is rounded here,
                     ' and every term is already a rounded amount or a value read in. Example: base
                     ' 1,000,000 minus 結果時額 40,000, 確定額計 900,000 and 参照後医療費計 20,000 gives 40,000.

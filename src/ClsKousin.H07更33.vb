@@ -200,15 +200,15 @@ Partial Public Class ClsKousin
                     ' rounded to 4 places with cm.Round mode 1. For example, 250 over 1000 gives
                     ' 0.25. The zero test avoids the exception that Decimal division by zero
                     ' raises.
-                    Dim H03221 As Decimal = cm.Round(If(H04342072 = 0, 0, (H0030410101 / H04342072)), 4, 1)
-                    Dim H03222 As Decimal = cm.Round(If(H04342072 = 0, 0, (H0030410102 / H04342072)), 4, 1)
-                    Dim H03223 As Decimal = cm.Round(If(H04342072 = 0, 0, (H0030410103 / H04342072)), 4, 1)
-                    Dim H03224 As Decimal = cm.Round(If(H04342072 = 0, 0, (H0030410104 / H04342072)), 4, 1)
-                    Dim H03225 As Decimal = cm.Round(If(H04342072 = 0, 0, (H0030410105 / H04342072)), 4, 1)
-                    Dim H03226 As Decimal = cm.Round(If(H04342072 = 0, 0, (H0030410106 / H04342072)), 4, 1)
-                    Dim H03227 As Decimal = cm.Round(If(H04342072 = 0, 0, (H0030410107 / H04342072)), 4, 1)
-                    Dim H03228 As Decimal = cm.Round(If(H04342072 = 0, 0, (H0030410108 / H04342072)), 4, 1)
-                    Dim H03229 As Decimal = cm.Round(If(H04342072 = 0, 0, (H0030410109 / H04342072)), 4, 1)
+                    Dim H03221 As Decimal = cm.Round(If(H04342072 = 0, 0, (H0030410101 / H04342072)), 4, MidpointRounding.AwayFromZero)
+                    Dim H03222 As Decimal = cm.Round(If(H04342072 = 0, 0, (H0030410102 / H04342072)), 4, MidpointRounding.AwayFromZero)
+                    Dim H03223 As Decimal = cm.Round(If(H04342072 = 0, 0, (H0030410103 / H04342072)), 4, MidpointRounding.AwayFromZero)
+                    Dim H03224 As Decimal = cm.Round(If(H04342072 = 0, 0, (H0030410104 / H04342072)), 4, MidpointRounding.AwayFromZero)
+                    Dim H03225 As Decimal = cm.Round(If(H04342072 = 0, 0, (H0030410105 / H04342072)), 4, MidpointRounding.AwayFromZero)
+                    Dim H03226 As Decimal = cm.Round(If(H04342072 = 0, 0, (H0030410106 / H04342072)), 4, MidpointRounding.AwayFromZero)
+                    Dim H03227 As Decimal = cm.Round(If(H04342072 = 0, 0, (H0030410107 / H04342072)), 4, MidpointRounding.AwayFromZero)
+                    Dim H03228 As Decimal = cm.Round(If(H04342072 = 0, 0, (H0030410108 / H04342072)), 4, MidpointRounding.AwayFromZero)
+                    Dim H03229 As Decimal = cm.Round(If(H04342072 = 0, 0, (H0030410109 / H04342072)), 4, MidpointRounding.AwayFromZero)
                     ' Remainder after the other eight rounded ratios, so the first slot absorbs
                     ' rounding. For example, if the eight ratios total 0.6667, H0322 is 0.3333 and
                     ' the nine ratios sum to 1.0000.
@@ -237,15 +237,15 @@ Partial Public Class ClsKousin
                     ' A zero ratio falls back to the raw H3041xx value instead of a share of
                     ' H05026. Otherwise the amount is H05026 times the ratio, rounded to a whole
                     ' number. For example, 1000000 times 0.25 gives 250000.
-                    Dim H0230440209 As Decimal = cm.Round(If(H0122012309 = 0, H0030410101, (H05026 * H0122012309)), 0, 1)
-                    Dim H0230440210 As Decimal = cm.Round(If(H0122012310 = 0, H0030410102, (H05026 * H0122012310)), 0, 1)
-                    Dim H0230440211 As Decimal = cm.Round(If(H0122012311 = 0, H0030410103, (H05026 * H0122012311)), 0, 1)
-                    Dim H0230440212 As Decimal = cm.Round(If(H0122012312 = 0, H0030410104, (H05026 * H0122012312)), 0, 1)
-                    Dim H0230440213 As Decimal = cm.Round(If(H0122012313 = 0, H0030410105, (H05026 * H0122012313)), 0, 1)
-                    Dim H0230440214 As Decimal = cm.Round(If(H0122012314 = 0, H0030410106, (H05026 * H0122012314)), 0, 1)
-                    Dim H0230440215 As Decimal = cm.Round(If(H0122012315 = 0, H0030410107, (H05026 * H0122012315)), 0, 1)
-                    Dim H0230440216 As Decimal = cm.Round(If(H0122012316 = 0, H0030410108, (H05026 * H0122012316)), 0, 1)
-                    Dim H0230440217 As Decimal = cm.Round(If(H0122012317 = 0, H0030410109, (H05026 * H0122012317)), 0, 1)
+                    Dim H0230440209 As Decimal = cm.Round(If(H0122012309 = 0, H0030410101, (H05026 * H0122012309)), 0, MidpointRounding.AwayFromZero)
+                    Dim H0230440210 As Decimal = cm.Round(If(H0122012310 = 0, H0030410102, (H05026 * H0122012310)), 0, MidpointRounding.AwayFromZero)
+                    Dim H0230440211 As Decimal = cm.Round(If(H0122012311 = 0, H0030410103, (H05026 * H0122012311)), 0, MidpointRounding.AwayFromZero)
+                    Dim H0230440212 As Decimal = cm.Round(If(H0122012312 = 0, H0030410104, (H05026 * H0122012312)), 0, MidpointRounding.AwayFromZero)
+                    Dim H0230440213 As Decimal = cm.Round(If(H0122012313 = 0, H0030410105, (H05026 * H0122012313)), 0, MidpointRounding.AwayFromZero)
+                    Dim H0230440214 As Decimal = cm.Round(If(H0122012314 = 0, H0030410106, (H05026 * H0122012314)), 0, MidpointRounding.AwayFromZero)
+                    Dim H0230440215 As Decimal = cm.Round(If(H0122012315 = 0, H0030410107, (H05026 * H0122012315)), 0, MidpointRounding.AwayFromZero)
+                    Dim H0230440216 As Decimal = cm.Round(If(H0122012316 = 0, H0030410108, (H05026 * H0122012316)), 0, MidpointRounding.AwayFromZero)
+                    Dim H0230440217 As Decimal = cm.Round(If(H0122012317 = 0, H0030410109, (H05026 * H0122012317)), 0, MidpointRounding.AwayFromZero)
                     ' Remainder after the other eight rounded amounts, so the nine amounts add up
                     ' to H05026 exactly. For example, 1000000 minus eight amounts totalling 749999
                     ' gives 250001.
@@ -275,25 +275,25 @@ Partial Public Class ClsKousin
                     Dim H032040703 As Decimal = (H0230430309 + H0230430310 + H0230430311 + H0230430312 + H0230430313 + H0230430314 + H0230430315 + H0230430316 + H0230430317)
                     ' Per-slot product of the chosen amount and the H3046xx value, rounded to a
                     ' whole number. Their sum is written to H3207.
-                    Dim H0030460901 As Decimal = cm.Round(H0230430309 * H0030460101, 0, 1)
-                    Dim H0030460902 As Decimal = cm.Round(H0230430310 * H0030460102, 0, 1)
-                    Dim H0030460903 As Decimal = cm.Round(H0230430311 * H0030460103, 0, 1)
-                    Dim H0030460904 As Decimal = cm.Round(H0230430312 * H0030460104, 0, 1)
-                    Dim H0030460905 As Decimal = cm.Round(H0230430313 * H0030460105, 0, 1)
-                    Dim H0030460906 As Decimal = cm.Round(H0230430314 * H0030460106, 0, 1)
-                    Dim H0030460907 As Decimal = cm.Round(H0230430315 * H0030460107, 0, 1)
-                    Dim H0030460908 As Decimal = cm.Round(H0230430316 * H0030460108, 0, 1)
-                    Dim H0030460909 As Decimal = cm.Round(H0230430317 * H0030460109, 0, 1)
+                    Dim H0030460901 As Decimal = cm.Round(H0230430309 * H0030460101, 0, MidpointRounding.AwayFromZero)
+                    Dim H0030460902 As Decimal = cm.Round(H0230430310 * H0030460102, 0, MidpointRounding.AwayFromZero)
+                    Dim H0030460903 As Decimal = cm.Round(H0230430311 * H0030460103, 0, MidpointRounding.AwayFromZero)
+                    Dim H0030460904 As Decimal = cm.Round(H0230430312 * H0030460104, 0, MidpointRounding.AwayFromZero)
+                    Dim H0030460905 As Decimal = cm.Round(H0230430313 * H0030460105, 0, MidpointRounding.AwayFromZero)
+                    Dim H0030460906 As Decimal = cm.Round(H0230430314 * H0030460106, 0, MidpointRounding.AwayFromZero)
+                    Dim H0030460907 As Decimal = cm.Round(H0230430315 * H0030460107, 0, MidpointRounding.AwayFromZero)
+                    Dim H0030460908 As Decimal = cm.Round(H0230430316 * H0030460108, 0, MidpointRounding.AwayFromZero)
+                    Dim H0030460909 As Decimal = cm.Round(H0230430317 * H0030460109, 0, MidpointRounding.AwayFromZero)
                     Dim H0230470450 As Decimal = (H0030460901 + H0030460902 + H0030460903 + H0030460904 + H0030460905 + H0030460906 + H0030460907 + H0030460908 + H0030460909)
                     ' Share for the second linked sum, rounded to 4 places. If H01020331 is
                     ' nonzero, it is H01020332 over the denominator, or 0 when the denominator is
                     ' 0. If H01020331 is zero and H01020332 is also zero, it is 0. Otherwise it is
                     ' 1 minus the nine slot ratios.
-                    Dim H02304910 As Decimal = cm.Round(If(H01020331 <> 0, If(H04342072 <> 0, (H01020332 / H04342072), 0), If(H01020332 = 0, 0, (1 - (H0122012309 + H0122012310 + H0122012311 + H0122012312 + H0122012313 + H0122012314 + H0122012315 + H0122012316 + H0122012317)))), 4, 1)
+                    Dim H02304910 As Decimal = cm.Round(If(H01020331 <> 0, If(H04342072 <> 0, (H01020332 / H04342072), 0), If(H01020332 = 0, 0, (1 - (H0122012309 + H0122012310 + H0122012311 + H0122012312 + H0122012313 + H0122012314 + H0122012315 + H0122012316 + H0122012317)))), 4, MidpointRounding.AwayFromZero)
                     ' If H01020331 is nonzero, this is H05026 times the share, or H01020332 itself
                     ' when the share rounds to 0. If H01020331 is zero, it is the rest of H05026
                     ' after the nine slot amounts, or 0 when H01020332 is also zero.
-                    Dim H0230491001 As Decimal = cm.Round(If(H01020331 <> 0, If(H02304910 = 0, H01020332, (H05026 * H02304910)), If(H01020332 = 0, 0, (H05026 - H032040703))), 0, 1)
+                    Dim H0230491001 As Decimal = cm.Round(If(H01020331 <> 0, If(H02304910 = 0, H01020332, (H05026 * H02304910)), If(H01020332 = 0, 0, (H05026 - H032040703))), 0, MidpointRounding.AwayFromZero)
                     ' Remainder, so that this figure, H0230491001 and the nine slot amounts add
                     ' back to H05026. For example, 1000000 - 200000 - 700000 gives 100000. It is 0
                     ' whenever H01020331 is 0.

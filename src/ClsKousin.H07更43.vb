@@ -207,17 +207,17 @@ Partial Public Class ClsKousin
                     Dim H0314 As Decimal = Refer2("HENY071", "H0314", "NENDO = '" & tb1("tb1_NENDO") & "'" & " And " & "TCD" & " = " & tb1("tb1_TCD") & " And " & "HCD" & " = " & tb1("tb1_HCD"), "")
 
                     '按分割合
-                    Dim H404101_16 As Decimal = cm.Round(If(H0016 = 0, 0, H404101 / H0016), 4, 1)
+                    Dim H404101_16 As Decimal = cm.Round(If(H0016 = 0, 0, H404101 / H0016), 4, MidpointRounding.AwayFromZero)
                     ' Every ratio divides by the same H0016. For example, 250 / 1000 = 0.25. The
                     ' guard makes every ratio 0 instead of dividing by zero.
-                    Dim H404102_16 As Decimal = cm.Round(If(H0016 = 0, 0, H404102 / H0016), 4, 1)
-                    Dim H404103_16 As Decimal = cm.Round(If(H0016 = 0, 0, H404103 / H0016), 4, 1)
-                    Dim H404104_16 As Decimal = cm.Round(If(H0016 = 0, 0, H404104 / H0016), 4, 1)
-                    Dim H404105_16 As Decimal = cm.Round(If(H0016 = 0, 0, H404105 / H0016), 4, 1)
-                    Dim H404106_16 As Decimal = cm.Round(If(H0016 = 0, 0, H404106 / H0016), 4, 1)
-                    Dim H404107_16 As Decimal = cm.Round(If(H0016 = 0, 0, H404107 / H0016), 4, 1)
-                    Dim H404108_16 As Decimal = cm.Round(If(H0016 = 0, 0, H404108 / H0016), 4, 1)
-                    Dim H404109_16 As Decimal = cm.Round(If(H0016 = 0, 0, H404109 / H0016), 4, 1)
+                    Dim H404102_16 As Decimal = cm.Round(If(H0016 = 0, 0, H404102 / H0016), 4, MidpointRounding.AwayFromZero)
+                    Dim H404103_16 As Decimal = cm.Round(If(H0016 = 0, 0, H404103 / H0016), 4, MidpointRounding.AwayFromZero)
+                    Dim H404104_16 As Decimal = cm.Round(If(H0016 = 0, 0, H404104 / H0016), 4, MidpointRounding.AwayFromZero)
+                    Dim H404105_16 As Decimal = cm.Round(If(H0016 = 0, 0, H404105 / H0016), 4, MidpointRounding.AwayFromZero)
+                    Dim H404106_16 As Decimal = cm.Round(If(H0016 = 0, 0, H404106 / H0016), 4, MidpointRounding.AwayFromZero)
+                    Dim H404107_16 As Decimal = cm.Round(If(H0016 = 0, 0, H404107 / H0016), 4, MidpointRounding.AwayFromZero)
+                    Dim H404108_16 As Decimal = cm.Round(If(H0016 = 0, 0, H404108 / H0016), 4, MidpointRounding.AwayFromZero)
+                    Dim H404109_16 As Decimal = cm.Round(If(H0016 = 0, 0, H404109 / H0016), 4, MidpointRounding.AwayFromZero)
                     ' Slot 1 is taken as the remainder so that rounding lands on one slot. For
                     ' example, if ratios 2 to 9 add up to 0.6667, H4014_16 is 0.3333.
                     Dim H4014_16 As Decimal = 1 - (H404102_16 + H404103_16 + H404104_16 + H404105_16 + H404106_16 + H404107_16 + H404108_16 + H404109_16)
@@ -250,15 +250,15 @@ Partial Public Class ClsKousin
 
                     ' When a slot ratio is 0, the stored amount is kept instead of H0314 × 0. For
                     ' example, H0314 = 5,000,000 with ratio 0.25 gives 1,250,000.
-                    Dim H4301_950 As Decimal = cm.Round(If(H4201_16 = 0, H404101, H0314 * H4201_16), 0, 1)
-                    Dim H4302_950 As Decimal = cm.Round(If(H4202_16 = 0, H404102, H0314 * H4202_16), 0, 1)
-                    Dim H4303_950 As Decimal = cm.Round(If(H4203_16 = 0, H404103, H0314 * H4203_16), 0, 1)
-                    Dim H4304_950 As Decimal = cm.Round(If(H4204_16 = 0, H404104, H0314 * H4204_16), 0, 1)
-                    Dim H4305_950 As Decimal = cm.Round(If(H4205_16 = 0, H404105, H0314 * H4205_16), 0, 1)
-                    Dim H4306_950 As Decimal = cm.Round(If(H4206_16 = 0, H404106, H0314 * H4206_16), 0, 1)
-                    Dim H4307_950 As Decimal = cm.Round(If(H4207_16 = 0, H404107, H0314 * H4207_16), 0, 1)
-                    Dim H4308_950 As Decimal = cm.Round(If(H4208_16 = 0, H404108, H0314 * H4208_16), 0, 1)
-                    Dim H4309_950 As Decimal = cm.Round(If(H4209_16 = 0, H404109, H0314 * H4209_16), 0, 1)
+                    Dim H4301_950 As Decimal = cm.Round(If(H4201_16 = 0, H404101, H0314 * H4201_16), 0, MidpointRounding.AwayFromZero)
+                    Dim H4302_950 As Decimal = cm.Round(If(H4202_16 = 0, H404102, H0314 * H4202_16), 0, MidpointRounding.AwayFromZero)
+                    Dim H4303_950 As Decimal = cm.Round(If(H4203_16 = 0, H404103, H0314 * H4203_16), 0, MidpointRounding.AwayFromZero)
+                    Dim H4304_950 As Decimal = cm.Round(If(H4204_16 = 0, H404104, H0314 * H4204_16), 0, MidpointRounding.AwayFromZero)
+                    Dim H4305_950 As Decimal = cm.Round(If(H4205_16 = 0, H404105, H0314 * H4205_16), 0, MidpointRounding.AwayFromZero)
+                    Dim H4306_950 As Decimal = cm.Round(If(H4206_16 = 0, H404106, H0314 * H4206_16), 0, MidpointRounding.AwayFromZero)
+                    Dim H4307_950 As Decimal = cm.Round(If(H4207_16 = 0, H404107, H0314 * H4207_16), 0, MidpointRounding.AwayFromZero)
+                    Dim H4308_950 As Decimal = cm.Round(If(H4208_16 = 0, H404108, H0314 * H4208_16), 0, MidpointRounding.AwayFromZero)
+                    Dim H4309_950 As Decimal = cm.Round(If(H4209_16 = 0, H404109, H0314 * H4209_16), 0, MidpointRounding.AwayFromZero)
                     ' The same remainder rule applies to amounts. With H0314 = 5,000,000 and slots
                     ' 2 to 9 adding up to 3,749,999, H4014_950 is 1,250,001.
                     Dim H4014_950 As Decimal = H0314 - (H4302_950 + H4303_950 + H4304_950 + H4305_950 + H4306_950 + H4307_950 + H4308_950 + H4309_950)
@@ -287,25 +287,25 @@ Partial Public Class ClsKousin
 
                     ' Each distributed amount is multiplied by its stored factor. For example,
                     ' 1,250,000 × 0.08 = 100,000.
-                    Dim H4401 As Decimal = cm.Round(H4301 * H404601, 0, 1)
-                    Dim H4402 As Decimal = cm.Round(H4302 * H404602, 0, 1)
-                    Dim H4403 As Decimal = cm.Round(H4303 * H404603, 0, 1)
-                    Dim H4404 As Decimal = cm.Round(H4304 * H404604, 0, 1)
-                    Dim H4405 As Decimal = cm.Round(H4305 * H404605, 0, 1)
-                    Dim H4406 As Decimal = cm.Round(H4306 * H404606, 0, 1)
-                    Dim H4407 As Decimal = cm.Round(H4307 * H404607, 0, 1)
-                    Dim H4408 As Decimal = cm.Round(H4308 * H404608, 0, 1)
-                    Dim H4409 As Decimal = cm.Round(H4309 * H404609, 0, 1)
+                    Dim H4401 As Decimal = cm.Round(H4301 * H404601, 0, MidpointRounding.AwayFromZero)
+                    Dim H4402 As Decimal = cm.Round(H4302 * H404602, 0, MidpointRounding.AwayFromZero)
+                    Dim H4403 As Decimal = cm.Round(H4303 * H404603, 0, MidpointRounding.AwayFromZero)
+                    Dim H4404 As Decimal = cm.Round(H4304 * H404604, 0, MidpointRounding.AwayFromZero)
+                    Dim H4405 As Decimal = cm.Round(H4305 * H404605, 0, MidpointRounding.AwayFromZero)
+                    Dim H4406 As Decimal = cm.Round(H4306 * H404606, 0, MidpointRounding.AwayFromZero)
+                    Dim H4407 As Decimal = cm.Round(H4307 * H404607, 0, MidpointRounding.AwayFromZero)
+                    Dim H4408 As Decimal = cm.Round(H4308 * H404608, 0, MidpointRounding.AwayFromZero)
+                    Dim H4409 As Decimal = cm.Round(H4309 * H404609, 0, MidpointRounding.AwayFromZero)
                     Dim H44 As Decimal = H4401 + H4402 + H4403 + H4404 + H4405 + H4406 + H4407 + H4408 + H4409
 
                     ' There are three cases. If H0011_H0014 is non-zero, the ratio is H0031_H0034
                     ' / H0016, or 0 when H0016 is zero. If H0011_H0014 is zero and H0031_H0034 is
                     ' zero, it is 0. If only H0031_H0034 is non-zero, it is 1 minus the nine slot
                     ' ratios.
-                    Dim H4501_16 As Decimal = cm.Round(If(H0011_H0014 <> 0, If(H0016 <> 0, H0031_H0034 / H0016, 0), If(H0031_H0034 = 0, 0, 1 - (H4201_16 + H4202_16 + H4203_16 + H4204_16 + H4205_16 + H4206_16 + H4207_16 + H4208_16 + H4209_16))), 4, 1)
+                    Dim H4501_16 As Decimal = cm.Round(If(H0011_H0014 <> 0, If(H0016 <> 0, H0031_H0034 / H0016, 0), If(H0031_H0034 = 0, 0, 1 - (H4201_16 + H4202_16 + H4203_16 + H4204_16 + H4205_16 + H4206_16 + H4207_16 + H4208_16 + H4209_16))), 4, MidpointRounding.AwayFromZero)
                     ' A zero ratio keeps H0031_H0034 itself as the amount. In the branch where
                     ' H0011_H0014 is zero, the amount is whatever H0314 has left after H43.
-                    Dim H4501_950 As Decimal = cm.Round(If(H0011_H0014 <> 0, If(H4501_16 = 0, H0031_H0034, H0314 * H4501_16), If(H0031_H0034 = 0, 0, H0314 - H43)), 0, 1)
+                    Dim H4501_950 As Decimal = cm.Round(If(H0011_H0014 <> 0, If(H4501_16 = 0, H0031_H0034, H0314 * H4501_16), If(H0031_H0034 = 0, 0, H0314 - H43)), 0, MidpointRounding.AwayFromZero)
                     ' This is the part of H0314 left after H4501_950 and H43, so the three add
                     ' back to H0314. For example, 5,000,000 - 1,500,000 - 3,000,000 = 500,000. It
                     ' is 0 whenever H0011_H0014 is zero.

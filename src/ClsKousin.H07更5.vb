@@ -140,14 +140,14 @@ Partial Public Class ClsKousin
                     ' A zero insurer count writes 0 instead of dividing, because Decimal division
                     ' by zero throws. The quotient is rounded to 3 places, for example 1234 / 500
                     ' = 2.468.
-                    SQL = SQL & ",H4305 =  " & cm.Round(If(sum生保険者数 = 0, 0, w生総件数 / sum生保険者数), 3, 1)
+                    SQL = SQL & ",H4305 =  " & cm.Round(If(sum生保険者数 = 0, 0, w生総件数 / sum生保険者数), 3, MidpointRounding.AwayFromZero)
                     SQL = SQL & ",H4307 =  " & sum後電子件数 + sum後金額 + sum後薬剤数 + sum後薬剤金額
                     SQL = SQL & ",H4308 =  " & w後総件数
-                    SQL = SQL & ",H4309 =  " & cm.Round(If(sum後保険者数 = 0, 0, w後総件数 / sum後保険者数), 3, 1)
+                    SQL = SQL & ",H4309 =  " & cm.Round(If(sum後保険者数 = 0, 0, w後総件数 / sum後保険者数), 3, MidpointRounding.AwayFromZero)
                     SQL = SQL & ",H4310 =  " & w総数
                     ' This ratio divides by H0023 from the row itself, while the other two ratios
                     ' use counts from HENY08001.
-                    SQL = SQL & ",H4311 =  " & cm.Round(If(sum医藬費Ｅ被保険者数 = 0, 0, w総数 / sum医藬費Ｅ被保険者数), 3, 1)
+                    SQL = SQL & ",H4311 =  " & cm.Round(If(sum医藬費Ｅ被保険者数 = 0, 0, w総数 / sum医藬費Ｅ被保険者数), 3, MidpointRounding.AwayFromZero)
                     SQL = SQL & ",H1191 =  " & sum医薬生件数
                     SQL = SQL & ",H2191 =  " & sum医前件数
                     SQL = SQL & ",H3191 =  " & sum医中件数

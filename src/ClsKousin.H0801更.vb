@@ -183,7 +183,7 @@ Partial Public Class ClsKousin
                     ' The base rate depends on the insurer code range. Codes 001–299 read 基礎率
                     ' class 01 and codes 300–887 read class 05, both for the current year. Any
                     ' other code gets 0. H0001 feeds the derived amounts in H0138 and H0168.
-                    Dim H0001 As Decimal = cm.Round(If(myReader.Item("tb1_HCD") >= "001" And myReader.Item("tb1_HCD") <= "299", Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 01", ""), If(myReader.Item("tb1_HCD") >= "300" And myReader.Item("tb1_HCD") <= "887", Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 0)), 4, 0)
+                    Dim H0001 As Decimal = cm.Round(If(myReader.Item("tb1_HCD") >= "001" And myReader.Item("tb1_HCD") <= "299", Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 01", ""), If(myReader.Item("tb1_HCD") >= "300" And myReader.Item("tb1_HCD") <= "887", Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 0)), 4, MidpointRounding.ToEven)
 
                     ' Detail amounts are read as stored. A NULL column cannot be converted to
                     ' Decimal, so it raises an exception that ends the whole run.
@@ -280,9 +280,9 @@ Partial Public Class ClsKousin
                     ' H0036. For example, H0037 = 1000, H0039 = 50 and H0036 = 20 give 700 - 50 +
                     ' 20 = 670. It uses the H0037 value chosen on the line above, so a
                     ' hand-entered H0037 also drives a recalculated H0038.
-                    Dim H0038 As Decimal = If(myReader.Item("tb1_入力フラグ02") = 0, (cm.Round(H0037 * 7 / 10, 0, 1) - H0039 + H0036), myReader.Item("tb1_H0038"))
+                    Dim H0038 As Decimal = If(myReader.Item("tb1_入力フラグ02") = 0, (cm.Round(H0037 * 7 / 10, 0, MidpointRounding.AwayFromZero) - H0039 + H0036), myReader.Item("tb1_H0038"))
                     Dim H0057 As Decimal = If(myReader.Item("tb1_入力フラグ03") = 0, (H0051 - H0054), myReader.Item("tb1_H0057"))
-                    Dim H0058 As Decimal = If(myReader.Item("tb1_入力フラグ03") = 0, (cm.Round(H0057 * 7 / 10, 0, 1) - H0059 + H0056), myReader.Item("tb1_H0058"))
+                    Dim H0058 As Decimal = If(myReader.Item("tb1_入力フラグ03") = 0, (cm.Round(H0057 * 7 / 10, 0, MidpointRounding.AwayFromZero) - H0059 + H0056), myReader.Item("tb1_H0058"))
 
                     ' These subtotals are always recalculated, regardless of the input flags. They
                     ' mix the flag-controlled amounts with the lookup amounts, so every derived
@@ -308,7 +308,7 @@ Partial Public Class ClsKousin
                     ' H0138 adds a base-rate share to the 7/10 share. For example, H0137 = 1000,
                     ' H0139 = 100 and H0001 = 0.05 give 700 - 100 + 50 = 650, before any effect of
                     ' rounding.
-                    Dim H0138 As Decimal = If(myReader.Item("tb1_入力フラグ07") = 0, (cm.Round(H0137 * 7 / 10, 0, 1) - H0139 + cm.Round(H0137 * H0001, 0, 1)), myReader.Item("tb1_H0138"))
+                    Dim H0138 As Decimal = If(myReader.Item("tb1_入力フラグ07") = 0, (cm.Round(H0137 * 7 / 10, 0, MidpointRounding.AwayFromZero) - H0139 + cm.Round(H0137 * H0001, 0, MidpointRounding.AwayFromZero)), myReader.Item("tb1_H0138"))
                     Dim H0147 As Decimal = If(myReader.Item("tb1_入力フラグ08") = 0, (H0141 - H0144), myReader.Item("tb1_H0147"))
                     Dim H0148 As Decimal = If(myReader.Item("tb1_入力フラグ08") = 0, (H0142 + H0146), myReader.Item("tb1_H0148"))
                     Dim H0151 As Decimal = H0137 + H0147
@@ -317,7 +317,7 @@ Partial Public Class ClsKousin
                     Dim H0167 As Decimal = If(myReader.Item("tb1_入力フラグ09") = 0, (H0161 - H0164), myReader.Item("tb1_H0167"))
                     ' The factor is 0.7 plus the base rate. For example, H0001 = 0.05 gives a
                     ' factor of 0.75, so H0167 = 1000 yields 750.
-                    Dim H0168 As Decimal = If(myReader.Item("tb1_入力フラグ09") = 0, (cm.Round(H0167 * (0.7 + H0001), 0, 1)), myReader.Item("tb1_H0168"))
+                    Dim H0168 As Decimal = If(myReader.Item("tb1_入力フラグ09") = 0, (cm.Round(H0167 * (0.7 + H0001), 0, MidpointRounding.AwayFromZero)), myReader.Item("tb1_H0168"))
                     Dim H0177 As Decimal = If(myReader.Item("tb1_入力フラグ10") = 0, (H0171 - H0174), myReader.Item("tb1_H0177"))
                     Dim H0178 As Decimal = If(myReader.Item("tb1_入力フラグ10") = 0, (H0172 + H0176), myReader.Item("tb1_H0178"))
                     Dim H0181 As Decimal = H0167 + H0177
@@ -329,7 +329,7 @@ Partial Public Class ClsKousin
                     Dim H0192 As Decimal = H0062 + H0122 + H0152 + H0182
 
                     UPSQL = "UPDATE HENY091 SET "
-                    UPSQL = UPSQL & " H0001 =  " & cm.Round(H0001, 4, 0)
+                    UPSQL = UPSQL & " H0001 =  " & cm.Round(H0001, 4, MidpointRounding.ToEven)
                     ' The ...3 columns (H0013, H0033, and so on) are always recalculated, even
                     ' when the input flag for that group is set. Each is the first detail amount
                     ' minus the second, fourth and fifth. For example, 1000 - 100 - 200 - 50 =
@@ -414,7 +414,7 @@ Partial Public Class ClsKousin
                     UPSQL = UPSQL & ",H0167 =  " & H0167
                     ' H0168 passes through the same rounding call again when it is written. This
                     ' also applies to a hand-entered value.
-                    UPSQL = UPSQL & ",H0168 =  " & cm.Round(H0168, 0, 1)
+                    UPSQL = UPSQL & ",H0168 =  " & cm.Round(H0168, 0, MidpointRounding.AwayFromZero)
                     UPSQL = UPSQL & ",H0173 =  " & (H0171 - H0172 - H0174 - H0175)
                     UPSQL = UPSQL & ",H0177 =  " & H0177
                     UPSQL = UPSQL & ",H0178 =  " & H0178
@@ -426,7 +426,7 @@ Partial Public Class ClsKousin
                     ' The zero check keeps a row with no first grand total from dividing by zero,
                     ' and 0 is written in that case. For example, H0191 = 2000 and H0192 = 1500
                     ' give 0.75.
-                    UPSQL = UPSQL & ",H0193 =  " & cm.Round(If(H0191 <> 0, H0192 / H0191, 0), 4, 1)
+                    UPSQL = UPSQL & ",H0193 =  " & cm.Round(If(H0191 <> 0, H0192 / H0191, 0), 4, MidpointRounding.AwayFromZero)
 
                     ' Each row gets its own UPDATE keyed by PKSEQ, issued while the reader is
                     ' still positioned on that row.

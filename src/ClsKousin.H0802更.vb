@@ -185,7 +185,7 @@ Partial Public Class ClsKousin
                     ' The base rate depends on the insurer code band. HCD 001 to 299 takes the 基礎率
                     ' row with 区分コード 01, HCD 300 to 887 takes 区分コード 05, and any other code gets 0.
                     ' The rate is rounded to four places and used in H0138 and H0168.
-                    Dim 基礎率1501 As Decimal = cm.Round(If((dr("tb1_HCD") >= "001" And dr("tb1_HCD") <= "299"), Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 01", ""), If((dr("tb1_HCD") >= "300" And dr("tb1_HCD") <= "887"), Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 0)), 4, 0)
+                    Dim 基礎率1501 As Decimal = cm.Round(If((dr("tb1_HCD") >= "001" And dr("tb1_HCD") <= "299"), Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 01", ""), If((dr("tb1_HCD") >= "300" And dr("tb1_HCD") <= "887"), Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 0)), 4, MidpointRounding.ToEven)
 
                     ' These conversions go straight from the reader to Decimal. A NULL in any of
                     ' these columns raises an exception that ends the whole run.
@@ -323,9 +323,9 @@ Partial Public Class ClsKousin
                     Dim H0037 As Decimal = If(dr("tb1_入力フラグ02") = 0, H0031 - H0034, dr("tb1_H0037"))
                     ' 80% of the difference, rounded to whole units, plus H0036. For example,
                     ' H0037 = 1,235 and H0036 = 100 give 988 + 100 = 1,088.
-                    Dim H0038 As Decimal = If(dr("tb1_入力フラグ02") = 0, cm.Round(H0037 * 8 / 10, 0, 1) + H0036, dr("tb1_H0038"))
+                    Dim H0038 As Decimal = If(dr("tb1_入力フラグ02") = 0, cm.Round(H0037 * 8 / 10, 0, MidpointRounding.AwayFromZero) + H0036, dr("tb1_H0038"))
                     Dim H0057 As Decimal = If(dr("tb1_入力フラグ03") = 0, H0051 - H0054, dr("tb1_H0057"))
-                    Dim H0058 As Decimal = If(dr("tb1_入力フラグ03") = 0, cm.Round(H0057 * 8 / 10, 0, 1) + H0056, dr("tb1_H0058"))
+                    Dim H0058 As Decimal = If(dr("tb1_入力フラグ03") = 0, cm.Round(H0057 * 8 / 10, 0, MidpointRounding.AwayFromZero) + H0056, dr("tb1_H0058"))
                     ' The subtotals have no flag and are always recalculated. They must come after
                     ' the flagged pairs, because a kept hand-entered value flows into them
                     ' unchanged.
@@ -346,7 +346,7 @@ Partial Public Class ClsKousin
                     Dim H0137 As Decimal = If(dr("tb1_入力フラグ07") = 0, H0131 - H0134, dr("tb1_H0137"))
                     ' The 80% part and the base-rate part are rounded separately, then added. With
                     ' H0137 = 1,000 and a rate of 0.05, this gives 800 + 50 = 850.
-                    Dim H0138 As Decimal = If(dr("tb1_入力フラグ07") = 0, cm.Round(H0137 * 8 / 10, 0, 1) + cm.Round(H0137 * 基礎率1501, 0, 1), dr("tb1_H0138"))
+                    Dim H0138 As Decimal = If(dr("tb1_入力フラグ07") = 0, cm.Round(H0137 * 8 / 10, 0, MidpointRounding.AwayFromZero) + cm.Round(H0137 * 基礎率1501, 0, MidpointRounding.AwayFromZero), dr("tb1_H0138"))
                     Dim H0147 As Decimal = If(dr("tb1_入力フラグ08") = 0, H0141 - H0144, dr("tb1_H0147"))
                     Dim H0148 As Decimal = If(dr("tb1_入力フラグ08") = 0, H0142 + H0146, dr("tb1_H0148"))
                     Dim H0169 As Decimal = H0137 + H0147
@@ -355,7 +355,7 @@ Partial Public Class ClsKousin
                     ' This applies 0.8 plus the rate in a single multiplication with one rounding.
                     ' It can therefore differ by a unit from the two-step rounding used for H0138
                     ' on the same inputs.
-                    Dim H0168 As Decimal = If(dr("tb1_入力フラグ09") = 0, cm.Round(H0167 * (0.8 + 基礎率1501), 0, 1), dr("tb1_H0168"))
+                    Dim H0168 As Decimal = If(dr("tb1_入力フラグ09") = 0, cm.Round(H0167 * (0.8 + 基礎率1501), 0, MidpointRounding.AwayFromZero), dr("tb1_H0168"))
                     Dim H0177 As Decimal = If(dr("tb1_入力フラグ10") = 0, H0171 - H0174, dr("tb1_H0177"))
                     Dim H0178 As Decimal = If(dr("tb1_入力フラグ10") = 0, H0172 + H0176, dr("tb1_H0178"))
                     Dim H0181 As Decimal = H0167 + H0177
@@ -370,7 +370,7 @@ Partial Public Class ClsKousin
 
                     ' The rate actually used for this row is written back. This lets the stored
                     ' H0001 show which band applied.
-                    strSQL += " H0001 =  " & cm.Round(基礎率1501, 4, 0)
+                    strSQL += " H0001 =  " & cm.Round(基礎率1501, 4, MidpointRounding.ToEven)
                     ' The remainder columns (H0013, H0033, H0053 and so on) have no flag and are
                     ' always recalculated. For example, 1,000 − 200 − 300 − 100 = 400.
                     strSQL += ",H0013 =  " & H0011 - H0012 - H0014 - H0015
@@ -451,7 +451,7 @@ Partial Public Class ClsKousin
                     strSQL += ",H0167 =  " & H0167
                     ' This rounding also applies when H0168 was kept from hand entry, so a stored
                     ' fraction is brought to whole units on every run.
-                    strSQL += ",H0168 =  " & cm.Round(H0168, 0, 1)
+                    strSQL += ",H0168 =  " & cm.Round(H0168, 0, MidpointRounding.AwayFromZero)
                     strSQL += ",H0173 =  " & H0171 - H0172 - H0174 - H0175
                     strSQL += ",H0177 =  " & H0177
                     strSQL += ",H0178 =  " & H0178
@@ -462,7 +462,7 @@ Partial Public Class ClsKousin
                     ' The ratio is zero when H0191 is 0, which avoids a division by zero.
                     ' Otherwise it is rounded to four places; for example, 850 / 1,000 gives
                     ' 0.8500.
-                    strSQL += ",H0193 =  " & cm.Round(If(H0191 <> 0D, H0192 / H0191, 0D), 4, 1)
+                    strSQL += ",H0193 =  " & cm.Round(If(H0191 <> 0D, H0192 / H0191, 0D), 4, MidpointRounding.AwayFromZero)
                     ' The update is keyed by PKSEQ, so each statement changes only the row that
                     ' was just read.
                     strSQL += " where PKSEQ = " & dr("tb1_PKSEQ") & ";"

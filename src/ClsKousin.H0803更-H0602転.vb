@@ -113,7 +113,7 @@ Partial Public Class ClsKousin
 
                 Dim prm As New List(Of Object)
                 sql = "UPDATE " & pTbl2 & " SET H0151 = ?"
-                prm.Add(cm.Round(率, 4, 0))
+                prm.Add(cm.Round(率, 4, MidpointRounding.ToEven))
                 For i As Integer = 0 To cols.Length - 1
                     sql &= "," & cols(i) & " = ?"
                     prm.Add(sum(i))

@@ -181,7 +181,7 @@ Partial Public Class ClsKousin
                 Do While dr1.Read
 
                     '保険者率A
-                    Dim WH0001 As Decimal = Cm.Round(If(dr1("tb1_HCD") >= "001" And dr1("tb1_HCD") <= "299", Me.Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 01", ""), If(dr1("tb1_HCD") >= "300" And dr1("tb1_HCD") <= "887", Me.Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 0)), 4, 0)
+                    Dim WH0001 As Decimal = Cm.Round(If(dr1("tb1_HCD") >= "001" And dr1("tb1_HCD") <= "299", Me.Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 01", ""), If(dr1("tb1_HCD") >= "300" And dr1("tb1_HCD") <= "887", Me.Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 0)), 4, MidpointRounding.ToEven)
                     ' CDec on a database null throws, so a single null count column ends the whole
                     ' run through the Catch below.
                     Dim WH0011 As Decimal = CDec(dr1("tb1_H0011"))
@@ -265,10 +265,10 @@ Partial Public Class ClsKousin
                     Dim WH0037 As Decimal = If(dr1("tb1_入力フラグ02") = 0, WH0031 - WH0034, dr1("tb1_H0037"))
                     ' 80% of the subjects is rounded to a whole number before WH0036 is added. For
                     ' example, 123 subjects give 98.4 before Cm.Round. WH0058 uses the same rule.
-                    Dim WH0038 As Decimal = If(dr1("tb1_入力フラグ02") = 0, Cm.Round(WH0037 * 8 / 10, 0, 1) + WH0036, dr1("tb1_H0038"))
+                    Dim WH0038 As Decimal = If(dr1("tb1_入力フラグ02") = 0, Cm.Round(WH0037 * 8 / 10, 0, MidpointRounding.AwayFromZero) + WH0036, dr1("tb1_H0038"))
                     '共済組合員被扶養者・検診数B
                     Dim WH0057 As Decimal = If(dr1("tb1_入力フラグ03") = 0, WH0051 - WH0054, dr1("tb1_H0057"))
-                    Dim WH0058 As Decimal = If(dr1("tb1_入力フラグ03") = 0, Cm.Round(WH0057 * 8 / 10, 0, 1) + WH0056, dr1("tb1_H0058"))
+                    Dim WH0058 As Decimal = If(dr1("tb1_入力フラグ03") = 0, Cm.Round(WH0057 * 8 / 10, 0, MidpointRounding.AwayFromZero) + WH0056, dr1("tb1_H0058"))
                     '合計１
                     Dim WH0061 As Decimal = WH0017 + WH1148 + WH0037 + WH2148 + WH0057
                     ' 合計１ mixes this row's counts with the 過程度未満 and 不明 figures from HENY09F42 for
@@ -294,7 +294,7 @@ Partial Public Class ClsKousin
                     ' The 80% part and the rate part are rounded separately and then added, so the
                     ' result can differ by one from rounding the sum once. For WH0137 = 101 and
                     ' WH0001 = 0.1234, the parts are 80.8 and 12.4634 before rounding.
-                    Dim WH0138 As Decimal = If(dr1("tb1_入力フラグ07") = 0, Cm.Round(WH0137 * 8 / 10, 0, 1) + Cm.Round(WH0137 * WH0001, 0, 1), dr1("tb1_H0138"))
+                    Dim WH0138 As Decimal = If(dr1("tb1_入力フラグ07") = 0, Cm.Round(WH0137 * 8 / 10, 0, MidpointRounding.AwayFromZero) + Cm.Round(WH0137 * WH0001, 0, MidpointRounding.AwayFromZero), dr1("tb1_H0138"))
                     '任継被扶養者検診数Ｆ
                     Dim WH0147 As Decimal = If(dr1("tb1_入力フラグ08") = 0, WH0141 - WH0144, dr1("tb1_H0147"))
                     Dim WH0148 As Decimal = If(dr1("tb1_入力フラグ08") = 0, WH0142 + WH0146, dr1("tb1_H0148"))
@@ -305,7 +305,7 @@ Partial Public Class ClsKousin
                     Dim WH0167 As Decimal = If(dr1("tb1_入力フラグ09") = 0, WH0161 - WH0164, dr1("tb1_H0167"))
                     ' Unlike WH0138, the 80% and the rate are combined first and rounded once.
                     ' WH0167 = 50 with WH0001 = 0.1 gives 50 × 0.9 = 45.
-                    Dim WH0168 As Decimal = If(dr1("tb1_入力フラグ09") = 0, Cm.Round(WH0167 * (0.8 + WH0001), 0, 1), dr1("tb1_H0168"))
+                    Dim WH0168 As Decimal = If(dr1("tb1_入力フラグ09") = 0, Cm.Round(WH0167 * (0.8 + WH0001), 0, MidpointRounding.AwayFromZero), dr1("tb1_H0168"))
                     '国保組合分該当者数Ｋ
                     Dim WH0177 As Decimal = If(dr1("tb1_入力フラグ10") = 0, WH0171 - WH0174, dr1("tb1_H0177"))
                     Dim WH0178 As Decimal = If(dr1("tb1_入力フラグ10") = 0, WH0172 + WH0176, dr1("tb1_H0178"))
@@ -326,7 +326,7 @@ Partial Public Class ClsKousin
                     ' takes 区分コード 01, HCD 300–887 takes 05, and anything else gets 0, rounded to 4
                     ' places. The same value weights WH0138 and WH0168, so changing the class
                     ' mapping changes those figures too.
-                    strSQL1 &= " H0001 =  " & Cm.Round(WH0001, 4, 0)
+                    strSQL1 &= " H0001 =  " & Cm.Round(WH0001, 4, MidpointRounding.ToEven)
                     '対象者数Ａ
                     strSQL1 &= ",H0013 =  " & (WH0011 - WH0012 - WH0014 - WH0015)
                     '被保険者・検診数Ａ
@@ -461,7 +461,7 @@ Partial Public Class ClsKousin
                     strSQL1 &= ",H0167 =  " & WH0167
                     ' When 入力フラグ09 is not 0, a stored fractional H0168 is rounded only here.
                     ' WH0182 and WH0192 were already summed from the unrounded value.
-                    strSQL1 &= ",H0168 =  " & Cm.Round(WH0168, 0, 1)
+                    strSQL1 &= ",H0168 =  " & Cm.Round(WH0168, 0, MidpointRounding.AwayFromZero)
                     '国保組合国保組合被扶養者
                     strSQL1 &= ",H0173 =  " & (WH0171 - WH0172 - WH0174 - WH0175)
                     strSQL1 &= ",H0177 =  " & WH0177
@@ -473,7 +473,7 @@ Partial Public Class ClsKousin
                     strSQL1 &= ",H0191 =  " & WH0191
                     strSQL1 &= ",H0192 =  " & WH0192
                     '検診率
-                    strSQL1 &= ",H0193 =  " & Cm.Round(If(WH0191 <> 0, WH0192 / WH0191, 0), 4, 1)
+                    strSQL1 &= ",H0193 =  " & Cm.Round(If(WH0191 <> 0, WH0192 / WH0191, 0), 4, MidpointRounding.AwayFromZero)
                     ' One UPDATE is issued per source row, matched by its PKSEQ.
                     strSQL1 += " where PKSEQ = " & dr1("tb1_PKSEQ") & ";"
 

@@ -63,23 +63,23 @@ Partial Public Class ClsKousin
 
                     ' 率 is looked up by fiscal year and 区分コード 01, and 調整率 by the row's year and
                     ' its business code H0001.
-                    Dim w_H0162 As Decimal = cm.Round(Refer2("基礎率", "率", "年度" & " = " & "'" & CStr(gﾈﾝﾄﾞ) & "'" & " And 区分コード = 01", ""), 4, 0)
-                    Dim w_H0160 As Decimal = cm.Round(Refer2("附表事業名", "調整率", "NENDO = " & "'" & w_Nendo & "'" & " And 区分 = 1 And CD = '" & w_H0001.Replace("'", "''") & "'", ""), 4, 0)
+                    Dim w_H0162 As Decimal = cm.Round(Refer2("基礎率", "率", "年度" & " = " & "'" & CStr(gﾈﾝﾄﾞ) & "'" & " And 区分コード = 01", ""), 4, MidpointRounding.ToEven)
+                    Dim w_H0160 As Decimal = cm.Round(Refer2("附表事業名", "調整率", "NENDO = " & "'" & w_Nendo & "'" & " And 区分 = 1 And CD = '" & w_H0001.Replace("'", "''") & "'", ""), 4, MidpointRounding.ToEven)
 
 
                     Dim w_H0017 As Decimal = w_H0160
-                    Dim w_H0018 As Decimal = cm.Round((w_H0011 - w_H0014) * w_H0160, 0, 1)
+                    Dim w_H0018 As Decimal = cm.Round((w_H0011 - w_H0014) * w_H0160, 0, MidpointRounding.AwayFromZero)
                     ' Example with H0011 = 1000, H0014 = 200, H0160 = 0.5 and H0161 = 100: H0018 =
                     ' 400, and this gives 280 - 50 = 230.
-                    Dim w_H0019_1 As Decimal = (cm.Round((w_H0018 * 7) / 10, 0, 1)) - cm.Round(w_H0161 * w_H0160, 0, 1)
-                    Dim w_H0019 As Decimal = w_H0019_1 + cm.Round(w_H0018 * w_H0162, 0, 1)
+                    Dim w_H0019_1 As Decimal = (cm.Round((w_H0018 * 7) / 10, 0, MidpointRounding.AwayFromZero)) - cm.Round(w_H0161 * w_H0160, 0, MidpointRounding.AwayFromZero)
+                    Dim w_H0019 As Decimal = w_H0019_1 + cm.Round(w_H0018 * w_H0162, 0, MidpointRounding.AwayFromZero)
 
                     Dim w_H0090 As Decimal
 
                     '当月減額分
                     If (w_H0011 - w_H0014) <> 0 Then
-                        Dim w_h0160_1 As Decimal = cm.Round((cm.Round(((w_H0011 - w_H0014) * 7) / 10, 0, 1) - w_H0161 + w_H0016) / (w_H0011 - w_H0014), 4, 1)
-                        w_H0090 = cm.Round(w_h0160_1 * w_H0018, 0, 1)
+                        Dim w_h0160_1 As Decimal = cm.Round((cm.Round(((w_H0011 - w_H0014) * 7) / 10, 0, MidpointRounding.AwayFromZero) - w_H0161 + w_H0016) / (w_H0011 - w_H0014), 4, MidpointRounding.AwayFromZero)
+                        w_H0090 = cm.Round(w_h0160_1 * w_H0018, 0, MidpointRounding.AwayFromZero)
                     Else
                         w_H0090 = 0
                     End If
@@ -87,7 +87,7 @@ Partial Public Class ClsKousin
                     '対象月平均　ver16
                     Dim H0080 As Decimal
 
-                    H0080 = cm.Round(w_H0012 * w_H0160, 0, 1)
+                    H0080 = cm.Round(w_H0012 * w_H0160, 0, MidpointRounding.AwayFromZero)
 
                     Dim w_H0020 As Decimal
 
@@ -124,10 +124,10 @@ Partial Public Class ClsKousin
                     w_sql2 = w_sql2 & ",H0013 =  " & CStr(w_H0011 - w_H0012 - w_H0014 - w_H0015)
 
                     '新規算定下限額適用後の応益按分率
-                    w_sql2 = w_sql2 & ",H0017 =  " & cm.Round(w_H0160, 4, 0)
+                    w_sql2 = w_sql2 & ",H0017 =  " & cm.Round(w_H0160, 4, MidpointRounding.ToEven)
 
                     '新規算定下限額適用後の応益状況割合保険者負担額
-                    w_sql2 = w_sql2 & ",H0018 =  " & cm.Round(w_H0018, 0, 1)
+                    w_sql2 = w_sql2 & ",H0018 =  " & cm.Round(w_H0018, 0, MidpointRounding.AwayFromZero)
 
                     '行ロジックでの、保険者がの支払う報酬額
                     w_sql2 = w_sql2 & ",H0019 =  " & w_H0020

@@ -80,15 +80,15 @@ Partial Public Class ClsKousin
                     Else
                         r事業所番号 = 0
                     End If
-                    r事業所番号 = cm.Round(r事業所番号, 4, 0)
+                    r事業所番号 = cm.Round(r事業所番号, 4, MidpointRounding.ToEven)
                     '地域等別補正係数
-                    Dim r地域等別補正係数 As Decimal = cm.Round(Refer2("附表事業名", "調整率", "NENDO = '" & rTuki & "' And 区分 = 1 And CD = '" & SqlText(r事業所記号) & "'", ""), 4, 0)
+                    Dim r地域等別補正係数 As Decimal = cm.Round(Refer2("附表事業名", "調整率", "NENDO = '" & rTuki & "' And 区分 = 1 And CD = '" & SqlText(r事業所記号) & "'", ""), 4, MidpointRounding.ToEven)
 
                     '対象人数
                     Dim r対象人数 As Decimal
                     If rBKNO = 0 Then
                         ' A worked case: (1000 − 200) × 1.05 gives 840.
-                        r対象人数 = cm.Round((r介護資格者数 - r介護支援1号該当者数) * r地域等別補正係数, 0, 1)
+                        r対象人数 = cm.Round((r介護資格者数 - r介護支援1号該当者数) * r地域等別補正係数, 0, MidpointRounding.AwayFromZero)
                     Else
                         r対象人数 = rs("tb1_H0018")
                     End If
@@ -98,9 +98,9 @@ Partial Public Class ClsKousin
                     If rBKNO = 0 Then
                         ' With 対象人数 840 and a base rate of 0.1, the first term is 588 and the last
                         ' is 84, before the adjusted waiting count is subtracted.
-                        r請求人数 = cm.Round(r対象人数 * 7 / 10, 0, 1) _
-                        - cm.Round(r保険者内入所待機者数 * r地域等別補正係数, 0, 1) _
-                        + cm.Round(r対象人数 * r事業所番号, 0, 1)
+                        r請求人数 = cm.Round(r対象人数 * 7 / 10, 0, MidpointRounding.AwayFromZero) _
+                        - cm.Round(r保険者内入所待機者数 * r地域等別補正係数, 0, MidpointRounding.AwayFromZero) _
+                        + cm.Round(r対象人数 * r事業所番号, 0, MidpointRounding.AwayFromZero)
                     Else
                         r請求人数 = rs("tb1_H0019")
                     End If
@@ -111,7 +111,7 @@ Partial Public Class ClsKousin
                         ' Prevents division by zero when every eligible person is a 1号 case.
                         If r介護資格者数 - r介護支援1号該当者数 <> 0 Then
                             ' The ratio is rounded to 4 places before it is multiplied by 対象人数.
-                            r介護資格調整癸 = cm.Round(cm.Round((cm.Round((r介護資格者数 - r介護支援1号該当者数) * 7 / 10, 0, 1) - r保険者内入所待機者数 + r要支援２該当者数) / (r介護資格者数 - r介護支援1号該当者数), 4, 1) * r対象人数, 0, 1)
+                            r介護資格調整癸 = cm.Round(cm.Round((cm.Round((r介護資格者数 - r介護支援1号該当者数) * 7 / 10, 0, MidpointRounding.AwayFromZero) - r保険者内入所待機者数 + r要支援２該当者数) / (r介護資格者数 - r介護支援1号該当者数), 4, MidpointRounding.AwayFromZero) * r対象人数, 0, MidpointRounding.AwayFromZero)
                         Else
                             r介護資格調整癸 = 0
                         End If
@@ -121,7 +121,7 @@ Partial Public Class ClsKousin
 
                     Dim r介護支援1号事業対象者数 As Decimal
                     If rBKNO = 0 Then
-                        r介護支援1号事業対象者数 = cm.Round(r認定審査数 * r地域等別補正係数, 0, 1)
+                        r介護支援1号事業対象者数 = cm.Round(r認定審査数 * r地域等別補正係数, 0, MidpointRounding.AwayFromZero)
                     Else
                         r介護支援1号事業対象者数 = rs("tb1_H0019")
                     End If
@@ -146,8 +146,8 @@ Partial Public Class ClsKousin
                     End If
                     sql = sql & ",H0010 = " & " '" & SqlText(Refer("附表事業名", "中名称", "NENDO = '" & rTuki & "' And 区分 = 1 And CD = '" & SqlText(r事業所記号) & "'", "")) & "'"
                     sql = sql & ",H0013 = " & " " & r介護資格者数 - r認定審査数 - r介護支援1号該当者数 - r要支援１該当者数
-                    sql = sql & ",H0017 = " & " " & cm.Round(r地域等別補正係数, 4, 0)
-                    sql = sql & ",H0018 = " & " " & cm.Round(r対象人数, 0, 1)
+                    sql = sql & ",H0017 = " & " " & cm.Round(r地域等別補正係数, 4, MidpointRounding.ToEven)
+                    sql = sql & ",H0018 = " & " " & cm.Round(r対象人数, 0, MidpointRounding.AwayFromZero)
                     sql = sql & ",H0019 = " & " " & r対象人数調整
                     sql = sql & ",入力フラグ = " & " " & rBKNO
                     sql += " where PKSEQ = " & rs("tb1_PKSEQ") & ";"

@@ -60,7 +60,7 @@ Partial Public Class ClsKousin
                     UP_SQL &= ",H0002 =  '" & Mid(WK_MADO, 1, 2) & "'"
                     UP_SQL &= ",H0003 =  '" & Mid(WK_MADO, 3, 2) & "'"
                     UP_SQL &= ",H0004 =  '" & Mid(WK_MADO, 5, 2) & "'"
-                    UP_SQL &= ",H0017 =  " & cm.Round(Refer2("附表事業名", "調整率", "NENDO" & " = '" & dr("tb1_NENDO") & "'" & " And " & "区分" & " = " & "1" & " And " & "CD" & " = " & "'" & WK_MADO & "'", ""), 4, 0)
+                    UP_SQL &= ",H0017 =  " & cm.Round(Refer2("附表事業名", "調整率", "NENDO" & " = '" & dr("tb1_NENDO") & "'" & " And " & "区分" & " = " & "1" & " And " & "CD" & " = " & "'" & WK_MADO & "'", ""), 4, MidpointRounding.ToEven)
                     ' Each row is updated by its own PKSEQ while the reader stays open.
                     UP_SQL = UP_SQL + " where PKSEQ = " & dr("tb1_PKSEQ") & ";"
                     db.ExecuteSql(UP_SQL)

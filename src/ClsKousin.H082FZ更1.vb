@@ -77,23 +77,23 @@ Partial Public Class ClsKousin
                     Dim H19 As Decimal
 
                     ' HCD 001–299 uses rate code 01 and 300–887 uses code 05.
-                    Dim 老人調整率 As Decimal = cm.Round(If((dc("tb1_HCD") >= "001" And dc("tb1_HCD") <= "299"), Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 01", ""), If((dc("tb1_HCD") >= "300" And dc("tb1_HCD") <= "887"), Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 0)), 4, 0)
-                    Dim 係数1 As Decimal = cm.Round(Refer2("附表事業名", "調整率", "NENDO = '" & NENDO & "' And 区分 = 1 And CD = '" & Replace(H0001, "'", "''") & "'", ""), 4, 0)
+                    Dim 老人調整率 As Decimal = cm.Round(If((dc("tb1_HCD") >= "001" And dc("tb1_HCD") <= "299"), Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 01", ""), If((dc("tb1_HCD") >= "300" And dc("tb1_HCD") <= "887"), Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 0)), 4, MidpointRounding.ToEven)
+                    Dim 係数1 As Decimal = cm.Round(Refer2("附表事業名", "調整率", "NENDO = '" & NENDO & "' And 区分 = 1 And CD = '" & Replace(H0001, "'", "''") & "'", ""), 4, MidpointRounding.ToEven)
                     ' A nonzero input flag marks figures entered by hand, so the stored
                     ' H0018/H0019 are kept instead of recalculated. For example, (1200 - 200) *
                     ' 0.5 gives 500.
-                    Dim m本算定調定額 As Decimal = If(nyuuryoku = 0, cm.Round((H0011 - H0014) * 係数1, 0, 1), dc("tb1_H0018"))
+                    Dim m本算定調定額 As Decimal = If(nyuuryoku = 0, cm.Round((H0011 - H0014) * 係数1, 0, MidpointRounding.AwayFromZero), dc("tb1_H0018"))
 
                     ' This is 80% of the assessed amount plus the amount times the elderly rate.
                     ' For example, 500 gives 400 + 500 * 0.1 = 450.
-                    Dim m本算定療養給付費等 As Decimal = If(nyuuryoku = 0, cm.Round(m本算定調定額 * 8 / 10, 0, 1) + cm.Round(m本算定調定額 * 老人調整率, 0, 1), dc("tb1_H0019"))
+                    Dim m本算定療養給付費等 As Decimal = If(nyuuryoku = 0, cm.Round(m本算定調定額 * 8 / 10, 0, MidpointRounding.AwayFromZero) + cm.Round(m本算定調定額 * 老人調整率, 0, MidpointRounding.AwayFromZero), dc("tb1_H0019"))
 
                     ' When H0011 equals H0014 the result is 0, which avoids dividing by zero.
                     ' Example: a base of 1000 and H0016 of 50 give (800 + 50) / 1000 = 0.85, times
                     ' the assessed amount.
-                    Dim m本算定一般被保険者の負担分 As Decimal = If(nyuuryoku = 0, cm.Round(If((H0011 - H0014) <> 0, cm.Round((cm.Round((H0011 - H0014) * 8 / 10, 0, 1) + H0016) / (H0011 - H0014), 4, 1) * m本算定調定額, 0), 0, 1), dc("tb1_H0019"))
+                    Dim m本算定一般被保険者の負担分 As Decimal = If(nyuuryoku = 0, cm.Round(If((H0011 - H0014) <> 0, cm.Round((cm.Round((H0011 - H0014) * 8 / 10, 0, MidpointRounding.AwayFromZero) + H0016) / (H0011 - H0014), 4, MidpointRounding.AwayFromZero) * m本算定調定額, 0), 0, MidpointRounding.AwayFromZero), dc("tb1_H0019"))
 
-                    Dim m交付金概算額 As Decimal = If(nyuuryoku = 0, cm.Round(H0012 * 係数1, 0, 1), dc("tb1_H0019"))
+                    Dim m交付金概算額 As Decimal = If(nyuuryoku = 0, cm.Round(H0012 * 係数1, 0, MidpointRounding.AwayFromZero), dc("tb1_H0019"))
 
                     ' DIV 31–60 takes the grant estimate, 16–30 the general insured share, and
                     ' anything else the benefit costs.
@@ -115,8 +115,8 @@ Partial Public Class ClsKousin
                     strSQL &= ",H0010 = " & " '" & Replace(Refer("附表事業名", "中名称", "NENDO = '" & NENDO & "' And 区分 = 1 And CD = '" & Replace(H0001, "'", "''") & "'", ""), "'", "''") & "'"
                     ' H0013 is recomputed even for rows entered by hand.
                     strSQL &= ",H0013 =  " & CStr(H0011 - H0012 - H0014 - H0015)
-                    strSQL &= ",H0017 =  " & cm.Round(係数1, 4, 0)
-                    strSQL &= ",H0018 =  " & cm.Round(m本算定調定額, 0, 1)
+                    strSQL &= ",H0017 =  " & cm.Round(係数1, 4, MidpointRounding.ToEven)
+                    strSQL &= ",H0018 =  " & cm.Round(m本算定調定額, 0, MidpointRounding.AwayFromZero)
                     strSQL &= ",H0019 =  " & H19
                     strSQL &= ",入力フラグ =  " & nyuuryoku
                     strSQL += " where PKSEQ = " & dc("tb1_PKSEQ") & ";"

@@ -55,7 +55,7 @@ Partial Public Class ClsKousin
                     WW_SQL += ",H0004 = " + " " & "'" & Mid(値郡名称, 5, 2) & "'"
                     ' The adjustment rate is written unquoted as a number, rounded to four decimal
                     ' places.
-                    WW_SQL += ",H0017 = " + " " & "" & cm.Round(Refer2("附表事業名", "調整率", "NENDO = '" & or_reader("tb1_NENDO") & "'" & " And " & "区分" & " = " & "1" & " And " & "CD" & " = " & "'" & 値郡名称 & "'", ""), 4, 0) & ""
+                    WW_SQL += ",H0017 = " + " " & "" & cm.Round(Refer2("附表事業名", "調整率", "NENDO = '" & or_reader("tb1_NENDO") & "'" & " And " & "区分" & " = " & "1" & " And " & "CD" & " = " & "'" & 値郡名称 & "'", ""), 4, MidpointRounding.ToEven) & ""
                     WW_SQL += " where PKSEQ = " & or_reader("tb1_PKSEQ") & ";"
                     db.ExecuteSql(WW_SQL)
                 Loop

@@ -73,16 +73,16 @@ Partial Public Class ClsKousin
                     Dim H0015 As Decimal = drTmp("tb1_H0015")
                     Dim H0016 As Decimal = drTmp("tb1_H0016")
 
-                    Dim H0162 As Decimal = cm.Round(If(drTmp("tb1_HCD") >= "001" And drTmp("tb1_HCD") <= "299", Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 01", ""), If(drTmp("tb1_HCD") >= "300" And drTmp("tb1_HCD") <= "887", Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 0)), 4, 0)
-                    Dim H0017 As Decimal = cm.Round(Refer2("附表事業名", "調整率", "NENDO = '" & NENDO & "' And 区分 = 1 And CD = '" & Replace(H0001, "'", "''") & "'", ""), 4, 0)
-                    Dim H0018 As Decimal = cm.Round((H0011 - H0014) * H0017, 0, 1)
+                    Dim H0162 As Decimal = cm.Round(If(drTmp("tb1_HCD") >= "001" And drTmp("tb1_HCD") <= "299", Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 01", ""), If(drTmp("tb1_HCD") >= "300" And drTmp("tb1_HCD") <= "887", Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 0)), 4, MidpointRounding.ToEven)
+                    Dim H0017 As Decimal = cm.Round(Refer2("附表事業名", "調整率", "NENDO = '" & NENDO & "' And 区分 = 1 And CD = '" & Replace(H0001, "'", "''") & "'", ""), 4, MidpointRounding.ToEven)
+                    Dim H0018 As Decimal = cm.Round((H0011 - H0014) * H0017, 0, MidpointRounding.AwayFromZero)
                     ' Example: H0018 = 1000 and a rate of 0.1 give 800 + 100 = 900.
-                    Dim H0018月別 As Decimal = cm.Round(H0018 * 8D / 10D, 0, 1) + cm.Round(H0018 * H0162, 0, 1)
+                    Dim H0018月別 As Decimal = cm.Round(H0018 * 8D / 10D, 0, MidpointRounding.AwayFromZero) + cm.Round(H0018 * H0162, 0, MidpointRounding.AwayFromZero)
                     ' When H0011 - H0014 is zero the yearly amount is 0, which avoids a division
                     ' by zero. Example: a base of 1000 and H0016 of 50 give (800 + 50) / 1000 =
                     ' 0.8500, times H0018.
-                    Dim H0018年度 As Decimal = cm.Round(If(H0011 - H0014 <> 0, cm.Round((cm.Round((H0011 - H0014) * 8D / 10D, 0, 1) + H0016) / (H0011 - H0014), 4, 1) * H0018, 0), 0, 1)
-                    Dim H0163 As Decimal = cm.Round(H0012 * H0017, 0, 1)
+                    Dim H0018年度 As Decimal = cm.Round(If(H0011 - H0014 <> 0, cm.Round((cm.Round((H0011 - H0014) * 8D / 10D, 0, MidpointRounding.AwayFromZero) + H0016) / (H0011 - H0014), 4, MidpointRounding.AwayFromZero) * H0018, 0), 0, MidpointRounding.AwayFromZero)
+                    Dim H0163 As Decimal = cm.Round(H0012 * H0017, 0, MidpointRounding.AwayFromZero)
 
                     ' DIV 31–60 uses the special-division amount, DIV 16–30 uses the yearly
                     ' amount, and any other DIV uses the monthly amount.
@@ -106,8 +106,8 @@ Partial Public Class ClsKousin
                     sSQL = sSQL & ",H0010 = " & " '" & Replace(CStr(Refer("附表事業名", "中名称", "NENDO = '" & NENDO & "' And 区分 = 1 And CD = '" & Replace(H0001, "'", "''") & "'", "")), "'", "''") & "'"
                     ' H0013 is always recomputed from the stored amounts, never carried over.
                     sSQL = sSQL & ",H0013 =  " & H0011 - H0012 - H0014 - H0015
-                    sSQL = sSQL & ",H0017 =  " & cm.Round(H0017, 4, 0)
-                    sSQL = sSQL & ",H0018 =  " & cm.Round(H0018, 0, 1)
+                    sSQL = sSQL & ",H0017 =  " & cm.Round(H0017, 4, MidpointRounding.ToEven)
+                    sSQL = sSQL & ",H0018 =  " & cm.Round(H0018, 0, MidpointRounding.AwayFromZero)
                     sSQL = sSQL & ",H0019 =  " & H0019
                     sSQL += " where PKSEQ = " & drTmp("tb1_PKSEQ") & ";"
 

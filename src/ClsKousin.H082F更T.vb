@@ -52,7 +52,7 @@ Partial Public Class ClsKousin
                     sqlU += ",H0003 =  '" & Mid(bango, 3, 2) & "'"
                     sqlU += ",H0004 =  '" & Mid(bango, 5, 2) & "'"
                     ' The rate is found by the full code with 区分 = 1 for the record's year.
-                    sqlU += ",H0017 =  " & cm.Round(Refer2("附表事業名", "調整率", "NENDO = '" & OdbcReader("tb1_NENDO") & "'" & " And " & "区分" & " = " & "1" & " And " & "CD" & " = " & "'" & bango & "'", ""), 4, 0)
+                    sqlU += ",H0017 =  " & cm.Round(Refer2("附表事業名", "調整率", "NENDO = '" & OdbcReader("tb1_NENDO") & "'" & " And " & "区分" & " = " & "1" & " And " & "CD" & " = " & "'" & bango & "'", ""), 4, MidpointRounding.ToEven)
                     sqlU += " where PKSEQ = " & OdbcReader("tb1_PKSEQ") & ";"
                     db.ExecuteSql(sqlU)
                 Loop

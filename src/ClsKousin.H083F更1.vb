@@ -76,22 +76,22 @@ Partial Public Class ClsKousin
                                                                               Refer2("基礎率", "率",
                                                                                      "年度 = '" & gﾈﾝﾄﾞ & "' " &
                                                                                      "And " &
-                                                                                     "区分コード = 05", ""), 0)), 4, 0) '基礎率
+                                                                                     "区分コード = 05", ""), 0)), 4, MidpointRounding.ToEven) '基礎率
 
                     '附表事業名テーブルから調整率を取得する
                     Dim W7 As Decimal = cm.Round(Refer2("附表事業名", "調整率",
-                                                        "NENDO = '" & wPKND & "' And 区分 = 1 And CD = '" & Replace(H0001, "'", "''") & "'", ""), 4, 0) '調整率
+                                                        "NENDO = '" & wPKND & "' And 区分 = 1 And CD = '" & Replace(H0001, "'", "''") & "'", ""), 4, MidpointRounding.ToEven) '調整率
 
                     ' When INP is nonzero, the stored amounts are kept instead of recalculated.
                     ' Example: W1 1000, W3 200 and W7 0.8500 give 800 × 0.85 = 680.
-                    Dim W9 As Decimal = If(INP = 0, cm.Round((W1 - W3) * W7, 0, 1), dr("tb1_H0018")) '交付額（百円）
+                    Dim W9 As Decimal = If(INP = 0, cm.Round((W1 - W3) * W7, 0, MidpointRounding.AwayFromZero), dr("tb1_H0018")) '交付額（百円）
                     ' Example: W9 680 and W6 0.1000 give 476 + 68 = 544.
-                    Dim W10 As Decimal = If(INP = 0, cm.Round(W9 * 7 / 10, 0, 1) + cm.Round(W9 * W6, 0, 1), dr("tb1_H0019")) '契約基準額（百円）
+                    Dim W10 As Decimal = If(INP = 0, cm.Round(W9 * 7 / 10, 0, MidpointRounding.AwayFromZero) + cm.Round(W9 * W6, 0, MidpointRounding.AwayFromZero), dr("tb1_H0019")) '契約基準額（百円）
                     ' When W1 − W3 is zero the result is 0, so there is no division. Example: W1 −
                     ' W3 800 and W5 40 give (560 + 40) / 800 = 0.7500, and 0.7500 × 680 = 510.
-                    Dim W8 As Decimal = If(INP = 0, cm.Round(If(W1 - W3 <> 0, cm.Round(((cm.Round(((W1 - W3) * 7 / 10), 0, 1) + W5) / (W1 - W3)), 4, 1) * W9, 0), 0, 1), dr("tb1_H0019")) '変更契約率（百円）
+                    Dim W8 As Decimal = If(INP = 0, cm.Round(If(W1 - W3 <> 0, cm.Round(((cm.Round(((W1 - W3) * 7 / 10), 0, MidpointRounding.AwayFromZero) + W5) / (W1 - W3)), 4, MidpointRounding.AwayFromZero) * W9, 0), 0, MidpointRounding.AwayFromZero), dr("tb1_H0019")) '変更契約率（百円）
 
-                    Dim W11 As Decimal = If(INP = 0, cm.Round(W2 * W7, 0, 1), dr("tb1_H0019")) '交付額（千円）
+                    Dim W11 As Decimal = If(INP = 0, cm.Round(W2 * W7, 0, MidpointRounding.AwayFromZero), dr("tb1_H0019")) '交付額（千円）
 
                     ' DIV 19–36 stores W11, DIV 10–18 stores W8, and any other value stores W10.
                     Dim W12 As Decimal = If(dr("tb1_DIV") >= "19" And dr("tb1_DIV") <= "36", W11, If(dr("tb1_DIV") >= "10" And dr("tb1_DIV") <= "18", W8, W10)) '医療
@@ -112,8 +112,8 @@ Partial Public Class ClsKousin
 
                     strSQL = strSQL & ",H0010 =  '" & Refer("附表事業名", "中名称", "NENDO = '" & wPKND & "' " & "And " & "区分 = 1 " & "And " & "CD = '" & Replace(H0001, "'", "''") & "'", "") & "'"
                     strSQL = strSQL & ",H0013 =  " & (W1 - W2 - W3 - W4)
-                    strSQL = strSQL & ",H0017 =  " & cm.Round(W7, 4, 0)
-                    strSQL = strSQL & ",H0018 =  " & cm.Round(W9, 0, 1)
+                    strSQL = strSQL & ",H0017 =  " & cm.Round(W7, 4, MidpointRounding.ToEven)
+                    strSQL = strSQL & ",H0018 =  " & cm.Round(W9, 0, MidpointRounding.AwayFromZero)
                     strSQL = strSQL & ",H0019 =  " & W12
                     strSQL = strSQL & ",入力フラグ =  " & INP
 

@@ -47,7 +47,7 @@ Partial Public Class ClsKousin
                     upSql = upSql + ",H0003 =  '" & Mid(tb, 3, 2) & "'"
                     upSql = upSql + ",H0004 =  '" & Mid(tb, 5, 2) & "'"
                     ' The rate is looked up by the full code tb with 区分 = 1.
-                    upSql = upSql + ",H0017 =  " & cm.Round(Refer2("附表事業名", "調整率", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "区分" & " = " & "1" & " And " & "CD" & " = " & "'" & tb & "'", ""), 4, 0)
+                    upSql = upSql + ",H0017 =  " & cm.Round(Refer2("附表事業名", "調整率", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "区分" & " = " & "1" & " And " & "CD" & " = " & "'" & tb & "'", ""), 4, MidpointRounding.ToEven)
                     upSql += " where PKSEQ = " & rs("tb1_PKSEQ") & ";"
                     db.ExecuteSql(upSql)
                 Loop

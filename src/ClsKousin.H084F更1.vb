@@ -94,22 +94,22 @@ Partial Public Class ClsKousin
                     ' HCD 001–299 takes 区分コード 01, HCD 300–887 takes 05, and any other value gives
                     ' a rate of 0.
                     d率 = cm.Round(If(reader.Item("tb1_HCD") >= "001" And reader.Item("tb1_HCD") <= "299", Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 01", ""),
-                          If(reader.Item("tb1_HCD") >= "300" And reader.Item("tb1_HCD") <= "887", Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 0)), 4, 0)
-                    d調整率 = cm.Round(Refer2("附表事業名", "調整率", "NENDO = '" & dNENDO & "' And 区分 = 1 And CD = '" & Replace(dH0001, "'", "''") & "'", ""), 4, 0)
+                          If(reader.Item("tb1_HCD") >= "300" And reader.Item("tb1_HCD") <= "887", Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 0)), 4, MidpointRounding.ToEven)
+                    d調整率 = cm.Round(Refer2("附表事業名", "調整率", "NENDO = '" & dNENDO & "' And 区分 = 1 And CD = '" & Replace(dH0001, "'", "''") & "'", ""), 4, MidpointRounding.ToEven)
                     ' For example, a base of 1,000,000, a confirmed amount of 200,000 and an
                     ' adjustment rate of 0.5 give 400,000.
-                    d総報酬額 = If(d入力フラグ = 0, cm.Round((d基準額 - d確定事業) * d調整率, 0, 1), reader.Item("tb1_H0018"))
+                    d総報酬額 = If(d入力フラグ = 0, cm.Round((d基準額 - d確定事業) * d調整率, 0, MidpointRounding.AwayFromZero), reader.Item("tb1_H0018"))
                     ' For example, a total of 400,000 at a rate of 0.05 gives 320,000 + 20,000 =
                     ' 340,000.
-                    d元入れ金分 = If(d入力フラグ = 0, cm.Round(d総報酬額 * 8 / 10, 0, 1) + cm.Round(d総報酬額 * d率, 0, 1), reader.Item("tb1_H0019"))
+                    d元入れ金分 = If(d入力フラグ = 0, cm.Round(d総報酬額 * 8 / 10, 0, MidpointRounding.AwayFromZero) + cm.Round(d総報酬額 * d率, 0, MidpointRounding.AwayFromZero), reader.Item("tb1_H0019"))
                     ' Scales the total by the ratio of (80% of the difference plus the stored 増減額)
                     ' to the difference. For example, a difference of 800,000 and 増減額 -40,000 give
                     ' 600,000 / 800,000 = 0.75, and a total of 400,000 gives 300,000. A zero
                     ' difference yields 0 rather than dividing.
-                    d増減額 = If(d入力フラグ = 0, cm.Round(If(d基準額 - d確定事業 <> 0, cm.Round((cm.Round((d基準額 - d確定事業) * 8 / 10, 0, 1) + d増減額) / (d基準額 - d確定事業), 4, 1) * d総報酬額, 0), 0, 1), reader.Item("tb1_H0019"))
+                    d増減額 = If(d入力フラグ = 0, cm.Round(If(d基準額 - d確定事業 <> 0, cm.Round((cm.Round((d基準額 - d確定事業) * 8 / 10, 0, MidpointRounding.AwayFromZero) + d増減額) / (d基準額 - d確定事業), 4, MidpointRounding.AwayFromZero) * d総報酬額, 0), 0, MidpointRounding.AwayFromZero), reader.Item("tb1_H0019"))
                     ' When the flag is not 0, all three candidates fall back to the stored H0019,
                     ' so H0019 keeps its value.
-                    dH0011 = If(d入力フラグ = 0, cm.Round(d共同事業 * d調整率, 0, 1), reader.Item("tb1_H0019"))
+                    dH0011 = If(d入力フラグ = 0, cm.Round(d共同事業 * d調整率, 0, MidpointRounding.AwayFromZero), reader.Item("tb1_H0019"))
                     ' DIV 19–36 takes the joint amount, DIV 10–18 takes 増減額, and any other DIV
                     ' takes 元入れ金分.
                     dH0011 = If(reader.Item("tb1_DIV") >= "19" And reader.Item("tb1_DIV") <= "36", dH0011, If(reader.Item("tb1_DIV") >= "10" And reader.Item("tb1_DIV") <= "18", d増減額, d元入れ金分))
@@ -128,8 +128,8 @@ Partial Public Class ClsKousin
 
                     strSQLupdate += ",H0010 =  '" & Replace(Refer("附表事業名", "中名称", "NENDO = '" & dNENDO & "' And 区分 = 1 And CD = '" & Replace(dH0001, "'", "''") & "'", ""), "'", "''") & "'"
                     strSQLupdate += ",H0013 =  " & d基準額 - d共同事業 - d確定事業 - d前期事業
-                    strSQLupdate += ",H0017 =  " & cm.Round(d調整率, 4, 0)
-                    strSQLupdate += ",H0018 =  " & cm.Round(d総報酬額, 0, 1)
+                    strSQLupdate += ",H0017 =  " & cm.Round(d調整率, 4, MidpointRounding.ToEven)
+                    strSQLupdate += ",H0018 =  " & cm.Round(d総報酬額, 0, MidpointRounding.AwayFromZero)
                     strSQLupdate += ",H0019 =  " & dH0011
                     strSQLupdate += ",入力フラグ =  " & d入力フラグ
                     strSQLupdate += " where PKSEQ = " & reader.Item("tb1_PKSEQ") & ";"

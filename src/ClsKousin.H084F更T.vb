@@ -65,7 +65,7 @@ Partial Public Class ClsKousin
                     sql += ",H0004 = " & " '" & Mid(wk地単コード, 5, 2) & "'"
 
                     ' The rate from the program master is rounded to 4 places.
-                    sql += ",H0017 = " & " " & cm.Round(Refer2("附表事業名", "調整率", "NENDO = '" & rs_h084f("tb1_NENDO") & "'" & " And " & "区分" & " = " & "1" & " And " & "CD" & " = " & "'" & wk地単コード & "'", ""), 4, 0)
+                    sql += ",H0017 = " & " " & cm.Round(Refer2("附表事業名", "調整率", "NENDO = '" & rs_h084f("tb1_NENDO") & "'" & " And " & "区分" & " = " & "1" & " And " & "CD" & " = " & "'" & wk地単コード & "'", ""), 4, MidpointRounding.ToEven)
 
                     sql += " where PKSEQ = " & rs_h084f("tb1_PKSEQ") & ";"
                     db.ExecuteSql(sql)

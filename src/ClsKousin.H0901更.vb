@@ -292,16 +292,16 @@ Partial Public Class ClsKousin
                     Dim H0175 As Decimal = ds("tb1_H0175")	'　　　　　歳出）　特別調整交付金
                     Dim H0176 As Decimal = ds("tb1_H0176")	'　　　　　歳出）　　国庫負担相当額
 
-                    率 = cm.Round(Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 4, 0)
+                    率 = cm.Round(Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 4, MidpointRounding.ToEven)
 
                     支出法定給付額 = If(ds("tb1_入力フラグ01") = 0, H0011 - H0014, ds("tb1_H0017"))
                     再査定法定額 = If(ds("tb1_入力フラグ01") = 0, H0012 + H0016, ds("tb1_H0018"))
 
                     歳入法定１ = If(ds("tb1_入力フラグ02") = 0, H0031 - H0034, ds("tb1_H0037"))
-                    歳入法定２ = If(ds("tb1_入力フラグ02") = 0, ((cm.Round((歳入法定１ * 7 / 10), 0, 1)) - H0039 + H0036), ds("tb1_H0038"))
+                    歳入法定２ = If(ds("tb1_入力フラグ02") = 0, ((cm.Round((歳入法定１ * 7 / 10), 0, MidpointRounding.AwayFromZero)) - H0039 + H0036), ds("tb1_H0038"))
 
                     低所得者負担２割調整額 = If(ds("tb1_入力フラグ03") = 0, H0051 - H0054, ds("tb1_H0057"))
-                    法定給付費対象額 = If(ds("tb1_入力フラグ03") = 0, ((cm.Round((低所得者負担２割調整額 * 7 / 10), 0, 1)) - H0059 + H0056), ds("tb1_H0058"))
+                    法定給付費対象額 = If(ds("tb1_入力フラグ03") = 0, ((cm.Round((低所得者負担２割調整額 * 7 / 10), 0, MidpointRounding.AwayFromZero)) - H0059 + H0056), ds("tb1_H0058"))
 
                     法定給付小計 = 支出法定給付額 + H0024n + 歳入法定１ + H0044t + 低所得者負担２割調整額
                     法定給付小計ｂ = 再査定法定額 + H0024t + 歳入法定２ + H0044j + 法定給付費対象額
@@ -319,14 +319,14 @@ Partial Public Class ClsKousin
                     歳入定率負担額等 = 療養給付費一般再決定 + H0084f1 + 歳入定率負担額一般 + H0101j + 療養給付費等再決定
 
                     国庫負担等 = If(ds("tb1_入力フラグ07") = 0, H0131 - H0134, ds("tb1_H0137"))
-                    保険者負担等 = If(ds("tb1_入力フラグ07") = 0, cm.Round(国庫負担等 * 7 / 10, 0, 1) - H0139 + cm.Round(国庫負担等 * 率, 0, 1), ds("tb1_H0138"))
+                    保険者負担等 = If(ds("tb1_入力フラグ07") = 0, cm.Round(国庫負担等 * 7 / 10, 0, MidpointRounding.AwayFromZero) - H0139 + cm.Round(国庫負担等 * 率, 0, MidpointRounding.AwayFromZero), ds("tb1_H0138"))
                     療養給付費一般１小計 = If(ds("tb1_入力フラグ08") = 0, H0141 - H0144, ds("tb1_H0147"))
                     療養給付費一般１小計ｂ = If(ds("tb1_入力フラグ08") = 0, H0142 + H0146, ds("tb1_H0148"))
                     療養給付費一般２保険者納付金 = 国庫負担等 + 療養給付費一般１小計
                     療養給付費一般２保険者納付金ｂ = 保険者負担等 + 療養給付費一般１小計ｂ
 
                     前年度精算金 = If(ds("tb1_入力フラグ09") = 0, H0161 - H0164, ds("tb1_H0167"))
-                    前年度精算金ｂ = If(ds("tb1_入力フラグ09") = 0, cm.Round(前年度精算金 * (0.7 + 率), 0, 1), ds("tb1_H0168"))
+                    前年度精算金ｂ = If(ds("tb1_入力フラグ09") = 0, cm.Round(前年度精算金 * (0.7 + 率), 0, MidpointRounding.AwayFromZero), ds("tb1_H0168"))
                     療養給付費 = If(ds("tb1_入力フラグ10") = 0, H0171 - H0174, ds("tb1_H0177"))
                     療養給付費ｂ = If(ds("tb1_入力フラグ10") = 0, H0172 + H0176, ds("tb1_H0178"))
 
@@ -340,7 +340,7 @@ Partial Public Class ClsKousin
 
                     ' H0001 records the 率 used for this row. It comes from 基礎率 for year gﾈﾝﾄﾞ and
                     ' 区分コード 05, so it is the same for every row in a run.
-                    sql &= " H0001 =  " & cm.Round(率, 4, 0)
+                    sql &= " H0001 =  " & cm.Round(率, 4, MidpointRounding.ToEven)
 
                     ' H0013 and the matching columns H0033, H0053, H0073, H0093, H0113, H0133,
                     ' H0143, H0163 and H0173 are always recomputed, whatever the input flags say.
@@ -461,7 +461,7 @@ Partial Public Class ClsKousin
                     ' With flag09 = 0, the b amount is 前年度精算金 times (0.7 + 率). Example: 1000 at 率
                     ' 0.09 gives 790. A value read back from H0168 also goes through cm.Round here
                     ' before being written.
-                    sql &= ",H0168 =  " & cm.Round(前年度精算金ｂ, 0, 1)
+                    sql &= ",H0168 =  " & cm.Round(前年度精算金ｂ, 0, MidpointRounding.AwayFromZero)
 
                     sql &= ",H0173 =  " & (H0171 - H0172 - H0174 - H0175)
 
@@ -480,7 +480,7 @@ Partial Public Class ClsKousin
                     ' H0193 is the b total divided by the plain total, rounded with cm.Round at 4
                     ' places. A plain total of 0 writes 0 instead of dividing. Example: 600 over
                     ' 800 gives 0.75.
-                    sql &= ",H0193 =  " & cm.Round(If(歳出合計 <> 0, 歳出合計ｂ / 歳出合計, 0), 4, 1)
+                    sql &= ",H0193 =  " & cm.Round(If(歳出合計 <> 0, 歳出合計ｂ / 歳出合計, 0), 4, MidpointRounding.AwayFromZero)
 
                     ' Each row is updated by its own statement, keyed on PKSEQ, as soon as its
                     ' figures are computed.

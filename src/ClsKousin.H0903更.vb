@@ -241,7 +241,7 @@ Partial Public Class ClsKousin
                     Dim 前期H0001 As Decimal = cm.Round(Refer2("基礎率",
                                         "率",
                                         "年度 = " & "'" & gﾈﾝﾄﾞ & "'" & " And " & "区分コード = 05",
-                                        ""), 4, 0)
+                                        ""), 4, MidpointRounding.ToEven)
 
                     '自己負担額計上者負担額対象者数
                     Dim 前期H0017 As Decimal
@@ -280,7 +280,7 @@ Partial Public Class ClsKousin
                     ' follows the same rule using H0057 and H0056.
                     Dim 前期H0038 As Decimal
                     If dr("tb1_入力フラグ02") = 0 Then
-                        前期H0038 = cm.Round(前期H0037 * 7 / 10, 0, 1) + 前期H0036
+                        前期H0038 = cm.Round(前期H0037 * 7 / 10, 0, MidpointRounding.AwayFromZero) + 前期H0036
                     Else
                         前期H0038 = dr("tb1_H0038")
                     End If
@@ -294,7 +294,7 @@ Partial Public Class ClsKousin
 
                     Dim 前期H0058 As Decimal
                     If dr("tb1_入力フラグ03") = 0 Then
-                        前期H0058 = cm.Round(前期H0057 * 7 / 10, 0, 1) + 前期H0056
+                        前期H0058 = cm.Round(前期H0057 * 7 / 10, 0, MidpointRounding.AwayFromZero) + 前期H0056
                     Else
                         前期H0058 = dr("tb1_H0058")
                     End If
@@ -369,7 +369,7 @@ Partial Public Class ClsKousin
                     ' factor instead, so for the same base the two can differ slightly.
                     Dim 前期H0138 As Decimal
                     If dr("tb1_入力フラグ07") = 0 Then
-                        前期H0138 = cm.Round(前期H0137 * 7 / 10, 0, 1) + cm.Round(前期H0137 * 前期H0001, 0, 1)
+                        前期H0138 = cm.Round(前期H0137 * 7 / 10, 0, MidpointRounding.AwayFromZero) + cm.Round(前期H0137 * 前期H0001, 0, MidpointRounding.AwayFromZero)
                     Else
                         前期H0138 = dr("tb1_H0138")
                     End If
@@ -406,7 +406,7 @@ Partial Public Class ClsKousin
                     ' is rounded again with the same arguments when it is written.
                     Dim 前期H0168 As Decimal
                     If dr("tb1_入力フラグ09") = 0 Then
-                        前期H0168 = cm.Round(前期H0167 * (0.7 + 前期H0001), 0, 1)
+                        前期H0168 = cm.Round(前期H0167 * (0.7 + 前期H0001), 0, MidpointRounding.AwayFromZero)
                     Else
                         前期H0168 = dr("tb1_H0168")
                     End If
@@ -445,7 +445,7 @@ Partial Public Class ClsKousin
                              "SET "
                     ' H0001 is written to every selected row, so the stored rate follows 基礎率 as it
                     ' stands at the time of the run.
-                    SQLSTR &= " H0001 =  " & cm.Round(前期H0001, 4, 0)
+                    SQLSTR &= " H0001 =  " & cm.Round(前期H0001, 4, MidpointRounding.ToEven)
                     ' Arithmetic binds tighter than &, so the difference is computed before it is
                     ' appended. H0013 and the other "1 minus 2 minus 4 minus 5" columns have no
                     ' flag, so they are always recomputed. They take no part in any subtotal.
@@ -514,7 +514,7 @@ Partial Public Class ClsKousin
                     SQLSTR &= ",H0152 =  " & 前期H0152
                     SQLSTR &= ",H0163 =  " & 前期H0161 - 前期H0162 - 前期H0164 - 前期H0165
                     SQLSTR &= ",H0167 =  " & 前期H0167
-                    SQLSTR &= ",H0168 =  " & cm.Round(前期H0168, 0, 1)
+                    SQLSTR &= ",H0168 =  " & cm.Round(前期H0168, 0, MidpointRounding.AwayFromZero)
                     SQLSTR &= ",H0173 =  " & 前期H0171 - 前期H0172 - 前期H0174 - 前期H0175
                     SQLSTR &= ",H0177 =  " & 前期H0177
                     SQLSTR &= ",H0178 =  " & 前期H0178
@@ -522,7 +522,7 @@ Partial Public Class ClsKousin
                     SQLSTR &= ",H0182 =  " & 前期H0182
                     SQLSTR &= ",H0191 =  " & 前期H0191
                     SQLSTR &= ",H0192 =  " & 前期H0192
-                    SQLSTR &= ",H0193 =  " & cm.Round(前期H0193, 4, 1)
+                    SQLSTR &= ",H0193 =  " & cm.Round(前期H0193, 4, MidpointRounding.AwayFromZero)
                     ' Each row is matched by its own PKSEQ and updated as soon as it is read,
                     ' while the reader is still open. This method opens no transaction and rolls
                     ' back nothing, so a failure partway through can leave some rows recalculated

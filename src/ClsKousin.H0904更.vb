@@ -268,7 +268,7 @@ Partial Public Class ClsKousin
                     Dim cmbritu As Decimal
                     ' This rate depends only on gﾈﾝﾄﾞ and 区分コード 05, so it is the same for every
                     ' row in the loop. It feeds H0268 and H0308 and is stored in H0001.
-                    cmbritu = cm.Round(Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 4, 0)
+                    cmbritu = cm.Round(Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 4, MidpointRounding.ToEven)
 
                     Dim H0107 As Decimal
                     ' Each 入力フラグ pair works the same way. A flag of 0 derives the figure from this
@@ -300,7 +300,7 @@ Partial Public Class ClsKousin
                         ' 80% of the net amount is rounded to a whole number with mode 1, and
                         ' H0036 is added on top. For example, H0117 = 1001 gives 800.8 before
                         ' rounding.
-                        H0118 = cm.Round(H0117 * 8 / 10, 0, 1) + H0036
+                        H0118 = cm.Round(H0117 * 8 / 10, 0, MidpointRounding.AwayFromZero) + H0036
                     Else
                         H0118 = dtHENY10114("tb1_H0038")
                     End If
@@ -314,7 +314,7 @@ Partial Public Class ClsKousin
 
                     Dim H0154 As Decimal
                     If dtHENY10114("tb1_入力フラグ03") = 0 Then
-                        H0154 = cm.Round(H0153 * 8 / 10, 0, 1) + H0056
+                        H0154 = cm.Round(H0153 * 8 / 10, 0, MidpointRounding.AwayFromZero) + H0056
                     Else
                         H0154 = dtHENY10114("tb1_H0058")
                     End If
@@ -401,7 +401,7 @@ Partial Public Class ClsKousin
                         ' result can differ by 1 from rounding H0267 * (0.8 + cmbritu) once. For
                         ' example, H0267 = 1001 and cmbritu = 0.2300 give 800.8 and 230.23 before
                         ' rounding.
-                        H0268 = cm.Round(H0267 * 8 / 10, 0, 1) + cm.Round(H0267 * cmbritu, 0, 1)
+                        H0268 = cm.Round(H0267 * 8 / 10, 0, MidpointRounding.AwayFromZero) + cm.Round(H0267 * cmbritu, 0, MidpointRounding.AwayFromZero)
                     Else
                         H0268 = dtHENY10114("tb1_H0138")
                     End If
@@ -439,7 +439,7 @@ Partial Public Class ClsKousin
                         ' rounds the two parts separately. The literal 0.8 is a Double, so this
                         ' product is computed in Double rather than Decimal. For example, H0307 =
                         ' 1000 and cmbritu = 0.2300 give 1030.
-                        H0308 = cm.Round(H0307 * (0.8 + cmbritu), 0, 1)
+                        H0308 = cm.Round(H0307 * (0.8 + cmbritu), 0, MidpointRounding.AwayFromZero)
                     Else
                         H0308 = dtHENY10114("tb1_H0168")
                     End If
@@ -473,7 +473,7 @@ Partial Public Class ClsKousin
                     strSQL = "UPDATE HENY10114 SET "
                     ' cmbritu is already rounded to 4 places, so this rounding leaves it
                     ' unchanged.
-                    strSQL += " H0001 =  " & cm.Round(cmbritu, 4, 0)
+                    strSQL += " H0001 =  " & cm.Round(cmbritu, 4, MidpointRounding.ToEven)
                     ' This column is always recomputed from the row's own parts, whatever the
                     ' input flags say. For example, H0011 = 1000, H0012 = 300, H0014 = 200 and
                     ' H0015 = 100 give 400.
@@ -551,7 +551,7 @@ Partial Public Class ClsKousin
                     strSQL += ",H0167 =  " & H0307
                     ' H0308 is rounded again on write. When 入力フラグ09 is set, the manually stored
                     ' H0168 is therefore also saved as a whole number under mode 1.
-                    strSQL += ",H0168 =  " & cm.Round(H0308, 0, 1)
+                    strSQL += ",H0168 =  " & cm.Round(H0308, 0, MidpointRounding.AwayFromZero)
                     strSQL += ",H0173 =  " & ((H0171 - H0172) - H0174 - H0175) '現行
                     strSQL += ",H0177 =  " & H0317
                     strSQL += ",H0178 =  " & H0318
@@ -566,7 +566,7 @@ Partial Public Class ClsKousin
                     ' and H0381 = 1000 give 0.85, stored to 4 decimal places with cm.Round mode 1.
                     strSQL += ",H0193 =  " & cm.Round(If(H0381 <> 0, H0382 / H0381, 0), _
                                                       4, _
-                                                      1) '保険者別補正係数
+                                                      MidpointRounding.AwayFromZero) '保険者別補正係数
                     '================================================================
 
                     '実行

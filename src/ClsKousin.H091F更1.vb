@@ -71,23 +71,23 @@ Partial Public Class ClsKousin
                     t61C11 = dr("tb1_H0015")
                     t159 = dr("tb1_H0016")
                     'DB値
-                    t113 = cm.Round(Refer2("HENY09F11", "H0017", "NENDO = '" & dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD") & " And " & "DIV" & " = " & dr("tb1_DIV"), ""), 4, 0)
+                    t113 = cm.Round(Refer2("HENY09F11", "H0017", "NENDO = '" & dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD") & " And " & "DIV" & " = " & dr("tb1_DIV"), ""), 4, MidpointRounding.ToEven)
                     ' The base rate depends only on the fiscal year, so every row gets the same
                     ' value.
-                    Dim t66N3 As Decimal = cm.Round(Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 4, 0)
+                    Dim t66N3 As Decimal = cm.Round(Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 4, MidpointRounding.ToEven)
 
                     ' Example: H0011 = 100, H0014 = 20, t113 = 0.5 gives (100 - 20) * 0.5 = 40.
-                    Dim f66N0 As Decimal = If(d入力フラグ = 0, cm.Round((t66N10 - t61F11) * t113, 0, 1), dr("tb1_H0018"))
+                    Dim f66N0 As Decimal = If(d入力フラグ = 0, cm.Round((t66N10 - t61F11) * t113, 0, MidpointRounding.AwayFromZero), dr("tb1_H0018"))
 
                     ' The zero test guards the division. Example: 80 * 7 / 10 = 56, minus H0161 10
                     ' plus H0016 4 gives 50, 50 / 80 = 0.625, and 0.625 * 40 = 25.
-                    Dim f61C0A1A0B0 As Decimal = If(d入力フラグ = 0, cm.Round(If((t66N10 - t61F11) <> 0, cm.Round((cm.Round((t66N10 - t61F11) * 7 / 10, 0, 1) - t61B11 + t159) / (t66N10 - t61F11), 4, 1) * f66N0, 0), 0, 1), dr("tb1_H0019"))
+                    Dim f61C0A1A0B0 As Decimal = If(d入力フラグ = 0, cm.Round(If((t66N10 - t61F11) <> 0, cm.Round((cm.Round((t66N10 - t61F11) * 7 / 10, 0, MidpointRounding.AwayFromZero) - t61B11 + t159) / (t66N10 - t61F11), 4, MidpointRounding.AwayFromZero) * f66N0, 0), 0, MidpointRounding.AwayFromZero), dr("tb1_H0019"))
 
                     ' When the flag is set, this and the other two candidates all hold the stored
                     ' H0019, so H0019 is written back unchanged.
-                    Dim f61A As Decimal = If(d入力フラグ = 0, cm.Round(t61A11 * t113, 0, 1), dr("tb1_H0019"))
+                    Dim f61A As Decimal = If(d入力フラグ = 0, cm.Round(t61A11 * t113, 0, MidpointRounding.AwayFromZero), dr("tb1_H0019"))
 
-                    Dim f79 As Decimal = If(d入力フラグ = 0, cm.Round(f66N0 * 7 / 10, 0, 1) - cm.Round(t61B11 * t113, 0, 1) + cm.Round(f66N0 * t66N3, 0, 1), dr("tb1_H0019"))
+                    Dim f79 As Decimal = If(d入力フラグ = 0, cm.Round(f66N0 * 7 / 10, 0, MidpointRounding.AwayFromZero) - cm.Round(t61B11 * t113, 0, MidpointRounding.AwayFromZero) + cm.Round(f66N0 * t66N3, 0, MidpointRounding.AwayFromZero), dr("tb1_H0019"))
 
                     ' DIV 31 to 60 takes f61A, DIV 16 to 30 takes f61C0A1A0B0, and any other DIV
                     ' takes f79.
@@ -101,8 +101,8 @@ Partial Public Class ClsKousin
                     strSQL2 = strSQL2 & ",H0010 =  '" & Refer("HENY09F11", "H0010", "NENDO = '" & dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD") & " And " & "DIV" & " = " & dr("tb1_DIV"), "").Replace("'", "''") & "'"
                     ' H0013 is always recomputed, even for hand-entered rows.
                     strSQL2 = strSQL2 & ",H0013 =  " & (t66N10 - t61A11 - t61F11 - t61C11)
-                    strSQL2 = strSQL2 & ",H0017 =  " & cm.Round(t113, 4, 0)
-                    strSQL2 = strSQL2 & ",H0018 =  " & cm.Round(f66N0, 0, 1)
+                    strSQL2 = strSQL2 & ",H0017 =  " & cm.Round(t113, 4, MidpointRounding.ToEven)
+                    strSQL2 = strSQL2 & ",H0018 =  " & cm.Round(f66N0, 0, MidpointRounding.AwayFromZero)
                     strSQL2 = strSQL2 & ",H0019 =  " & f63G0A0N0
                     ' The flag is written back, so a row reset above stays recalculable.
                     strSQL2 = strSQL2 & ",入力フラグ =  " & d入力フラグ

@@ -86,22 +86,22 @@ Partial Public Class ClsKousin
 
                     Dim H0017 As Decimal = cm.Round(If(NYRYK = 0,
                         Refer2("HENY09F21", "H0017", "NENDO = '" & Rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & Rs("tb1_TCD") & " And " & "HCD" & " = " & Rs("tb1_HCD") & " And " & "DIV" & " = " & div8, ""),
-                        Refer2("HENY092F21", "H0017", "NENDO = '" & Rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & Rs("tb1_TCD") & " And " & "HCD" & " = " & Rs("tb1_HCD") & " And " & "DIV" & " = " & div8, "")), 4, 0)
+                        Refer2("HENY092F21", "H0017", "NENDO = '" & Rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & Rs("tb1_TCD") & " And " & "HCD" & " = " & Rs("tb1_HCD") & " And " & "DIV" & " = " & div8, "")), 4, MidpointRounding.ToEven)
                     ' The same year-wide rate from 基礎率 with 区分コード 05 is read for every row. It is
                     ' used only for H0015_2.
-                    Dim H0017_2 As Decimal = cm.Round(Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 4, 0)
+                    Dim H0017_2 As Decimal = cm.Round(Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 4, MidpointRounding.ToEven)
 
                     'H0018
-                    Dim H0018 As Decimal = If(NYRYKFLG = 0, cm.Round((H0011 - H0014) * H0017, 0, 1), Rs("tb1_H0018"))
+                    Dim H0018 As Decimal = If(NYRYKFLG = 0, cm.Round((H0011 - H0014) * H0017, 0, MidpointRounding.AwayFromZero), Rs("tb1_H0018"))
 
                     'H0019
-                    Dim H0019 As Decimal = If(NYRYKFLG = 0, cm.Round((If((H0011 - H0014) <> 0, ((cm.Round((cm.Round((((H0011 - H0014) * 8) / 10), 0, 1) + H0016) / (H0011 - H0014), 4, 1))) * H0018, 0)), 0, 1), Rs("tb1_H0019"))
+                    Dim H0019 As Decimal = If(NYRYKFLG = 0, cm.Round((If((H0011 - H0014) <> 0, ((cm.Round((cm.Round((((H0011 - H0014) * 8) / 10), 0, MidpointRounding.AwayFromZero) + H0016) / (H0011 - H0014), 4, MidpointRounding.AwayFromZero))) * H0018, 0)), 0, MidpointRounding.AwayFromZero), Rs("tb1_H0019"))
 
                     'H0014
-                    Dim H0014_2 As Decimal = If(NYRYKFLG = 0, cm.Round(H0012 * H0017, 0, 1), Rs("tb1_H0019"))
+                    Dim H0014_2 As Decimal = If(NYRYKFLG = 0, cm.Round(H0012 * H0017, 0, MidpointRounding.AwayFromZero), Rs("tb1_H0019"))
 
                     'H0015
-                    Dim H0015_2 As Decimal = If(NYRYKFLG = 0, (cm.Round((H0018 * 8) / 10, 0, 1) + cm.Round(H0018 * H0017_2, 0, 1)), Rs("tb1_H0019"))
+                    Dim H0015_2 As Decimal = If(NYRYKFLG = 0, (cm.Round((H0018 * 8) / 10, 0, MidpointRounding.AwayFromZero) + cm.Round(H0018 * H0017_2, 0, MidpointRounding.AwayFromZero)), Rs("tb1_H0019"))
 
                     ' Chooses the amount written to H0019: DIV 31–60 writes H0014_2, DIV 16–30
                     ' writes H0019, and all others write H0015_2. For example, with H0011 10000,
@@ -140,8 +140,8 @@ Partial Public Class ClsKousin
                     ' This uses the H0014 and H0015 values read from the row, not the recalculated
                     ' H0014_2 or H0015_2.
                     SqlstrA += ",H0013 =  " & (H0011 - H0012 - H0014 - H0015)
-                    SqlstrA += ",H0017 =  " & cm.Round(H0017, 4, 0)
-                    SqlstrA += ",H0018 =  " & cm.Round(H0018, 0, 1)
+                    SqlstrA += ",H0017 =  " & cm.Round(H0017, 4, MidpointRounding.ToEven)
+                    SqlstrA += ",H0018 =  " & cm.Round(H0018, 0, MidpointRounding.AwayFromZero)
                     SqlstrA += ",H0019 =  " & H0019_2
                     SqlstrA += ",入力フラグ =  " & NYRYKFLG
 

@@ -55,17 +55,17 @@ Partial Public Class ClsKousin
                     Dim w_RitsuShinsei As Decimal = cm.Round(Refer2("HENY09F21", "H0017", "NENDO = '" & da("tb1_NENDO") & "' And " &
                                                                   "TCD" & " = " & da("tb1_TCD") & " And " &
                                                                   "HCD" & " = " & da("tb1_HCD") & " And " &
-                                                                  "DIV" & " = " & da("tb1_DIV"), ""), 4, 0)
-                    Dim w_71条of74の7 As Decimal = cm.Round((w_KenSyaMaeGoukei - w_KenSyaOoIGoukei) * w_RitsuShinsei, 0, 1)
+                                                                  "DIV" & " = " & da("tb1_DIV"), ""), 4, MidpointRounding.ToEven)
+                    Dim w_71条of74の7 As Decimal = cm.Round((w_KenSyaMaeGoukei - w_KenSyaOoIGoukei) * w_RitsuShinsei, 0, MidpointRounding.AwayFromZero)
                     ' A zero difference yields 0 instead of dividing by zero. Example: difference
                     ' 800, 800 × 8/10 = 640, plus H0016 60 = 700, 700 / 800 = 0.875; with rate
                     ' 0.05 the 71条 amount is 40, so this is 35.
-                    Dim w_74の8 As Decimal = cm.Round(If((w_KenSyaMaeGoukei - w_KenSyaOoIGoukei) <> 0, cm.Round((cm.Round(((w_KenSyaMaeGoukei - w_KenSyaOoIGoukei) * 8 / 10), 0, 1) + w_KenSyaSagaku) / (w_KenSyaMaeGoukei - w_KenSyaOoIGoukei), 4, 1) * w_71条of74の7, 0), 0, 1)
-                    Dim w_76条of78の5 As Decimal = cm.Round(w_KaiSyuBuntan * w_RitsuShinsei, 0, 1)
+                    Dim w_74の8 As Decimal = cm.Round(If((w_KenSyaMaeGoukei - w_KenSyaOoIGoukei) <> 0, cm.Round((cm.Round(((w_KenSyaMaeGoukei - w_KenSyaOoIGoukei) * 8 / 10), 0, MidpointRounding.AwayFromZero) + w_KenSyaSagaku) / (w_KenSyaMaeGoukei - w_KenSyaOoIGoukei), 4, MidpointRounding.AwayFromZero) * w_71条of74の7, 0), 0, MidpointRounding.AwayFromZero)
+                    Dim w_76条of78の5 As Decimal = cm.Round(w_KaiSyuBuntan * w_RitsuShinsei, 0, MidpointRounding.AwayFromZero)
                     ' This is keyed by gﾈﾝﾄﾞ, not the row's NENDO, so every row gets the same base
                     ' rate.
-                    Dim w_KiSo As Decimal = cm.Round(Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 4, 0)
-                    Dim w_0026_1 As Decimal = cm.Round((w_71条of74の7 * 8 / 10), 0, 1) + cm.Round((w_71条of74の7 * w_KiSo), 0, 1)
+                    Dim w_KiSo As Decimal = cm.Round(Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 4, MidpointRounding.ToEven)
+                    Dim w_0026_1 As Decimal = cm.Round((w_71条of74の7 * 8 / 10), 0, MidpointRounding.AwayFromZero) + cm.Round((w_71条of74の7 * w_KiSo), 0, MidpointRounding.AwayFromZero)
                     ' DIV 31 to 60 takes the 76条 amount and 16 to 30 takes the 74の8 amount. Any
                     ' other DIV takes w_0026_1.
                     Dim w_H0019 As Decimal = If(da("tb1_DIV") >= "31" And da("tb1_DIV") <= "60", w_76条of78の5, If(da("tb1_DIV") >= "16" And da("tb1_DIV") <= "30", w_74の8, w_0026_1))
@@ -96,8 +96,8 @@ Partial Public Class ClsKousin
                     ' H0013 = H0011 − H0012 − H0014 − H0015; for example 1000 − 100 − 200 − 50 =
                     ' 650.
                     strSQL &= ",H0013 =  " & w_KenSyaMaeGoukei - w_KaiSyuBuntan - w_KenSyaOoIGoukei - w_KenSyaGokeiKansyutu
-                    strSQL &= ",H0017 =  " & cm.Round(w_RitsuShinsei, 4, 0)
-                    strSQL &= ",H0018 =  " & cm.Round(w_71条of74の7, 0, 1)
+                    strSQL &= ",H0017 =  " & cm.Round(w_RitsuShinsei, 4, MidpointRounding.ToEven)
+                    strSQL &= ",H0018 =  " & cm.Round(w_71条of74の7, 0, MidpointRounding.AwayFromZero)
                     strSQL &= ",H0019 =  " & w_H0019
                     strSQL += " where PKSEQ = " & da("tb1_PKSEQ") & ";"
                     ' Each row's UPDATE runs while the reader over the same table is still open.

@@ -73,15 +73,15 @@ Partial Public Class ClsKousin
                     Dim H0015 As Decimal = rs("tb1_H0015")
                     Dim H0016 As Decimal = rs("tb1_H0016")
 
-                    Dim H0017 As Decimal = cm.Round(Refer2("HENY09F31", "H0017", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rs("tb1_TCD") & " And " & "HCD" & " = " & rs("tb1_HCD") & " And " & "DIV" & " = " & rs("tb1_DIV"), ""), 4, 0)
-                    Dim K率 As Decimal = cm.Round(Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 4, 0)
+                    Dim H0017 As Decimal = cm.Round(Refer2("HENY09F31", "H0017", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rs("tb1_TCD") & " And " & "HCD" & " = " & rs("tb1_HCD") & " And " & "DIV" & " = " & rs("tb1_DIV"), ""), 4, MidpointRounding.ToEven)
+                    Dim K率 As Decimal = cm.Round(Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 4, MidpointRounding.ToEven)
 
-                    Dim H0018 As Decimal = If(H0001 = 0, cm.Round((H0011 - H0014) * H0017, 0, 1), rs("tb1_H0018"))
+                    Dim H0018 As Decimal = If(H0001 = 0, cm.Round((H0011 - H0014) * H0017, 0, MidpointRounding.AwayFromZero), rs("tb1_H0018"))
                     ' A zero base (H0011 - H0014) yields 0 instead of dividing. Example: base 100,
                     ' H0016 20 gives (70 + 20) / 100 = 0.9, times H0018.
-                    Dim H0019A As Decimal = If(H0001 = 0, cm.Round(If((H0011 - H0014) <> 0, cm.Round((cm.Round((H0011 - H0014) * 7 / 10, 0, 1) + H0016) / (H0011 - H0014), 4, 1) * H0018, 0D), 0, 1), rs("tb1_H0019"))
-                    Dim H0019B As Decimal = If(H0001 = 0, cm.Round(H0012 * H0017, 0, 1), rs("tb1_H0019"))
-                    Dim H0019C As Decimal = If(H0001 = 0, cm.Round(H0018 * 7 / 10, 0, 1) + cm.Round(H0018 * K率, 0, 1), rs("tb1_H0019"))
+                    Dim H0019A As Decimal = If(H0001 = 0, cm.Round(If((H0011 - H0014) <> 0, cm.Round((cm.Round((H0011 - H0014) * 7 / 10, 0, MidpointRounding.AwayFromZero) + H0016) / (H0011 - H0014), 4, MidpointRounding.AwayFromZero) * H0018, 0D), 0, MidpointRounding.AwayFromZero), rs("tb1_H0019"))
+                    Dim H0019B As Decimal = If(H0001 = 0, cm.Round(H0012 * H0017, 0, MidpointRounding.AwayFromZero), rs("tb1_H0019"))
+                    Dim H0019C As Decimal = If(H0001 = 0, cm.Round(H0018 * 7 / 10, 0, MidpointRounding.AwayFromZero) + cm.Round(H0018 * K率, 0, MidpointRounding.AwayFromZero), rs("tb1_H0019"))
 
                     ' DIV 19 to 36 uses H0019B, 10 to 18 uses H0019A, and anything else uses
                     ' H0019C.
@@ -97,8 +97,8 @@ Partial Public Class ClsKousin
                     ostrsql &= ",H0010 =  '" & Refer("HENY09F31", "H0010", "NENDO = '" & rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & rs("tb1_TCD") & " And " & "HCD" & " = " & rs("tb1_HCD") & " And " & "DIV" & " = " & rs("tb1_DIV"), "").Replace("'", "''") & "'"
                     ' H0013 is always recomputed, whatever the flag.
                     ostrsql &= ",H0013 =  " & (H0011 - H0012 - H0014 - H0015)
-                    ostrsql &= ",H0017 =  " & cm.Round(H0017, 4, 0)
-                    ostrsql &= ",H0018 =  " & cm.Round(H0018, 0, 1)
+                    ostrsql &= ",H0017 =  " & cm.Round(H0017, 4, MidpointRounding.ToEven)
+                    ostrsql &= ",H0018 =  " & cm.Round(H0018, 0, MidpointRounding.AwayFromZero)
                     ostrsql &= ",H0019 =  " & H0029
 
                     ostrsql &= ",入力フラグ =  " & H0001

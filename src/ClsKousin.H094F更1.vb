@@ -93,22 +93,22 @@ Partial Public Class ClsKousin
                     ht_H0015 = tb1odr.Item("tb1_H0015")
                     ht_H0016 = tb1odr.Item("tb1_H0016")
 
-                    ht_H0017 = cm.Round(Refer2("HENY09F41", "H0017", "NENDO = '" & tb1odr.Item("tb1_NENDO") & "'" & " And " & "TCD" & " = " & tb1odr.Item("tb1_TCD") & " And " & "HCD" & " = " & tb1odr.Item("tb1_HCD") & " And " & "DIV" & " = " & tb1odr.Item("tb1_DIV"), ""), 4, 0)
+                    ht_H0017 = cm.Round(Refer2("HENY09F41", "H0017", "NENDO = '" & tb1odr.Item("tb1_NENDO") & "'" & " And " & "TCD" & " = " & tb1odr.Item("tb1_TCD") & " And " & "HCD" & " = " & tb1odr.Item("tb1_HCD") & " And " & "DIV" & " = " & tb1odr.Item("tb1_DIV"), ""), 4, MidpointRounding.ToEven)
                     ' The rate depends only on the year, so it comes out the same for every row.
-                    kijyunritu = cm.Round(Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 4, 0)
+                    kijyunritu = cm.Round(Refer2("基礎率", "率", "年度 = '" & gﾈﾝﾄﾞ & "' And 区分コード = 05", ""), 4, MidpointRounding.ToEven)
 
                     ' When the flag is not 0, the stored H0018 and H0019 are carried over
                     ' unchanged.
-                    bunkatu = If(nyuryoku_flg = 0, cm.Round((fusokin_sin - ht_H0014) * ht_H0017, 0, 1), tb1odr.Item("tb1_H0018"))
+                    bunkatu = If(nyuryoku_flg = 0, cm.Round((fusokin_sin - ht_H0014) * ht_H0017, 0, MidpointRounding.AwayFromZero), tb1odr.Item("tb1_H0018"))
 
                     ' This is 0 when H0011 equals H0014, which avoids dividing by zero. For
                     ' example, with H0011 1000, H0014 200 and H0016 50, the ratio is (640 + 50) /
                     ' 800 = 0.8625, which is then multiplied by bunkatu.
-                    kyufu_hikaku_kankei = If(nyuryoku_flg = 0, cm.Round(If(fusokin_sin - ht_H0014 <> 0, cm.Round((cm.Round((fusokin_sin - ht_H0014) * 8 / 10, 0, 1) + ht_H0016) / (fusokin_sin - ht_H0014), 4, 1) * bunkatu, 0), 0, 1), tb1odr.Item("tb1_H0019"))
+                    kyufu_hikaku_kankei = If(nyuryoku_flg = 0, cm.Round(If(fusokin_sin - ht_H0014 <> 0, cm.Round((cm.Round((fusokin_sin - ht_H0014) * 8 / 10, 0, MidpointRounding.AwayFromZero) + ht_H0016) / (fusokin_sin - ht_H0014), 4, MidpointRounding.AwayFromZero) * bunkatu, 0), 0, MidpointRounding.AwayFromZero), tb1odr.Item("tb1_H0019"))
 
-                    kyufu_sin = If(nyuryoku_flg = 0, cm.Round(kyufu_hikaku_sin * ht_H0017, 0, 1), tb1odr.Item("tb1_H0019"))
+                    kyufu_sin = If(nyuryoku_flg = 0, cm.Round(kyufu_hikaku_sin * ht_H0017, 0, MidpointRounding.AwayFromZero), tb1odr.Item("tb1_H0019"))
 
-                    kyufu_kankei = If(nyuryoku_flg = 0, cm.Round(bunkatu * 8 / 10, 0, 1) + cm.Round(bunkatu * kijyunritu, 0, 1), tb1odr.Item("tb1_H0019"))
+                    kyufu_kankei = If(nyuryoku_flg = 0, cm.Round(bunkatu * 8 / 10, 0, MidpointRounding.AwayFromZero) + cm.Round(bunkatu * kijyunritu, 0, MidpointRounding.AwayFromZero), tb1odr.Item("tb1_H0019"))
 
                     ' DIV 19 to 36 takes kyufu_sin, DIV 10 to 18 takes kyufu_hikaku_kankei, and
                     ' all other codes take kyufu_kankei.
@@ -134,8 +134,8 @@ Partial Public Class ClsKousin
                     ' H0013 is recomputed on every run, even when the flag keeps H0018 and H0019.
                     ' For example, 1000 - 300 - 200 - 100 gives 400.
                     wsql = wsql & ",H0013 = " & " " & fusokin_sin - kyufu_hikaku_sin - ht_H0014 - ht_H0015 & ""
-                    wsql = wsql & ",H0017 = " & " " & cm.Round(ht_H0017, 4, 0) & ""
-                    wsql = wsql & ",H0018 = " & " " & cm.Round(bunkatu, 0, 1) & ""
+                    wsql = wsql & ",H0017 = " & " " & cm.Round(ht_H0017, 4, MidpointRounding.ToEven) & ""
+                    wsql = wsql & ",H0018 = " & " " & cm.Round(bunkatu, 0, MidpointRounding.AwayFromZero) & ""
                     wsql = wsql & ",H0019 = " & " " & kyufu_sum & ""
                     wsql = wsql & ",入力フラグ = " & " " & nyuryoku_flg & ""
                     ' Each row is written back by its own key, one statement per row.

@@ -127,26 +127,26 @@ Partial Public Class ClsKousin
                     Dim H0121 = Refer2("HENY08012", "H1191", "NENDO = '" & r("tb1_NENDO") & "'" & " And " & "TCD" & " = " & r("tb1_TCD") & " And " & "HCD" & " = " & r("tb1_HCD"), "") '修正・支給・当月・退職分・給付費
                     Dim H0122 = CDec(r("tb1_H0122")) '修正・支給・当月・退職分・事務費
                     '入院時食事
-                    Dim H0131 = cm.Round(Refer2("HENY091", "H0193", "NENDO = '" & r("tb1_NENDO") & "'" & " And " & "TCD" & " = " & r("tb1_TCD") & " And " & "HCD" & " = " & r("tb1_HCD"), ""), 5, 0) '修正・入院時食事・老人医療分・単価
+                    Dim H0131 = cm.Round(Refer2("HENY091", "H0193", "NENDO = '" & r("tb1_NENDO") & "'" & " And " & "TCD" & " = " & r("tb1_TCD") & " And " & "HCD" & " = " & r("tb1_HCD"), ""), 5, MidpointRounding.ToEven) '修正・入院時食事・老人医療分・単価
                     '老人医療
                     Dim H0211 = Refer2("HENY08011", "H2187", "NENDO = '" & r("tb1_NENDO") & "'" & " And " & "TCD" & " = " & r("tb1_TCD") & " And " & "HCD" & " = " & r("tb1_HCD"), "") '修正・老人医療・当月・一般分・給付費
                     Dim H0212 = CDec(r("tb1_H0212")) '修正・老人医療・当月・一般分・事務費
                     Dim H0221 = Refer2("HENY08012", "H2191", "NENDO = '" & r("tb1_NENDO") & "'" & " And " & "TCD" & " = " & r("tb1_TCD") & " And " & "HCD" & " = " & r("tb1_HCD"), "") '修正・老人医療・当月・退職分・給付費
                     Dim H0222 = CDec(r("tb1_H0222")) '修正・老人医療・当月・退職分・事務費
                     '入院時食事
-                    Dim H0231 = cm.Round(Refer2("HENY0912", "H0193", "NENDO = '" & r("tb1_NENDO") & "'" & " And " & "TCD" & " = " & r("tb1_TCD") & " And " & "HCD" & " = " & r("tb1_HCD"), ""), 5, 0) '修正・入院時食事・老人医療分・単価
+                    Dim H0231 = cm.Round(Refer2("HENY0912", "H0193", "NENDO = '" & r("tb1_NENDO") & "'" & " And " & "TCD" & " = " & r("tb1_TCD") & " And " & "HCD" & " = " & r("tb1_HCD"), ""), 5, MidpointRounding.ToEven) '修正・入院時食事・老人医療分・単価
                     '退職前期掲額
                     Dim H0311 = Refer2("HENY08012", "H3187", "NENDO = '" & r("tb1_NENDO") & "'" & " And " & "TCD" & " = " & r("tb1_TCD") & " And " & "HCD" & " = " & r("tb1_HCD"), "") '修正・前期過去分支給額・当月・一般分・給付費
                     Dim H0312 = CDec(r("tb1_H0312")) '修正・前期過去分支給額・当月・一般分・事務費
                     Dim H0321 = Refer2("HENY08012", "H3191", "NENDO = '" & r("tb1_NENDO") & "'" & " And " & "TCD" & " = " & r("tb1_TCD") & " And " & "HCD" & " = " & r("tb1_HCD"), "") '修正・前期過去分支給額・当月・退職分・給付費
                     Dim H0322 = CDec(r("tb1_H0322")) '修正・前期過去分支給額・当月・退職分・事務費
-                    Dim H0331 = cm.Round(Refer2("HENY0913", "H0193", "NENDO = '" & r("tb1_NENDO") & "'" & " And " & "TCD" & " = " & r("tb1_TCD") & " And " & "HCD" & " = " & r("tb1_HCD"), ""), 5, 0) '修正・入院時食事・老人医療分・単価
+                    Dim H0331 = cm.Round(Refer2("HENY0913", "H0193", "NENDO = '" & r("tb1_NENDO") & "'" & " And " & "TCD" & " = " & r("tb1_TCD") & " And " & "HCD" & " = " & r("tb1_HCD"), ""), 5, MidpointRounding.ToEven) '修正・入院時食事・老人医療分・単価
                     '査定減調整
                     Dim H0411 = Refer2("HENY08012", "H4187", "NENDO = '" & r("tb1_NENDO") & "'" & " And " & "TCD" & " = " & r("tb1_TCD") & " And " & "HCD" & " = " & r("tb1_HCD"), "") '修正・査定減・調整分・一般分・給付費
                     Dim H0412 = CDec(r("tb1_H0412")) '修正・査定減・調整分・一般分・事務費
                     Dim H0421 = Refer2("HENY08012", "H4191", "NENDO = '" & r("tb1_NENDO") & "'" & " And " & "TCD" & " = " & r("tb1_TCD") & " And " & "HCD" & " = " & r("tb1_HCD"), "") '修正・査定減・調整分・退職分・給付費
                     Dim H0422 = CDec(r("tb1_H0422")) '修正・査定減・調整分・退職分・事務費
-                    Dim H0431 = cm.Round(Refer2("HENY0914", "H0193", "NENDO = '" & r("tb1_NENDO") & "'" & " And " & "TCD" & " = " & r("tb1_TCD") & " And " & "HCD" & " = " & r("tb1_HCD"), ""), 5, 0) '修正・入院時食事・老人医療分・単価
+                    Dim H0431 = cm.Round(Refer2("HENY0914", "H0193", "NENDO = '" & r("tb1_NENDO") & "'" & " And " & "TCD" & " = " & r("tb1_TCD") & " And " & "HCD" & " = " & r("tb1_HCD"), ""), 5, MidpointRounding.ToEven) '修正・入院時食事・老人医療分・単価
                     '委任支給
                     Dim H0511 = Refer2("HENY08012", "H4207", "NENDO = '" & r("tb1_NENDO") & "'" & " And " & "TCD" & " = " & r("tb1_TCD") & " And " & "HCD" & " = " & r("tb1_HCD"), "") '修正・委任支給・当月・一般分・給付費
                     Dim H0521 = Refer2("HENY08012", "H5191", "NENDO = '" & r("tb1_NENDO") & "'" & " And " & "TCD" & " = " & r("tb1_TCD") & " And " & "HCD" & " = " & r("tb1_HCD"), "") '修正・委任支給・当月・退職分・給付費
@@ -165,22 +165,22 @@ Partial Public Class ClsKousin
                     Dim pH0133 = pH0113 + pH0123
                     ' The transfer amount is the section difference times the unit rate, made a
                     ' whole amount. Example: 650 × 0.12345 = 80.24250 before cm.Round mode 1.
-                    Dim pH0135 = cm.Round(pH0133 * H0131, 0, 1) '修・支給繰入
+                    Dim pH0135 = cm.Round(pH0133 * H0131, 0, MidpointRounding.AwayFromZero) '修・支給繰入
 
                     Dim pH0213 = H0211 - H0212
                     Dim pH0223 = H0221 - H0222
                     Dim pH0233 = pH0213 + pH0223
-                    Dim pH0235 = cm.Round(pH0233 * H0231, 0, 1) '修・支給繰入
+                    Dim pH0235 = cm.Round(pH0233 * H0231, 0, MidpointRounding.AwayFromZero) '修・支給繰入
 
                     Dim pH0313 = H0311 - H0312
                     Dim pH0323 = H0321 - H0322
                     Dim pH0333 = pH0313 + pH0323
-                    Dim pH0335 = cm.Round(pH0333 * H0331, 0, 1)
+                    Dim pH0335 = cm.Round(pH0333 * H0331, 0, MidpointRounding.AwayFromZero)
 
                     Dim pH0413 = H0411 - H0412
                     Dim pH0423 = H0421 - H0422
                     Dim pH0433 = pH0413 + pH0423
-                    Dim pH0435 = cm.Round(pH0433 * H0431, 0, 1)
+                    Dim pH0435 = cm.Round(pH0433 * H0431, 0, MidpointRounding.AwayFromZero)
 
                     ' The commissioned-payment administrative costs are the sums of the four
                     ' sections' values from this record. The stored H0512 and H0522 are replaced
@@ -216,8 +216,8 @@ Partial Public Class ClsKousin
                     sql += ",H0133 =  " & pH0133
                     ' H0131 was already rounded to 5 places when it was read. The stored rate is
                     ' therefore the same value used in the transfer product.
-                    sql += ",H0134 =  " & cm.Round(H0131, 5, 0)
-                    sql += ",H0135 =  " & cm.Round(pH0135, 0, 1)
+                    sql += ",H0134 =  " & cm.Round(H0131, 5, MidpointRounding.ToEven)
+                    sql += ",H0135 =  " & cm.Round(pH0135, 0, MidpointRounding.AwayFromZero)
 
                     sql += ",H0211 =  " & H0211
                     sql += ",H0213 =  " & pH0213
@@ -228,8 +228,8 @@ Partial Public Class ClsKousin
                     sql += ",H0232 =  " & (H0212 + H0222)
                     sql += ",H0233 =  " & pH0233
 
-                    sql += ",H0234 =  " & cm.Round(H0231, 5, 0)
-                    sql += ",H0235 =  " & cm.Round(pH0235, 0, 1)
+                    sql += ",H0234 =  " & cm.Round(H0231, 5, MidpointRounding.ToEven)
+                    sql += ",H0235 =  " & cm.Round(pH0235, 0, MidpointRounding.AwayFromZero)
 
                     sql += ",H0311 =  " & H0311
                     sql += ",H0313 =  " & pH0313
@@ -238,8 +238,8 @@ Partial Public Class ClsKousin
                     sql += ",H0331 =  " & (H0311 + H0321)
                     sql += ",H0332 =  " & (H0312 + H0322)
                     sql += ",H0333 =  " & pH0333
-                    sql += ",H0334 =  " & cm.Round(H0331, 5, 0)
-                    sql += ",H0335 =  " & cm.Round(pH0335, 0, 1)
+                    sql += ",H0334 =  " & cm.Round(H0331, 5, MidpointRounding.ToEven)
+                    sql += ",H0335 =  " & cm.Round(pH0335, 0, MidpointRounding.AwayFromZero)
 
                     sql += ",H0411 =  " & H0411
                     sql += ",H0413 =  " & pH0413
@@ -249,8 +249,8 @@ Partial Public Class ClsKousin
                     sql += ",H0431 =  " & (H0411 + H0421)
                     sql += ",H0432 =  " & (H0412 + H0422)
                     sql += ",H0433 =  " & pH0433
-                    sql += ",H0434 =  " & cm.Round(H0431, 5, 0)
-                    sql += ",H0435 =  " & cm.Round(pH0435, 0, 1)
+                    sql += ",H0434 =  " & cm.Round(H0431, 5, MidpointRounding.ToEven)
+                    sql += ",H0435 =  " & cm.Round(pH0435, 0, MidpointRounding.AwayFromZero)
 
                     sql += ",H0511 =  " & H0511
                     sql += ",H0512 =  " & pH0512
@@ -265,7 +265,7 @@ Partial Public Class ClsKousin
                     ' The ratio is 0 when the difference total is zero, which avoids division by
                     ' zero. Example: 1234 / 5000 gives 0.2468, kept to 4 decimal places by
                     ' cm.Round mode 1.
-                    sql += ",H0534 =  " & cm.Round(If(pH0533 = 0, 0, pH0535 / pH0533), 4, 1)
+                    sql += ",H0534 =  " & cm.Round(If(pH0533 = 0, 0, pH0535 / pH0533), 4, MidpointRounding.AwayFromZero)
                     sql += ",H0535 =  " & pH0535
 
                     sql += " where PKSEQ = " & r("tb1_PKSEQ") & ";" 'KEY

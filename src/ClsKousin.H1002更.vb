@@ -101,13 +101,13 @@ Partial Public Class ClsKousin
                     Dim wH1191 As Decimal = Refer2("HENY08022", "H1191", "NENDO = '" & DR("tb1_NENDO") & "'" + " And " + "TCD" & " = " & DR("tb1_TCD") & " And " + "HCD" & " = " & DR("tb1_HCD"), "")
                     Dim wH0122 As Decimal = DR("tb1_H0122")
                     '係数 H1193
-                    Dim wH1193 As Decimal = cm.Round(Refer2("HENY1011", "H0193", "NENDO = '" & DR("tb1_NENDO") & "'" + " And " + "TCD" & " = " & DR("tb1_TCD") & " And " + "HCD" & " = " & DR("tb1_HCD"), ""), 5, 0)
+                    Dim wH1193 As Decimal = cm.Round(Refer2("HENY1011", "H0193", "NENDO = '" & DR("tb1_NENDO") & "'" + " And " + "TCD" & " = " & DR("tb1_TCD") & " And " + "HCD" & " = " & DR("tb1_HCD"), ""), 5, MidpointRounding.ToEven)
                     Dim wH2187 As Decimal = Refer2("HENY08021", "H2187", "NENDO = '" & DR("tb1_NENDO") & "'" + " And " + "TCD" & " = " & DR("tb1_TCD") & " And " + "HCD" & " = " & DR("tb1_HCD"), "")
                     Dim wH0212 As Decimal = DR("tb1_H0212")
                     Dim wH2191 As Decimal = Refer2("HENY08022", "H2191", "NENDO = '" & DR("tb1_NENDO") & "'" + " And " + "TCD" & " = " & DR("tb1_TCD") & " And " + "HCD" & " = " & DR("tb1_HCD"), "")
                     Dim wH0222 As Decimal = DR("tb1_H0222")
                     '係数 H2193
-                    Dim wH2193 As Decimal = cm.Round(Refer2("HENY10112", "H0193", "NENDO = '" & DR("tb1_NENDO") & "'" + " And " + "TCD" & " = " & DR("tb1_TCD") & " And " + "HCD" & " = " & DR("tb1_HCD"), ""), 5, 0)
+                    Dim wH2193 As Decimal = cm.Round(Refer2("HENY10112", "H0193", "NENDO = '" & DR("tb1_NENDO") & "'" + " And " + "TCD" & " = " & DR("tb1_TCD") & " And " + "HCD" & " = " & DR("tb1_HCD"), ""), 5, MidpointRounding.ToEven)
                     '精神・介護 H3187
                     Dim wH3187 As Decimal = Refer2("HENY08022", "H3187", "NENDO = '" & DR("tb1_NENDO") & "'" + " And " + "TCD" & " = " & DR("tb1_TCD") & " And " + "HCD" & " = " & DR("tb1_HCD"), "")
                     Dim wH0312 As Decimal = DR("tb1_H0312")
@@ -115,7 +115,7 @@ Partial Public Class ClsKousin
                     Dim wH3191 As Decimal = Refer2("HENY08022", "H3191", "NENDO = '" & DR("tb1_NENDO") & "'" + " And " + "TCD" & " = " & DR("tb1_TCD") & " And " + "HCD" & " = " & DR("tb1_HCD"), "")
                     Dim wH0322 As Decimal = DR("tb1_H0322")
                     '精神・介護 介護保険分係数(3193)
-                    Dim wH3193 As Decimal = cm.Round(Refer2("HENY10113", "H0193", "NENDO = '" & DR("tb1_NENDO") & "'" + " And " + "TCD" & " = " & DR("tb1_TCD") & " And " + "HCD" & " = " & DR("tb1_HCD"), ""), 5, 0)
+                    Dim wH3193 As Decimal = cm.Round(Refer2("HENY10113", "H0193", "NENDO = '" & DR("tb1_NENDO") & "'" + " And " + "TCD" & " = " & DR("tb1_TCD") & " And " + "HCD" & " = " & DR("tb1_HCD"), ""), 5, MidpointRounding.ToEven)
                     '結核 H4187
                     Dim wH4187 As Decimal = Refer2("HENY08022", "H4187", "NENDO = '" & DR("tb1_NENDO") & "'" + " And " + "TCD" & " = " & DR("tb1_TCD") & " And " + "HCD" & " = " & DR("tb1_HCD"), "")
                     Dim wH0412 As Decimal = DR("tb1_H0412")
@@ -123,7 +123,7 @@ Partial Public Class ClsKousin
                     Dim wH4191 As Decimal = Refer2("HENY08022", "H4191", "NENDO = '" & DR("tb1_NENDO") & "'" + " And " + "TCD" & " = " & DR("tb1_TCD") & " And " + "HCD" & " = " & DR("tb1_HCD"), "")
                     Dim wH0422 As Decimal = DR("tb1_H0422")
                     '結核 感染症分係数
-                    Dim wH4193 As Decimal = cm.Round(Refer2("HENY10114", "H0193", "NENDO = '" & DR("tb1_NENDO") & "'" + " And " + "TCD" & " = " & DR("tb1_TCD") & " And " + "HCD" & " = " & DR("tb1_HCD"), ""), 5, 0)
+                    Dim wH4193 As Decimal = cm.Round(Refer2("HENY10114", "H0193", "NENDO = '" & DR("tb1_NENDO") & "'" + " And " + "TCD" & " = " & DR("tb1_TCD") & " And " + "HCD" & " = " & DR("tb1_HCD"), ""), 5, MidpointRounding.ToEven)
                     ' The total category takes its own looked-up amounts (H4207, H5191), not the
                     ' sum of the four category lookups. So H0511 need not equal H0111 + H0211 +
                     ' H0311 + H0411, while H0512 and H0522 are always sums.
@@ -136,7 +136,7 @@ Partial Public Class ClsKousin
                     'H0133
                     Dim wH0133 As Decimal = wH0113 + wH0123
                     'H0135 端数処理
-                    Dim wH0135 As Decimal = cm.Round(wH0133 * wH1193, 0, 1)
+                    Dim wH0135 As Decimal = cm.Round(wH0133 * wH1193, 0, MidpointRounding.AwayFromZero)
                     'H0213
                     Dim wH0213 As Decimal = wH2187 - wH0212
                     'H0223
@@ -144,7 +144,7 @@ Partial Public Class ClsKousin
                     'H0233
                     Dim wH0233 As Decimal = wH0213 + wH0223
                     'H0235 端数処理
-                    Dim wH0235 As Decimal = cm.Round(wH0233 * wH2193, 0, 1)
+                    Dim wH0235 As Decimal = cm.Round(wH0233 * wH2193, 0, MidpointRounding.AwayFromZero)
                     '精神・介護 H0313
                     Dim wH0313 As Decimal = wH3187 - wH0312
                     'H0323
@@ -152,7 +152,7 @@ Partial Public Class ClsKousin
                     'H0333
                     Dim wH0333 As Decimal = wH0313 + wH0323
                     'H0335 端数処理
-                    Dim wH0335 As Decimal = cm.Round(wH0333 * wH3193, 0, 1)
+                    Dim wH0335 As Decimal = cm.Round(wH0333 * wH3193, 0, MidpointRounding.AwayFromZero)
                     '結核 H0413
                     Dim wH0413 As Decimal = wH4187 - wH0412
                     'H0423
@@ -160,7 +160,7 @@ Partial Public Class ClsKousin
                     'H0433
                     Dim wH0433 As Decimal = wH0413 + wH0423
                     'H0435 端数処理
-                    Dim wH0435 As Decimal = cm.Round(wH0433 * wH4193, 0, 1)
+                    Dim wH0435 As Decimal = cm.Round(wH0433 * wH4193, 0, MidpointRounding.AwayFromZero)
                     '計 H0512
                     Dim wH0512 As Decimal = wH0112 + wH0212 + wH0312 + wH0412
                     'H0513
@@ -182,8 +182,8 @@ Partial Public Class ClsKousin
                     SQL += ",H0131 =  " & wH1187 + wH1191
                     SQL += ",H0132 =  " & wH0112 + wH0122
                     SQL += ",H0133 =  " & wH0133
-                    SQL += ",H0134 =  " & cm.Round(wH1193, 5, 0)
-                    SQL += ",H0135 =  " & cm.Round(wH0135, 0, 1)
+                    SQL += ",H0134 =  " & cm.Round(wH1193, 5, MidpointRounding.ToEven)
+                    SQL += ",H0135 =  " & cm.Round(wH0135, 0, MidpointRounding.AwayFromZero)
                     SQL += ",H0211 =  " & wH2187
                     SQL += ",H0213 =  " & wH0213
                     SQL += ",H0221 =  " & wH2191
@@ -191,8 +191,8 @@ Partial Public Class ClsKousin
                     SQL += ",H0231 =  " & wH2187 + wH2191
                     SQL += ",H0232 =  " & wH0212 + wH0222
                     SQL += ",H0233 =  " & wH0233
-                    SQL += ",H0234 =  " & cm.Round(wH2193, 5, 0)
-                    SQL += ",H0235 =  " & cm.Round(wH0235, 0, 1)
+                    SQL += ",H0234 =  " & cm.Round(wH2193, 5, MidpointRounding.ToEven)
+                    SQL += ",H0235 =  " & cm.Round(wH0235, 0, MidpointRounding.AwayFromZero)
                     SQL += ",H0311 =  " & wH3187
                     SQL += ",H0313 =  " & wH0313
                     SQL += ",H0321 =  " & wH3191
@@ -200,8 +200,8 @@ Partial Public Class ClsKousin
                     SQL += ",H0331 =  " & wH3187 + wH3191
                     SQL += ",H0332 =  " & wH0312 + wH0322
                     SQL += ",H0333 =  " & wH0333
-                    SQL += ",H0334 =  " & cm.Round(wH3193, 5, 0)
-                    SQL += ",H0335 =  " & cm.Round(wH0335, 0, 1)
+                    SQL += ",H0334 =  " & cm.Round(wH3193, 5, MidpointRounding.ToEven)
+                    SQL += ",H0335 =  " & cm.Round(wH0335, 0, MidpointRounding.AwayFromZero)
                     SQL += ",H0411 =  " & wH4187
                     SQL += ",H0413 =  " & wH0413
                     SQL += ",H0421 =  " & wH4191
@@ -209,8 +209,8 @@ Partial Public Class ClsKousin
                     SQL += ",H0431 =  " & wH4187 + wH4191
                     SQL += ",H0432 =  " & wH0412 + wH0422
                     SQL += ",H0433 =  " & wH0433
-                    SQL += ",H0434 =  " & cm.Round(wH4193, 5, 0)
-                    SQL += ",H0435 =  " & cm.Round(wH0435, 0, 1)
+                    SQL += ",H0434 =  " & cm.Round(wH4193, 5, MidpointRounding.ToEven)
+                    SQL += ",H0435 =  " & cm.Round(wH0435, 0, MidpointRounding.AwayFromZero)
                     SQL += ",H0511 =  " & wH4207
                     SQL += ",H0512 =  " & wH0512
                     SQL += ",H0513 =  " & wH0513
@@ -223,7 +223,7 @@ Partial Public Class ClsKousin
                     ' The guard keeps a zero total from dividing by zero; H0534 is then 0.
                     ' Example: H0535 = 1,234 over H0533 = 5,000 gives 0.2468 before cm.Round(…, 4,
                     ' 1).
-                    SQL += ",H0534 =  " & cm.Round(If(wH0533 = 0, 0, wH0535 / wH0533), 4, 1) '20150511 ゼロ除算対策
+                    SQL += ",H0534 =  " & cm.Round(If(wH0533 = 0, 0, wH0535 / wH0533), 4, MidpointRounding.AwayFromZero) '20150511 ゼロ除算対策
                     SQL += ",H0535 =  " & wH0535
 
                     ' Each row is updated by its own key while the reader is still open on the

@@ -131,28 +131,28 @@ Partial Public Class ClsKousin
                     ' Bands 01 to 04 take their H0193 rate from HENY091, HENY0912, HENY0913 and
                     ' HENY0914 in that order. The rate is passed through cm.Round(…, 5, 0), the
                     ' same call used again when it is written to xx34.
-                    Dim 本人負担額 As Decimal = cm.Round(Refer2("HENY091", "H0193", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), ""), 5, 0)
+                    Dim 本人負担額 As Decimal = cm.Round(Refer2("HENY091", "H0193", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), ""), 5, MidpointRounding.ToEven)
                     Dim 本人給付 As Decimal = Refer2("HENY08003", "H1221", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), "")
                     '--------------------------------------------------------
                     Dim 本人件数 As Decimal = Refer2("HENY08003", "H2217", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), "")
                     Dim Keisu_家族 As Decimal = CDec(dtH10("tb1_H0212"))
                     Dim 金額_家族 As Decimal = Refer2("HENY08002", "H2191", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), "")
                     Dim 家族支払2 As Decimal = CDec(dtH10("tb1_H0222"))
-                    Dim 家族負担額 As Decimal = cm.Round(Refer2("HENY0912", "H0193", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), ""), 5, 0)
+                    Dim 家族負担額 As Decimal = cm.Round(Refer2("HENY0912", "H0193", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), ""), 5, MidpointRounding.ToEven)
                     Dim 家族給付 As Decimal = Refer2("HENY08003", "H2221", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), "")
                     '--------------------------------------------------------
                     Dim 家族件数 As Decimal = Refer2("HENY08002", "H3217", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), "")
                     Dim Keisu_5 As Decimal = CDec(dtH10("tb1_H0312"))
                     Dim 金額_5 As Decimal = Refer2("HENY08002", "H3191", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), "")
                     Dim 支払_5 As Decimal = CDec(dtH10("tb1_H0322"))
-                    Dim 負担額_5 As Decimal = cm.Round(Refer2("HENY0913", "H0193", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), ""), 5, 0)
+                    Dim 負担額_5 As Decimal = cm.Round(Refer2("HENY0913", "H0193", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), ""), 5, MidpointRounding.ToEven)
                     Dim 給付額_5 As Decimal = Refer2("HENY08003", "H3221", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), "")
                     '--------------------------------------------------------
                     Dim 件数_5 As Decimal = Refer2("HENY08002", "H4217", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), "")
                     Dim Keisu_6 As Decimal = CDec(dtH10("tb1_H0412"))
                     Dim 金額_6 As Decimal = Refer2("HENY08002", "H4191", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), "")
                     Dim 支払_6 As Decimal = CDec(dtH10("tb1_H0422"))
-                    Dim 負担額_6 As Decimal = cm.Round(Refer2("HENY0914", "H0193", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), ""), 5, 0)
+                    Dim 負担額_6 As Decimal = cm.Round(Refer2("HENY0914", "H0193", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), ""), 5, MidpointRounding.ToEven)
                     Dim 給付額_6 As Decimal = Refer2("HENY08003", "H4221", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), "")
                     '--------------------------------------------------------
                     Dim 件数_6 As Decimal = Refer2("HENY08002", "H4307", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), "")
@@ -163,25 +163,25 @@ Partial Public Class ClsKousin
                     Dim 差額_本人1 As Decimal = keisu_本人合計 - 金額_本人
                     Dim 差額_本人2 As Decimal = 本人金額2 - 本人支払2
                     Dim 差額計_本人 As Decimal = 差額_本人1 + 差額_本人2
-                    Dim 負担金額計_本人 As Decimal = cm.Round(差額計_本人 * 本人負担額, 0, 1)
+                    Dim 負担金額計_本人 As Decimal = cm.Round(差額計_本人 * 本人負担額, 0, MidpointRounding.AwayFromZero)
                     ' 32% share: 12345 * 32 / 100 = 3950.4 before cm.Round(…, 0, 1). Decimal keeps
                     ' the intermediate 395040 exact.
-                    Dim 七割給付額_本人 As Decimal = cm.Round(本人給付 * 32 / 100, 0, 1)
+                    Dim 七割給付額_本人 As Decimal = cm.Round(本人給付 * 32 / 100, 0, MidpointRounding.AwayFromZero)
                     Dim 差額_家族1 As Decimal = 本人件数 - Keisu_家族
                     Dim 差額_家族2 As Decimal = 金額_家族 - 家族支払2
                     Dim 差額計_家族 As Decimal = 差額_家族1 + 差額_家族2
-                    Dim 負担金額計_家族 As Decimal = cm.Round(差額計_家族 * 家族負担額, 0, 1)
-                    Dim 七割給付額_家族 As Decimal = cm.Round(家族給付 * 32 / 100, 0, 1)
+                    Dim 負担金額計_家族 As Decimal = cm.Round(差額計_家族 * 家族負担額, 0, MidpointRounding.AwayFromZero)
+                    Dim 七割給付額_家族 As Decimal = cm.Round(家族給付 * 32 / 100, 0, MidpointRounding.AwayFromZero)
                     Dim 差額_5_1 As Decimal = 家族件数 - Keisu_5
                     Dim 差額_5_2 As Decimal = 金額_5 - 支払_5
                     Dim 差額計_5 As Decimal = 差額_5_1 + 差額_5_2
-                    Dim 負担金額計_5 As Decimal = cm.Round(差額計_5 * 負担額_5, 0, 1)
-                    Dim 七割給付額_5 As Decimal = cm.Round(給付額_5 * 32 / 100, 0, 1)
+                    Dim 負担金額計_5 As Decimal = cm.Round(差額計_5 * 負担額_5, 0, MidpointRounding.AwayFromZero)
+                    Dim 七割給付額_5 As Decimal = cm.Round(給付額_5 * 32 / 100, 0, MidpointRounding.AwayFromZero)
                     Dim 差額_6_1 As Decimal = 件数_5 - Keisu_6
                     Dim 差額_6_2 As Decimal = 金額_6 - 支払_6
                     Dim 差額計_6 As Decimal = 差額_6_1 + 差額_6_2
-                    Dim 負担金額計_6 As Decimal = cm.Round(差額計_6 * 負担額_6, 0, 1)
-                    Dim 七割給付額_6 As Decimal = cm.Round(給付額_6 * 32 / 100, 0, 1)
+                    Dim 負担金額計_6 As Decimal = cm.Round(差額計_6 * 負担額_6, 0, MidpointRounding.AwayFromZero)
+                    Dim 七割給付額_6 As Decimal = cm.Round(給付額_6 * 32 / 100, 0, MidpointRounding.AwayFromZero)
                     ' Band 05 collects the other bands. H0512 is the sum of H0112, H0212, H0312
                     ' and H0412, and H0522 is the sum of H0122 through H0422. H0513 and H0523
                     ' subtract those sums from the H4307 and H5191 figures.
@@ -206,7 +206,7 @@ Partial Public Class ClsKousin
                     'H0073'[H0053']+[H0063']
                     SqlUpdate2 &= ",H0073 =  " & (負担額_本人 + 負担額_家族)
                     'H0082'[H0081']/2
-                    SqlUpdate2 &= ",H0082 =  " & cm.Round(日数 * 1 / 2, 0, 1)
+                    SqlUpdate2 &= ",H0082 =  " & cm.Round(日数 * 1 / 2, 0, MidpointRounding.AwayFromZero)
                     SqlUpdate2 &= ",H0111 =  " & keisu_本人合計
                     'H0113'[H0111']-[H0112']
                     SqlUpdate2 &= ",H0113 =  " & 差額_本人1
@@ -220,14 +220,14 @@ Partial Public Class ClsKousin
                     'H0133'[H0113']+[H0123']
                     SqlUpdate2 &= ",H0133 =  " & 差額計_本人
                     'H0134'【H0193')
-                    SqlUpdate2 &= ",H0134 =  " & cm.Round(本人負担額, 5, 0)
+                    SqlUpdate2 &= ",H0134 =  " & cm.Round(本人負担額, 5, MidpointRounding.ToEven)
                     ' The value is already rounded with these arguments; rounding again only keeps
                     ' the written form uniform with the other xx35 columns.
-                    SqlUpdate2 &= ",H0135 =  " & cm.Round(負担金額計_本人, 0, 1)
+                    SqlUpdate2 &= ",H0135 =  " & cm.Round(負担金額計_本人, 0, MidpointRounding.AwayFromZero)
                     SqlUpdate2 &= ",H0161 =  " & 本人給付
                     ' The share was already rounded when computed, so this second cm.Round applies
                     ' the same arguments to an already rounded value.
-                    SqlUpdate2 &= ",H0162 =  " & cm.Round(七割給付額_本人, 0, 1)
+                    SqlUpdate2 &= ",H0162 =  " & cm.Round(七割給付額_本人, 0, MidpointRounding.AwayFromZero)
                     SqlUpdate2 &= ",H0211 =  " & 本人件数
                     SqlUpdate2 &= ",H0213 =  " & 差額_家族1
                     SqlUpdate2 &= ",H0221 =  " & 金額_家族
@@ -239,10 +239,10 @@ Partial Public Class ClsKousin
                     'H0233'[H0213']+[H0223')
                     SqlUpdate2 &= ",H0233 =  " & 差額計_家族
                     'H0234'【H0193])
-                    SqlUpdate2 &= ",H0234 =  " & cm.Round(家族負担額, 5, 0)
-                    SqlUpdate2 &= ",H0235 =  " & cm.Round(負担金額計_家族, 0, 1)
+                    SqlUpdate2 &= ",H0234 =  " & cm.Round(家族負担額, 5, MidpointRounding.ToEven)
+                    SqlUpdate2 &= ",H0235 =  " & cm.Round(負担金額計_家族, 0, MidpointRounding.AwayFromZero)
                     SqlUpdate2 &= ",H0261 =  " & 家族給付
-                    SqlUpdate2 &= ",H0262 =  " & cm.Round(七割給付額_家族, 0, 1)
+                    SqlUpdate2 &= ",H0262 =  " & cm.Round(七割給付額_家族, 0, MidpointRounding.AwayFromZero)
                     SqlUpdate2 &= ",H0311 =  " & 家族件数
                     SqlUpdate2 &= ",H0313 =  " & 差額_5_1
                     SqlUpdate2 &= ",H0321 =  " & 金額_5
@@ -254,10 +254,10 @@ Partial Public Class ClsKousin
                     'H0333'[H0313']+[H0323')
                     SqlUpdate2 &= ",H0333 =  " & 差額計_5
                     'H0334'【H0193')
-                    SqlUpdate2 &= ",H0334 =  " & cm.Round(負担額_5, 5, 0)
-                    SqlUpdate2 &= ",H0335 =  " & cm.Round(負担金額計_5, 0, 1)
+                    SqlUpdate2 &= ",H0334 =  " & cm.Round(負担額_5, 5, MidpointRounding.ToEven)
+                    SqlUpdate2 &= ",H0335 =  " & cm.Round(負担金額計_5, 0, MidpointRounding.AwayFromZero)
                     SqlUpdate2 &= ",H0361 =  " & 給付額_5
-                    SqlUpdate2 &= ",H0362 =  " & cm.Round(七割給付額_5, 0, 1)
+                    SqlUpdate2 &= ",H0362 =  " & cm.Round(七割給付額_5, 0, MidpointRounding.AwayFromZero)
                     SqlUpdate2 &= ",H0411 =  " & 件数_5
                     SqlUpdate2 &= ",H0413 =  " & 差額_6_1
                     SqlUpdate2 &= ",H0421 =  " & 金額_6
@@ -269,10 +269,10 @@ Partial Public Class ClsKousin
                     'H0433'[H0413']+[H0423')
                     SqlUpdate2 &= ",H0433 =  " & 差額計_6
                     'H0434'【H0193])
-                    SqlUpdate2 &= ",H0434 =  " & cm.Round(負担額_6, 5, 0)
-                    SqlUpdate2 &= ",H0435 =  " & cm.Round(負担金額計_6, 0, 1)
+                    SqlUpdate2 &= ",H0434 =  " & cm.Round(負担額_6, 5, MidpointRounding.ToEven)
+                    SqlUpdate2 &= ",H0435 =  " & cm.Round(負担金額計_6, 0, MidpointRounding.AwayFromZero)
                     SqlUpdate2 &= ",H0461 =  " & 給付額_6
-                    SqlUpdate2 &= ",H0462 =  " & cm.Round(七割給付額_6, 0, 1)
+                    SqlUpdate2 &= ",H0462 =  " & cm.Round(七割給付額_6, 0, MidpointRounding.AwayFromZero)
                     SqlUpdate2 &= ",H0511 =  " & 件数_6
                     SqlUpdate2 &= ",H0512 =  " & 患者負担額
                     'H0513'[H0511]-[H0512'
@@ -289,7 +289,7 @@ Partial Public Class ClsKousin
                     SqlUpdate2 &= ",H0533 =  " & 返納合計
                     ' When 返納合計 is 0, the ratio is written as 0, because Decimal division by zero
                     ' throws. For example, 86 / 700 = 0.122857… before cm.Round(…, 4, 1).
-                    SqlUpdate2 &= ",H0534 =  " & cm.Round(If(返納合計 = 0, 0, 給付額合計 / 返納合計), 4, 1)
+                    SqlUpdate2 &= ",H0534 =  " & cm.Round(If(返納合計 = 0, 0, 給付額合計 / 返納合計), 4, MidpointRounding.AwayFromZero)
                     SqlUpdate2 &= ",H0535 =  " & 給付額合計
                     SqlUpdate2 &= ",H0561 =  " & (本人給付 + 家族給付 + 給付額_5 + 給付額_6)
                     ' This adds four individually rounded 32% shares. It can therefore differ from

@@ -63,16 +63,16 @@ Partial Public Class ClsKousin
                     Dim H0301 As Decimal = Refer2("HENY11公", "H0561", "NENDO = '" & myReader("tb1_NENDO") & "'" & " And " & "TCD" & " = " & myReader("tb1_TCD") & " And " & "HCD" & " = " & myReader("tb1_HCD"), "")
                     ' Each rate applies to a whole source amount before cm.Round. For example,
                     ' H0041 = 1234 gives 394.88, which is then rounded to 0 places with mode 1.
-                    Dim H0042 As Decimal = cm.Round((H0041 * 32) / 100, 0, 1)
-                    Dim H0052 As Decimal = cm.Round((H0051 * 40) / 100, 0, 1)
-                    Dim H0092 As Decimal = cm.Round((H0091 * 32) / 100, 0, 1)
-                    Dim H0122 As Decimal = cm.Round((H0121 * 32) / 100, 0, 1)
+                    Dim H0042 As Decimal = cm.Round((H0041 * 32) / 100, 0, MidpointRounding.AwayFromZero)
+                    Dim H0052 As Decimal = cm.Round((H0051 * 40) / 100, 0, MidpointRounding.AwayFromZero)
+                    Dim H0092 As Decimal = cm.Round((H0091 * 32) / 100, 0, MidpointRounding.AwayFromZero)
+                    Dim H0122 As Decimal = cm.Round((H0121 * 32) / 100, 0, MidpointRounding.AwayFromZero)
                     ' Subtotals add the pieces after each piece is rounded, so H0132 can differ
                     ' from rounding (H0091 + H0121) at 32%. H0092 and H0122 must be computed
                     ' before this line.
                     Dim H0132 As Decimal = H0092 + H0122
-                    Dim H0142 As Decimal = cm.Round((H0141 * 32) / 100, 0, 1)
-                    Dim H0172 As Decimal = cm.Round((H0171 * 32) / 100, 0, 1)
+                    Dim H0142 As Decimal = cm.Round((H0141 * 32) / 100, 0, MidpointRounding.AwayFromZero)
+                    Dim H0172 As Decimal = cm.Round((H0171 * 32) / 100, 0, MidpointRounding.AwayFromZero)
                     Dim H0152 As Decimal = H0142 + H0172
                     ' The total adds only rounded 32% pieces. H0301 and its 32% amount are not
                     ' part of H0011 or H0031.
@@ -103,7 +103,7 @@ Partial Public Class ClsKousin
                     sSql &= ",H0171 =  " & H0171
                     sSql &= ",H0172 =  " & H0172
                     sSql &= ",H0301 =  " & H0301
-                    sSql &= ",H0302 =  " & cm.Round(H0301 * 32 / 100, 0, 1)
+                    sSql &= ",H0302 =  " & cm.Round(H0301 * 32 / 100, 0, MidpointRounding.AwayFromZero)
                     ' Each row is written back by its key while the reader is still open, so every
                     ' matching row gets its own UPDATE.
                     sSql += " where PKSEQ = " & myReader("tb1_PKSEQ") & ";"

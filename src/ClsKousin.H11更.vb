@@ -113,20 +113,20 @@ Partial Public Class ClsKousin
 
                     '2023.08.25
                     '小数点第1位四捨五入（第上げ）
-                    s1 = cm.Round(i11 * 32 / 100, 0, 1)
+                    s1 = cm.Round(i11 * 32 / 100, 0, MidpointRounding.AwayFromZero)
                     ' Each share is rounded to a whole number before any summing. For example, i11
                     ' = 1234 gives 394.88, which becomes 395. i12 = 1001 gives 400.4, which
                     ' becomes 400.
-                    s2 = cm.Round(i12 * 40 / 100, 0, 1)
-                    s3 = cm.Round(i221 * 32 / 100, 0, 1)
-                    s4 = cm.Round(i222 * 32 / 100, 0, 1)
+                    s2 = cm.Round(i12 * 40 / 100, 0, MidpointRounding.AwayFromZero)
+                    s3 = cm.Round(i221 * 32 / 100, 0, MidpointRounding.AwayFromZero)
+                    s4 = cm.Round(i222 * 32 / 100, 0, MidpointRounding.AwayFromZero)
                     ' s5 adds two shares that are already rounded, so it can differ from the share
                     ' of the sum. For example, with i221 = i222 = 1, this gives 0 + 0 = 0, while 2
                     ' × 32% = 0.64 would round to 1.
                     s5 = s3 + s4
 
-                    s6 = cm.Round(i231 * 32 / 100, 0, 1)
-                    s7 = cm.Round(i232 * 32 / 100, 0, 1)
+                    s6 = cm.Round(i231 * 32 / 100, 0, MidpointRounding.AwayFromZero)
+                    s7 = cm.Round(i232 * 32 / 100, 0, MidpointRounding.AwayFromZero)
                     s8 = s6 + s7
 
                     ' H0011 holds the 32% shares, H0021 holds the 40% share, and H0031 is their
@@ -140,28 +140,28 @@ Partial Public Class ClsKousin
                     sqlstr2 += ",H0021 =  " & s12
                     sqlstr2 += ",H0031 =  " & (s11 + s12)
                     sqlstr2 += ",H0041 =  " & i11
-                    sqlstr2 += ",H0042 =  " & cm.Round(s1, 0, 1)
+                    sqlstr2 += ",H0042 =  " & cm.Round(s1, 0, MidpointRounding.AwayFromZero)
                     sqlstr2 += ",H0051 =  " & i12
-                    sqlstr2 += ",H0052 =  " & cm.Round(s2, 0, 1)
+                    sqlstr2 += ",H0052 =  " & cm.Round(s2, 0, MidpointRounding.AwayFromZero)
                     sqlstr2 += ",H0061 =  " & (i11 + i12)
                     sqlstr2 += ",H0062 =  " & (s1 + s2)
                     sqlstr2 += ",H0091 =  " & i221
-                    sqlstr2 += ",H0092 =  " & cm.Round(s3, 0, 1)
+                    sqlstr2 += ",H0092 =  " & cm.Round(s3, 0, MidpointRounding.AwayFromZero)
                     sqlstr2 += ",H0121 =  " & i222
-                    sqlstr2 += ",H0122 =  " & cm.Round(s4, 0, 1)
+                    sqlstr2 += ",H0122 =  " & cm.Round(s4, 0, MidpointRounding.AwayFromZero)
                     sqlstr2 += ",H0131 =  " & (i221 + i222)
                     sqlstr2 += ",H0132 =  " & s5
                     sqlstr2 += ",H0141 =  " & i231
-                    sqlstr2 += ",H0142 =  " & cm.Round(s6, 0, 1)
+                    sqlstr2 += ",H0142 =  " & cm.Round(s6, 0, MidpointRounding.AwayFromZero)
                     sqlstr2 += ",H0151 =  " & (i231 + i232)
                     sqlstr2 += ",H0152 =  " & s8
                     sqlstr2 += ",H0171 =  " & i232
-                    sqlstr2 += ",H0172 =  " & cm.Round(s7, 0, 1)
+                    sqlstr2 += ",H0172 =  " & cm.Round(s7, 0, MidpointRounding.AwayFromZero)
 
                     '20200730
                     sqlstr2 += ",H0301 =  " & i241
                     ' The H0301 share is written on its own and is not included in H0011 or H0031.
-                    sqlstr2 += ",H0302 =  " & cm.Round(i241 * 32 / 100, 0, 1)
+                    sqlstr2 += ",H0302 =  " & cm.Round(i241 * 32 / 100, 0, MidpointRounding.AwayFromZero)
 
                     ' Each row is updated separately by PKSEQ and no transaction is opened here.
                     ' An error partway through leaves the rows already written changed.

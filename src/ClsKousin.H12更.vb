@@ -140,14 +140,14 @@ Partial Public Class ClsKousin
                     ' 組合調整率 for this row's year, region and insurer, with HJKBN fixed at 1. This
                     ' pairing does not follow the B12項 names given to the same columns further
                     ' down, so go by the column numbers.
-                    Dim 連合会定率1 As Decimal = Round(CType(If(res("tb1_H0902") = 1, res("tb1_H0214"), Refer2("組合調整率", "定率2", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & " And HJKBN = 1", "")), Decimal), 1, 0)
-                    Dim 連合会定率2 As Decimal = Round(CType(If(res("tb1_H0903") = 1, res("tb1_H0216"), Refer2("組合調整率", "定率4", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & " And HJKBN = 1", "")), Decimal), 1, 0)
-                    Dim 連合会定率3 As Decimal = Round(CType(If(res("tb1_H0905") = 1, res("tb1_H0218"), Refer2("組合調整率", "定率6", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & " And HJKBN = 1", "")), Decimal), 1, 0)
-                    Dim 連合会定率3A As Decimal = Round(CType(If(res("tb1_H0910") = 1, res("tb1_H0219"), Refer2("組合調整率", "定率12", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & " And HJKBN = 1", "")), Decimal), 1, 0)
-                    Dim 連合会定率3B As Decimal = Round(CType(If(res("tb1_H0906") = 1, res("tb1_H0223"), Refer2("組合調整率", "定率7", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & " And HJKBN = 1", "")), Decimal), 1, 0)
-                    Dim 連合会定率4 As Decimal = Round(CType(If(res("tb1_H0901") = 1, res("tb1_H0224"), Refer2("組合調整率", "定率8", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & " And HJKBN = 1", "")), Decimal), 1, 0)
-                    Dim 連合会定率5 As Decimal = Round(CType(If(res("tb1_H0909") = 1, res("tb1_H0227"), Refer2("組合調整率", "定率11", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & " And HJKBN = 1", "")), Decimal), 1, 0)
-                    Dim 連合会定率5A As Decimal = Round(CType(If(res("tb1_H0911") = 1, res("tb1_H0228"), Refer2("組合調整率", "定率13", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & " And HJKBN = 1", "")), Decimal), 1, 0)
+                    Dim 連合会定率1 As Decimal = Round(CType(If(res("tb1_H0902") = 1, res("tb1_H0214"), Refer2("組合調整率", "定率2", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & " And HJKBN = 1", "")), Decimal), 1, MidpointRounding.ToEven)
+                    Dim 連合会定率2 As Decimal = Round(CType(If(res("tb1_H0903") = 1, res("tb1_H0216"), Refer2("組合調整率", "定率4", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & " And HJKBN = 1", "")), Decimal), 1, MidpointRounding.ToEven)
+                    Dim 連合会定率3 As Decimal = Round(CType(If(res("tb1_H0905") = 1, res("tb1_H0218"), Refer2("組合調整率", "定率6", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & " And HJKBN = 1", "")), Decimal), 1, MidpointRounding.ToEven)
+                    Dim 連合会定率3A As Decimal = Round(CType(If(res("tb1_H0910") = 1, res("tb1_H0219"), Refer2("組合調整率", "定率12", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & " And HJKBN = 1", "")), Decimal), 1, MidpointRounding.ToEven)
+                    Dim 連合会定率3B As Decimal = Round(CType(If(res("tb1_H0906") = 1, res("tb1_H0223"), Refer2("組合調整率", "定率7", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & " And HJKBN = 1", "")), Decimal), 1, MidpointRounding.ToEven)
+                    Dim 連合会定率4 As Decimal = Round(CType(If(res("tb1_H0901") = 1, res("tb1_H0224"), Refer2("組合調整率", "定率8", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & " And HJKBN = 1", "")), Decimal), 1, MidpointRounding.ToEven)
+                    Dim 連合会定率5 As Decimal = Round(CType(If(res("tb1_H0909") = 1, res("tb1_H0227"), Refer2("組合調整率", "定率11", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & " And HJKBN = 1", "")), Decimal), 1, MidpointRounding.ToEven)
+                    Dim 連合会定率5A As Decimal = Round(CType(If(res("tb1_H0911") = 1, res("tb1_H0228"), Refer2("組合調整率", "定率13", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & " And HJKBN = 1", "")), Decimal), 1, MidpointRounding.ToEven)
                     ' Every lookup from here on is keyed by this row's NENDO, TCD and HCD rather
                     ' than the global values. This matters when gikbn1 is 1 and the rows belong to
                     ' different insurers.
@@ -156,12 +156,12 @@ Partial Public Class ClsKousin
                     Dim k234567A As Decimal = Refer2("HENY08032", "H5391", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "")
                     ' One third is taken in code: H5471 = 900 gives 300 before rounding. The same
                     ' 1/3 step is applied to H5481 in k567A, D87A and R87B.
-                    Dim l234567A As Decimal = Round(Refer2("HENY08032", "H5471", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 1 / 3, 0, 1)
+                    Dim l234567A As Decimal = Round(Refer2("HENY08032", "H5471", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 1 / 3, 0, MidpointRounding.AwayFromZero)
                     ' The product is formed inside the Refer2 expression, so rounding applies to
                     ' H5361×H5504 as a whole, not to each factor. The sign is applied after
                     ' rounding.
-                    Dim m234567A As Decimal = -Round(Refer2("HENY08032", "H5361*H5504", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
-                    Dim n234567A As Decimal = Round(Refer2("HENY08032", "H5391*H5504", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
+                    Dim m234567A As Decimal = -Round(Refer2("HENY08032", "H5361*H5504", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
+                    Dim n234567A As Decimal = Round(Refer2("HENY08032", "H5391*H5504", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
                     ' TCD 13 with HCD 303 takes its own formulas here and in v234567A, s567A,
                     ' y567A, n87A, o87A, v87A, w87A, Q87B, U87B and X87B. For that record n87A,
                     ' o87A, v87A, w87A and X87B come out as 0. A change to this case has to be
@@ -169,31 +169,31 @@ Partial Public Class ClsKousin
                     Dim p234567A As Decimal = If((res("tb1_TCD") = 13) And (res("tb1_HCD") = 303), i234567A - l234567A + (m234567A + n234567A), i234567A - j234567A + k234567A)
                     Dim q234567A As Decimal = -Refer2("HENY08032", "H5362", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "")
                     Dim r234567A As Decimal = Refer2("HENY08032", "H5392", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "")
-                    Dim s234567A As Decimal = -Round(Refer2("HENY08032", "H5362*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
-                    Dim t234567A As Decimal = Round(Refer2("HENY08032", "H5392*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
+                    Dim s234567A As Decimal = -Round(Refer2("HENY08032", "H5362*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
+                    Dim t234567A As Decimal = Round(Refer2("HENY08032", "H5392*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
                     Dim v234567A As Decimal = If((res("tb1_TCD") = 13) And (res("tb1_HCD") = 303), q234567A + r234567A - (s234567A + t234567A), q234567A + r234567A)
                     ' H0041 receives this sum and H0046 and H0047 receive its parts, so H0041 =
                     ' H0046 + H0047 for every updated row.
                     Dim x234567A As Decimal = p234567A + v234567A
                     Dim y234567A As Decimal = Refer2("HENY111", "H0073", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "")
 
-                    Dim i567A As Decimal = Round(CType(res("tb1_H0053"), Decimal), 1, 0)
+                    Dim i567A As Decimal = Round(CType(res("tb1_H0053"), Decimal), 1, MidpointRounding.ToEven)
                     Dim j567A As Decimal = Refer2("HENY112", "H0535", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "")
-                    Dim k567A As Decimal = Round(Refer2("HENY08032", "H5481", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 1 / 3, 0, 1)
+                    Dim k567A As Decimal = Round(Refer2("HENY08032", "H5481", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 1 / 3, 0, MidpointRounding.AwayFromZero)
                     ' H5423 comes from a second query and is scaled by 2/3 in code before the
                     ' multiply. For example, H5371 = 1200 and H5423 = 0.3 give 1200 × 0.2 = 240
                     ' before rounding.
-                    Dim l567A As Decimal = Round(Refer2("HENY08032", "H5371", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * (Refer2("HENY08032", "H5423", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 2 / 3), 0, 1)
-                    Dim m567A As Decimal = Round(Refer2("HENY08032", "H5401", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * (Refer2("HENY08032", "H5423", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 2 / 3), 0, 1)
-                    Dim n567A As Decimal = -Round(Refer2("HENY08032", "H5371*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
-                    Dim o567A As Decimal = Round(Refer2("HENY08032", "H5401*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
-                    Dim p567A As Decimal = -Round(Refer2("HENY08032", "H5371*H5504", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
-                    Dim q567A As Decimal = Round(Refer2("HENY08032", "H5401*H5504", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
+                    Dim l567A As Decimal = Round(Refer2("HENY08032", "H5371", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * (Refer2("HENY08032", "H5423", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 2 / 3), 0, MidpointRounding.AwayFromZero)
+                    Dim m567A As Decimal = Round(Refer2("HENY08032", "H5401", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * (Refer2("HENY08032", "H5423", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 2 / 3), 0, MidpointRounding.AwayFromZero)
+                    Dim n567A As Decimal = -Round(Refer2("HENY08032", "H5371*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
+                    Dim o567A As Decimal = Round(Refer2("HENY08032", "H5401*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
+                    Dim p567A As Decimal = -Round(Refer2("HENY08032", "H5371*H5504", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
+                    Dim q567A As Decimal = Round(Refer2("HENY08032", "H5401*H5504", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
                     Dim s567A As Decimal = If((res("tb1_TCD") = 13) And (res("tb1_HCD") = 303), j567A - k567A + p567A + q567A, j567A - k567A - l567A + m567A + n567A + o567A)
-                    Dim t567A As Decimal = -Round(Refer2("HENY08032", "H5372*H5423", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
-                    Dim u567A As Decimal = Round(Refer2("HENY08032", "H5402*H5423", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
-                    Dim v567A As Decimal = Round(Refer2("HENY08032", "H5372*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
-                    Dim w567A As Decimal = Round(Refer2("HENY08032", "H5402*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
+                    Dim t567A As Decimal = -Round(Refer2("HENY08032", "H5372*H5423", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
+                    Dim u567A As Decimal = Round(Refer2("HENY08032", "H5402*H5423", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
+                    Dim v567A As Decimal = Round(Refer2("HENY08032", "H5372*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
+                    Dim w567A As Decimal = Round(Refer2("HENY08032", "H5402*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
                     Dim y567A As Decimal = If((res("tb1_TCD") = 13) And (res("tb1_HCD") = 303), t567A + u567A, t567A + u567A - v567A + w567A)
                     ' Likewise H0081 = H0086 + H0087 through s567A and y567A.
                     Dim aa567A As Decimal = s567A + y567A
@@ -204,62 +204,62 @@ Partial Public Class ClsKousin
                     ' Each product is rounded on its own before it is added or subtracted, so the
                     ' total can differ from rounding the sum once. The result equals H5444 + G87B
                     ' + H87B + K87B + L87B, all computed further down.
-                    Dim l87A As Decimal = Refer2("HENY08032", "H5444", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") - Round(Refer2("HENY08032", "H5371*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1) + Round(Refer2("HENY08032", "H5401*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1) - Round(Refer2("HENY08032", "H5372*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1) + Round(Refer2("HENY08032", "H5402*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
-                    Dim m87A As Decimal = If((res("tb1_TCD") = 13) And (res("tb1_HCD") = 303), Round(p234567A * 連合会定率1 / 100, 0, 1) + Round(v234567A * 連合会定率3B / 100, 0, 1), Round(p234567A * 連合会定率1 / 100, 0, 1) + Round(v234567A * 連合会定率3B / 100, 0, 1))
-                    Dim n87A As Decimal = If((res("tb1_TCD") = 13) And (res("tb1_HCD") = 303), 0, Round(Refer2("HENY08032", "H5251", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 連合会定率1 / 100, 0, 1) + Round(Refer2("HENY08032", "H5252", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 連合会定率3B / 100, 0, 1))
-                    Dim o87A As Decimal = Round(If((res("tb1_TCD") = 13) And (res("tb1_HCD") = 303), 0, Round(Refer2("HENY08032", "H5291", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 連合会定率1 / 100, 0, 1) + Round(Refer2("HENY08032", "H5292", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 連合会定率3B / 100, 0, 1)), 0, 1)
+                    Dim l87A As Decimal = Refer2("HENY08032", "H5444", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") - Round(Refer2("HENY08032", "H5371*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero) + Round(Refer2("HENY08032", "H5401*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero) - Round(Refer2("HENY08032", "H5372*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero) + Round(Refer2("HENY08032", "H5402*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
+                    Dim m87A As Decimal = If((res("tb1_TCD") = 13) And (res("tb1_HCD") = 303), Round(p234567A * 連合会定率1 / 100, 0, MidpointRounding.AwayFromZero) + Round(v234567A * 連合会定率3B / 100, 0, MidpointRounding.AwayFromZero), Round(p234567A * 連合会定率1 / 100, 0, MidpointRounding.AwayFromZero) + Round(v234567A * 連合会定率3B / 100, 0, MidpointRounding.AwayFromZero))
+                    Dim n87A As Decimal = If((res("tb1_TCD") = 13) And (res("tb1_HCD") = 303), 0, Round(Refer2("HENY08032", "H5251", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 連合会定率1 / 100, 0, MidpointRounding.AwayFromZero) + Round(Refer2("HENY08032", "H5252", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 連合会定率3B / 100, 0, MidpointRounding.AwayFromZero))
+                    Dim o87A As Decimal = Round(If((res("tb1_TCD") = 13) And (res("tb1_HCD") = 303), 0, Round(Refer2("HENY08032", "H5291", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 連合会定率1 / 100, 0, MidpointRounding.AwayFromZero) + Round(Refer2("HENY08032", "H5292", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 連合会定率3B / 100, 0, MidpointRounding.AwayFromZero)), 0, MidpointRounding.AwayFromZero)
                     ' p87A, q87A, s87A and t87A repeat the products behind n567A, o567A, v567A and
                     ' w567A, signs aside. Each is a separate query, so an edit to one expression
                     ' must be repeated in its twin.
-                    Dim p87A As Decimal = Round(Refer2("HENY08032", "H5371*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
-                    Dim q87A As Decimal = Round(Refer2("HENY08032", "H5401*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
+                    Dim p87A As Decimal = Round(Refer2("HENY08032", "H5371*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
+                    Dim q87A As Decimal = Round(Refer2("HENY08032", "H5401*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
                     ' For example, H5441 = 10000, p87A = 200, q87A = 100 and 定率2 = 12.5 give 9900
                     ' × 12.5 / 100 = 1237.5 before the outer Round.
-                    Dim r87A As Decimal = Round((Refer2("HENY08032", "H5441", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") - p87A + q87A) * 連合会定率2 / 100, 0, 1)
-                    Dim s87A As Decimal = Round(Refer2("HENY08032", "H5372*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
-                    Dim t87A As Decimal = Round(Refer2("HENY08032", "H5402*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
-                    Dim u87A As Decimal = Round((Refer2("HENY08032", "H5442", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") - s87A + t87A) * 連合会定率4 / 100, 0, 1)
-                    Dim v87A As Decimal = If((res("tb1_TCD") = 13) And (res("tb1_HCD") = 303), 0, Round(r87A + u87A, 0, 1))
-                    Dim w87A As Decimal = If((res("tb1_TCD") = 13) And (res("tb1_HCD") = 303), 0, Round(Refer2("HENY08032", "H5261", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & tb1_HCD & "", "") * 連合会定率5 / 100, 0, 1) + Round(Refer2("HENY08032", "H5262", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & tb1_HCD & "", "") * 連合会定率5A / 100, 0, 1))
+                    Dim r87A As Decimal = Round((Refer2("HENY08032", "H5441", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") - p87A + q87A) * 連合会定率2 / 100, 0, MidpointRounding.AwayFromZero)
+                    Dim s87A As Decimal = Round(Refer2("HENY08032", "H5372*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
+                    Dim t87A As Decimal = Round(Refer2("HENY08032", "H5402*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
+                    Dim u87A As Decimal = Round((Refer2("HENY08032", "H5442", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") - s87A + t87A) * 連合会定率4 / 100, 0, MidpointRounding.AwayFromZero)
+                    Dim v87A As Decimal = If((res("tb1_TCD") = 13) And (res("tb1_HCD") = 303), 0, Round(r87A + u87A, 0, MidpointRounding.AwayFromZero))
+                    Dim w87A As Decimal = If((res("tb1_TCD") = 13) And (res("tb1_HCD") = 303), 0, Round(Refer2("HENY08032", "H5261", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & tb1_HCD & "", "") * 連合会定率5 / 100, 0, MidpointRounding.AwayFromZero) + Round(Refer2("HENY08032", "H5262", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & tb1_HCD & "", "") * 連合会定率5A / 100, 0, MidpointRounding.AwayFromZero))
                     ' Two separately rounded shares of y234567A are added: a fixed 25 percent and
                     ' the percentage held in H0053. For example, y234567A = 1000 and H0053 = 10.0
                     ' give 250 + 100 = 350. H0053 is never updated here, so it is an input to this
                     ' routine.
-                    Dim A87A As Decimal = Round(Round(y234567A * 25 / 100, 0, 1) + Round(y234567A * i567A / 100, 0, 1), 0, 1)
+                    Dim A87A As Decimal = Round(Round(y234567A * 25 / 100, 0, MidpointRounding.AwayFromZero) + Round(y234567A * i567A / 100, 0, MidpointRounding.AwayFromZero), 0, MidpointRounding.AwayFromZero)
                     Dim B87A As Decimal = A87A
                     Dim C87A As Decimal = Refer2("HENY112", "H0535", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "")
                     ' C87A, D87A, E87A and F87A repeat j567A, k567A, l567A and m567A, each with
                     ' its own query.
-                    Dim D87A As Decimal = Round(Refer2("HENY08032", "H5481", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 1 / 3, 0, 1)
-                    Dim E87A As Decimal = Round(Refer2("HENY08032", "H5371", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * (Refer2("HENY08032", "H5423", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 2 / 3), 0, 1)
-                    Dim F87A As Decimal = Round(Refer2("HENY08032", "H5401", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * (Refer2("HENY08032", "H5423", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 2 / 3), 0, 1)
-                    Dim G87B As Decimal = -Round(Refer2("HENY08032", "H5371*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
-                    Dim H87B As Decimal = Round(Refer2("HENY08032", "H5401*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
-                    Dim I87B As Decimal = -Round(Refer2("HENY08032", "H5372*H5423", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
-                    Dim J87B As Decimal = Round(Refer2("HENY08032", "H5402*H5423", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
-                    Dim K87B As Decimal = -Round(Refer2("HENY08032", "H5372*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
-                    Dim L87B As Decimal = Round(Refer2("HENY08032", "H5402*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, 1)
+                    Dim D87A As Decimal = Round(Refer2("HENY08032", "H5481", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 1 / 3, 0, MidpointRounding.AwayFromZero)
+                    Dim E87A As Decimal = Round(Refer2("HENY08032", "H5371", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * (Refer2("HENY08032", "H5423", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 2 / 3), 0, MidpointRounding.AwayFromZero)
+                    Dim F87A As Decimal = Round(Refer2("HENY08032", "H5401", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * (Refer2("HENY08032", "H5423", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 2 / 3), 0, MidpointRounding.AwayFromZero)
+                    Dim G87B As Decimal = -Round(Refer2("HENY08032", "H5371*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
+                    Dim H87B As Decimal = Round(Refer2("HENY08032", "H5401*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
+                    Dim I87B As Decimal = -Round(Refer2("HENY08032", "H5372*H5423", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
+                    Dim J87B As Decimal = Round(Refer2("HENY08032", "H5402*H5423", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
+                    Dim K87B As Decimal = -Round(Refer2("HENY08032", "H5372*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
+                    Dim L87B As Decimal = Round(Refer2("HENY08032", "H5402*H5424", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", ""), 0, MidpointRounding.AwayFromZero)
                     ' 13 is a literal percentage, not a value read from 組合調整率. It also appears in
                     ' O87B, in both terms of the special-case Q87B and in bb87B, so changing it
                     ' means editing each of those.
-                    Dim M87B As Decimal = Round((C87A - D87A - E87A + F87A) * 13 / 100, 0, 1)
-                    Dim N87B As Decimal = Round((G87B + H87B) * 連合会定率3A / 100, 0, 1)
-                    Dim O87B As Decimal = Round((I87B + J87B) * 13 / 100, 0, 1)
-                    Dim P87B As Decimal = Round((K87B + L87B) * 連合会定率5A / 100, 0, 1)
-                    Dim Q87B As Decimal = If((res("tb1_TCD") = 13) And (res("tb1_HCD") = 303), Round(s567A * 13 / 100, 0, 1) + Round(y567A * 13 / 100, 0, 1), M87B + N87B + O87B + P87B)
-                    Dim R87B As Decimal = Round(Refer2("HENY08032", "H5481", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 1 / 3, 0, 1)
-                    Dim S87B As Decimal = Round(Refer2("HENY08032", "H5371*H5423", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 1 / 3, 0, 1)
-                    Dim T87B As Decimal = Round(Refer2("HENY08032", "H5401*H5423", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 1 / 3, 0, 1)
+                    Dim M87B As Decimal = Round((C87A - D87A - E87A + F87A) * 13 / 100, 0, MidpointRounding.AwayFromZero)
+                    Dim N87B As Decimal = Round((G87B + H87B) * 連合会定率3A / 100, 0, MidpointRounding.AwayFromZero)
+                    Dim O87B As Decimal = Round((I87B + J87B) * 13 / 100, 0, MidpointRounding.AwayFromZero)
+                    Dim P87B As Decimal = Round((K87B + L87B) * 連合会定率5A / 100, 0, MidpointRounding.AwayFromZero)
+                    Dim Q87B As Decimal = If((res("tb1_TCD") = 13) And (res("tb1_HCD") = 303), Round(s567A * 13 / 100, 0, MidpointRounding.AwayFromZero) + Round(y567A * 13 / 100, 0, MidpointRounding.AwayFromZero), M87B + N87B + O87B + P87B)
+                    Dim R87B As Decimal = Round(Refer2("HENY08032", "H5481", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 1 / 3, 0, MidpointRounding.AwayFromZero)
+                    Dim S87B As Decimal = Round(Refer2("HENY08032", "H5371*H5423", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 1 / 3, 0, MidpointRounding.AwayFromZero)
+                    Dim T87B As Decimal = Round(Refer2("HENY08032", "H5401*H5423", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "") * 1 / 3, 0, MidpointRounding.AwayFromZero)
                     Dim U87B As Decimal = If((res("tb1_TCD") = 13) And (res("tb1_HCD") = 303), R87B, R87B - S87B + T87B)
                     ' Fixed at 0, so W87B equals U87B, the second term of X87B is always 0, and
                     ' H0247 is always written as 0.
                     Dim V87B As Decimal = 0
                     Dim W87B As Decimal = U87B + V87B
-                    Dim X87B As Decimal = If((res("tb1_TCD") = 13) And (res("tb1_HCD") = 303), 0, Round(U87B * 連合会定率3A / 100, 0, 1) + Round(V87B * 連合会定率5A / 100, 0, 1))
+                    Dim X87B As Decimal = If((res("tb1_TCD") = 13) And (res("tb1_HCD") = 303), 0, Round(U87B * 連合会定率3A / 100, 0, MidpointRounding.AwayFromZero) + Round(V87B * 連合会定率5A / 100, 0, MidpointRounding.AwayFromZero))
                     Dim Y87B As Decimal = Refer2("HENY08032", "H5511", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "")
-                    Dim Z87B As Decimal = Round(Y87B * 連合会定率1 / 100, 0, 1)
+                    Dim Z87B As Decimal = Round(Y87B * 連合会定率1 / 100, 0, MidpointRounding.AwayFromZero)
                     Dim aa87B As Decimal = Refer2("HENY08032", "H5521", "NENDO = '" & res("tb1_NENDO") & "' And TCD = " & res("tb1_TCD") & " And HCD = " & res("tb1_HCD") & "", "")
-                    Dim bb87B As Decimal = Round(aa87B * 13 / 100, 0, 1)
+                    Dim bb87B As Decimal = Round(aa87B * 13 / 100, 0, MidpointRounding.AwayFromZero)
                     Dim cc87B As Decimal = Y87B + aa87B
                     Dim dd87B As Decimal = Z87B + bb87B
                     Dim ee87B As Decimal = dd87B
@@ -352,14 +352,14 @@ Partial Public Class ClsKousin
                     ' The chosen rate is stored even when its flag is not 1. The next run still
                     ' looks it up again, because the flag decides which source is used, not the
                     ' stored value.
-                    strsql &= ",H0214 =  " & CType(Round(連合会定率1, 1, 0), String)
-                    strsql &= ",H0216 =  " & CType(Round(連合会定率2, 1, 0), String)
-                    strsql &= ",H0218 =  " & CType(Round(連合会定率3, 1, 0), String)
-                    strsql &= ",H0219 =  " & CType(Round(連合会定率3A, 1, 0), String)
-                    strsql &= ",H0223 =  " & CType(Round(連合会定率3B, 1, 0), String)
-                    strsql &= ",H0224 =  " & CType(Round(連合会定率4, 1, 0), String)
-                    strsql &= ",H0227 =  " & CType(Round(連合会定率5, 1, 0), String)
-                    strsql &= ",H0228 =  " & CType(Round(連合会定率5A, 1, 0), String)
+                    strsql &= ",H0214 =  " & CType(Round(連合会定率1, 1, MidpointRounding.ToEven), String)
+                    strsql &= ",H0216 =  " & CType(Round(連合会定率2, 1, MidpointRounding.ToEven), String)
+                    strsql &= ",H0218 =  " & CType(Round(連合会定率3, 1, MidpointRounding.ToEven), String)
+                    strsql &= ",H0219 =  " & CType(Round(連合会定率3A, 1, MidpointRounding.ToEven), String)
+                    strsql &= ",H0223 =  " & CType(Round(連合会定率3B, 1, MidpointRounding.ToEven), String)
+                    strsql &= ",H0224 =  " & CType(Round(連合会定率4, 1, MidpointRounding.ToEven), String)
+                    strsql &= ",H0227 =  " & CType(Round(連合会定率5, 1, MidpointRounding.ToEven), String)
+                    strsql &= ",H0228 =  " & CType(Round(連合会定率5A, 1, MidpointRounding.ToEven), String)
                     strsql &= ",H0221 =  " & CType(0, String)
                     strsql &= ",H0222 =  " & CType(0, String)
                     strsql &= ",H0241 =  " & CType(W87B, String)

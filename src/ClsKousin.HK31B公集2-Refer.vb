@@ -174,7 +174,7 @@ Partial Public Class ClsKousin
                     SQL = "UPDATE HENY11公 SET "
                     ' The Decimal value is halved before rounding. For example, H0081 = 7 passes
                     ' 3.5 to cm.Round with 0 digits.
-                    SQL += " H0082 =  " & cm.Round(H0081 * 1 / 2, 0, 1)
+                    SQL += " H0082 =  " & cm.Round(H0081 * 1 / 2, 0, MidpointRounding.AwayFromZero)
                     SQL += " where PKSEQ = " & R("tb1_PKSEQ") & ";"
                     db.ExecuteSql(SQL)
                 Loop

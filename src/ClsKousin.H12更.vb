@@ -298,13 +298,13 @@ Partial Public Class ClsKousin
                     ' CType from Decimal to String formats with the current culture, so this
                     ' statement relies on a culture whose decimal separator is a period.
                     strsql &= " H0011 =  " & CType(mm87B, String)
-                    strsql &= ",H0012 =  " & CType(0, String)
+                    strsql &= ",H0012 =  " & "0"
                     strsql &= ",H0013 =  " & CType(nn87B, String)
                     strsql &= ",H0021 =  " & CType(oo87B, String)
-                    strsql &= ",H0022 =  " & CType(0, String)
+                    strsql &= ",H0022 =  " & "0"
                     strsql &= ",H0023 =  " & CType(pp87B, String)
                     strsql &= ",H0031 =  " & CType(mm87B + oo87B, String)
-                    strsql &= ",H0032 =  " & CType(0, String)
+                    strsql &= ",H0032 =  " & "0"
                     strsql &= ",H0033 =  " & CType(nn87B + pp87B, String)
                     strsql &= ",H0041 =  " & CType(x234567A, String)
                     strsql &= ",H0042 =  " & CType(m87A, String)
@@ -312,13 +312,13 @@ Partial Public Class ClsKousin
                     strsql &= ",H0047 =  " & CType(v234567A, String)
                     strsql &= ",H0051 =  " & CType(y234567A, String)
                     strsql &= ",H0052 =  " & CType(A87A, String)
-                    strsql &= ",H0054 =  " & CType(0, String)
+                    strsql &= ",H0054 =  " & "0"
                     strsql &= ",H0055 =  " & CType(B87A, String)
                     ' By construction H0061 = H0091 + H0051, H0062 = H0092 + H0052 and H0065 =
                     ' H0095 + H0055. A change to one side needs the matching change to the other.
                     strsql &= ",H0061 =  " & CType(ff87B + y234567A, String)
                     strsql &= ",H0062 =  " & CType(gg87B + A87A, String)
-                    strsql &= ",H0064 =  " & CType(0, String)
+                    strsql &= ",H0064 =  " & "0"
                     strsql &= ",H0065 =  " & CType(hh87B + B87A, String)
                     strsql &= ",H0081 =  " & CType(aa567A, String)
                     strsql &= ",H0082 =  " & CType(Q87B, String)
@@ -326,8 +326,8 @@ Partial Public Class ClsKousin
                     strsql &= ",H0087 =  " & CType(y567A, String)
                     strsql &= ",H0091 =  " & CType(ff87B, String)
                     strsql &= ",H0092 =  " & CType(gg87B, String)
-                    strsql &= ",H0093 =  " & CType(0, String)
-                    strsql &= ",H0094 =  " & CType(0, String)
+                    strsql &= ",H0093 =  " & "0"
+                    strsql &= ",H0094 =  " & "0"
                     strsql &= ",H0095 =  " & CType(hh87B, String)
                     strsql &= ",H0121 =  " & CType(i87A, String)
                     strsql &= ",H0122 =  " & CType(n87A, String)
@@ -337,15 +337,15 @@ Partial Public Class ClsKousin
                     ' H0122 + H0132 and H0172 = H0152 + H0212, through ii87B and kk87B.
                     strsql &= ",H0141 =  " & CType(i87A + j87A, String)
                     strsql &= ",H0142 =  " & CType(ii87B, String)
-                    strsql &= ",H0143 =  " & CType(0, String)
-                    strsql &= ",H0144 =  " & CType(0, String)
+                    strsql &= ",H0143 =  " & "0"
+                    strsql &= ",H0144 =  " & "0"
                     strsql &= ",H0145 =  " & CType(jj87B, String)
                     strsql &= ",H0151 =  " & CType(k87A, String)
                     strsql &= ",H0152 =  " & CType(o87A, String)
                     strsql &= ",H0171 =  " & CType(k87A + l87A, String)
                     strsql &= ",H0172 =  " & CType(kk87B, String)
-                    strsql &= ",H0173 =  " & CType(0, String)
-                    strsql &= ",H0174 =  " & CType(0, String)
+                    strsql &= ",H0173 =  " & "0"
+                    strsql &= ",H0174 =  " & "0"
                     strsql &= ",H0175 =  " & CType(ll87B, String)
                     strsql &= ",H0211 =  " & CType(l87A, String)
                     strsql &= ",H0212 =  " & CType(v87A, String)
@@ -360,8 +360,8 @@ Partial Public Class ClsKousin
                     strsql &= ",H0224 =  " & CType(Round(連合会定率4, 1, MidpointRounding.ToEven), String)
                     strsql &= ",H0227 =  " & CType(Round(連合会定率5, 1, MidpointRounding.ToEven), String)
                     strsql &= ",H0228 =  " & CType(Round(連合会定率5A, 1, MidpointRounding.ToEven), String)
-                    strsql &= ",H0221 =  " & CType(0, String)
-                    strsql &= ",H0222 =  " & CType(0, String)
+                    strsql &= ",H0221 =  " & "0"
+                    strsql &= ",H0222 =  " & "0"
                     strsql &= ",H0241 =  " & CType(W87B, String)
                     strsql &= ",H0242 =  " & CType(X87B, String)
                     strsql &= ",H0246 =  " & CType(U87B, String)
@@ -379,11 +379,11 @@ Partial Public Class ClsKousin
                     strsql &= ",H0901 =  " & CType(B12項購入費等, String)
                     strsql &= ",H0902 =  " & CType(B12項購入費等算入区分, String)
                     strsql &= ",H0903 =  " & CType(B12項設置管理費, String)
-                    strsql &= ",H0904 =  " & CType(0, String)
+                    strsql &= ",H0904 =  " & "0"
                     strsql &= ",H0905 =  " & CType(B12項修理費, String)
                     strsql &= ",H0906 =  " & CType(B12項修理費算入区分, String)
-                    strsql &= ",H0908 =  " & CType(0, String)
-                    strsql &= ",H0907 =  " & CType(0, String)
+                    strsql &= ",H0908 =  " & "0"
+                    strsql &= ",H0907 =  " & "0"
                     strsql &= ",H0909 =  " & CType(B12項理学療法士等訪問指導費, String)
                     strsql &= ",H0910 =  " & CType(B12項理学療法士等訪問指導費算入区分, String)
                     strsql &= ",H0911 =  " & CType(B12項住宅改修費, String)

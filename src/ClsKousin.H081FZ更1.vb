@@ -118,7 +118,7 @@ Partial Public Class ClsKousin
                     End If
 
                     '附表事業名
-                    w_sql2 = w_sql2 & ",H0010 = " & " '" & CStr(Refer("附表事業名", "中名称", "NENDO = " & "'" & w_Nendo & "'" & " And 区分 = 1 And CD = '" & w_H0001.Replace("'", "''") & "'", "")).Replace("'", "''") & "'"
+                    w_sql2 = w_sql2 & ",H0010 = " & " '" & Refer("附表事業名", "中名称", "NENDO = " & "'" & w_Nendo & "'" & " And 区分 = 1 And CD = '" & w_H0001.Replace("'", "''") & "'", "").Replace("'", "''") & "'"
 
                     '食事負担額達成率計算用
                     w_sql2 = w_sql2 & ",H0013 =  " & CStr(w_H0011 - w_H0012 - w_H0014 - w_H0015)

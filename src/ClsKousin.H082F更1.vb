@@ -103,7 +103,7 @@ Partial Public Class ClsKousin
                         sSQL = sSQL & ",H0003 = " & " '" & Replace(H0001.Substring(2, 2), "'", "''") & "'"
                         sSQL = sSQL & ",H0004 = " & " '" & Replace(H0001.Substring(4, 2), "'", "''") & "'"
                     End If
-                    sSQL = sSQL & ",H0010 = " & " '" & Replace(CStr(Refer("附表事業名", "中名称", "NENDO = '" & NENDO & "' And 区分 = 1 And CD = '" & Replace(H0001, "'", "''") & "'", "")), "'", "''") & "'"
+                    sSQL = sSQL & ",H0010 = " & " '" & Replace(Refer("附表事業名", "中名称", "NENDO = '" & NENDO & "' And 区分 = 1 And CD = '" & Replace(H0001, "'", "''") & "'", ""), "'", "''") & "'"
                     ' H0013 is always recomputed from the stored amounts, never carried over.
                     sSQL = sSQL & ",H0013 =  " & H0011 - H0012 - H0014 - H0015
                     sSQL = sSQL & ",H0017 =  " & cm.Round(H0017, 4, MidpointRounding.ToEven)

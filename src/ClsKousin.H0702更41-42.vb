@@ -12,7 +12,7 @@ Partial Public Class ClsKousin
     Public Function H0702更41(ByVal gikbn1 As Integer) As Boolean
 
         Dim readeru As OdbcDataReader = Nothing
-        Dim bRet As String
+        Dim selectSQL As String
 
         ' The parameter gikbn1 hides the field of the same name, so the filters below use the
         ' argument.
@@ -21,29 +21,29 @@ Partial Public Class ClsKousin
         '合算用WKテーブルﾃﾞｰﾀ削除
         db.ExecuteSql("Delete From HENY08WK")
 
-        bRet = "select "
+        selectSQL = "select "
         ' gikbn1 = 0 keeps only gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, and gikbn1 = 1 keeps every insurer whose 保険者マスタ SEL
         ' is 1. Any other value matches no rows, so the work table stays empty.
-        bRet = bRet & " tb1.NENDO as tb1_NENDO"
-        bRet = bRet & ",tb1.TUKI as tb1_TUKI"
-        bRet = bRet & ",tb1.TCD as tb1_TCD"
-        bRet = bRet & ",tb1.HCD as tb1_HCD"
-        bRet = bRet & ",tb1.DIV as tb1_DIV"
-        bRet = bRet & ",tb1.CHKKEY as tb1_CHKKEY"
-        bRet = bRet & ",tb1.H0001 as tb1_H0001"
-        bRet = bRet & ",tb1.H0002 as tb1_H0002"
-        bRet = bRet & ",tb1.H0003 as tb1_H0003"
-        bRet = bRet & ",tb1.H0004 as tb1_H0004"
+        selectSQL = selectSQL & " tb1.NENDO as tb1_NENDO"
+        selectSQL = selectSQL & ",tb1.TUKI as tb1_TUKI"
+        selectSQL = selectSQL & ",tb1.TCD as tb1_TCD"
+        selectSQL = selectSQL & ",tb1.HCD as tb1_HCD"
+        selectSQL = selectSQL & ",tb1.DIV as tb1_DIV"
+        selectSQL = selectSQL & ",tb1.CHKKEY as tb1_CHKKEY"
+        selectSQL = selectSQL & ",tb1.H0001 as tb1_H0001"
+        selectSQL = selectSQL & ",tb1.H0002 as tb1_H0002"
+        selectSQL = selectSQL & ",tb1.H0003 as tb1_H0003"
+        selectSQL = selectSQL & ",tb1.H0004 as tb1_H0004"
         ' Rows with DIV 01–18 are kept when their own H0011 is nonzero or the paired row at DIV+18
         ' has a nonzero H0011.
-        bRet = bRet & ",tb1.H0010 as tb1_H0010"
-        bRet = bRet & ",tb1.H0011 as tb1_H0011"
-        bRet = bRet & ",tb1.H0014 as tb1_H0014"
-        bRet = bRet & ",tb1.H0017 as tb1_H0017"
-        bRet = bRet & " from HENY101F41 as tb1"
+        selectSQL = selectSQL & ",tb1.H0010 as tb1_H0010"
+        selectSQL = selectSQL & ",tb1.H0011 as tb1_H0011"
+        selectSQL = selectSQL & ",tb1.H0014 as tb1_H0014"
+        selectSQL = selectSQL & ",tb1.H0017 as tb1_H0017"
+        selectSQL = selectSQL & " from HENY101F41 as tb1"
         ' The Date is turned into text with the current culture's format, so NENDO only matches
         ' rows stored in that same text form.
-        bRet = bRet & " " & " where tb1.NENDO =  '" & gﾈﾝﾄﾞ & "'" _
+        selectSQL = selectSQL & " " & " where tb1.NENDO =  '" & gﾈﾝﾄﾞ & "'" _
                           & " " & " and  tb1.TCD =  " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ.ToString _
                           & " " & " and " _
                           & " (" _
@@ -73,7 +73,7 @@ Partial Public Class ClsKousin
                           & " <>0)) "
 
         Try
-            readeru = db.ExecuteSql2(bRet)
+            readeru = db.ExecuteSql2(selectSQL)
 
             Dim strSQL As String
 
@@ -158,130 +158,130 @@ Partial Public Class ClsKousin
     Public Function H0702更42(ByVal gikbn1 As Integer) As Boolean
 
         Dim readeru As OdbcDataReader = Nothing
-        Dim bRet As String
+        Dim selectSQL As String
 
         H0702更42 = False
         '集約後、上記で、追加したレコードに総額を会計合算
-        bRet = "select "
-        bRet = bRet & " tb1.PKSEQ as tb1_PKSEQ"
-        bRet = bRet & ",tb1.NENDO as tb1_NENDO"
-        bRet = bRet & ",tb1.TUKI as tb1_TUKI"
-        bRet = bRet & ",tb1.TCD as tb1_TCD"
-        bRet = bRet & ",tb1.HCD as tb1_HCD"
-        bRet = bRet & ",tb1.DIV as tb1_DIV"
-        bRet = bRet & ",tb1.CHKKEY as tb1_CHKKEY"
-        bRet = bRet & ",tb1.H4021 as tb1_H4021"
-        bRet = bRet & ",tb1.H4022 as tb1_H4022"
-        bRet = bRet & ",tb1.H4023 as tb1_H4023"
-        bRet = bRet & ",tb1.H4031 as tb1_H4031"
-        bRet = bRet & ",tb1.H4032 as tb1_H4032"
-        bRet = bRet & ",tb1.H4033 as tb1_H4033"
-        bRet = bRet & ",tb1.H400101 as tb1_H400101"
-        bRet = bRet & ",tb1.H400102 as tb1_H400102"
-        bRet = bRet & ",tb1.H400103 as tb1_H400103"
-        bRet = bRet & ",tb1.H400104 as tb1_H400104"
-        bRet = bRet & ",tb1.H400105 as tb1_H400105"
-        bRet = bRet & ",tb1.H400106 as tb1_H400106"
-        bRet = bRet & ",tb1.H400107 as tb1_H400107"
-        bRet = bRet & ",tb1.H400201 as tb1_H400201"
-        bRet = bRet & ",tb1.H400202 as tb1_H400202"
-        bRet = bRet & ",tb1.H400203 as tb1_H400203"
-        bRet = bRet & ",tb1.H400204 as tb1_H400204"
-        bRet = bRet & ",tb1.H400205 as tb1_H400205"
-        bRet = bRet & ",tb1.H400206 as tb1_H400206"
-        bRet = bRet & ",tb1.H400207 as tb1_H400207"
-        bRet = bRet & ",tb1.H400301 as tb1_H400301"
-        bRet = bRet & ",tb1.H400302 as tb1_H400302"
-        bRet = bRet & ",tb1.H400303 as tb1_H400303"
-        bRet = bRet & ",tb1.H400304 as tb1_H400304"
-        bRet = bRet & ",tb1.H400305 as tb1_H400305"
-        bRet = bRet & ",tb1.H400306 as tb1_H400306"
-        bRet = bRet & ",tb1.H400307 as tb1_H400307"
-        bRet = bRet & ",tb1.H400401 as tb1_H400401"
-        bRet = bRet & ",tb1.H400402 as tb1_H400402"
-        bRet = bRet & ",tb1.H400403 as tb1_H400403"
-        bRet = bRet & ",tb1.H400404 as tb1_H400404"
-        bRet = bRet & ",tb1.H400405 as tb1_H400405"
-        bRet = bRet & ",tb1.H400406 as tb1_H400406"
-        bRet = bRet & ",tb1.H400407 as tb1_H400407"
+        selectSQL = "select "
+        selectSQL = selectSQL & " tb1.PKSEQ as tb1_PKSEQ"
+        selectSQL = selectSQL & ",tb1.NENDO as tb1_NENDO"
+        selectSQL = selectSQL & ",tb1.TUKI as tb1_TUKI"
+        selectSQL = selectSQL & ",tb1.TCD as tb1_TCD"
+        selectSQL = selectSQL & ",tb1.HCD as tb1_HCD"
+        selectSQL = selectSQL & ",tb1.DIV as tb1_DIV"
+        selectSQL = selectSQL & ",tb1.CHKKEY as tb1_CHKKEY"
+        selectSQL = selectSQL & ",tb1.H4021 as tb1_H4021"
+        selectSQL = selectSQL & ",tb1.H4022 as tb1_H4022"
+        selectSQL = selectSQL & ",tb1.H4023 as tb1_H4023"
+        selectSQL = selectSQL & ",tb1.H4031 as tb1_H4031"
+        selectSQL = selectSQL & ",tb1.H4032 as tb1_H4032"
+        selectSQL = selectSQL & ",tb1.H4033 as tb1_H4033"
+        selectSQL = selectSQL & ",tb1.H400101 as tb1_H400101"
+        selectSQL = selectSQL & ",tb1.H400102 as tb1_H400102"
+        selectSQL = selectSQL & ",tb1.H400103 as tb1_H400103"
+        selectSQL = selectSQL & ",tb1.H400104 as tb1_H400104"
+        selectSQL = selectSQL & ",tb1.H400105 as tb1_H400105"
+        selectSQL = selectSQL & ",tb1.H400106 as tb1_H400106"
+        selectSQL = selectSQL & ",tb1.H400107 as tb1_H400107"
+        selectSQL = selectSQL & ",tb1.H400201 as tb1_H400201"
+        selectSQL = selectSQL & ",tb1.H400202 as tb1_H400202"
+        selectSQL = selectSQL & ",tb1.H400203 as tb1_H400203"
+        selectSQL = selectSQL & ",tb1.H400204 as tb1_H400204"
+        selectSQL = selectSQL & ",tb1.H400205 as tb1_H400205"
+        selectSQL = selectSQL & ",tb1.H400206 as tb1_H400206"
+        selectSQL = selectSQL & ",tb1.H400207 as tb1_H400207"
+        selectSQL = selectSQL & ",tb1.H400301 as tb1_H400301"
+        selectSQL = selectSQL & ",tb1.H400302 as tb1_H400302"
+        selectSQL = selectSQL & ",tb1.H400303 as tb1_H400303"
+        selectSQL = selectSQL & ",tb1.H400304 as tb1_H400304"
+        selectSQL = selectSQL & ",tb1.H400305 as tb1_H400305"
+        selectSQL = selectSQL & ",tb1.H400306 as tb1_H400306"
+        selectSQL = selectSQL & ",tb1.H400307 as tb1_H400307"
+        selectSQL = selectSQL & ",tb1.H400401 as tb1_H400401"
+        selectSQL = selectSQL & ",tb1.H400402 as tb1_H400402"
+        selectSQL = selectSQL & ",tb1.H400403 as tb1_H400403"
+        selectSQL = selectSQL & ",tb1.H400404 as tb1_H400404"
+        selectSQL = selectSQL & ",tb1.H400405 as tb1_H400405"
+        selectSQL = selectSQL & ",tb1.H400406 as tb1_H400406"
+        selectSQL = selectSQL & ",tb1.H400407 as tb1_H400407"
 
-        bRet = bRet & ",tb1.H404001 as tb1_H404001"
-        bRet = bRet & ",tb1.H404002 as tb1_H404002"
-        bRet = bRet & ",tb1.H404003 as tb1_H404003"
-        bRet = bRet & ",tb1.H404004 as tb1_H404004"
-        bRet = bRet & ",tb1.H404005 as tb1_H404005"
-        bRet = bRet & ",tb1.H404006 as tb1_H404006"
-        bRet = bRet & ",tb1.H404007 as tb1_H404007"
-        bRet = bRet & ",tb1.HGYO401 as tb1_HGYO401"
-        bRet = bRet & ",tb1.HGYO402 as tb1_HGYO402"
-        bRet = bRet & ",tb1.HGYO403 as tb1_HGYO403"
-        bRet = bRet & ",tb1.HGYO404 as tb1_HGYO404"
-        bRet = bRet & ",tb1.HGYO405 as tb1_HGYO405"
-        bRet = bRet & ",tb1.HGYO406 as tb1_HGYO406"
-        bRet = bRet & ",tb1.HGYO407 as tb1_HGYO407"
-        bRet = bRet & ",tb1.H404101 as tb1_H404101"
-        bRet = bRet & ",tb1.H404102 as tb1_H404102"
-        bRet = bRet & ",tb1.H404103 as tb1_H404103"
-        bRet = bRet & ",tb1.H404104 as tb1_H404104"
-        bRet = bRet & ",tb1.H404105 as tb1_H404105"
-        bRet = bRet & ",tb1.H404106 as tb1_H404106"
-        bRet = bRet & ",tb1.H404107 as tb1_H404107"
+        selectSQL = selectSQL & ",tb1.H404001 as tb1_H404001"
+        selectSQL = selectSQL & ",tb1.H404002 as tb1_H404002"
+        selectSQL = selectSQL & ",tb1.H404003 as tb1_H404003"
+        selectSQL = selectSQL & ",tb1.H404004 as tb1_H404004"
+        selectSQL = selectSQL & ",tb1.H404005 as tb1_H404005"
+        selectSQL = selectSQL & ",tb1.H404006 as tb1_H404006"
+        selectSQL = selectSQL & ",tb1.H404007 as tb1_H404007"
+        selectSQL = selectSQL & ",tb1.HGYO401 as tb1_HGYO401"
+        selectSQL = selectSQL & ",tb1.HGYO402 as tb1_HGYO402"
+        selectSQL = selectSQL & ",tb1.HGYO403 as tb1_HGYO403"
+        selectSQL = selectSQL & ",tb1.HGYO404 as tb1_HGYO404"
+        selectSQL = selectSQL & ",tb1.HGYO405 as tb1_HGYO405"
+        selectSQL = selectSQL & ",tb1.HGYO406 as tb1_HGYO406"
+        selectSQL = selectSQL & ",tb1.HGYO407 as tb1_HGYO407"
+        selectSQL = selectSQL & ",tb1.H404101 as tb1_H404101"
+        selectSQL = selectSQL & ",tb1.H404102 as tb1_H404102"
+        selectSQL = selectSQL & ",tb1.H404103 as tb1_H404103"
+        selectSQL = selectSQL & ",tb1.H404104 as tb1_H404104"
+        selectSQL = selectSQL & ",tb1.H404105 as tb1_H404105"
+        selectSQL = selectSQL & ",tb1.H404106 as tb1_H404106"
+        selectSQL = selectSQL & ",tb1.H404107 as tb1_H404107"
 
-        bRet = bRet & ",tb1.H404201 as tb1_H404201"
-        bRet = bRet & ",tb1.H404202 as tb1_H404202"
-        bRet = bRet & ",tb1.H404203 as tb1_H404203"
-        bRet = bRet & ",tb1.H404204 as tb1_H404204"
-        bRet = bRet & ",tb1.H404205 as tb1_H404205"
-        bRet = bRet & ",tb1.H404206 as tb1_H404206"
-        bRet = bRet & ",tb1.H404207 as tb1_H404207"
+        selectSQL = selectSQL & ",tb1.H404201 as tb1_H404201"
+        selectSQL = selectSQL & ",tb1.H404202 as tb1_H404202"
+        selectSQL = selectSQL & ",tb1.H404203 as tb1_H404203"
+        selectSQL = selectSQL & ",tb1.H404204 as tb1_H404204"
+        selectSQL = selectSQL & ",tb1.H404205 as tb1_H404205"
+        selectSQL = selectSQL & ",tb1.H404206 as tb1_H404206"
+        selectSQL = selectSQL & ",tb1.H404207 as tb1_H404207"
 
-        bRet = bRet & ",tb1.H404301 as tb1_H404301"
-        bRet = bRet & ",tb1.H404302 as tb1_H404302"
-        bRet = bRet & ",tb1.H404303 as tb1_H404303"
-        bRet = bRet & ",tb1.H404304 as tb1_H404304"
-        bRet = bRet & ",tb1.H404305 as tb1_H404305"
-        bRet = bRet & ",tb1.H404306 as tb1_H404306"
-        bRet = bRet & ",tb1.H404307 as tb1_H404307"
+        selectSQL = selectSQL & ",tb1.H404301 as tb1_H404301"
+        selectSQL = selectSQL & ",tb1.H404302 as tb1_H404302"
+        selectSQL = selectSQL & ",tb1.H404303 as tb1_H404303"
+        selectSQL = selectSQL & ",tb1.H404304 as tb1_H404304"
+        selectSQL = selectSQL & ",tb1.H404305 as tb1_H404305"
+        selectSQL = selectSQL & ",tb1.H404306 as tb1_H404306"
+        selectSQL = selectSQL & ",tb1.H404307 as tb1_H404307"
 
-        bRet = bRet & ",tb1.H404601 as tb1_H404601"
-        bRet = bRet & ",tb1.H404602 as tb1_H404602"
-        bRet = bRet & ",tb1.H404603 as tb1_H404603"
-        bRet = bRet & ",tb1.H404604 as tb1_H404604"
-        bRet = bRet & ",tb1.H404605 as tb1_H404605"
-        bRet = bRet & ",tb1.H404606 as tb1_H404606"
-        bRet = bRet & ",tb1.H404607 as tb1_H404607"
+        selectSQL = selectSQL & ",tb1.H404601 as tb1_H404601"
+        selectSQL = selectSQL & ",tb1.H404602 as tb1_H404602"
+        selectSQL = selectSQL & ",tb1.H404603 as tb1_H404603"
+        selectSQL = selectSQL & ",tb1.H404604 as tb1_H404604"
+        selectSQL = selectSQL & ",tb1.H404605 as tb1_H404605"
+        selectSQL = selectSQL & ",tb1.H404606 as tb1_H404606"
+        selectSQL = selectSQL & ",tb1.H404607 as tb1_H404607"
 
-        bRet = bRet & ",tb1.H404701 as tb1_H404701"
-        bRet = bRet & ",tb1.H404702 as tb1_H404702"
-        bRet = bRet & ",tb1.H404703 as tb1_H404703"
-        bRet = bRet & ",tb1.H404704 as tb1_H404704"
-        bRet = bRet & ",tb1.H404705 as tb1_H404705"
-        bRet = bRet & ",tb1.H404706 as tb1_H404706"
-        bRet = bRet & ",tb1.H404707 as tb1_H404707"
+        selectSQL = selectSQL & ",tb1.H404701 as tb1_H404701"
+        selectSQL = selectSQL & ",tb1.H404702 as tb1_H404702"
+        selectSQL = selectSQL & ",tb1.H404703 as tb1_H404703"
+        selectSQL = selectSQL & ",tb1.H404704 as tb1_H404704"
+        selectSQL = selectSQL & ",tb1.H404705 as tb1_H404705"
+        selectSQL = selectSQL & ",tb1.H404706 as tb1_H404706"
+        selectSQL = selectSQL & ",tb1.H404707 as tb1_H404707"
 
-        bRet = bRet & ",tb1.H4171 as tb1_H4171"
-        bRet = bRet & ",tb1.H4173 as tb1_H4173"
-        bRet = bRet & ",tb1.H4177 as tb1_H4177"
-        bRet = bRet & ",tb1.H4181 as tb1_H4181"
-        bRet = bRet & ",tb1.H4183 as tb1_H4183"
-        bRet = bRet & ",tb1.H4187 as tb1_H4187"
+        selectSQL = selectSQL & ",tb1.H4171 as tb1_H4171"
+        selectSQL = selectSQL & ",tb1.H4173 as tb1_H4173"
+        selectSQL = selectSQL & ",tb1.H4177 as tb1_H4177"
+        selectSQL = selectSQL & ",tb1.H4181 as tb1_H4181"
+        selectSQL = selectSQL & ",tb1.H4183 as tb1_H4183"
+        selectSQL = selectSQL & ",tb1.H4187 as tb1_H4187"
 
-        bRet = bRet & ",tb2.DIV as tb2_DIV"
-        bRet = bRet & ",tb2.H0001 as tb2_H0001"
-        bRet = bRet & ",tb2.H0002 as tb2_H0002"
-        bRet = bRet & ",tb2.H0003 as tb2_H0003"
-        bRet = bRet & ",tb2.H0004 as tb2_H0004"
-        bRet = bRet & ",tb2.H0040 as tb2_H0040"
-        bRet = bRet & ",tb2.GYO as tb2_GYO"
-        bRet = bRet & ",tb2.H0042 as tb2_H0042"
-        bRet = bRet & ",tb2.H0047 as tb2_H0047"
-        bRet = bRet & " from HENY08022 as tb1"
+        selectSQL = selectSQL & ",tb2.DIV as tb2_DIV"
+        selectSQL = selectSQL & ",tb2.H0001 as tb2_H0001"
+        selectSQL = selectSQL & ",tb2.H0002 as tb2_H0002"
+        selectSQL = selectSQL & ",tb2.H0003 as tb2_H0003"
+        selectSQL = selectSQL & ",tb2.H0004 as tb2_H0004"
+        selectSQL = selectSQL & ",tb2.H0040 as tb2_H0040"
+        selectSQL = selectSQL & ",tb2.GYO as tb2_GYO"
+        selectSQL = selectSQL & ",tb2.H0042 as tb2_H0042"
+        selectSQL = selectSQL & ",tb2.H0047 as tb2_H0047"
+        selectSQL = selectSQL & " from HENY08022 as tb1"
         ' The join has no DIV condition, so one summary record pairs with every matching work row.
         ' That gives one UPDATE per work row, each filling a different slot.
-        bRet = bRet & " inner join HENY08WK as tb2 on tb1.NENDO =  tb2.NENDO and tb1.TCD =  tb2.TCD and tb1.HCD =  tb2.HCD"
+        selectSQL = selectSQL & " inner join HENY08WK as tb2 on tb1.NENDO =  tb2.NENDO and tb1.TCD =  tb2.TCD and tb1.HCD =  tb2.HCD"
         ' The insurer filter repeats the one in H0702更41, so only records whose work rows were
         ' built in that step are touched.
-        bRet = bRet & " " & " where tb1.NENDO =  '" & gﾈﾝﾄﾞ & "'" _
+        selectSQL = selectSQL & " " & " where tb1.NENDO =  '" & gﾈﾝﾄﾞ & "'" _
                           & " " & " and  tb1.TCD =  " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ.ToString _
                           & " " & " and " _
                           & " (" _
@@ -296,7 +296,7 @@ Partial Public Class ClsKousin
                           & "= 1)) and  tb1.NENDO = tb2.NENDO  and  " _
                           & "tb1.TCD = tb2.TCD  and  tb1.HCD = tb2.HCD and tb2.DIV <= 7"
         Try
-            readeru = db.ExecuteSql2(bRet)
+            readeru = db.ExecuteSql2(selectSQL)
 
             Dim strSQL As String
 

@@ -9,7 +9,7 @@ Partial Public Class ClsKousin
     ''' </summary>
     Public Function H07更13(ByVal gikbn1 As Integer) As Boolean
         Dim tb1 As OdbcDataReader = Nothing
-        Dim jtf As Boolean = False
+        Dim blnRet As Boolean = False
         Dim strSQL As String = "select "
         strSQL += " tb1.PKSEQ as tb1_PKSEQ"
         strSQL += ",tb1.NENDO as tb1_NENDO"
@@ -644,7 +644,7 @@ Partial Public Class ClsKousin
                     db.ExecuteSql(strSQL)
                 End While
             End If
-            jtf = True
+            blnRet = True
             Exit Try
         Catch ex As Exception
             ' The message is prefixed with the method name and the original exception is kept as
@@ -654,6 +654,6 @@ Partial Public Class ClsKousin
             ' The reader is disposed whether the loop finishes or throws.
             If tb1 IsNot Nothing Then tb1.Dispose()
         End Try
-        Return jtf
+        Return blnRet
     End Function
 End Class

@@ -185,7 +185,7 @@ Partial Public Class ClsKousin
                     strSQL = "UPDATE HENY08031 SET "
 
                     ' The tb1 columns are written back with the values just read from the same
-                    ' row. Only the slot columns chosen by xx change, so slots filled by earlier
+                    ' row. Only the slot columns chosen by suffix change, so slots filled by earlier
                     ' rows for this PKSEQ are kept.
                     strSQL += " NENDO =  '" & Replace(ds("tb1_NENDO") & "", "'", "''") & "'"
                     strSQL += ",TCD =  " & ds("tb1_TCD")
@@ -199,22 +199,22 @@ Partial Public Class ClsKousin
 
                     ' The tb2 DIV picks the slot suffix. With DIV = 7, ToString("d2") gives "07",
                     ' so H2001 becomes H200107.
-                    Dim xx As Integer = ds("tb2_DIV")
+                    Dim suffix As Integer = ds("tb2_DIV")
 
                     ' Text values are quoted, with each apostrophe doubled. A null source value is
                     ' written as an empty string.
-                    strSQL += ",H2001" & xx.ToString("d2") & "='" & Replace(ds("tb2_H0001") & "", "'", "''") & "'"
-                    strSQL += ",H2002" & xx.ToString("d2") & "='" & Replace(ds("tb2_H0002") & "", "'", "''") & "'"
-                    strSQL += ",H2003" & xx.ToString("d2") & "='" & Replace(ds("tb2_H0003") & "", "'", "''") & "'"
-                    strSQL += ",H2004" & xx.ToString("d2") & "='" & Replace(ds("tb2_H0004") & "", "'", "''") & "'"
-                    strSQL += ",H2040" & xx.ToString("d2") & "='" & Replace(ds("tb2_H0040") & "", "'", "''") & "'"
+                    strSQL += ",H2001" & suffix.ToString("d2") & "='" & Replace(ds("tb2_H0001") & "", "'", "''") & "'"
+                    strSQL += ",H2002" & suffix.ToString("d2") & "='" & Replace(ds("tb2_H0002") & "", "'", "''") & "'"
+                    strSQL += ",H2003" & suffix.ToString("d2") & "='" & Replace(ds("tb2_H0003") & "", "'", "''") & "'"
+                    strSQL += ",H2004" & suffix.ToString("d2") & "='" & Replace(ds("tb2_H0004") & "", "'", "''") & "'"
+                    strSQL += ",H2040" & suffix.ToString("d2") & "='" & Replace(ds("tb2_H0040") & "", "'", "''") & "'"
                     ' These source and target names are not offset evenly: H0042 goes to H2041xx,
                     ' H0044 to H2043xx, H0047 to H2046xx and H0048 to H2047xx. The values are
                     ' unquoted, so they go in as numbers.
-                    strSQL += ",H2041" & xx.ToString("d2") & "=" & ds("tb2_H0042") & ""
-                    strSQL += ",H2043" & xx.ToString("d2") & "=" & ds("tb2_H0044") & ""
-                    strSQL += ",H2046" & xx.ToString("d2") & "=" & ds("tb2_H0047") & ""
-                    strSQL += ",H2047" & xx.ToString("d2") & "=" & ds("tb2_H0048") & ""
+                    strSQL += ",H2041" & suffix.ToString("d2") & "=" & ds("tb2_H0042") & ""
+                    strSQL += ",H2043" & suffix.ToString("d2") & "=" & ds("tb2_H0044") & ""
+                    strSQL += ",H2046" & suffix.ToString("d2") & "=" & ds("tb2_H0047") & ""
+                    strSQL += ",H2047" & suffix.ToString("d2") & "=" & ds("tb2_H0048") & ""
 
                     strSQL += ",H2171 =  " & ds("tb1_H2171")
                     strSQL += ",H2173 =  " & ds("tb1_H2173")

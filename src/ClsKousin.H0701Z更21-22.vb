@@ -287,16 +287,16 @@ Partial Public Class ClsKousin
                     ' Work DIV 10 to 18 maps to column suffixes 01 to 09. For example, DIV 12
                     ' gives 3, formatted "03", which fills H200103, H200203 and the other 03
                     ' columns.
-                    Dim dbl As Integer = dt("tb2_DIV") - 9
-                    strSQL &= ",H2001" & dbl.ToString("d2") & "='" & SqlText(dt("tb2_H0001")) & "'" 'H2001
-                    strSQL &= ",H2002" & dbl.ToString("d2") & "='" & SqlText(dt("tb2_H0002")) & "'" 'H2002
-                    strSQL &= ",H2003" & dbl.ToString("d2") & "='" & SqlText(dt("tb2_H0003")) & "'" 'H2003
-                    strSQL &= ",H2004" & dbl.ToString("d2") & "='" & SqlText(dt("tb2_H0004")) & "'" 'H2004
-                    strSQL &= ",H2040" & dbl.ToString("d2") & "='" & SqlText(dt("tb2_H0040")) & "'"  'H2040
+                    Dim suffix As Integer = dt("tb2_DIV") - 9
+                    strSQL &= ",H2001" & suffix.ToString("d2") & "='" & SqlText(dt("tb2_H0001")) & "'" 'H2001
+                    strSQL &= ",H2002" & suffix.ToString("d2") & "='" & SqlText(dt("tb2_H0002")) & "'" 'H2002
+                    strSQL &= ",H2003" & suffix.ToString("d2") & "='" & SqlText(dt("tb2_H0003")) & "'" 'H2003
+                    strSQL &= ",H2004" & suffix.ToString("d2") & "='" & SqlText(dt("tb2_H0004")) & "'" 'H2004
+                    strSQL &= ",H2040" & suffix.ToString("d2") & "='" & SqlText(dt("tb2_H0040")) & "'"  'H2040
                     ' GYO, H0042 and H0047 are written without quotes, so they must be numeric.
-                    strSQL &= ",HGYO2" & dbl.ToString("d2") & "=" & dt("tb2_GYO")           'HGYO2
-                    strSQL &= ",H2041" & dbl.ToString("d2") & "=" & dt("tb2_H0042")        'H2041
-                    strSQL &= ",H2046" & dbl.ToString("d2") & "=" & dt("tb2_H0047")        'H2046
+                    strSQL &= ",HGYO2" & suffix.ToString("d2") & "=" & dt("tb2_GYO")           'HGYO2
+                    strSQL &= ",H2041" & suffix.ToString("d2") & "=" & dt("tb2_H0042")        'H2041
+                    strSQL &= ",H2046" & suffix.ToString("d2") & "=" & dt("tb2_H0047")        'H2046
                     ' The H217x and H218x columns are also rewritten with the values read from
                     ' this row.
                     strSQL &= ",H2171 =  " & dt("tb1_H2171")

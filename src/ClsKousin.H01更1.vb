@@ -156,71 +156,71 @@ Partial Public Class ClsKousin
 
           ' Recalculated fields are written and the rest of the row is reset: numeric fields to 0,
           ' and H0039, H0041, H0132 and H0135 to an empty string.
-          Dim ium As String = "UPDATE HENY01 SET "
-          ium += " H0012 =  " & 0
-          ium += ",H0021 =  " & 0
-          ium += ",H0022 =  " & 0
-          ium += ",H0031 =  " & 0
-          ium += ",H0038 =  " & 0
-          ium += ",H0039 =  ''"
-          ium += ",H0040 =  " & 0
-          ium += ",H0041 =  ''"
-          ium += ",H0042 =  " & 0
-          ium += ",H0043 =  " & 0
-          ium += ",H0044 =  " & 0
-          ium += ",H0051 =  " & 0
-          ium += ",H0052 =  " & 0
-          ium += ",H0053 =  " & 0
-          ium += ",H0061 =  " & 0
-          ium += ",H0062 =  " & 0
-          ium += ",H0063 =  " & 0
-          ium += ",H0064 =  " & 0
-          ium += ",H0065 =  " & 0
-          ium += ",H0066 =  " & 0
-          ium += ",H0071 =  " & Refer2("HENY11", "H0535", "NENDO = '" & Rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & Rs("tb1_TCD") & " And " & "HCD" & " = " & Rs("tb1_HCD"), "")
-          ium += ",H0073 =  " & Refer2("HENY08002", "H5244", "NENDO = '" & Rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & Rs("tb1_TCD") & " And " & "HCD" & " = " & Rs("tb1_HCD"), "")
-          ium += ",H0074 =  " & Refer2("HENY08002", "H5214", "NENDO = '" & Rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & Rs("tb1_TCD") & " And " & "HCD" & " = " & Rs("tb1_HCD"), "")
-          ium += ",H0075 =  " & Refer2("HENY11", "H0073", "NENDO = '" & Rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & Rs("tb1_TCD") & " And " & "HCD" & " = " & Rs("tb1_HCD"), "")
-          ium += ",H0081 =  " & (ウ1 + ウ12 + ウ7 + Ｃ81)
-          ium += ",H0082 =  " & (ウ2 + ウ13 + ウ8 + Ｃ82)
-          ium += ",H0083 =  " & (ウ3 + ウ14 + ウ9 + Ｃ83)
+          Dim updSQL As String = "UPDATE HENY01 SET "
+          updSQL += " H0012 =  " & 0
+          updSQL += ",H0021 =  " & 0
+          updSQL += ",H0022 =  " & 0
+          updSQL += ",H0031 =  " & 0
+          updSQL += ",H0038 =  " & 0
+          updSQL += ",H0039 =  ''"
+          updSQL += ",H0040 =  " & 0
+          updSQL += ",H0041 =  ''"
+          updSQL += ",H0042 =  " & 0
+          updSQL += ",H0043 =  " & 0
+          updSQL += ",H0044 =  " & 0
+          updSQL += ",H0051 =  " & 0
+          updSQL += ",H0052 =  " & 0
+          updSQL += ",H0053 =  " & 0
+          updSQL += ",H0061 =  " & 0
+          updSQL += ",H0062 =  " & 0
+          updSQL += ",H0063 =  " & 0
+          updSQL += ",H0064 =  " & 0
+          updSQL += ",H0065 =  " & 0
+          updSQL += ",H0066 =  " & 0
+          updSQL += ",H0071 =  " & Refer2("HENY11", "H0535", "NENDO = '" & Rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & Rs("tb1_TCD") & " And " & "HCD" & " = " & Rs("tb1_HCD"), "")
+          updSQL += ",H0073 =  " & Refer2("HENY08002", "H5244", "NENDO = '" & Rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & Rs("tb1_TCD") & " And " & "HCD" & " = " & Rs("tb1_HCD"), "")
+          updSQL += ",H0074 =  " & Refer2("HENY08002", "H5214", "NENDO = '" & Rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & Rs("tb1_TCD") & " And " & "HCD" & " = " & Rs("tb1_HCD"), "")
+          updSQL += ",H0075 =  " & Refer2("HENY11", "H0073", "NENDO = '" & Rs("tb1_NENDO") & "'" & " And " & "TCD" & " = " & Rs("tb1_TCD") & " And " & "HCD" & " = " & Rs("tb1_HCD"), "")
+          updSQL += ",H0081 =  " & (ウ1 + ウ12 + ウ7 + Ｃ81)
+          updSQL += ",H0082 =  " & (ウ2 + ウ13 + ウ8 + Ｃ82)
+          updSQL += ",H0083 =  " & (ウ3 + ウ14 + ウ9 + Ｃ83)
           ' These are the excess parts of the differences added up, and the next line adds up the
           ' shortfalls.
-          ium += ",H0084 =  " & (Ｃ84 + ｱ1 + ｱ3 + ｱ5)
-          ium += ",H0085 =  " & (Ｃ85 + ｱ2 + ｱ4 + ｱ6)
-          ium += ",H0091 =  " & ウ1
-          ium += ",H0094 =  " & Ｃ84
-          ium += ",H0095 =  " & Ｃ85
-          ium += ",H0101_A =  " & 0
-          ium += ",H0111 =  " & 0
-          ium += ",H0121 =  " & ウ7
-          ium += ",H0124 =  " & ｱ3
-          ium += ",H0125 =  " & ｱ4
-          ium += ",H0131 =  " & 0
-          ium += ",H0132 =  ''"
-          ium += ",H0133 =  " & 0
-          ium += ",H0134 =  " & 0
-          ium += ",H0135 =  ''"
-          ium += ",H0136 =  " & 0
-          ium += ",H0137 =  " & 0
-          ium += ",H0138 =  " & 0
-          ium += ",H0139 =  " & 0
-          ium += ",H0141 =  " & ウ12
-          ium += ",H0144 =  " & ｱ1
-          ium += ",H0145 =  " & ｱ2
-          ium += ",H0160 =  " & 0
-          ium = ium & ",H0171 =  " & Ｃ81
-          ium = ium & ",H0172 =  " & Ｃ82
-          ium = ium & ",H0173 =  " & Ｃ83
-          ium += ",H0174 =  " & ｱ5
-          ium += ",H0175 =  " & ｱ6
+          updSQL += ",H0084 =  " & (Ｃ84 + ｱ1 + ｱ3 + ｱ5)
+          updSQL += ",H0085 =  " & (Ｃ85 + ｱ2 + ｱ4 + ｱ6)
+          updSQL += ",H0091 =  " & ウ1
+          updSQL += ",H0094 =  " & Ｃ84
+          updSQL += ",H0095 =  " & Ｃ85
+          updSQL += ",H0101_A =  " & 0
+          updSQL += ",H0111 =  " & 0
+          updSQL += ",H0121 =  " & ウ7
+          updSQL += ",H0124 =  " & ｱ3
+          updSQL += ",H0125 =  " & ｱ4
+          updSQL += ",H0131 =  " & 0
+          updSQL += ",H0132 =  ''"
+          updSQL += ",H0133 =  " & 0
+          updSQL += ",H0134 =  " & 0
+          updSQL += ",H0135 =  ''"
+          updSQL += ",H0136 =  " & 0
+          updSQL += ",H0137 =  " & 0
+          updSQL += ",H0138 =  " & 0
+          updSQL += ",H0139 =  " & 0
+          updSQL += ",H0141 =  " & ウ12
+          updSQL += ",H0144 =  " & ｱ1
+          updSQL += ",H0145 =  " & ｱ2
+          updSQL += ",H0160 =  " & 0
+          updSQL = updSQL & ",H0171 =  " & Ｃ81
+          updSQL = updSQL & ",H0172 =  " & Ｃ82
+          updSQL = updSQL & ",H0173 =  " & Ｃ83
+          updSQL += ",H0174 =  " & ｱ5
+          updSQL += ",H0175 =  " & ｱ6
           ' The flag is '1' only when ウ1 is below ウ3.
-          ium += ",H0309 =  '" & If(ウ1 < ウ3, "1", "0") & "'"
+          updSQL += ",H0309 =  '" & If(ウ1 < ウ3, "1", "0") & "'"
 
-          ium += " where PKSEQ = " & Rs("tb1_PKSEQ") & ";"
+          updSQL += " where PKSEQ = " & Rs("tb1_PKSEQ") & ";"
           ' Each row is updated on its own while the reader is still open. Rows updated before a
           ' failure keep their new values.
-          db.ExecuteSql(ium)
+          db.ExecuteSql(updSQL)
         Loop
       End If
 

@@ -7,7 +7,7 @@ Partial Public Class ClsKousin
     ''' this method, or its rows are deleted here.
     ''' </summary>
     Function H0703更21(ByVal gikbn1 As Integer) As Boolean
-        Dim f As OdbcDataReader = Nothing
+        Dim dr As OdbcDataReader = Nothing
         Dim rtn As Boolean = False
         db.ExecuteSql("Delete From HENY08WK")
         Dim tsql As String
@@ -28,10 +28,10 @@ Partial Public Class ClsKousin
         tsql = tsql & "  where tb1.NENDO =  '" & gﾈﾝﾄﾞ & "'  and  tb1.TCD =  " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ.ToString & "  and  ((tb1.HCD =  " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ.ToString & "  and   " & gikbn1.ToString & " = 0) or ( (select SEL from 保険者マスタ where  TCD = tb1.TCD  and  HCD = tb1.HCD)  = 1  and   " & gikbn1.ToString() & "= 1))  and  tb1.H0010<>''  and  tb1.HCD between 300 and 887  and  (tb1.DIV between 01 and 09  or  tb1.DIV between 16 and 24)  and  (tb1.H0011+0<>0 or ( (select H0011 from HENY09F21 where  NENDO = tb1.NENDO  and  TCD = tb1.TCD  and  HCD = tb1.HCD  and  DIV = tb1.DIV+30) +0<>0) or  ( (select H0011 from HENY101F21 where  NENDO = tb1.NENDO  and  TCD = tb1.TCD  and  HCD = tb1.HCD  and  DIV = tb1.DIV) +0<>0) or  ( (select H0011 from HENY101F21 where  NENDO = tb1.NENDO  and  TCD = tb1.TCD  and  HCD = tb1.HCD  and  DIV = tb1.DIV+30) +0<>0)) "
         Try
 
-            f = db.ExecuteSql2(tsql)
-            If f.HasRows Then
+            dr = db.ExecuteSql2(tsql)
+            If dr.HasRows Then
                 Dim tsql1 As String
-                While f.Read
+                While dr.Read
                     tsql1 = "insert into HENY08WK("
                     tsql1 = tsql1 & "  NENDO"
                     tsql1 = tsql1 & " ,TUKI"
@@ -55,27 +55,27 @@ Partial Public Class ClsKousin
                     tsql1 = tsql1 & " values("
                     ' TUKI is always null. DIV is written to both DIV and GYO, and H0010 is
                     ' written to H0040.
-                    tsql1 = tsql1 & " " & "'" & SqlStr(f("tb1_NENDO")) & "'"
+                    tsql1 = tsql1 & " " & "'" & SqlStr(dr("tb1_NENDO")) & "'"
                     tsql1 = tsql1 & "," & "null"
-                    tsql1 = tsql1 & "," & f("tb1_TCD").ToString
-                    tsql1 = tsql1 & "," & f("tb1_HCD").ToString
-                    tsql1 = tsql1 & "," & "'" & SqlStr(f("tb1_DIV")) & "'"
-                    tsql1 = tsql1 & "," & "'" & SqlStr(f("tb1_DIV")) & "'"
-                    tsql1 = tsql1 & "," & "'" & SqlStr(f("tb1_CHKKEY")) & "'"
-                    tsql1 = tsql1 & "," & "'" & SqlStr(f("tb1_H0001")) & "'"
-                    tsql1 = tsql1 & "," & "'" & SqlStr(f("tb1_H0002")) & "'"
-                    tsql1 = tsql1 & "," & "'" & SqlStr(f("tb1_H0003")) & "'"
-                    tsql1 = tsql1 & "," & "'" & SqlStr(f("tb1_H0004")) & "'"
-                    tsql1 = tsql1 & "," & "'" & SqlStr(f("tb1_H0010")) & "'"
+                    tsql1 = tsql1 & "," & dr("tb1_TCD").ToString
+                    tsql1 = tsql1 & "," & dr("tb1_HCD").ToString
+                    tsql1 = tsql1 & "," & "'" & SqlStr(dr("tb1_DIV")) & "'"
+                    tsql1 = tsql1 & "," & "'" & SqlStr(dr("tb1_DIV")) & "'"
+                    tsql1 = tsql1 & "," & "'" & SqlStr(dr("tb1_CHKKEY")) & "'"
+                    tsql1 = tsql1 & "," & "'" & SqlStr(dr("tb1_H0001")) & "'"
+                    tsql1 = tsql1 & "," & "'" & SqlStr(dr("tb1_H0002")) & "'"
+                    tsql1 = tsql1 & "," & "'" & SqlStr(dr("tb1_H0003")) & "'"
+                    tsql1 = tsql1 & "," & "'" & SqlStr(dr("tb1_H0004")) & "'"
+                    tsql1 = tsql1 & "," & "'" & SqlStr(dr("tb1_H0010")) & "'"
                     ' Sums HENY08WK2 rows with the same NENDO, TCD, HCD and H0001 whose GYO
                     ' equals this row's DIV. H0044 and H0048 below use the same filter.
-                    tsql1 = tsql1 & "," & (Refer2("HENY08WK2", "sum(H0042)", "NENDO = '" & SqlStr(f("tb1_NENDO")) & "'" & " And " & "TCD" & " = " & f("tb1_TCD") & " And " & "HCD" & " = " & f("tb1_HCD") & " And " & "H0001" & " = " & "'" & SqlStr(f("tb1_H0001")) & "'" & " And " & "GYO" & " = " & f("tb1_DIV"), "") + 0)
+                    tsql1 = tsql1 & "," & (Refer2("HENY08WK2", "sum(H0042)", "NENDO = '" & SqlStr(dr("tb1_NENDO")) & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD") & " And " & "H0001" & " = " & "'" & SqlStr(dr("tb1_H0001")) & "'" & " And " & "GYO" & " = " & dr("tb1_DIV"), "") + 0)
                     ' H0043 and H0045 are always 0.
                     tsql1 = tsql1 & "," & 0
-                    tsql1 = tsql1 & "," & (Refer2("HENY08WK2", "sum(H0044)", "NENDO = '" & SqlStr(f("tb1_NENDO")) & "'" & " And " & "TCD" & " = " & f("tb1_TCD") & " And " & "HCD" & " = " & f("tb1_HCD") & " And " & "H0001" & " = " & "'" & SqlStr(f("tb1_H0001")) & "'" & " And " & "GYO" & " = " & f("tb1_DIV"), "") + 0)
+                    tsql1 = tsql1 & "," & (Refer2("HENY08WK2", "sum(H0044)", "NENDO = '" & SqlStr(dr("tb1_NENDO")) & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD") & " And " & "H0001" & " = " & "'" & SqlStr(dr("tb1_H0001")) & "'" & " And " & "GYO" & " = " & dr("tb1_DIV"), "") + 0)
                     tsql1 = tsql1 & "," & 0
-                    tsql1 = tsql1 & "," & "'" & (f("tb1_H0017") + 0) & "'"
-                    tsql1 = tsql1 & "," & (Refer2("HENY08WK2", "sum(H0048)", "NENDO = '" & SqlStr(f("tb1_NENDO")) & "'" & " And " & "TCD" & " = " & f("tb1_TCD") & " And " & "HCD" & " = " & f("tb1_HCD") & " And " & "H0001" & " = " & "'" & SqlStr(f("tb1_H0001")) & "'" & " And " & "GYO" & " = " & f("tb1_DIV"), "") + 0)
+                    tsql1 = tsql1 & "," & "'" & (dr("tb1_H0017") + 0) & "'"
+                    tsql1 = tsql1 & "," & (Refer2("HENY08WK2", "sum(H0048)", "NENDO = '" & SqlStr(dr("tb1_NENDO")) & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD") & " And " & "H0001" & " = " & "'" & SqlStr(dr("tb1_H0001")) & "'" & " And " & "GYO" & " = " & dr("tb1_DIV"), "") + 0)
                     tsql1 = tsql1 & ");"
                     db.ExecuteSql(tsql1)
                 End While
@@ -91,15 +91,15 @@ Partial Public Class ClsKousin
         Finally
             ' The reader is disposed even when an insert fails partway through. Rows inserted
             ' before the failure stay in HENY08WK.
-            If f IsNot Nothing Then
-                Call f.Dispose()
+            If dr IsNot Nothing Then
+                Call dr.Dispose()
             End If
         End Try
         Return rtn
     End Function
 
     Function H0703更212(ByVal gikbn1 As Integer) As Boolean
-        Dim f As OdbcDataReader = Nothing
+        Dim dr As OdbcDataReader = Nothing
         Dim rtn As Boolean = False
         Dim tsql As String
         tsql = "select "
@@ -119,10 +119,10 @@ Partial Public Class ClsKousin
         tsql = tsql & "  where tb1.NENDO =  '" & gﾈﾝﾄﾞ & "'  and  tb1.TCD =  " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ.ToString & "  and  ((tb1.HCD =  " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ.ToString & "  and   " & gikbn1.ToString & " = 0) or ( (select SEL from 保険者マスタ where  TCD = tb1.TCD  and  HCD = tb1.HCD)  = 1  and   " & gikbn1.ToString() & "= 1))  and  tb1.H0010<>''  and  tb1.HCD between 300 and 887  and  (tb1.DIV between 10 and 15  or  tb1.DIV between 25 and 30)  and  (tb1.H0011+0<>0 or ( (select H0011 from HENY09F21 where  NENDO = tb1.NENDO  and  TCD = tb1.TCD  and  HCD = tb1.HCD  and  DIV = tb1.DIV+30) +0<>0) or  ( (select H0011 from HENY102F21 where  NENDO = tb1.NENDO  and  TCD = tb1.TCD  and  HCD = tb1.HCD  and  DIV8 = tb1.DIV) +0<>0) or  ( (select H0011 from HENY102F21 where  NENDO = tb1.NENDO  and  TCD = tb1.TCD  and  HCD = tb1.HCD  and  DIV8 = tb1.DIV+30) +0<>0)) "
         Try
 
-            f = db.ExecuteSql2(tsql)
-            If f.HasRows Then
+            dr = db.ExecuteSql2(tsql)
+            If dr.HasRows Then
                 Dim tsql1 As String
-                While f.Read
+                While dr.Read
                     tsql1 = "insert into HENY08WK("
                     tsql1 = tsql1 & "  NENDO"
                     tsql1 = tsql1 & " ,TUKI"
@@ -144,24 +144,24 @@ Partial Public Class ClsKousin
                     tsql1 = tsql1 & " ,H0048"
                     tsql1 = tsql1 & ")"
                     tsql1 = tsql1 & " values("
-                    tsql1 = tsql1 & " " & "'" & SqlStr(f("tb1_NENDO")) & "'"
+                    tsql1 = tsql1 & " " & "'" & SqlStr(dr("tb1_NENDO")) & "'"
                     tsql1 = tsql1 & "," & "null"
-                    tsql1 = tsql1 & "," & f("tb1_TCD").ToString
-                    tsql1 = tsql1 & "," & f("tb1_HCD").ToString
-                    tsql1 = tsql1 & "," & "'" & SqlStr(f("tb1_DIV")) & "'"
-                    tsql1 = tsql1 & "," & "'" & SqlStr(f("tb1_DIV")) & "'"
-                    tsql1 = tsql1 & "," & "'" & SqlStr(f("tb1_CHKKEY")) & "'"
-                    tsql1 = tsql1 & "," & "'" & SqlStr(f("tb1_H0001")) & "'"
-                    tsql1 = tsql1 & "," & "'" & SqlStr(f("tb1_H0002")) & "'"
-                    tsql1 = tsql1 & "," & "'" & SqlStr(f("tb1_H0003")) & "'"
-                    tsql1 = tsql1 & "," & "'" & SqlStr(f("tb1_H0004")) & "'"
-                    tsql1 = tsql1 & "," & "'" & SqlStr(f("tb1_H0010")) & "'"
-                    tsql1 = tsql1 & "," & (Refer2("HENY08WK2", "sum(H0042)", "NENDO = '" & SqlStr(f("tb1_NENDO")) & "'" & " And " & "TCD" & " = " & f("tb1_TCD") & " And " & "HCD" & " = " & f("tb1_HCD") & " And " & "H0001" & " = " & "'" & SqlStr(f("tb1_H0001")) & "'" & " And " & "GYO" & " = " & f("tb1_DIV"), "") + 0)
+                    tsql1 = tsql1 & "," & dr("tb1_TCD").ToString
+                    tsql1 = tsql1 & "," & dr("tb1_HCD").ToString
+                    tsql1 = tsql1 & "," & "'" & SqlStr(dr("tb1_DIV")) & "'"
+                    tsql1 = tsql1 & "," & "'" & SqlStr(dr("tb1_DIV")) & "'"
+                    tsql1 = tsql1 & "," & "'" & SqlStr(dr("tb1_CHKKEY")) & "'"
+                    tsql1 = tsql1 & "," & "'" & SqlStr(dr("tb1_H0001")) & "'"
+                    tsql1 = tsql1 & "," & "'" & SqlStr(dr("tb1_H0002")) & "'"
+                    tsql1 = tsql1 & "," & "'" & SqlStr(dr("tb1_H0003")) & "'"
+                    tsql1 = tsql1 & "," & "'" & SqlStr(dr("tb1_H0004")) & "'"
+                    tsql1 = tsql1 & "," & "'" & SqlStr(dr("tb1_H0010")) & "'"
+                    tsql1 = tsql1 & "," & (Refer2("HENY08WK2", "sum(H0042)", "NENDO = '" & SqlStr(dr("tb1_NENDO")) & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD") & " And " & "H0001" & " = " & "'" & SqlStr(dr("tb1_H0001")) & "'" & " And " & "GYO" & " = " & dr("tb1_DIV"), "") + 0)
                     tsql1 = tsql1 & "," & 0
-                    tsql1 = tsql1 & "," & (Refer2("HENY08WK2", "sum(H0044)", "NENDO = '" & SqlStr(f("tb1_NENDO")) & "'" & " And " & "TCD" & " = " & f("tb1_TCD") & " And " & "HCD" & " = " & f("tb1_HCD") & " And " & "H0001" & " = " & "'" & SqlStr(f("tb1_H0001")) & "'" & " And " & "GYO" & " = " & f("tb1_DIV"), "") + 0)
+                    tsql1 = tsql1 & "," & (Refer2("HENY08WK2", "sum(H0044)", "NENDO = '" & SqlStr(dr("tb1_NENDO")) & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD") & " And " & "H0001" & " = " & "'" & SqlStr(dr("tb1_H0001")) & "'" & " And " & "GYO" & " = " & dr("tb1_DIV"), "") + 0)
                     tsql1 = tsql1 & "," & 0
-                    tsql1 = tsql1 & "," & "'" & (f("tb1_H0017") + 0) & "'"
-                    tsql1 = tsql1 & "," & (Refer2("HENY08WK2", "sum(H0048)", "NENDO = '" & SqlStr(f("tb1_NENDO")) & "'" & " And " & "TCD" & " = " & f("tb1_TCD") & " And " & "HCD" & " = " & f("tb1_HCD") & " And " & "H0001" & " = " & "'" & SqlStr(f("tb1_H0001")) & "'" & " And " & "GYO" & " = " & f("tb1_DIV"), "") + 0)
+                    tsql1 = tsql1 & "," & "'" & (dr("tb1_H0017") + 0) & "'"
+                    tsql1 = tsql1 & "," & (Refer2("HENY08WK2", "sum(H0048)", "NENDO = '" & SqlStr(dr("tb1_NENDO")) & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD") & " And " & "H0001" & " = " & "'" & SqlStr(dr("tb1_H0001")) & "'" & " And " & "GYO" & " = " & dr("tb1_DIV"), "") + 0)
                     tsql1 = tsql1 & ");"
                     db.ExecuteSql(tsql1)
                 End While
@@ -172,8 +172,8 @@ Partial Public Class ClsKousin
         Catch e As Exception
             Throw New Exception("H0703更212 " & e.Message, e)
         Finally
-            If f IsNot Nothing Then
-                Call f.Dispose()
+            If dr IsNot Nothing Then
+                Call dr.Dispose()
             End If
         End Try
         Return rtn

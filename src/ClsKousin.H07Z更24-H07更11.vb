@@ -51,15 +51,15 @@ Partial Public Class ClsKousin
 
                 Do Until odr.Read() = False
 
-                    Dim c As Decimal
+                    Dim cnt As Decimal
                     ' Reads HENY08WK, so H07更11 must have rebuilt it for the same year and scope
                     ' first.
-                    c = Refer2("HENY08WK", "count(NENDO) as cnt", "NENDO = '" & odr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & odr("tb1_TCD") & " And " & "HCD" & " = " & odr("tb1_HCD"), "")
+                    cnt = Refer2("HENY08WK", "count(NENDO) as cnt", "NENDO = '" & odr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & odr("tb1_TCD") & " And " & "HCD" & " = " & odr("tb1_HCD"), "")
 
                     Strsql = "UPDATE HENY08003A SET "
                     ' Fewer than 16 work rows for the insurer in the year selects the plan row, so
                     ' zero rows also gives 1, and 16 or more gives 0.
-                    Strsql &= " SEL =  " & If(c < 16, 1, 0)
+                    Strsql &= " SEL =  " & If(cnt < 16, 1, 0)
                     Strsql += " where PKSEQ = " & odr("tb1_PKSEQ") & ";"
                     db.ExecuteSql(Strsql)
 

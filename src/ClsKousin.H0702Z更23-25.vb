@@ -9,7 +9,7 @@ Partial Public Class ClsKousin
     'H0702Z更23
     Public Function H0702Z更23(gikbn1 As Integer) As Boolean
         Dim rtn As Boolean = False
-        Dim buf As OdbcDataReader = Nothing
+        Dim dr As OdbcDataReader = Nothing
 
         Dim strsql As String
         strsql = "select "
@@ -106,38 +106,38 @@ Partial Public Class ClsKousin
 
         Try
 
-            buf = db.ExecuteSql2(strsql)
+            dr = db.ExecuteSql2(strsql)
 
-            If buf.HasRows Then
-                While buf.Read
+            If dr.HasRows Then
+                While dr.Read
 
                     ' A NULL in any of these columns cannot convert to Decimal. It throws and ends
                     ' the loop through the Catch, and rows already updated stay as written.
-                    Dim H204101 As Decimal = buf("tb1_H204101")
-                    Dim H204102 As Decimal = buf("tb1_H204102")
-                    Dim H204103 As Decimal = buf("tb1_H204103")
-                    Dim H204104 As Decimal = buf("tb1_H204104")
-                    Dim H204105 As Decimal = buf("tb1_H204105")
-                    Dim H204106 As Decimal = buf("tb1_H204106")
-                    Dim H204107 As Decimal = buf("tb1_H204107")
-                    Dim H204108 As Decimal = buf("tb1_H204108")
-                    Dim H204109 As Decimal = buf("tb1_H204109")
-                    Dim H204601 As Decimal = buf("tb1_H204601")
-                    Dim H204602 As Decimal = buf("tb1_H204602")
-                    Dim H204603 As Decimal = buf("tb1_H204603")
-                    Dim H204604 As Decimal = buf("tb1_H204604")
-                    Dim H204605 As Decimal = buf("tb1_H204605")
-                    Dim H204606 As Decimal = buf("tb1_H204606")
-                    Dim H204607 As Decimal = buf("tb1_H204607")
-                    Dim H204608 As Decimal = buf("tb1_H204608")
-                    Dim H204609 As Decimal = buf("tb1_H204609")
+                    Dim H204101 As Decimal = dr("tb1_H204101")
+                    Dim H204102 As Decimal = dr("tb1_H204102")
+                    Dim H204103 As Decimal = dr("tb1_H204103")
+                    Dim H204104 As Decimal = dr("tb1_H204104")
+                    Dim H204105 As Decimal = dr("tb1_H204105")
+                    Dim H204106 As Decimal = dr("tb1_H204106")
+                    Dim H204107 As Decimal = dr("tb1_H204107")
+                    Dim H204108 As Decimal = dr("tb1_H204108")
+                    Dim H204109 As Decimal = dr("tb1_H204109")
+                    Dim H204601 As Decimal = dr("tb1_H204601")
+                    Dim H204602 As Decimal = dr("tb1_H204602")
+                    Dim H204603 As Decimal = dr("tb1_H204603")
+                    Dim H204604 As Decimal = dr("tb1_H204604")
+                    Dim H204605 As Decimal = dr("tb1_H204605")
+                    Dim H204606 As Decimal = dr("tb1_H204606")
+                    Dim H204607 As Decimal = dr("tb1_H204607")
+                    Dim H204608 As Decimal = dr("tb1_H204608")
+                    Dim H204609 As Decimal = dr("tb1_H204609")
 
                     Dim H0702Z更23_param1 As Decimal = H204101 + H204102 + H204103 + H204104 + H204105 + H204106 + H204107 + H204108 + H204109
                     ' The denominator is H2021+H2031+H2171 from HENY08021 plus this row's nine
                     ' counts. HENY08021 is a different table from the HENY08021A written below, so
                     ' the H2171 stored here does not feed this sum.
-                    Dim H0702Z更23_param4 As Decimal = Refer2("HENY08021", "H2021+H2031+H2171", "NENDO = " & "'" & buf("tb1_NENDO") & "'" & " And " & "TCD" & " = " & buf("tb1_TCD") & " And " & "HCD" & " = " & buf("tb1_HCD"), "") + H0702Z更23_param1
-                    Dim H0702Z更23_param5 As Decimal = Refer2("HENY08021", "H2183", "NENDO = " & "'" & buf("tb1_NENDO") & "'" & " And " & "TCD" & " = " & buf("tb1_TCD") & " And " & "HCD" & " = " & buf("tb1_HCD"), "")
+                    Dim H0702Z更23_param4 As Decimal = Refer2("HENY08021", "H2021+H2031+H2171", "NENDO = " & "'" & dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD"), "") + H0702Z更23_param1
+                    Dim H0702Z更23_param5 As Decimal = Refer2("HENY08021", "H2183", "NENDO = " & "'" & dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD"), "")
 
                     ' A zero H0702Z更23_param4 gives a ratio of 0 instead of dividing by zero. For
                     ' example, 30 / 400 = 0.075 before cm.Round is applied with 4 as its second
@@ -182,13 +182,13 @@ Partial Public Class ClsKousin
                     ' ratios, the expected counts, the products and the three totals actually
                     ' change.
                     strsql = "UPDATE HENY08021A SET "
-                    strsql += " NENDO =  " & "'" & buf("tb1_NENDO") & "'"
-                    strsql += ",TCD =  " & buf("tb1_TCD")
-                    strsql += ",HCD =  " & buf("tb1_HCD")
-                    strsql += ",DIV =  " & buf("tb1_DIV")
+                    strsql += " NENDO =  " & "'" & dr("tb1_NENDO") & "'"
+                    strsql += ",TCD =  " & dr("tb1_TCD")
+                    strsql += ",HCD =  " & dr("tb1_HCD")
+                    strsql += ",DIV =  " & dr("tb1_DIV")
                     ' Quotes are doubled so a CHKKEY containing an apostrophe is written back
                     ' unchanged.
-                    strsql += ",CHKKEY =  " & "'" & Replace(buf("tb1_CHKKEY").ToString, "'", "''") & "'"
+                    strsql += ",CHKKEY =  " & "'" & Replace(dr("tb1_CHKKEY").ToString, "'", "''") & "'"
                     strsql += ",H204101 =  " & H204101
                     strsql += ",H204102 =  " & H204102
                     strsql += ",H204103 =  " & H204103
@@ -239,7 +239,7 @@ Partial Public Class ClsKousin
                     strsql += ",H2171 =  " & H0702Z更23_param1
                     strsql += ",H2173 =  " & H204301 + H204302 + H204303 + H204304 + H204305 + H204306 + H204307 + H204308 + H204309
                     strsql += ",H2177 =  " & H204701 + H204702 + H204703 + H204704 + H204705 + H204706 + H204707 + H204708 + H204709
-                    strsql += " where PKSEQ = " & buf("tb1_PKSEQ") & ";"
+                    strsql += " where PKSEQ = " & dr("tb1_PKSEQ") & ";"
                     db.ExecuteSql(strSql)
 
                 End While
@@ -252,7 +252,7 @@ Partial Public Class ClsKousin
             ' returns True or throws, and never returns False.
             Throw New Exception("H0702Z更23 " & ex.Message, ex)
         Finally
-            If buf IsNot Nothing Then buf.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
         End Try
 
         Return rtn
@@ -260,7 +260,7 @@ Partial Public Class ClsKousin
     'H0702Z更24
     Public Function H0702Z更24(gikbn1 As Integer) As Boolean
         Dim rtn As Boolean = False
-        Dim buf As OdbcDataReader = Nothing
+        Dim dr As OdbcDataReader = Nothing
 
         Dim strsql As String
         strsql = "select "
@@ -298,19 +298,19 @@ Partial Public Class ClsKousin
 
         Try
 
-            buf = db.ExecuteSql2(strsql)
+            dr = db.ExecuteSql2(strsql)
 
-            If buf.HasRows Then
-                While buf.Read
+            If dr.HasRows Then
+                While dr.Read
 
-                    Dim cnt As Decimal = Refer2("HENY08WK", "count(NENDO) as cnt", "NENDO = " & "'" & buf("tb1_NENDO") & "'" & " And " & "TCD" & " = " & buf("tb1_TCD") & " And " & "HCD" & " = " & buf("tb1_HCD"), "")
+                    Dim cnt As Decimal = Refer2("HENY08WK", "count(NENDO) as cnt", "NENDO = " & "'" & dr("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dr("tb1_TCD") & " And " & "HCD" & " = " & dr("tb1_HCD"), "")
 
                     strSql = "UPDATE HENY08021A SET "
                     ' Fewer than ten matching HENY08WK rows marks the row with SEL = 1, which
                     ' H0702Z更25 then deletes. For example, a count of 9 gives 1 and a count of 10
                     ' gives 0, so a mark is also cleared once the count reaches ten.
                     strSql += " SEL =  " & If(cnt < 10, 1, 0)
-                    strSql += " where PKSEQ = " & buf("tb1_PKSEQ") & ";"
+                    strSql += " where PKSEQ = " & dr("tb1_PKSEQ") & ";"
                     db.ExecuteSql(strSql)
 
                 End While
@@ -321,7 +321,7 @@ Partial Public Class ClsKousin
         Catch ex As Exception
             Throw New Exception("H0702Z更24 " & ex.Message, ex)
         Finally
-            If buf IsNot Nothing Then buf.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
         End Try
 
         Return rtn

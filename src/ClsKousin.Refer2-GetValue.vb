@@ -283,7 +283,7 @@ Partial Public Class ClsKousin
                 gen = reader("SDATE")
                 gen = gen.Substring(0, 4)
                 gen = (Integer.Parse(pDate.Substring(0, 4)) - Integer.Parse(gen) + 1)
-                ret = strGengo & " " & gen.ToString
+                ret = strGengo & " " & gen
             End If
             reader.Dispose()
 
@@ -315,7 +315,7 @@ Partial Public Class ClsKousin
                 reader.Read()
                 gen = reader("ADDNEN")
                 gen = (Integer.Parse(pDate.Substring(0, 2)) + Integer.Parse(gen))
-                ret = gen.ToString & pDate.Substring(2)
+                ret = gen & pDate.Substring(2)
             End If
             reader.Dispose()
 

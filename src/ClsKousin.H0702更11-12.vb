@@ -12,7 +12,7 @@ Partial Public Class ClsKousin
     ''' </summary>
     ''' --------------------------------------------------------------------
     Public Function H0702更11(gikbn1 As Int32) As Boolean
-        Dim KENxcrd As OdbcDataReader = Nothing
+        Dim w_Reader As OdbcDataReader = Nothing
         Dim w_result As Boolean = False
         Dim w_sql As String
 
@@ -52,9 +52,9 @@ Partial Public Class ClsKousin
                & "  and  DIV = tb1.DIV+30) <>0)) "
         Dim w_sql2 As String
         Try
-            KENxcrd = db.ExecuteSql2(w_sql)
-            If KENxcrd.HasRows Then
-                Do Until KENxcrd.Read = False
+            w_Reader = db.ExecuteSql2(w_sql)
+            If w_Reader.HasRows Then
+                Do Until w_Reader.Read = False
                     w_sql2 = "insert into HENY08WK("
                     w_sql2 &= "  NENDO"
                     w_sql2 &= " ,TUKI"
@@ -76,29 +76,29 @@ Partial Public Class ClsKousin
                     w_sql2 &= " ,H0048"
                     w_sql2 &= ")"
                     w_sql2 &= " values("
-                    w_sql2 += " '" & KENxcrd!tb1_NENDO & "'"
+                    w_sql2 += " '" & w_Reader!tb1_NENDO & "'"
                     w_sql2 &= ",null"
-                    w_sql2 &= "," & KENxcrd!tb1_TCD.ToString()
-                    w_sql2 &= "," & KENxcrd!tb1_HCD.ToString()
-                    w_sql2 += ",'" & KENxcrd!tb1_DIV & "'"
-                    w_sql2 += ",'" & KENxcrd!tb1_DIV & "'"
-                    w_sql2 += ",'" & KENxcrd!tb1_CHKKEY & "'"
-                    w_sql2 += ",'" & KENxcrd!tb1_H0001 & "'"
-                    w_sql2 += ",'" & KENxcrd!tb1_H0002 & "'"
-                    w_sql2 += ",'" & KENxcrd!tb1_H0003 & "'"
-                    w_sql2 += ",'" & KENxcrd!tb1_H0004 & "'"
-                    w_sql2 += ",'" & KENxcrd!tb1_H0010 & "'"
-                    w_sql2 += "," & (KENxcrd!tb1_H0011 - KENxcrd!tb1_H0014) _
+                    w_sql2 &= "," & w_Reader!tb1_TCD.ToString()
+                    w_sql2 &= "," & w_Reader!tb1_HCD.ToString()
+                    w_sql2 += ",'" & w_Reader!tb1_DIV & "'"
+                    w_sql2 += ",'" & w_Reader!tb1_DIV & "'"
+                    w_sql2 += ",'" & w_Reader!tb1_CHKKEY & "'"
+                    w_sql2 += ",'" & w_Reader!tb1_H0001 & "'"
+                    w_sql2 += ",'" & w_Reader!tb1_H0002 & "'"
+                    w_sql2 += ",'" & w_Reader!tb1_H0003 & "'"
+                    w_sql2 += ",'" & w_Reader!tb1_H0004 & "'"
+                    w_sql2 += ",'" & w_Reader!tb1_H0010 & "'"
+                    w_sql2 += "," & (w_Reader!tb1_H0011 - w_Reader!tb1_H0014) _
                        + Refer2("HENY101F11", "H0011-H0014",
-                                "NENDO = '" & KENxcrd!tb1_NENDO & "'" _
-                              & " And " & "TCD" & " = " & KENxcrd!tb1_TCD _
-                              & " And " & "HCD" & " = " & KENxcrd!tb1_HCD _
-                              & " And " & "DIV" & " = " & KENxcrd!tb1_DIV + 30, "") _
+                                "NENDO = '" & w_Reader!tb1_NENDO & "'" _
+                              & " And " & "TCD" & " = " & w_Reader!tb1_TCD _
+                              & " And " & "HCD" & " = " & w_Reader!tb1_HCD _
+                              & " And " & "DIV" & " = " & w_Reader!tb1_DIV + 30, "") _
                        + 0
                     w_sql2 &= ",0"
                     w_sql2 &= ",0"
                     w_sql2 &= ",0"
-                    w_sql2 += ",'" & KENxcrd!tb1_H0017 + 0 & "'"
+                    w_sql2 += ",'" & w_Reader!tb1_H0017 + 0 & "'"
                     w_sql2 &= ",0"
 
                     w_sql2 &= ");"
@@ -111,13 +111,13 @@ Partial Public Class ClsKousin
             Throw New Exception("H0702更11 " & ex.Message, ex)
 
         Finally
-            If KENxcrd IsNot Nothing Then KENxcrd.Dispose()
+            If w_Reader IsNot Nothing Then w_Reader.Dispose()
         End Try
         Return w_result
     End Function
 
     Public Function H0702更12(gikbn1 As Int32) As Boolean
-        Dim KENxcrd As OdbcDataReader = Nothing
+        Dim w_Reader As OdbcDataReader = Nothing
         Dim w_result As Boolean = False
         Dim w_line As Integer = 0
         Dim w_sql As String
@@ -280,43 +280,43 @@ Partial Public Class ClsKousin
         ' 24-10-23 中間者の場合　出力コードが８，９も含める End
 
         Try
-            KENxcrd = db.ExecuteSql2(w_sql)
-            If KENxcrd.HasRows Then
-                Do Until KENxcrd.Read = False
+            w_Reader = db.ExecuteSql2(w_sql)
+            If w_Reader.HasRows Then
+                Do Until w_Reader.Read = False
 
                     Dim w_sql2 = "UPDATE HENY08021 SET "
-                    w_sql2 += " NENDO =  " & "'" & KENxcrd!tb1_NENDO & "'"
-                    w_sql2 += ",TCD =  " & KENxcrd!tb1_TCD
-                    w_sql2 += ",HCD =  " & KENxcrd!tb1_HCD
-                    w_sql2 += ",DIV =  " & KENxcrd!tb1_DIV
-                    w_sql2 += ",CHKKEY =  " & "'" & KENxcrd!tb1_CHKKEY & "'"
+                    w_sql2 += " NENDO =  " & "'" & w_Reader!tb1_NENDO & "'"
+                    w_sql2 += ",TCD =  " & w_Reader!tb1_TCD
+                    w_sql2 += ",HCD =  " & w_Reader!tb1_HCD
+                    w_sql2 += ",DIV =  " & w_Reader!tb1_DIV
+                    w_sql2 += ",CHKKEY =  " & "'" & w_Reader!tb1_CHKKEY & "'"
 
-                    w_sql2 += ",H1021 =  " & KENxcrd!tb1_H1021
-                    w_sql2 += ",H1022 =  " & KENxcrd!tb1_H1022
-                    w_sql2 += ",H1023 =  " & KENxcrd!tb1_H1023
-                    w_sql2 += ",H1031 =  " & KENxcrd!tb1_H1031
-                    w_sql2 += ",H1032 =  " & KENxcrd!tb1_H1032
-                    w_sql2 += ",H1033 =  " & KENxcrd!tb1_H1033
+                    w_sql2 += ",H1021 =  " & w_Reader!tb1_H1021
+                    w_sql2 += ",H1022 =  " & w_Reader!tb1_H1022
+                    w_sql2 += ",H1023 =  " & w_Reader!tb1_H1023
+                    w_sql2 += ",H1031 =  " & w_Reader!tb1_H1031
+                    w_sql2 += ",H1032 =  " & w_Reader!tb1_H1032
+                    w_sql2 += ",H1033 =  " & w_Reader!tb1_H1033
 
-                    With KENxcrd
-                        w_line = KENxcrd!tb2_DIV
-                        w_sql2 += ",H1001" & w_line.ToString("d2") & "=" & "'" & KENxcrd!tb2_H0001 & "'"
-                        w_sql2 += ",H1002" & w_line.ToString("d2") & "=" & "'" & KENxcrd!tb2_H0002 & "'"
-                        w_sql2 += ",H1003" & w_line.ToString("d2") & "=" & "'" & KENxcrd!tb2_H0003 & "'"
-                        w_sql2 += ",H1004" & w_line.ToString("d2") & "=" & "'" & KENxcrd!tb2_H0004 & "'"
-                        w_sql2 += ",H1040" & w_line.ToString("d2") & "=" & "'" & KENxcrd!tb2_H0040 & "'"
-                        w_sql2 += ",HGYO1" & w_line.ToString("d2") & "=" & KENxcrd!tb2_GYO
-                        w_sql2 += ",H1041" & w_line.ToString("d2") & "=" & KENxcrd!tb2_H0042
-                        w_sql2 += ",H1046" & w_line.ToString("d2") & "=" & KENxcrd!tb2_H0047
+                    With w_Reader
+                        w_line = w_Reader!tb2_DIV
+                        w_sql2 += ",H1001" & w_line.ToString("d2") & "=" & "'" & w_Reader!tb2_H0001 & "'"
+                        w_sql2 += ",H1002" & w_line.ToString("d2") & "=" & "'" & w_Reader!tb2_H0002 & "'"
+                        w_sql2 += ",H1003" & w_line.ToString("d2") & "=" & "'" & w_Reader!tb2_H0003 & "'"
+                        w_sql2 += ",H1004" & w_line.ToString("d2") & "=" & "'" & w_Reader!tb2_H0004 & "'"
+                        w_sql2 += ",H1040" & w_line.ToString("d2") & "=" & "'" & w_Reader!tb2_H0040 & "'"
+                        w_sql2 += ",HGYO1" & w_line.ToString("d2") & "=" & w_Reader!tb2_GYO
+                        w_sql2 += ",H1041" & w_line.ToString("d2") & "=" & w_Reader!tb2_H0042
+                        w_sql2 += ",H1046" & w_line.ToString("d2") & "=" & w_Reader!tb2_H0047
                     End With
 
-                    w_sql2 += ",H1171 =  " & KENxcrd!tb1_H1171
-                    w_sql2 += ",H1173 =  " & KENxcrd!tb1_H1173
-                    w_sql2 += ",H1177 =  " & KENxcrd!tb1_H1177
-                    w_sql2 += ",H1181 =  " & KENxcrd!tb1_H1181
-                    w_sql2 += ",H1183 =  " & KENxcrd!tb1_H1183
-                    w_sql2 += ",H1187 =  " & KENxcrd!tb1_H1187
-                    w_sql2 += " where PKSEQ = " & KENxcrd!tb1_PKSEQ & ";"
+                    w_sql2 += ",H1171 =  " & w_Reader!tb1_H1171
+                    w_sql2 += ",H1173 =  " & w_Reader!tb1_H1173
+                    w_sql2 += ",H1177 =  " & w_Reader!tb1_H1177
+                    w_sql2 += ",H1181 =  " & w_Reader!tb1_H1181
+                    w_sql2 += ",H1183 =  " & w_Reader!tb1_H1183
+                    w_sql2 += ",H1187 =  " & w_Reader!tb1_H1187
+                    w_sql2 += " where PKSEQ = " & w_Reader!tb1_PKSEQ & ";"
                     db.ExecuteSql(w_sql2)
                 Loop
             End If
@@ -325,7 +325,7 @@ Partial Public Class ClsKousin
             Throw New Exception("H0702更12 " & ex.Message, ex)
 
         Finally
-            If KENxcrd IsNot Nothing Then KENxcrd.Dispose()
+            If w_Reader IsNot Nothing Then w_Reader.Dispose()
         End Try
         Return w_result
     End Function

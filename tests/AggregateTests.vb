@@ -3,7 +3,7 @@ Imports System.Threading
 Imports SELNETIX
 
 ''' <summary>
-''' Aggregation and checks (issue 9), run from the portal stand-in against the running program:
+''' Aggregation and checks, run from the portal stand-in against the running program:
 ''' prefecture 20 with the insurers 1 and 2 (市町村, reporting to the prefecture) and 301 (組合),
 ''' fiscal year 2021.
 ''' </summary>

@@ -2,7 +2,7 @@ Imports System.Text
 Imports System.Text.RegularExpressions
 
 ''' <summary>
-''' Data exchange (issue 10), run from the menus against the running program: the insurer's data files
+''' Data exchange, run from the menus against the running program: the insurer's data files
 ''' to the prefecture and back into its forms, the prefecture's output, the CSV of the forms. The pages'
 ''' script clicks the hidden Button3/Button4 when 処理/YES処理 ask for it; the tests post those buttons.
 ''' </summary>

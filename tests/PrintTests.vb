@@ -1,7 +1,7 @@
 Imports System.Text.RegularExpressions
 
 ''' <summary>
-''' Printing (issue 8), run from the portal stand-in against the running program: the menus open
+''' Printing, run from the portal stand-in against the running program: the menus open
 ''' HPRINT.aspx?P=…, which renders each chosen form through ClsPrintH and joins the PDFs; the 印 pages
 ''' render one form each; ClsPrtput fills the annex print work tables. Prefectures 10–19, year 2020.
 ''' </summary>

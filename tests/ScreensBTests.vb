@@ -1,5 +1,5 @@
 ''' <summary>
-''' Input screens of 様式８–１２, their 附表, 交付３－４/３－５ and the prefecture totals (issue 7):
+''' Input screens of 様式８–１２, their 附表, 交付３－４/３－５ and the prefecture totals:
 ''' each opened from its menu button as a user would, saved (UPDCHK lock + ClsKousin in one
 ''' transaction), checked (ClsCheck → HJERR, error-list popup) and left with 戻る. Prefecture 5.
 ''' </summary>

@@ -816,13 +816,13 @@ Partial Public Class HMENU2
 
     End Sub
     Private Sub Window_Open(pName As String, Optional pTitle As String = "印刷画面")
-        ScriptManager.RegisterStartupScript(CType(Me, Page), Me.GetType(), "", "window.open(" & "'" & pName & "','" & pTitle & "','scrollbars=yes,left=0,top=0,resizable=yes,width=900,height=750');", True)
+        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "", "window.open(" & "'" & pName & "','" & pTitle & "','scrollbars=yes,left=0,top=0,resizable=yes,width=900,height=750');", True)
 
     End Sub
 
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         pMsg2 = pMsg2.Replace("\", "\\").Replace(vbCr, "").Replace(vbLf, "").Replace("'", "").Replace("""", "")
-        ScriptManager.RegisterStartupScript(CType(Me, Page), Me.GetType(), pMsg1, "alert('" & pMsg1 & "\n" & pMsg2 & "');", True)
+        ScriptManager.RegisterStartupScript(Me, Me.GetType(), pMsg1, "alert('" & pMsg1 & "\n" & pMsg2 & "');", True)
 
     End Sub
 

@@ -113,7 +113,7 @@ Public Class HSUMM
         ' yet, so this tick does nothing.
         resultText = cm2.TaskRead(resultfile)
         If resultText <> "" Then
-            Dim rd As String() = resultText.Split(CChar(","))
+            Dim rd As String() = resultText.Split(","c)
             ' A record with no comma is reported as an error with its whole text.
             If rd.Length < 2 Then                                                                  'ﾊﾟﾗﾒｰﾀが２つ以下場合エラー
                 Err_Rtn("県集計処理,変更申請集計処理エラー", rd(0))
@@ -171,7 +171,7 @@ Public Class HSUMM
                     user = CStr(Session("USERID"))
                 End If
             End If
-            cm.LogWrite("USERIP=" & IpAddress & " BROWSER=" & BrowserCls & " USER=" & user & "  " & pMsg.Replace(CStr(","), CStr("  ")) & ":" & pErr)
+            cm.LogWrite("USERIP=" & IpAddress & " BROWSER=" & BrowserCls & " USER=" & user & "  " & pMsg.Replace(",", "  ") & ":" & pErr)
         End If
         ' Chr(63) is "?", so the message is passed to the calling menu as the query value msg.
         Response.Redirect(gmenu & (Chr(63)) & "msg=" & pMsg)                                      'エラーメッセージをセットしてメニューに戻る　

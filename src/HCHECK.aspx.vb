@@ -1174,7 +1174,7 @@ Public Class HCHECK
 
         '有無Setする
         Dim rdrP As OdbcDataReader = Nothing
-        Dim whereParam As String = ""
+        Dim strSQL As String = ""
         Dim dbIFP As New OdbcDbIf2
         Dim vCnt As Integer
 
@@ -1183,13 +1183,13 @@ Public Class HCHECK
 
         wCSTR = pPara(2)
 
-        whereParam = "Select"
-        whereParam = whereParam & " *"
-        whereParam = whereParam & " From 変更有無表"
-        whereParam = whereParam & " Where NENDO ='" & gﾈﾝﾄﾞ & "'"
-        whereParam = whereParam & "   And TCD =" & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
-        whereParam = whereParam & "   And HCD =" & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
-        whereParam = whereParam & ";"
+        strSQL = "Select"
+        strSQL = strSQL & " *"
+        strSQL = strSQL & " From 変更有無表"
+        strSQL = strSQL & " Where NENDO ='" & gﾈﾝﾄﾞ & "'"
+        strSQL = strSQL & "   And TCD =" & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+        strSQL = strSQL & "   And HCD =" & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+        strSQL = strSQL & ";"
 
         For vCnt = 0 To 99
             g有無f1(vCnt) = 0
@@ -1199,7 +1199,7 @@ Public Class HCHECK
 
             Call dbIFP.Connect(wCSTR, "kokuho", "kokuho", -1)
 
-            rdrP = dbIFP.ExecuteSql2(whereParam, -1)
+            rdrP = dbIFP.ExecuteSql2(strSQL, -1)
             If rdrP.HasRows = True Then
                 rdrP.Read()
                 g有無f1(1) = rdrP("FLG01")
@@ -1320,7 +1320,7 @@ Public Class HCHECK
         '状況県Ｆの該当行のフラグを更新する。
 
         Dim rdrP As OdbcDataReader = Nothing
-        Dim whereParam As String = ""
+        Dim strSQL As String = ""
         Dim dbIFP As New OdbcDbIf2
 
 
@@ -1330,47 +1330,47 @@ Public Class HCHECK
 
         wCSTR = pPara(2)
 
-        whereParam = ""
-        whereParam = whereParam & " SELECT t1.*"
-        whereParam = whereParam & "  FROM 状況県F As t1"
-        whereParam = whereParam & " WHERE NENDO = '" & gNENDO & "'"
-        whereParam = whereParam & "   AND TCD  = " & gTCD
-        whereParam = whereParam & "   AND DIV  = 'H'"
+        strSQL = ""
+        strSQL = strSQL & " SELECT t1.*"
+        strSQL = strSQL & "  FROM 状況県F As t1"
+        strSQL = strSQL & " WHERE NENDO = '" & gNENDO & "'"
+        strSQL = strSQL & "   AND TCD  = " & gTCD
+        strSQL = strSQL & "   AND DIV  = 'H'"
 
         Try
             Call dbIFP.Connect(wCSTR, "kokuho", "kokuho", -1)
 
-            rdrP = dbIFP.ExecuteSql2(whereParam, -1)
+            rdrP = dbIFP.ExecuteSql2(strSQL, -1)
             If rdrP.HasRows = True Then
                 Do Until rdrP.Read = False
                     Dim Nendo As Date = CType(rdrP("NENDO"), Date)
 
-                    whereParam = ""
-                    whereParam = whereParam & "UPDATE 状況県F"
-                    whereParam = whereParam & "   SET 保険者F = 1"
-                    whereParam = whereParam & "      ,ﾁｪｯｸF   = 1"
+                    strSQL = ""
+                    strSQL = strSQL & "UPDATE 状況県F"
+                    strSQL = strSQL & "   SET 保険者F = 1"
+                    strSQL = strSQL & "      ,ﾁｪｯｸF   = 1"
                     If Exist(pPara, 1, "HJERR", "HCD", "正誤 ='×'") = True Then
-                        whereParam = whereParam & "      ,集計F   = 0"
+                        strSQL = strSQL & "      ,集計F   = 0"
                     Else
-                        whereParam = whereParam & "      ,集計F   = 1"
+                        strSQL = strSQL & "      ,集計F   = 1"
                     End If
-                    whereParam = whereParam & "      ,ﾁｪｯｸ未F = 0"
-                    whereParam = whereParam & "      ,印刷F   = 0"
-                    whereParam = whereParam & "      ,ﾌﾛｯﾋﾟｨF = 0"
-                    whereParam = whereParam & "      ,完了F   = 0"
+                    strSQL = strSQL & "      ,ﾁｪｯｸ未F = 0"
+                    strSQL = strSQL & "      ,印刷F   = 0"
+                    strSQL = strSQL & "      ,ﾌﾛｯﾋﾟｨF = 0"
+                    strSQL = strSQL & "      ,完了F   = 0"
 
-                    whereParam = whereParam & "      ,ﾁｪｯｸ日付 = Null"
-                    whereParam = whereParam & "      ,ﾁｪｯｸ時間 = Null"
-                    whereParam = whereParam & "      ,印刷日付 = Null"
-                    whereParam = whereParam & "      ,印刷時間 = Null"
+                    strSQL = strSQL & "      ,ﾁｪｯｸ日付 = Null"
+                    strSQL = strSQL & "      ,ﾁｪｯｸ時間 = Null"
+                    strSQL = strSQL & "      ,印刷日付 = Null"
+                    strSQL = strSQL & "      ,印刷時間 = Null"
 
-                    whereParam = whereParam & " WHERE NENDO = '" & rdrP("NENDO") & "'"
-                    whereParam = whereParam & "   AND TCD   = " & rdrP("TCD")
-                    whereParam = whereParam & "   AND HCD   = " & rdrP("HCD")
-                    whereParam = whereParam & "   AND DIV   = 'H'"
+                    strSQL = strSQL & " WHERE NENDO = '" & rdrP("NENDO") & "'"
+                    strSQL = strSQL & "   AND TCD   = " & rdrP("TCD")
+                    strSQL = strSQL & "   AND HCD   = " & rdrP("HCD")
+                    strSQL = strSQL & "   AND DIV   = 'H'"
 
 
-                    dbIFP.ExecuteSql5(whereParam, -1)
+                    dbIFP.ExecuteSql5(strSQL, -1)
                 Loop
             End If
             dbIFP.Disconnect()

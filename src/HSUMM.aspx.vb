@@ -493,14 +493,11 @@ Public Class HSUMM
     ' 印刷用ウィンドウオープン
     Private Sub Window_Open(ByVal pName As String, Optional ByVal pTitle As String = "印刷画面")
 
-        Dim Tmp As Integer
         Dim gKey As String
 
         ' Next(99999) gives 0 to 99998. For example, 42 becomes "Key00042". Different keys let
         ' several windows be opened in one response.
-        Tmp = New System.Random().Next(99999)
-
-        gKey = "Key" & Tmp.ToString("00000")                          ' キー編集
+        gKey = "Key" & New System.Random().Next(99999).ToString("00000")                          ' キー編集
 
         ClientScript.RegisterStartupScript(Me.GetType(), gKey, "<script type='text/javascript'>window.open('" & pName & "','" & pTitle & "','scrollbars=yes,left=0,top=0,resizable=yes,width=900,height=750')</script>")
 

@@ -10,7 +10,7 @@ Partial Public Class HMENU2
 
 #Region " 状況Chk&Set"
     Private Sub Prs_状況Set()
-        Dim d As Odbc.OdbcDataReader = Nothing
+        Dim dr As Odbc.OdbcDataReader = Nothing
         Dim pCmd1 As String = ""
         ' odc is created before Try, so Finally can always dispose it, even when Connect fails.
         Dim odc As OdbcDbIf = New OdbcDbIf
@@ -38,26 +38,26 @@ Partial Public Class HMENU2
             odc.Connect("kokuho", "kokuho", "PASSWORD", -1)
             blnOpen = True
 
-            d = odc.ExecuteSql2(pCmd1, -1)
+            dr = odc.ExecuteSql2(pCmd1, -1)
 
             ' Only the first row is read. Further rows with the same NENDO, TCD, HCD and DIV are
             ' ignored.
-            If d.HasRows Then
+            If dr.HasRows Then
                 'データがある場合
-                d.Read()
+                dr.Read()
                 ' The date goes to GetWareki as yyyyMMdd digits, followed by "年". Then month and
                 ' day follow without leading zeros plus a trailing space, and the time text is
                 ' appended unchanged. A value that is not a date blanks the label.
-                If IsDate(d.Item("ﾁｪｯｸ日付")) Then
-                    ﾁｪｯｸ日時.Text = cm.GetWareki(Format(d.Item("ﾁｪｯｸ日付"), "yyyyMMdd").ToString) & "年" & Format(d.Item("ﾁｪｯｸ日付"), "M月d日 ") & d.Item("ﾁｪｯｸ時間").ToString
+                If IsDate(dr.Item("ﾁｪｯｸ日付")) Then
+                    ﾁｪｯｸ日時.Text = cm.GetWareki(Format(dr.Item("ﾁｪｯｸ日付"), "yyyyMMdd").ToString) & "年" & Format(dr.Item("ﾁｪｯｸ日付"), "M月d日 ") & dr.Item("ﾁｪｯｸ時間").ToString
                 Else
                     ﾁｪｯｸ日時.Text = ""
                 End If
 
                 ' The print time is built the same way as the check time, from its own date and
                 ' time columns.
-                If IsDate(d.Item("印刷日付")) Then
-                    印刷日時.Text = cm.GetWareki(Format(d.Item("印刷日付"), "yyyyMMdd").ToString) & "年" & Format(d.Item("印刷日付"), "M月d日 ") & d.Item("印刷時間").ToString
+                If IsDate(dr.Item("印刷日付")) Then
+                    印刷日時.Text = cm.GetWareki(Format(dr.Item("印刷日付"), "yyyyMMdd").ToString) & "年" & Format(dr.Item("印刷日付"), "M月d日 ") & dr.Item("印刷時間").ToString
                 Else
                     印刷日時.Text = ""
                 End If
@@ -65,7 +65,7 @@ Partial Public Class HMENU2
                 ' The checks run in this order: completion, then check, then screen. A record with
                 ' both 完了f and ﾁｪｯｸf set to 1 is shown as completed. Reordering the branches
                 ' changes which stage wins.
-                If d.Item("完了f") = 1 Then
+                If dr.Item("完了f") = 1 Then
                     '点検完了後処理済
                     状況1.BackColor = Color.FromArgb(&HFF, &HED, &HA9)
                     状況2.BackColor = Color.FromArgb(&HFF, &HED, &HA9)
@@ -89,7 +89,7 @@ Partial Public Class HMENU2
                     ' same holds for every Exit Sub between the connect and the normal-path
                     ' disconnect.
                     Exit Sub
-                ElseIf d.Item("ﾁｪｯｸf") = 1 Then
+                ElseIf dr.Item("ﾁｪｯｸf") = 1 Then
                     '点検完了前処理済
                     状況1.BackColor = Color.FromArgb(&H87, &HCE, &HEB)
                     状況2.BackColor = Color.FromArgb(&H87, &HCE, &HEB)
@@ -109,7 +109,7 @@ Partial Public Class HMENU2
                     g状況f(2) = 1
                     g状況f(3) = 0
                     Exit Sub
-                ElseIf d.Item("画面f") = 1 Or d.Item("画面f") = 0 Then
+                ElseIf dr.Item("画面f") = 1 Or dr.Item("画面f") = 0 Then
                     '画面展開中
                     状況1.BackColor = Color.FromArgb(&H87, &HCE, &HEB)
                     状況2.BackColor = Color.FromArgb(&HFF, &HED, &HA9)
@@ -164,7 +164,7 @@ Partial Public Class HMENU2
             ' then runs there.
             odc.Disconnect()
             blnOpen = False
-            d.Dispose()
+            dr.Dispose()
             Exit Sub
 
         Catch ex As Exception
@@ -177,7 +177,7 @@ Partial Public Class HMENU2
             ' Connect throws, the connection is only disposed.
             If blnOpen Then
                 odc.Disconnect()
-                If d IsNot Nothing Then d.Dispose()
+                If dr IsNot Nothing Then dr.Dispose()
             End If
             odc.Dispose()
         End Try
@@ -192,7 +192,7 @@ Partial Public Class HMENU2
     ''' </summary>
     Private Sub Prs_ボタンCtrlOn()
         Dim i As Integer
-        Dim obj As CheckBox
+        Dim chk As CheckBox
 
         '様02
         様02.Enabled = True
@@ -427,8 +427,8 @@ Partial Public Class HMENU2
             ' The name is built from a three-digit number: i = 7 gives "SEL_007". Every name from
             ' SEL_001 to SEL_044 must be reachable by Page.FindControl and be a CheckBox. 選択数 must
             ' equal the number of such boxes on the page.
-            obj = Page.FindControl("SEL_" + i.ToString("000"))
-            obj.Enabled = True
+            chk = Page.FindControl("SEL_" + i.ToString("000"))
+            chk.Enabled = True
         Next
 
     End Sub
@@ -438,7 +438,7 @@ Partial Public Class HMENU2
     ''' </summary>
     Private Sub Prs_ボタンCtrlOff()
         Dim i As Integer
-        Dim obj As CheckBox
+        Dim chk As CheckBox
 
         '様02
         様02.Enabled = False
@@ -670,12 +670,12 @@ Partial Public Class HMENU2
         For i = 1 To 選択数
             ' Uses the same SEL_001 to SEL_044 lookup as Prs_ボタンCtrlOn. Both loops must cover the
             ' same range.
-            obj = Page.FindControl("SEL_" + i.ToString("000"))
-            obj.Enabled = False
+            chk = Page.FindControl("SEL_" + i.ToString("000"))
+            chk.Enabled = False
             ' Disabled boxes keep their ticks only while 処理4 is checked. Otherwise every selection
             ' is cleared as it is disabled.
             If 処理4.Checked = False Then
-                obj.Checked = False
+                chk.Checked = False
             End If
         Next
 

@@ -55,12 +55,12 @@ Partial Public Class HMENU1
                 ' cleared. For a date of 1 April 2019, "20190401" is passed to cm.GetWareki, and
                 ' "4月1日 " followed by the stored time is appended.
                 If IsDate(OdbcReader.Item("ﾁｪｯｸ日付")) Then
-                    ﾁｪｯｸ日時.Text = cm.GetWareki(Format(OdbcReader.Item("ﾁｪｯｸ日付"), "yyyyMMdd").ToString) & "年" & Format(OdbcReader.Item("ﾁｪｯｸ日付"), "M月d日 ") & OdbcReader.Item("ﾁｪｯｸ時間").ToString
+                    ﾁｪｯｸ日時.Text = cm.GetWareki(Format(OdbcReader.Item("ﾁｪｯｸ日付"), "yyyyMMdd")) & "年" & Format(OdbcReader.Item("ﾁｪｯｸ日付"), "M月d日 ") & OdbcReader.Item("ﾁｪｯｸ時間").ToString
                 Else
                     ﾁｪｯｸ日時.Text = ""
                 End If
                 If IsDate(OdbcReader.Item("印刷日付")) Then
-                    印刷日時.Text = cm.GetWareki(Format(OdbcReader.Item("印刷日付"), "yyyyMMdd").ToString) & "年" & Format(OdbcReader.Item("印刷日付"), "M月d日 ") & OdbcReader.Item("印刷時間").ToString
+                    印刷日時.Text = cm.GetWareki(Format(OdbcReader.Item("印刷日付"), "yyyyMMdd")) & "年" & Format(OdbcReader.Item("印刷日付"), "M月d日 ") & OdbcReader.Item("印刷時間").ToString
                 Else
                     印刷日時.Text = ""
                 End If

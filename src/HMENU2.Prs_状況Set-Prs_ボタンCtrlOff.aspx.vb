@@ -49,7 +49,7 @@ Partial Public Class HMENU2
                 ' day follow without leading zeros plus a trailing space, and the time text is
                 ' appended unchanged. A value that is not a date blanks the label.
                 If IsDate(dr.Item("ﾁｪｯｸ日付")) Then
-                    ﾁｪｯｸ日時.Text = cm.GetWareki(Format(dr.Item("ﾁｪｯｸ日付"), "yyyyMMdd").ToString) & "年" & Format(dr.Item("ﾁｪｯｸ日付"), "M月d日 ") & dr.Item("ﾁｪｯｸ時間").ToString
+                    ﾁｪｯｸ日時.Text = cm.GetWareki(Format(dr.Item("ﾁｪｯｸ日付"), "yyyyMMdd")) & "年" & Format(dr.Item("ﾁｪｯｸ日付"), "M月d日 ") & dr.Item("ﾁｪｯｸ時間").ToString
                 Else
                     ﾁｪｯｸ日時.Text = ""
                 End If
@@ -57,7 +57,7 @@ Partial Public Class HMENU2
                 ' The print time is built the same way as the check time, from its own date and
                 ' time columns.
                 If IsDate(dr.Item("印刷日付")) Then
-                    印刷日時.Text = cm.GetWareki(Format(dr.Item("印刷日付"), "yyyyMMdd").ToString) & "年" & Format(dr.Item("印刷日付"), "M月d日 ") & dr.Item("印刷時間").ToString
+                    印刷日時.Text = cm.GetWareki(Format(dr.Item("印刷日付"), "yyyyMMdd")) & "年" & Format(dr.Item("印刷日付"), "M月d日 ") & dr.Item("印刷時間").ToString
                 Else
                     印刷日時.Text = ""
                 End If

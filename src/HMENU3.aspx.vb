@@ -410,13 +410,13 @@ Public Class HMENU3
                 dr.Read()
 
                 If IsDate(dr("ﾁｪｯｸ日付")) Then
-                    ﾁｪｯｸ日時.Text = cm.GetWareki(Format(dr("ﾁｪｯｸ日付"), "yyyyMMdd").ToString) & "年" & Format(dr("ﾁｪｯｸ日付"), "M月d日 ") & dr("ﾁｪｯｸ時間").ToString
+                    ﾁｪｯｸ日時.Text = cm.GetWareki(Format(dr("ﾁｪｯｸ日付"), "yyyyMMdd")) & "年" & Format(dr("ﾁｪｯｸ日付"), "M月d日 ") & dr("ﾁｪｯｸ時間").ToString
                 Else
                     ﾁｪｯｸ日時.Text = ""
                 End If
 
                 If IsDate(dr("印刷日付")) Then
-                    印刷日時.Text = cm.GetWareki(Format(dr("印刷日付"), "yyyyMMdd").ToString) & "年" & Format(dr("印刷日付"), "M月d日 ") & dr("印刷時間").ToString
+                    印刷日時.Text = cm.GetWareki(Format(dr("印刷日付"), "yyyyMMdd")) & "年" & Format(dr("印刷日付"), "M月d日 ") & dr("印刷時間").ToString
                 Else
                     印刷日時.Text = ""
                 End If

@@ -147,10 +147,10 @@ Public Class H0102印
 
         ' The era labels for two years before, one year before, the selected year and one year
         ' after are constants repeated in every row, with spaces removed.
-        iSQLtx10 += ",'" & cm.GetWareki(CType(DateAdd("yyyy", CDbl(-2), gﾈﾝﾄﾞ), String)).Replace(" ", "") & "' as Wareki02"
-        iSQLtx10 += ",'" & cm.GetWareki(CType(DateAdd("yyyy", CDbl(-1), gﾈﾝﾄﾞ), String)).Replace(" ", "") & "' as Wareki01"
+        iSQLtx10 += ",'" & cm.GetWareki(CType(DateAdd("yyyy", -2, gﾈﾝﾄﾞ), String)).Replace(" ", "") & "' as Wareki02"
+        iSQLtx10 += ",'" & cm.GetWareki(CType(DateAdd("yyyy", -1, gﾈﾝﾄﾞ), String)).Replace(" ", "") & "' as Wareki01"
         iSQLtx10 += ",'" & cm.GetWareki(CType(gﾈﾝﾄﾞ, String)).Replace(" ", "") & "' as Wareki"
-        iSQLtx10 += ",'" & cm.GetWareki(CType(DateAdd("yyyy", CDbl(1), gﾈﾝﾄﾞ), String)).Replace(" ", "") & "' as Wareki1"
+        iSQLtx10 += ",'" & cm.GetWareki(CType(DateAdd("yyyy", 1, gﾈﾝﾄﾞ), String)).Replace(" ", "") & "' as Wareki1"
         '保険者マスタ
         iSQLtx10 += ", hm1.TNM as hm1_TNM"
         iSQLtx10 += ", hm1.HNM as hm1_HNM"

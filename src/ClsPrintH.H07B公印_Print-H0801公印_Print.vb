@@ -35,13 +35,13 @@ Partial Public Class ClsPrintH
         sql += ",tb1.H5331 as tb1_H5331"
 
         '和暦対応 2017/10/6 ①付のためマイナス１
-        sql += ",'" + cm.GetWareki(DateAdd("yyyy", -2, CDate(gﾈﾝﾄﾞ))).Replace(" ", "") & "' as Wareki02"
+        sql += ",'" + cm.GetWareki(DateAdd("yyyy", -2, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki02"
         ' Era labels for the fiscal-year date shifted by -2, -1, 0 and +1 years, with spaces
         ' removed. They go into every row as constant columns. For example, 2018/04/01 yields
         ' labels for 2016, 2017, 2018 and 2019 dates.
-        sql += ",'" + cm.GetWareki(DateAdd("yyyy", -1, CDate(gﾈﾝﾄﾞ))).Replace(" ", "") & "' as Wareki01"
+        sql += ",'" + cm.GetWareki(DateAdd("yyyy", -1, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki01"
         sql += ",'" + cm.GetWareki(gﾈﾝﾄﾞ).Replace(" ", "") & "' as Wareki"
-        sql += ",'" + cm.GetWareki(DateAdd("yyyy", 1, CDate(gﾈﾝﾄﾞ))).Replace(" ", "") & "' as Wareki1"
+        sql += ",'" + cm.GetWareki(DateAdd("yyyy", 1, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki1"
 
         ' Left joins keep the data row even when the insurer or prefecture master has no match.
         sql += ", hm1.TNM as hm1_TNM"
@@ -127,11 +127,11 @@ Partial Public Class ClsPrintH
         sql += ",tb1.H5312 as tb1_H5312"
 
         '和暦対応
-        sql += ",'" + cm.GetWareki(DateAdd("yyyy", -2, CDate(gﾈﾝﾄﾞ))).Replace(" ", "") & "' as Wareki02"
+        sql += ",'" + cm.GetWareki(DateAdd("yyyy", -2, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki02"
         ' Same four era labels as in H07B公印, relative to gﾈﾝﾄﾞ.
-        sql += ",'" + cm.GetWareki(DateAdd("yyyy", -1, CDate(gﾈﾝﾄﾞ))).Replace(" ", "") & "' as Wareki01"
+        sql += ",'" + cm.GetWareki(DateAdd("yyyy", -1, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki01"
         sql += ",'" + cm.GetWareki(gﾈﾝﾄﾞ).Replace(" ", "") & "' as Wareki"
-        sql += ",'" + cm.GetWareki(DateAdd("yyyy", 1, CDate(gﾈﾝﾄﾞ))).Replace(" ", "") & "' as Wareki1"
+        sql += ",'" + cm.GetWareki(DateAdd("yyyy", 1, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki1"
 
         sql += ", hm1.TNM as hm1_TNM"
         sql += ", hm1.HNM as hm1_HNM"
@@ -356,11 +356,11 @@ Partial Public Class ClsPrintH
         sql += ",tb1.H0123 as tb1_H0123"
 
         '和暦対応
-        sql += ",'" + cm.GetWareki(DateAdd("yyyy", -2, CDate(gﾈﾝﾄﾞ))).Replace(" ", "") & "' as Wareki02"
+        sql += ",'" + cm.GetWareki(DateAdd("yyyy", -2, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki02"
         ' Same four era labels as the other reports, relative to gﾈﾝﾄﾞ.
-        sql += ",'" + cm.GetWareki(DateAdd("yyyy", -1, CDate(gﾈﾝﾄﾞ))).Replace(" ", "") & "' as Wareki01"
+        sql += ",'" + cm.GetWareki(DateAdd("yyyy", -1, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki01"
         sql += ",'" + cm.GetWareki(gﾈﾝﾄﾞ).Replace(" ", "") & "' as Wareki"
-        sql += ",'" + cm.GetWareki(DateAdd("yyyy", 1, CDate(gﾈﾝﾄﾞ))).Replace(" ", "") & "' as Wareki1"
+        sql += ",'" + cm.GetWareki(DateAdd("yyyy", 1, gﾈﾝﾄﾞ)).Replace(" ", "") & "' as Wareki1"
 
 
         sql += ", hm1.TNM as hm1_TNM"

@@ -195,7 +195,7 @@ Partial Public Class ClsPrintH
 
         ' The literal is turned into a Date before the comparison. For that fiscal year only, gm1
         ' looks up the era five months on, so 2019/01/01 becomes 2019/06/01.
-        If CDate(gﾈﾝﾄﾞ) = "2019/01/01" Then
+        If gﾈﾝﾄﾞ = "2019/01/01" Then
             '３月だけ４月で元号が変わる為
             strSQL += " left join GENGO as gm1 on gm1.SDATE <= '" & DateAdd("M", 5, gﾈﾝﾄﾞ).ToString("yyyyMMdd") & "' AND gm1.EDATE >= '" & DateAdd("M", 5, gﾈﾝﾄﾞ).ToString("yyyyMMdd") & "'"
         Else
@@ -411,7 +411,7 @@ Partial Public Class ClsPrintH
         strSQL += " left join 保険者マスタ as hm1 on hm1.TCD = tb1.TCD and  hm1.HCD = tb1.HCD"
         strSQL += " left join 都道府県ﾏｽﾀ as tm1 on tm1.TCD = tb1.TCD"
         ' This applies the same five-month shift as H0802印 for the 2019/01/01 fiscal year.
-        If CDate(gﾈﾝﾄﾞ) = "2019/01/01" Then
+        If gﾈﾝﾄﾞ = "2019/01/01" Then
             '３月だけ４月で元号が変わる為
             strSQL += " left join GENGO as gm1 on gm1.SDATE <= '" & DateAdd("M", 5, gﾈﾝﾄﾞ).ToString("yyyyMMdd") & "' AND gm1.EDATE >= '" & DateAdd("M", 5, gﾈﾝﾄﾞ).ToString("yyyyMMdd") & "'"
         Else

@@ -387,7 +387,7 @@ Partial Public Class H0702印
         rtn += " left join 状況F as jm1 on jm1.NENDO=tb1.NENDO and jm1.TCD=tb1.TCD and jm1.HCD=tb1.HCD and jm1.DIV='H'"
         If gﾈﾝﾄﾞ = "2019/01/01" Then
             '３か月後が改元日の場合は改元日後の元号を基準元号にする
-            rtn += " left join GENGO as gm1 on gm1.SDATE <= '" & CDate(DateAdd("M", 5, gﾈﾝﾄﾞ)).ToString("yyyyMMdd") & "' AND gm1.EDATE >= '" & CDate(DateAdd("M", 5, gﾈﾝﾄﾞ)).ToString("yyyyMMdd") & "'"
+            rtn += " left join GENGO as gm1 on gm1.SDATE <= '" & DateAdd("M", 5, gﾈﾝﾄﾞ).ToString("yyyyMMdd") & "' AND gm1.EDATE >= '" & DateAdd("M", 5, gﾈﾝﾄﾞ).ToString("yyyyMMdd") & "'"
         Else
             rtn += " left join GENGO as gm1 on gm1.SDATE <= '" & gﾈﾝﾄﾞ.ToString("yyyyMMdd") & "' AND gm1.EDATE >= '" & gﾈﾝﾄﾞ.ToString("yyyyMMdd") & "'"
         End If

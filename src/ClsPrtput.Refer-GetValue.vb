@@ -285,7 +285,7 @@ Partial Public Class ClsPrtput
                 pNen = myReader("SDATE")
                 pNen = pNen.Substring(0, 4)
                 pNen = Int32.Parse(pDate.Substring(0, 4)) - Int32.Parse(pNen) + 1
-                GetWareki = pWK + " " + pNen.ToString
+                GetWareki = pWK + " " + pNen
             End If
 
             myReader.Dispose()
@@ -316,7 +316,7 @@ Partial Public Class ClsPrtput
                 myReader.Read()
                 pNen = myReader("ADDNEN")
                 pNen = Int32.Parse(pDate.Substring(0, 2)) + Int32.Parse(pNen)
-                GetSeireki = pNen.ToString + pDate.Substring(2)
+                GetSeireki = pNen + pDate.Substring(2)
             End If
 
             myReader.Dispose()

@@ -174,11 +174,11 @@ Partial Public Class ClsPrintH
         ' months for any other number. And binds tighter than Or, so the range test is grouped on
         ' its own. For example, with gﾈﾝｹﾞﾂ 2020/06/01, insurer 150 gives 2020/03/01 and insurer
         ' 400 gives 2020/04/01.
-        Dim rstduo As DateTime = IIf(gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ >= 1 And gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ <= 299 Or gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = 0 Or gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = 999, DateAdd("m", -3, gﾈﾝｹﾞﾂ), DateAdd("m", -2, gﾈﾝｹﾞﾂ))
+        Dim stuki As DateTime = IIf(gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ >= 1 And gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ <= 299 Or gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = 0 Or gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = 999, DateAdd("m", -3, gﾈﾝｹﾞﾂ), DateAdd("m", -2, gﾈﾝｹﾞﾂ))
         ' stuki gets the date in the current thread culture's default text form. It is not the
         ' yyyyMMdd form used in the GENGO joins, so the printed text depends on the server's
         ' culture.
-        strSQL += ",'" & rstduo & "' as stuki"
+        strSQL += ",'" & stuki & "' as stuki"
 
 
         '--------------'
@@ -209,7 +209,7 @@ Partial Public Class ClsPrintH
         ' gm2 looks up the era for the month being reviewed and gm3 the era for stuki. Each date
         ' gets its own era, so the labels stay correct across an era boundary.
         strSQL += " left join GENGO as gm2 on gm2.SDATE <= '" & gﾈﾝｹﾞﾂ.ToString("yyyyMMdd") & "' AND gm2.EDATE >= '" & gﾈﾝｹﾞﾂ.ToString("yyyyMMdd") & "'"
-        strSQL += " left join GENGO as gm3 on gm3.SDATE <= '" & rstduo.ToString("yyyyMMdd") & "' AND gm3.EDATE >= '" & rstduo.ToString("yyyyMMdd") & "'"
+        strSQL += " left join GENGO as gm3 on gm3.SDATE <= '" & stuki.ToString("yyyyMMdd") & "' AND gm3.EDATE >= '" & stuki.ToString("yyyyMMdd") & "'"
 
         '--------------'
         ' WHERE句設定  '
@@ -400,8 +400,8 @@ Partial Public Class ClsPrintH
 
         ' This uses the same month rule as H0802印. Keep the two in step, or the two sheets will
         ' show different stuki months for the same input.
-        Dim rstduo As DateTime = IIf(gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ >= 1 And gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ <= 299 Or gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = 0 Or gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = 999, DateAdd("m", -3, gﾈﾝｹﾞﾂ), DateAdd("m", -2, gﾈﾝｹﾞﾂ))
-        strSQL += ",'" & rstduo & "' as stuki"
+        Dim stuki As DateTime = IIf(gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ >= 1 And gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ <= 299 Or gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = 0 Or gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = 999, DateAdd("m", -3, gﾈﾝｹﾞﾂ), DateAdd("m", -2, gﾈﾝｹﾞﾂ))
+        strSQL += ",'" & stuki & "' as stuki"
 
 
         '--------------'
@@ -418,7 +418,7 @@ Partial Public Class ClsPrintH
             strSQL += " left join GENGO as gm1 on gm1.SDATE <= '" & gﾈﾝﾄﾞ.ToString("yyyyMMdd") & "' AND gm1.EDATE >= '" & gﾈﾝﾄﾞ.ToString("yyyyMMdd") & "'"
         End If
         strSQL += " left join GENGO as gm2 on gm2.SDATE <= '" & gﾈﾝｹﾞﾂ.ToString("yyyyMMdd") & "' AND gm2.EDATE >= '" & gﾈﾝｹﾞﾂ.ToString("yyyyMMdd") & "'"
-        strSQL += " left join GENGO as gm3 on gm3.SDATE <= '" & rstduo.ToString("yyyyMMdd") & "' AND gm3.EDATE >= '" & rstduo.ToString("yyyyMMdd") & "'"
+        strSQL += " left join GENGO as gm3 on gm3.SDATE <= '" & stuki.ToString("yyyyMMdd") & "' AND gm3.EDATE >= '" & stuki.ToString("yyyyMMdd") & "'"
 
         '--------------'
         ' WHERE句設定  '

@@ -243,10 +243,10 @@ Public Class H0804公印
 
         ' Insurers 0, 1 to 299 and 999 step back three months from the processing month; all
         ' others step back two. Example: month 2020/06/01 with insurer 999 gives 2020/03/01.
-        Dim sutki As Date = IIf((gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ >= 1 And gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ <= 299) Or gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = 0 Or gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = 999, DateAdd("m", -3, gﾈﾝｹﾞﾂ), DateAdd("m", -2, gﾈﾝｹﾞﾂ))
+        Dim stuki As Date = IIf((gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ >= 1 And gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ <= 299) Or gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = 0 Or gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = 999, DateAdd("m", -3, gﾈﾝｹﾞﾂ), DateAdd("m", -2, gﾈﾝｹﾞﾂ))
         ' The Date is turned into text by implicit conversion in the current culture's format. The
         ' gm3 join below uses yyyyMMdd instead.
-        sSql += ",'" + sutki + "' as stuki"
+        sSql += ",'" + stuki + "' as stuki"
 
         sSql += " from HENY0914公 as tb1"
 
@@ -265,7 +265,7 @@ Public Class H0804公印
         '処理月を和暦に変換
         sSql += " left join GENGO as gm2 on gm2.SDATE <= '" + gﾈﾝｹﾞﾂ.ToString("yyyyMMdd") + "' AND gm2.EDATE >= '" + gﾈﾝｹﾞﾂ.ToString("yyyyMMdd") + "'"
         '送付月を和暦に変換
-        sSql += " left join GENGO as gm3 on gm3.SDATE <= '" + sutki.ToString("yyyyMMdd") + "' AND gm3.EDATE >= '" + sutki.ToString("yyyyMMdd") + "'"
+        sSql += " left join GENGO as gm3 on gm3.SDATE <= '" + stuki.ToString("yyyyMMdd") + "' AND gm3.EDATE >= '" + stuki.ToString("yyyyMMdd") + "'"
 
         ' NENDO is compared with the processing year as culture-formatted date text. A change in
         ' server culture changes this literal.

@@ -906,10 +906,10 @@ Public Class H082F印
         Sql_Select_Set += ", gm3.SDATE" & " as gm3_SDATE"
 
         '表示年月
-        Dim sate As Date = IIf(gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ >= 1 And gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ <= 299 Or gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = 0 Or gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = 999, DateAdd("m", -3, gﾈﾝｹﾞﾂ), DateAdd("m", -2, gﾈﾝｹﾞﾂ))
-        ' sate goes to the report as the text column stuki, in the default string form of a Date.
+        Dim stuki As Date = IIf(gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ >= 1 And gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ <= 299 Or gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = 0 Or gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = 999, DateAdd("m", -3, gﾈﾝｹﾞﾂ), DateAdd("m", -2, gﾈﾝｹﾞﾂ))
+        ' stuki goes to the report as the text column stuki, in the default string form of a Date.
         ' The same value also selects the era row gm3 further down.
-        Sql_Select_Set += ",'" & sate & "'" & " as stuki"
+        Sql_Select_Set += ",'" & stuki & "'" & " as stuki"
 
         ' tb1 drives the query: the WHERE filters on its NENDO and TCD, and tb2 to tb4 are
         ' inner-joined to it on NENDO, TCD and HCD. An insurer is printed only when it has a row
@@ -992,7 +992,7 @@ Public Class H082F印
         Sql_Select_Set += " left join GENGO as gm2 on gm2.SDATE <= '" & gﾈﾝｹﾞﾂ.ToString("yyyyMMdd") & "' AND gm2.EDATE >= '" & gﾈﾝｹﾞﾂ.ToString("yyyyMMdd") & "'"
 
         '元号マスタ(表示年月基準日)
-        Sql_Select_Set += " left join GENGO as gm3 on gm3.SDATE <= '" & sate.ToString("yyyyMMdd") & "' AND gm3.EDATE >= '" & sate.ToString("yyyyMMdd") & "'"
+        Sql_Select_Set += " left join GENGO as gm3 on gm3.SDATE <= '" & stuki.ToString("yyyyMMdd") & "' AND gm3.EDATE >= '" & stuki.ToString("yyyyMMdd") & "'"
 
         'WHERE
         Sql_Select_Set += "  where tb1.NENDO" & _

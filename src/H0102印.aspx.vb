@@ -54,7 +54,7 @@ Public Class H0102印
 
         ' Physical path of the application root, with a trailing separator so the report file name
         ' can be appended directly.
-        Dim uid As String = System.Web.HttpContext.Current.Server.MapPath(Request.ApplicationPath + "/")
+        Dim appPath As String = System.Web.HttpContext.Current.Server.MapPath(Request.ApplicationPath + "/")
 
         Dim da As New OdbcDbIf
         Dim srDtSet As New DataSet("DataSet1")
@@ -68,7 +68,7 @@ Public Class H0102印
             srDtSet = da.ExecuteSql3(strSQL, -1)
 
             ReportViewer1.Reset()
-            ReportViewer1.LocalReport.ReportPath = uid + "H0102印.rdlc"
+            ReportViewer1.LocalReport.ReportPath = appPath + "H0102印.rdlc"
 
 
             ' A ReportDataSource name must match the dataset name used in the report definition,

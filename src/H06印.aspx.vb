@@ -60,10 +60,10 @@ Public Class H06印
         ' "2019" & "202003" & "01" & "005" & "03" = "20192020030100503".
         gchkkey = gﾈﾝﾄﾞ.ToString("yyyy") & gﾈﾝｹﾞﾂ.ToString("yyyyMM") & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ.ToString("d2") & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ.ToString("d3") & gdiv.ToString("d2")
 
-        Dim s1 As String
+        Dim appPath As String
         ' This is the physical application root, ending in a separator, where the rdlc file is
         ' looked for.
-        s1 = System.Web.HttpContext.Current.Server.MapPath(Request.ApplicationPath & _
+        appPath = System.Web.HttpContext.Current.Server.MapPath(Request.ApplicationPath & _
                                                                       "/")
         Dim MainLN As New OdbcDbIf
         Dim MainDS As New DataSet("DataSet1")
@@ -77,7 +77,7 @@ Public Class H06印
             ' Reset clears any earlier report definition and data sources before DataSet1 is
             ' added. The source name must match the dataset name in the rdlc.
             ReportViewer1.Reset()
-            ReportViewer1.LocalReport.ReportPath = s1 & "H06印.rdlc"
+            ReportViewer1.LocalReport.ReportPath = appPath & "H06印.rdlc"
 
             DSS.Name = "DataSet1"
             DSS.Value = MainDS.Tables(0)

@@ -63,7 +63,7 @@ Public Class H0701印
         gchkkey = gﾈﾝﾄﾞ.ToString("yyyy") & gﾈﾝｹﾞﾂ.ToString("yyyyMM") & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ.ToString("d2") & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ.ToString("d3") & gdiv.ToString("d2")
 
         '（追加）引数（FileName）の設定 2014/10/23
-        Dim s As String = System.Web.HttpContext.Current.Server.MapPath(Request.ApplicationPath + "/")
+        Dim appPath As String = System.Web.HttpContext.Current.Server.MapPath(Request.ApplicationPath + "/")
 
         '（追加）データセットを使用する 2014/10/23
         'OdbcDbIfクラス
@@ -82,7 +82,7 @@ Public Class H0701印
 
             'RDLCファイルの取得
             ReportViewer1.Reset()
-            ReportViewer1.LocalReport.ReportPath = s + "H0701印.rdlc"
+            ReportViewer1.LocalReport.ReportPath = appPath + "H0701印.rdlc"
 
             'DataSetのセット
             rd.Name = "DataSet1"

@@ -75,7 +75,7 @@ Public Class H0801公印
 
         ' The rdlc is read from the application root, so it has to sit beside this page's
         ' application folder.
-        Dim rsv As String = HttpContext.Current.Server.MapPath(Request.ApplicationPath & "/")
+        Dim appPath As String = HttpContext.Current.Server.MapPath(Request.ApplicationPath & "/")
         Dim db_Odbc As OdbcDbIf = New OdbcDbIf
         Dim ds As New DataSet("DataSet1")
         Dim ReportDataSource1 As New Microsoft.Reporting.WebForms.ReportDataSource()
@@ -91,7 +91,7 @@ Public Class H0801公印
 
             ' Reset clears any earlier report definition before the path and data source are set.
             ReportViewer1.Reset()
-            ReportViewer1.LocalReport.ReportPath = rsv & "H0801公印.rdlc"
+            ReportViewer1.LocalReport.ReportPath = appPath & "H0801公印.rdlc"
 
             ' This name has to match the dataset name defined in the rdlc, or the report finds no
             ' data.

@@ -12,7 +12,7 @@ Partial Public Class ClsPrtput
     Public Function H082FZS1(ByVal g選択 As Integer) As Boolean
         Dim drf As OdbcDataReader = Nothing
         H082FZS1 = False
-        Dim c As String = "delete from HENYFINP12;"
+        Dim deleteSql As String = "delete from HENYFINP12;"
         ' Only the three key columns are read. Every other column of the new row comes from the
         ' constants below.
         Dim s As String = "select "
@@ -41,7 +41,7 @@ Partial Public Class ClsPrtput
             ' prefectures and insurers. The table only ever holds the latest selection. The delete
             ' runs before the select, so the table is emptied even when nothing matches or the
             ' select fails.
-            db.ExecuteSql(c, -1)
+            db.ExecuteSql(deleteSql, -1)
             drf = db.ExecuteSql2(s, -1)
             ' With no matching rows nothing is inserted, but the table has already been emptied
             ' and the method still returns True.
@@ -427,7 +427,7 @@ Partial Public Class ClsPrtput
         H082FZS2 = False
         ' This clears all of HENYFINP22 with no where clause. It runs before the select, so the
         ' table is emptied even when no row matches.
-        Dim c As String = "delete from HENYFINP22;"
+        Dim deleteSql As String = "delete from HENYFINP22;"
         Dim s As String = "select "
         s = s & " tb1.NENDO as tb1_NENDO"
         s = s & ",tb1.TCD as tb1_TCD"
@@ -448,7 +448,7 @@ Partial Public Class ClsPrtput
         ' No transaction is begun here. A failure after the delete leaves the already-sent delete
         ' and any earlier inserts in place as far as this method goes.
         Try
-            db.ExecuteSql(c, -1)
+            db.ExecuteSql(deleteSql, -1)
             drf = db.ExecuteSql2(s, -1)
             If drf.HasRows Then
                 While drf.Read

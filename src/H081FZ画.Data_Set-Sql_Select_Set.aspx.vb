@@ -1,0 +1,797 @@
+Imports System.Web.UI
+Imports System.Web.UI.WebControls
+Imports System.Web
+
+Partial Class H081FZ画
+    Inherits System.Web.UI.Page
+
+#Region "データセット"
+    ''' <summary>
+    ''' データセット
+    ''' </summary>
+    ''' <remarks>データセット処理</remarks>
+    Private Function Data_Set() As Boolean
+
+        Dim dr As Odbc.OdbcDataReader = Nothing
+        Dim SQLcmd As String = ""                               ' SQLコマンド文字列用
+        Dim dbcls As New OdbcDbIf
+        Dim flag As Boolean = False
+
+        SQLcmd = Sql_Select_Set()
+        Try
+            dbcls.Connect("kokuho", "kokuho", "kokuho")
+            dr = dbcls.ExecuteSql2(SQLcmd)
+
+            If dr.HasRows Then
+                While dr.Read
+                    gamen_set(dr)                       '画面セットデリゲートメソッドを実行
+                End While
+            End If
+
+            dbcls.Disconnect()
+            dr.Dispose()
+
+            flag = True
+
+        Catch ex As Exception
+            If dr IsNot Nothing Then dr.Dispose()
+            dbcls.Disconnect()
+            JMsgBox("Data_Set", ex.Message)
+        End Try
+
+        Return flag
+    End Function
+
+    Private Function Data_Set(ByVal db As OdbcDbIf) As Boolean
+        Dim dr As Odbc.OdbcDataReader = Nothing
+        Dim SQLcmd As String = ""                               ' SQLコマンド文字列用
+        Dim flag As Boolean = False
+
+        Dim methodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+
+        SQLcmd = Sql_Select_Set()
+        Try
+            dr = db.ExecuteSql2(SQLcmd)
+
+            If dr.HasRows Then
+                While dr.Read
+                    gamen_set(dr)                       '画面セットデリゲートメソッドを実行
+                End While
+            End If
+
+            dr.Dispose()
+
+            flag = True
+
+        Catch ex As Exception
+            Dim host As String = Web.HttpContext.Current.Request.UserHostAddress
+            Dim JBrowser As String = Request.Browser.Browser + Request.Browser.Version
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, host, JBrowser, guserid, "H081FZ画", methodName, ex.Source, ex.Message))
+            If dr IsNot Nothing Then dr.Dispose()
+            Throw ex
+        End Try
+
+        Return flag
+    End Function
+#End Region
+
+
+#Region "データ更新"
+    ''' <summary>
+    ''' データ更新
+    ''' </summary>
+    ''' <remarks>データ更新処理</remarks>
+    Private Function Data_Update() As Boolean
+
+        Dim SQLcmd As String = ""                               ' SQLコマンド文字列用
+        Dim dbcls As New OdbcDbIf
+        Dim tran As Boolean = False
+        Dim flag As Boolean = False
+
+        Dim tempdt As Date = Date.Now
+        gupdchk(0) = tempdt.ToString("yyyy/MM/dd HH:mm:ss") & tempdt.Millisecond.ToString("000")          ' UPDCHK取得用
+        gupdchk(0) = gupdchk(0).Substring(0, 20)
+
+        Try
+            dbcls.Connect("kokuho", "kokuho", "kokuho")
+
+            tran = True
+            dbcls.BeginTransaction()        ' トランザクション開始
+
+            'EH81Faaa  介護一覧表ファイル
+#Disable Warning BC42202
+            SQLcmd = Sql_Update_Set_01()                       '画面表示項目セット
+#Enable Warning BC42202
+            If dbcls.ExecuteSql5(SQLcmd) = 0 Then Throw New Exception("他のユーザが処理しました。メニューに戻ってください。")
+
+            'EH81Fabb  給付費請求書（２）ファイル
+#Disable Warning BC42202
+            SQLcmd = Sql_Update_Set_02()                       '画面表示項目セット
+#Enable Warning BC42202
+            If dbcls.ExecuteSql5(SQLcmd) = 0 Then Throw New Exception("他のユーザが処理しました。メニューに戻ってください。")
+
+            dbcls.CommitTransaction()                               ' トランザクション終了
+            dbcls.Disconnect()
+
+            'UPDCHK設定（次の画面へ渡す値を設定）
+            gupdchk(1) = gupdchk(0)
+            gupdchk(2) = gupdchk(0)
+
+            Session("UpdChk") = gupdchk
+
+            flag = True
+
+        Catch ex As Exception
+            If tran = True Then
+                dbcls.RollbackTransaction()
+                dbcls.Disconnect()
+            End If
+            JMsgBox("Data_Updatet", ex.Message)
+        End Try
+        Return flag
+    End Function
+
+    Private Function Data_Update(ByVal db As OdbcDbIf) As Boolean
+
+        Dim SQLcmd As String = ""                               ' SQLコマンド文字列用
+        Dim flag As Boolean = False
+
+        Dim methodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+
+        Dim tempdt As Date = Date.Now
+        gupdchk(0) = tempdt.ToString("yyyy/MM/dd HH:mm:ss") & tempdt.Millisecond.ToString("000")          ' UPDCHK取得用
+        gupdchk(0) = gupdchk(0).Substring(0, 20)
+
+        Try
+            'EH81Faaa  介護一覧表ファイル
+#Disable Warning BC42202
+            SQLcmd = Sql_Update_Set_01()                       '画面表示項目セット
+#Enable Warning BC42202
+            If db.ExecuteSql5(SQLcmd) = 0 Then Throw New Exception("他のユーザが処理しました。メニューに戻ってください。")
+
+            'EH81Fabb  給付費請求書（２）ファイル
+#Disable Warning BC42202
+            SQLcmd = Sql_Update_Set_02()                       '画面表示項目セット
+#Enable Warning BC42202
+            If db.ExecuteSql5(SQLcmd) = 0 Then Throw New Exception("他のユーザが処理しました。メニューに戻ってください。")
+
+            'UPDCHK設定（次の画面へ渡す値を設定）
+            gupdchk(1) = gupdchk(0)
+            gupdchk(2) = gupdchk(0)
+
+            Session("UpdChk") = gupdchk
+
+            flag = True
+
+        Catch ex As Exception
+            Dim host As String = Web.HttpContext.Current.Request.UserHostAddress
+            Dim JBrowser As String = Request.Browser.Browser + Request.Browser.Version
+            cm.LogWrite(String.Format(cm.ErrorLogMessageFormat, host, JBrowser, guserid, "H081FZ画", methodName, ex.Source, ex.Message))
+            Throw ex
+        End Try
+        Return flag
+    End Function
+#End Region
+
+
+    Private Function Data_Check() As Boolean
+        '正常終了時：True,エラー時：False
+        Dim flag As Boolean = False
+        Dim clscheck As New ClsCheck
+
+        clscheck.Open()
+        '引き渡された項目のセット
+        clscheck.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
+        clscheck.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ
+        clscheck.gﾈﾝｹﾞﾂ = gﾈﾝｹﾞﾂ
+        clscheck.gﾈﾝﾄﾞ = gﾈﾝﾄﾞ
+        clscheck.gdiv = gdiv
+
+        Try
+            H1010MK.Text = ""
+            H1020MK.Text = ""
+            H1030MK.Text = ""
+            H1040MK.Text = ""
+            H1050MK.Text = ""
+            H1060MK.Text = ""
+            H1070MK.Text = ""
+            H1080MK.Text = ""
+            H1090MK.Text = ""
+            H1100MK.Text = ""
+            H1110MK.Text = ""
+            H1120MK.Text = ""
+            H1130MK.Text = ""
+            H1140MK.Text = ""
+            H1150MK.Text = ""
+            H1011MK.Text = ""
+            H1021MK.Text = ""
+            H1031MK.Text = ""
+            H1041MK.Text = ""
+            H1051MK.Text = ""
+            H1061MK.Text = ""
+            H1071MK.Text = ""
+            H1081MK.Text = ""
+            H1091MK.Text = ""
+            H1101MK.Text = ""
+            H1111MK.Text = ""
+            H1121MK.Text = ""
+            H1131MK.Text = ""
+            H1141MK.Text = ""
+            H1151MK.Text = ""
+
+            H2010MK.Text = ""
+            H2020MK.Text = ""
+            H2030MK.Text = ""
+            H2040MK.Text = ""
+            H2050MK.Text = ""
+            H2060MK.Text = ""
+            H2070MK.Text = ""
+            H2080MK.Text = ""
+            H2090MK.Text = ""
+            H2100MK.Text = ""
+            H2110MK.Text = ""
+            H2120MK.Text = ""
+            H2130MK.Text = ""
+            H2140MK.Text = ""
+            H2150MK.Text = ""
+            H2011MK.Text = ""
+            H2021MK.Text = ""
+            H2031MK.Text = ""
+            H2041MK.Text = ""
+            H2051MK.Text = ""
+            H2061MK.Text = ""
+            H2071MK.Text = ""
+            H2081MK.Text = ""
+            H2091MK.Text = ""
+            H2101MK.Text = ""
+            H2111MK.Text = ""
+            H2121MK.Text = ""
+            H2131MK.Text = ""
+            H2141MK.Text = ""
+            H2151MK.Text = ""
+
+            H3010MK.Text = ""
+            H3020MK.Text = ""
+            H3030MK.Text = ""
+            H3040MK.Text = ""
+            H3050MK.Text = ""
+            H3060MK.Text = ""
+            H3070MK.Text = ""
+            H3080MK.Text = ""
+            H3090MK.Text = ""
+            H3100MK.Text = ""
+            H3110MK.Text = ""
+            H3120MK.Text = ""
+            H3130MK.Text = ""
+            H3140MK.Text = ""
+            H3150MK.Text = ""
+            H3011MK.Text = ""
+            H3021MK.Text = ""
+            H3031MK.Text = ""
+            H3041MK.Text = ""
+            H3051MK.Text = ""
+            H3061MK.Text = ""
+            H3071MK.Text = ""
+            H3081MK.Text = ""
+            H3091MK.Text = ""
+            H3101MK.Text = ""
+            H3111MK.Text = ""
+            H3121MK.Text = ""
+            H3131MK.Text = ""
+            H3141MK.Text = ""
+            H3151MK.Text = ""
+
+            H4010MK.Text = ""
+            H4020MK.Text = ""
+            H4030MK.Text = ""
+            H4040MK.Text = ""
+            H4050MK.Text = ""
+            H4060MK.Text = ""
+            H4070MK.Text = ""
+            H4080MK.Text = ""
+            H4090MK.Text = ""
+            H4100MK.Text = ""
+            H4110MK.Text = ""
+            H4120MK.Text = ""
+            H4130MK.Text = ""
+            H4140MK.Text = ""
+            H4150MK.Text = ""
+            H4011MK.Text = ""
+            H4021MK.Text = ""
+            H4031MK.Text = ""
+            H4041MK.Text = ""
+            H4051MK.Text = ""
+            H4061MK.Text = ""
+            H4071MK.Text = ""
+            H4081MK.Text = ""
+            H4091MK.Text = ""
+            H4101MK.Text = ""
+            H4111MK.Text = ""
+            H4121MK.Text = ""
+            H4131MK.Text = ""
+            H4141MK.Text = ""
+            H4151MK.Text = ""
+
+            Dim ErrFocus As Integer = 0
+            Dim dtymd As Date
+            Dim dtymd2 As Date
+            Dim ct As Integer
+
+            clscheck.HJERR削()
+            clscheck.HJERRW削()
+            clscheck.H081FZCHK(0)
+            clscheck.HJERR作(1)
+
+            dtymd = gﾈﾝﾄﾞ
+            For ct = 1 To 60
+                dtymd2 = DateAdd("d", ct, dtymd)
+                If clscheck.Exist(1, "EH81F02", "HJERR", "ERRCD", "正誤 = '×' And TUKI ='" & dtymd2 & "'") = True Then
+                    Select Case ct
+                        Case 1
+                            H1010MK.Text = "ERR"
+                            H1011MK.Text = "ERR"
+                        Case 2
+                            H1020MK.Text = "ERR"
+                            H1021MK.Text = "ERR"
+                        Case 3
+                            H1030MK.Text = "ERR"
+                            H1031MK.Text = "ERR"
+                        Case 4
+                            H1040MK.Text = "ERR"
+                            H1041MK.Text = "ERR"
+                        Case 5
+                            H1050MK.Text = "ERR"
+                            H1051MK.Text = "ERR"
+                        Case 6
+                            H1060MK.Text = "ERR"
+                            H1061MK.Text = "ERR"
+                        Case 7
+                            H1070MK.Text = "ERR"
+                            H1071MK.Text = "ERR"
+                        Case 8
+                            H1080MK.Text = "ERR"
+                            H1081MK.Text = "ERR"
+                        Case 9
+                            H1090MK.Text = "ERR"
+                            H1091MK.Text = "ERR"
+                        Case 10
+                            H1100MK.Text = "ERR"
+                            H1101MK.Text = "ERR"
+                        Case 11
+                            H1110MK.Text = "ERR"
+                            H1111MK.Text = "ERR"
+                        Case 12
+                            H1120MK.Text = "ERR"
+                            H1121MK.Text = "ERR"
+                        Case 13
+                            H1130MK.Text = "ERR"
+                            H1131MK.Text = "ERR"
+                        Case 14
+                            H1140MK.Text = "ERR"
+                            H1141MK.Text = "ERR"
+                        Case 15
+                            H1150MK.Text = "ERR"
+                            H1151MK.Text = "ERR"
+                        Case 16
+                            H2010MK.Text = "ERR"
+                            H2011MK.Text = "ERR"
+                        Case 17
+                            H2020MK.Text = "ERR"
+                            H2021MK.Text = "ERR"
+                        Case 18
+                            H2030MK.Text = "ERR"
+                            H2031MK.Text = "ERR"
+                        Case 19
+                            H2040MK.Text = "ERR"
+                            H2041MK.Text = "ERR"
+                        Case 20
+                            H2050MK.Text = "ERR"
+                            H2051MK.Text = "ERR"
+                        Case 21
+                            H2060MK.Text = "ERR"
+                            H2061MK.Text = "ERR"
+                        Case 22
+                            H2070MK.Text = "ERR"
+                            H2071MK.Text = "ERR"
+                        Case 23
+                            H2080MK.Text = "ERR"
+                            H2081MK.Text = "ERR"
+                        Case 24
+                            H2090MK.Text = "ERR"
+                            H2091MK.Text = "ERR"
+                        Case 25
+                            H2100MK.Text = "ERR"
+                            H2101MK.Text = "ERR"
+                        Case 26
+                            H2110MK.Text = "ERR"
+                            H2111MK.Text = "ERR"
+                        Case 27
+                            H2120MK.Text = "ERR"
+                            H2121MK.Text = "ERR"
+                        Case 28
+                            H2130MK.Text = "ERR"
+                            H2131MK.Text = "ERR"
+                        Case 29
+                            H2140MK.Text = "ERR"
+                            H2141MK.Text = "ERR"
+                        Case 30
+                            H2150MK.Text = "ERR"
+                            H2151MK.Text = "ERR"
+                        Case 31
+                            H3010MK.Text = "ERR"
+                            H3011MK.Text = "ERR"
+                        Case 32
+                            H3020MK.Text = "ERR"
+                            H3021MK.Text = "ERR"
+                        Case 33
+                            H3030MK.Text = "ERR"
+                            H3031MK.Text = "ERR"
+                        Case 34
+                            H3040MK.Text = "ERR"
+                            H3041MK.Text = "ERR"
+                        Case 35
+                            H3050MK.Text = "ERR"
+                            H3051MK.Text = "ERR"
+                        Case 36
+                            H3060MK.Text = "ERR"
+                            H3061MK.Text = "ERR"
+                        Case 37
+                            H3070MK.Text = "ERR"
+                            H3071MK.Text = "ERR"
+                        Case 38
+                            H3080MK.Text = "ERR"
+                            H3081MK.Text = "ERR"
+                        Case 39
+                            H3090MK.Text = "ERR"
+                            H3091MK.Text = "ERR"
+                        Case 40
+                            H3100MK.Text = "ERR"
+                            H3101MK.Text = "ERR"
+                        Case 41
+                            H3110MK.Text = "ERR"
+                            H3111MK.Text = "ERR"
+                        Case 42
+                            H3120MK.Text = "ERR"
+                            H3121MK.Text = "ERR"
+                        Case 43
+                            H3130MK.Text = "ERR"
+                            H3131MK.Text = "ERR"
+                        Case 44
+                            H3140MK.Text = "ERR"
+                            H3141MK.Text = "ERR"
+                        Case 45
+                            H3150MK.Text = "ERR"
+                            H3151MK.Text = "ERR"
+                        Case 46
+                            H4010MK.Text = "ERR"
+                            H4011MK.Text = "ERR"
+                        Case 47
+                            H4020MK.Text = "ERR"
+                            H4021MK.Text = "ERR"
+                        Case 48
+                            H4030MK.Text = "ERR"
+                            H4031MK.Text = "ERR"
+                        Case 49
+                            H4040MK.Text = "ERR"
+                            H4041MK.Text = "ERR"
+                        Case 50
+                            H4050MK.Text = "ERR"
+                            H4051MK.Text = "ERR"
+                        Case 51
+                            H4060MK.Text = "ERR"
+                            H4061MK.Text = "ERR"
+                        Case 52
+                            H4070MK.Text = "ERR"
+                            H4071MK.Text = "ERR"
+                        Case 53
+                            H4080MK.Text = "ERR"
+                            H4081MK.Text = "ERR"
+                        Case 54
+                            H4090MK.Text = "ERR"
+                            H4091MK.Text = "ERR"
+                        Case 55
+                            H4100MK.Text = "ERR"
+                            H4101MK.Text = "ERR"
+                        Case 56
+                            H4110MK.Text = "ERR"
+                            H4111MK.Text = "ERR"
+                        Case 57
+                            H4120MK.Text = "ERR"
+                            H4121MK.Text = "ERR"
+                        Case 58
+                            H4130MK.Text = "ERR"
+                            H4131MK.Text = "ERR"
+                        Case 59
+                            H4140MK.Text = "ERR"
+                            H4141MK.Text = "ERR"
+                        Case 60
+                            H4150MK.Text = "ERR"
+                            H4151MK.Text = "ERR"
+                    End Select
+                    If ErrFocus = 0 Then
+                        ErrFocus = ct
+                    End If
+                End If
+            Next
+
+            dtymd = gﾈﾝﾄﾞ
+            For ct = 1 To 60
+                dtymd2 = DateAdd("d", ct, dtymd)
+                If clscheck.Exist(1, "EH81F02", "HJERR", "ERRCD", "正誤 = '△' And TUKI ='" & dtymd2 & "'") = True Then
+                    Select Case ct
+                        Case 1
+                            H1010MK.Text = "CHK"
+                            H1011MK.Text = "CHK"
+                        Case 2
+                            H1020MK.Text = "CHK"
+                            H1021MK.Text = "CHK"
+                        Case 3
+                            H1030MK.Text = "CHK"
+                            H1031MK.Text = "CHK"
+                        Case 4
+                            H1040MK.Text = "CHK"
+                            H1041MK.Text = "CHK"
+                        Case 5
+                            H1050MK.Text = "CHK"
+                            H1051MK.Text = "CHK"
+                        Case 6
+                            H1060MK.Text = "CHK"
+                            H1061MK.Text = "CHK"
+                        Case 7
+                            H1070MK.Text = "CHK"
+                            H1071MK.Text = "CHK"
+                        Case 8
+                            H1080MK.Text = "CHK"
+                            H1081MK.Text = "CHK"
+                        Case 9
+                            H1090MK.Text = "CHK"
+                            H1091MK.Text = "CHK"
+                        Case 10
+                            H1100MK.Text = "CHK"
+                            H1101MK.Text = "CHK"
+                        Case 11
+                            H1110MK.Text = "CHK"
+                            H1111MK.Text = "CHK"
+                        Case 12
+                            H1120MK.Text = "CHK"
+                            H1121MK.Text = "CHK"
+                        Case 13
+                            H1130MK.Text = "CHK"
+                            H1131MK.Text = "CHK"
+                        Case 14
+                            H1140MK.Text = "CHK"
+                            H1141MK.Text = "CHK"
+                        Case 15
+                            H1150MK.Text = "CHK"
+                            H1151MK.Text = "CHK"
+                        Case 16
+                            H2010MK.Text = "CHK"
+                            H2011MK.Text = "CHK"
+                        Case 17
+                            H2020MK.Text = "CHK"
+                            H2021MK.Text = "CHK"
+                        Case 18
+                            H2030MK.Text = "CHK"
+                            H2031MK.Text = "CHK"
+                        Case 19
+                            H2040MK.Text = "CHK"
+                            H2041MK.Text = "CHK"
+                        Case 20
+                            H2050MK.Text = "CHK"
+                            H2051MK.Text = "CHK"
+                        Case 21
+                            H2060MK.Text = "CHK"
+                            H2061MK.Text = "CHK"
+                        Case 22
+                            H2070MK.Text = "CHK"
+                            H2071MK.Text = "CHK"
+                        Case 23
+                            H2080MK.Text = "CHK"
+                            H2081MK.Text = "CHK"
+                        Case 24
+                            H2090MK.Text = "CHK"
+                            H2091MK.Text = "CHK"
+                        Case 25
+                            H2100MK.Text = "CHK"
+                            H2101MK.Text = "CHK"
+                        Case 26
+                            H2110MK.Text = "CHK"
+                            H2111MK.Text = "CHK"
+                        Case 27
+                            H2120MK.Text = "CHK"
+                            H2121MK.Text = "CHK"
+                        Case 28
+                            H2130MK.Text = "CHK"
+                            H2131MK.Text = "CHK"
+                        Case 29
+                            H2140MK.Text = "CHK"
+                            H2141MK.Text = "CHK"
+                        Case 30
+                            H2150MK.Text = "CHK"
+                            H2151MK.Text = "CHK"
+                        Case 31
+                            H3010MK.Text = "CHK"
+                            H3011MK.Text = "CHK"
+                        Case 32
+                            H3020MK.Text = "CHK"
+                            H3021MK.Text = "CHK"
+                        Case 33
+                            H3030MK.Text = "CHK"
+                            H3031MK.Text = "CHK"
+                        Case 34
+                            H3040MK.Text = "CHK"
+                            H3041MK.Text = "CHK"
+                        Case 35
+                            H3050MK.Text = "CHK"
+                            H3051MK.Text = "CHK"
+                        Case 36
+                            H3060MK.Text = "CHK"
+                            H3061MK.Text = "CHK"
+                        Case 37
+                            H3070MK.Text = "CHK"
+                            H3071MK.Text = "CHK"
+                        Case 38
+                            H3080MK.Text = "CHK"
+                            H3081MK.Text = "CHK"
+                        Case 39
+                            H3090MK.Text = "CHK"
+                            H3091MK.Text = "CHK"
+                        Case 40
+                            H3100MK.Text = "CHK"
+                            H3101MK.Text = "CHK"
+                        Case 41
+                            H3110MK.Text = "CHK"
+                            H3111MK.Text = "CHK"
+                        Case 42
+                            H3120MK.Text = "CHK"
+                            H3121MK.Text = "CHK"
+                        Case 43
+                            H3130MK.Text = "CHK"
+                            H3131MK.Text = "CHK"
+                        Case 44
+                            H3140MK.Text = "CHK"
+                            H3141MK.Text = "CHK"
+                        Case 45
+                            H3150MK.Text = "CHK"
+                            H3151MK.Text = "CHK"
+                        Case 46
+                            H4010MK.Text = "CHK"
+                            H4011MK.Text = "CHK"
+                        Case 47
+                            H4020MK.Text = "CHK"
+                            H4021MK.Text = "CHK"
+                        Case 48
+                            H4030MK.Text = "CHK"
+                            H4031MK.Text = "CHK"
+                        Case 49
+                            H4040MK.Text = "CHK"
+                            H4041MK.Text = "CHK"
+                        Case 50
+                            H4050MK.Text = "CHK"
+                            H4051MK.Text = "CHK"
+                        Case 51
+                            H4060MK.Text = "CHK"
+                            H4061MK.Text = "CHK"
+                        Case 52
+                            H4070MK.Text = "CHK"
+                            H4071MK.Text = "CHK"
+                        Case 53
+                            H4080MK.Text = "CHK"
+                            H4081MK.Text = "CHK"
+                        Case 54
+                            H4090MK.Text = "CHK"
+                            H4091MK.Text = "CHK"
+                        Case 55
+                            H4100MK.Text = "CHK"
+                            H4101MK.Text = "CHK"
+                        Case 56
+                            H4110MK.Text = "CHK"
+                            H4111MK.Text = "CHK"
+                        Case 57
+                            H4120MK.Text = "CHK"
+                            H4121MK.Text = "CHK"
+                        Case 58
+                            H4130MK.Text = "CHK"
+                            H4131MK.Text = "CHK"
+                        Case 59
+                            H4140MK.Text = "CHK"
+                            H4141MK.Text = "CHK"
+                        Case 60
+                            H4150MK.Text = "CHK"
+                            H4151MK.Text = "CHK"
+                    End Select
+
+                    If ErrFocus = 0 Then
+                        ErrFocus = ct
+                    End If
+                End If
+            Next
+            '最初の入力個所にフォーカスを移動する
+            If ErrFocus <> 0 Then
+                CType(Me.Page.FindControl("H0011" & ErrFocus.ToString("00")), TextBox).Focus()
+            End If
+
+            'ページ印刷
+            pm.gikbn1 = 1
+            Session("Param") = pm
+            '別ウィンドウでプレビュー画面
+            Window_Open("HPRINT.aspx?P=ERR1", "エラー印刷")
+
+            flag = True
+
+        Catch ex As Exception
+            JMsgBox("Data_Check", ex.Message)
+
+        Finally
+            clscheck.Close()
+        End Try
+
+        Return flag
+    End Function
+
+#Region "Select作成"
+    Private Function Sql_Select_Set() As String
+        Dim SQLcmd As String = ""                                ' SQLコマンド文字列用
+
+        SQLcmd = "select "
+        SQLcmd &= " tb1.DIV as tb1_DIV"
+        SQLcmd &= ",tb1.NENDO as tb1_NENDO"
+        SQLcmd &= ",tb1.TCD as tb1_TCD"
+        SQLcmd &= ",tb1.HCD as tb1_HCD"
+        SQLcmd &= ",tb1.H0011 as tb1_H0011"
+        SQLcmd &= ",tb1.H0012 as tb1_H0012"
+        SQLcmd &= ",tb1.H0014 as tb1_H0014"
+        SQLcmd &= ",tb1.H0015 as tb1_H0015"
+        SQLcmd &= ",tb1.H0016 as tb1_H0016"
+        SQLcmd &= ",tb1.H0161 as tb1_H0161"
+        SQLcmd &= ",tb1.H0001 as tb1_H0001"
+        SQLcmd &= ",tb1.H0010 as tb1_H0010"
+        SQLcmd &= ",tb1.H0013 as tb1_H0013"
+        SQLcmd &= ",tb1.H0017 as tb1_H0017"
+        SQLcmd &= ",tb1.H0018 as tb1_H0018"
+        SQLcmd &= ",tb1.H0019 as tb1_H0019"
+        SQLcmd &= ",tb2.H0151 as tb2_H0151"
+        SQLcmd &= ",tb2.H1501 as tb2_H1501"
+        SQLcmd &= ",tb2.H1502 as tb2_H1502"
+        SQLcmd &= ",tb2.H1503 as tb2_H1503"
+        SQLcmd &= ",tb2.H1311 as tb2_H1311"
+        SQLcmd &= ",tb2.H1504 as tb2_H1504"
+        SQLcmd &= ",tb2.H1505 as tb2_H1505"
+        SQLcmd &= ",tb2.H1506 as tb2_H1506"
+        SQLcmd &= ",tb2.H1508 as tb2_H1508"
+        SQLcmd &= ",tb2.H1509 as tb2_H1509"
+        SQLcmd &= ",tb2.H2501 as tb2_H2501"
+        SQLcmd &= ",tb2.H2502 as tb2_H2502"
+        SQLcmd &= ",tb2.H2503 as tb2_H2503"
+        SQLcmd &= ",tb2.H2311 as tb2_H2311"
+        SQLcmd &= ",tb2.H2504 as tb2_H2504"
+        SQLcmd &= ",tb2.H2505 as tb2_H2505"
+        SQLcmd &= ",tb2.H2506 as tb2_H2506"
+        SQLcmd &= ",tb2.H2508 as tb2_H2508"
+        SQLcmd &= ",tb2.H2509 as tb2_H2509"
+        SQLcmd &= ",tb2.H3501 as tb2_H3501"
+        SQLcmd &= ",tb2.H3502 as tb2_H3502"
+        SQLcmd &= ",tb2.H3503 as tb2_H3503"
+        SQLcmd &= ",tb2.H3504 as tb2_H3504"
+        SQLcmd &= ",tb2.H3505 as tb2_H3505"
+        SQLcmd &= ",tb2.H3508 as tb2_H3508"
+        SQLcmd &= ",tb2.H3509 as tb2_H3509"
+        SQLcmd &= ",tb2.H4501 as tb2_H4501"
+        SQLcmd &= ",tb2.H4502 as tb2_H4502"
+        SQLcmd &= ",tb2.H4503 as tb2_H4503"
+        SQLcmd &= ",tb2.H4504 as tb2_H4504"
+        SQLcmd &= ",tb2.H4505 as tb2_H4505"
+        SQLcmd &= ",tb2.H4508 as tb2_H4508"
+        SQLcmd &= ",tb2.H4509 as tb2_H4509"
+        SQLcmd &= ",tb1.UPDCHK as tb1_UPDCHK"
+        SQLcmd &= ",tb2.UPDCHK as tb2_UPDCHK"
+        SQLcmd &= " from HENY092F11 as tb1"
+        SQLcmd &= " left join HENY092F12 as tb2 on tb1.NENDO = " & " tb2.NENDO and tb1.TCD = " & " tb2.TCD and tb1.HCD = " & " tb2.HCD"
+        SQLcmd &= "  where tb1.NENDO =  '" & gﾈﾝﾄﾞ & "'   and   tb1.TCD =  " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ.ToString & "   and   tb1.HCD =  " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ.ToString & "  and   tb1.HCD between 001 and 299"
+        SQLcmd &= ";"
+
+        Return SQLcmd
+    End Function
+#End Region
+
+End Class

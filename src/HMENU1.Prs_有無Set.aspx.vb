@@ -117,7 +117,6 @@ Partial Public Class HMENU1
                 g有無f1(42) = CInt(rd.Item("FLG42"))
 
                 g有無f1(43) = CInt(rd.Item("FLG43"))
-                ' Like the other reads, this one stores column FLGnn at index nn.
                 g有無f1(44) = CInt(rd.Item("FLG44"))
                 g有無f1(45) = CInt(rd.Item("FLG45"))
                 g有無f1(46) = CInt(rd.Item("FLG46"))

@@ -409,9 +409,9 @@ Partial Class HMENU1
                 SysLock_Get = 0
                 pm.gLock = 0
             End If
-            ' The result is mirrored into pm.gLock and saved to Session("Param") only when no
-            ' exception occurs. Any exception is swallowed, so the function returns 1 (locked) and
-            ' the session copy is not rewritten.
+            ' The result is also kept in pm.gLock, on every path. Session("Param") is rewritten only
+            ' when no exception occurs. Any exception is swallowed, so the function returns 1 (locked)
+            ' and the session copy is not rewritten here.
             Session("Param") = pm
 
         Catch ex As Exception

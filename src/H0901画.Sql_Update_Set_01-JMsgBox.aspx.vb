@@ -257,15 +257,15 @@ Partial Public Class H0901画
             cm.Log_Put(guserid, gﾈﾝﾄﾞ, gﾈﾝﾄﾞ, HNM.Text, "変更申請", "入力処理　様式９－１", "")
         Else
             '更新またはキャンセル
-            Dim flg17 As Decimal
+            Dim FLG17 As Decimal
             Dim odbc As New OdbcDbIf
             ' Deletes the whole row for this year, TCD and HCD. Unlike the update, this has no
             ' UPDCHK or HCD range condition.
             Dim Sql_Delstr As String = "Delete From HENY1011 Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
-            flg17 = cm.Refer2("変更有無表", "FLG17", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
+            FLG17 = cm.Refer2("変更有無表", "FLG17", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
             ' The draft row is deleted only when FLG17 in 変更有無表 is 0. Any other value keeps the
             ' row.
-            If flg17 = 0 Then
+            If FLG17 = 0 Then
                 odbc.Connect("kokuho", "kokuho", "PASSWORD_PLACEHOLDER", -1)
                 ' Runs on its own, outside any transaction.
                 Try

@@ -256,13 +256,13 @@ Partial Public Class H0904画
         Else
             Dim db_access As New OdbcDbIf
             Dim SQLstring As String
-            Dim flg52 As Decimal
+            Dim FLG52 As Decimal
             'H0904から来た場合、変更なければ削除 
             SQLstring = "Delete From HENY10114 Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
             ' The row is deleted only when FLG52 for the same NENDO, TCD and HCD reads 0. Any
             ' other value keeps it.
-            flg52 = cm.Refer2("変更有無表", "FLG52", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
-            If flg52 = 0 Then
+            FLG52 = cm.Refer2("変更有無表", "FLG52", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
+            If FLG52 = 0 Then
                 ' This delete runs on its own connection with no transaction, separate from the
                 ' save path.
                 db_access.Connect("kokuho", "kokuho", "kokuho", -1)

@@ -961,10 +961,10 @@ Public Class H1002画
             Dim DB As New OdbcDbIf
             Dim strSQL As String = "Delete From HENY112 Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
 
-            Dim flg26 As Decimal
-            flg26 = cm.Refer2("変更有無表", "FLG26", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
+            Dim FLG26 As Decimal
+            FLG26 = cm.Refer2("変更有無表", "FLG26", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
             ' データあり
-            If flg26 = 0 Then
+            If FLG26 = 0 Then
                 ' 処理フラグ(ミオコモ未処理、データなし)
                 DB.Connect("kokuho", "kokuho", "<db-password>", -1)
                 Try

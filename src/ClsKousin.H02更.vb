@@ -127,7 +127,7 @@ Partial Public Class ClsKousin
                     sql = sql & " H0131 =  " & H0131
                     sql = sql & ",H0132 =  " & H0132
                     ' The monthly average is the annual total / 12, rounded to 0 decimals by
-                    ' cm.Round mode 1. For example, a total of 120 gives 10.
+                    ' cm.Round AwayFromZero. For example, a total of 120 gives 10.
                     sql = sql & ",H0141 =  " & cm.Round(H0131 / 12, 0, MidpointRounding.AwayFromZero)
                     sql = sql & ",H0142 =  " & cm.Round(H0132 / 12, 0, MidpointRounding.AwayFromZero)
                     ' Each record is rewritten by its own PKSEQ, so only that row changes.

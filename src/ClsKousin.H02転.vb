@@ -160,7 +160,7 @@ Partial Public Class ClsKousin
                     sql = sql & ",H0131 =  " & wH0131
                     sql = sql & ",H0132 =  " & wH0132
                     ' The averages come from the new totals divided by 12, then cm.Round to zero
-                    ' places with mode argument 1. Example: a total of 100 gives 8.333… before
+                    ' places with mode AwayFromZero. Example: a total of 100 gives 8.333… before
                     ' rounding.
                     sql = sql & ",H0141 =  " & cm.Round(wH0131 / 12, 0, MidpointRounding.AwayFromZero)
                     sql = sql & ",H0142 =  " & cm.Round(wH0132 / 12, 0, MidpointRounding.AwayFromZero)

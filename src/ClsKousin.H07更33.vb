@@ -197,7 +197,7 @@ Partial Public Class ClsKousin
                         "TCD" & " = " & dr.Item("tb1_TCD") & " And " &
                         "HCD" & " = " & dr.Item("tb1_HCD"), "")
                     ' Each of the nine ratios is its H3041xx value over the combined denominator,
-                    ' rounded to 4 places with cm.Round mode 1. For example, 250 over 1000 gives
+                    ' rounded to 4 places with cm.Round AwayFromZero. For example, 250 over 1000 gives
                     ' 0.25. The zero test avoids the exception that Decimal division by zero
                     ' raises.
                     Dim H03221 As Decimal = cm.Round(If(H04342072 = 0, 0, (H0030410101 / H04342072)), 4, MidpointRounding.AwayFromZero)

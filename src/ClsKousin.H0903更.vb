@@ -275,7 +275,7 @@ Partial Public Class ClsKousin
                         前期H0037 = dr("tb1_H0037")
                     End If
 
-                    ' With flag 0 the amount is 7/10 of H0037, rounded with cm.Round(…, 0, 1),
+                    ' With flag 0 the amount is 7/10 of H0037, rounded with cm.Round(…, 0, AwayFromZero),
                     ' plus H0036. For example, H0037 = 12,340 gives 8,638 + H0036. H0058 below
                     ' follows the same rule using H0057 and H0056.
                     Dim 前期H0038 As Decimal

@@ -297,7 +297,7 @@ Partial Public Class ClsKousin
 
                     Dim H0118 As Decimal
                     If dtHENY10114("tb1_入力フラグ02") = 0 Then
-                        ' 80% of the net amount is rounded to a whole number with mode 1, and
+                        ' 80% of the net amount is rounded to a whole number with AwayFromZero, and
                         ' H0036 is added on top. For example, H0117 = 1001 gives 800.8 before
                         ' rounding.
                         H0118 = cm.Round(H0117 * 8 / 10, 0, MidpointRounding.AwayFromZero) + H0036
@@ -550,7 +550,7 @@ Partial Public Class ClsKousin
                     strSQL += ",H0166 =  " & H0166
                     strSQL += ",H0167 =  " & H0307
                     ' H0308 is rounded again on write. When 入力フラグ09 is set, the manually stored
-                    ' H0168 is therefore also saved as a whole number under mode 1.
+                    ' H0168 is therefore also saved as a whole number under AwayFromZero.
                     strSQL += ",H0168 =  " & cm.Round(H0308, 0, MidpointRounding.AwayFromZero)
                     strSQL += ",H0173 =  " & ((H0171 - H0172) - H0174 - H0175) '現行
                     strSQL += ",H0177 =  " & H0317
@@ -563,7 +563,7 @@ Partial Public Class ClsKousin
                     strSQL += ",H0192 =  " & H0382
                     ' The ratio falls back to 0 when H0381 is 0. If() evaluates only the chosen
                     ' branch, so the division never runs on a zero total. For example, H0382 = 850
-                    ' and H0381 = 1000 give 0.85, stored to 4 decimal places with cm.Round mode 1.
+                    ' and H0381 = 1000 give 0.85, stored to 4 decimal places with cm.Round AwayFromZero.
                     strSQL += ",H0193 =  " & cm.Round(If(H0381 <> 0, H0382 / H0381, 0), _
                                                       4, _
                                                       MidpointRounding.AwayFromZero) '保険者別補正係数

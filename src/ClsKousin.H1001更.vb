@@ -164,7 +164,7 @@ Partial Public Class ClsKousin
                     Dim pH0123 = H0121 - H0122
                     Dim pH0133 = pH0113 + pH0123
                     ' The transfer amount is the section difference times the unit rate, made a
-                    ' whole amount. Example: 650 × 0.12345 = 80.24250 before cm.Round mode 1.
+                    ' whole amount. Example: 650 × 0.12345 = 80.24250 before cm.Round AwayFromZero.
                     Dim pH0135 = cm.Round(pH0133 * H0131, 0, MidpointRounding.AwayFromZero) '修・支給繰入
 
                     Dim pH0213 = H0211 - H0212
@@ -264,7 +264,7 @@ Partial Public Class ClsKousin
                     sql += ",H0533 =  " & pH0533
                     ' The ratio is 0 when the difference total is zero, which avoids division by
                     ' zero. Example: 1234 / 5000 gives 0.2468, kept to 4 decimal places by
-                    ' cm.Round mode 1.
+                    ' cm.Round AwayFromZero.
                     sql += ",H0534 =  " & cm.Round(If(pH0533 = 0, 0, pH0535 / pH0533), 4, MidpointRounding.AwayFromZero)
                     sql += ",H0535 =  " & pH0535
 

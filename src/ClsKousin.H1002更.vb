@@ -222,7 +222,7 @@ Partial Public Class ClsKousin
                     SQL += ",H0533 =  " & wH0533
                     ' The guard keeps a zero total from dividing by zero; H0534 is then 0.
                     ' Example: H0535 = 1,234 over H0533 = 5,000 gives 0.2468 before cm.Round(…, 4,
-                    ' 1).
+                    ' AwayFromZero).
                     SQL += ",H0534 =  " & cm.Round(If(wH0533 = 0, 0, wH0535 / wH0533), 4, MidpointRounding.AwayFromZero) '20150511 ゼロ除算対策
                     SQL += ",H0535 =  " & wH0535
 

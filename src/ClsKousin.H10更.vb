@@ -129,7 +129,7 @@ Partial Public Class ClsKousin
                     Dim 本人金額2 As Decimal = Refer2("HENY08002", "H1191", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), "")
                     Dim 本人支払2 As Decimal = CDec(dtH10("tb1_H0122"))
                     ' Bands 01 to 04 take their H0193 rate from HENY091, HENY0912, HENY0913 and
-                    ' HENY0914 in that order. The rate is passed through cm.Round(…, 5, 0), the
+                    ' HENY0914 in that order. The rate is passed through cm.Round(…, 5, ToEven), the
                     ' same call used again when it is written to xx34.
                     Dim 本人負担額 As Decimal = cm.Round(Refer2("HENY091", "H0193", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), ""), 5, MidpointRounding.ToEven)
                     Dim 本人給付 As Decimal = Refer2("HENY08003", "H1221", "NENDO = '" & dtH10("tb1_NENDO") & "'" & " And " & "TCD" & " = " & dtH10("tb1_TCD") & " And " & "HCD" & " = " & dtH10("tb1_HCD"), "")
@@ -164,7 +164,7 @@ Partial Public Class ClsKousin
                     Dim 差額_本人2 As Decimal = 本人金額2 - 本人支払2
                     Dim 差額計_本人 As Decimal = 差額_本人1 + 差額_本人2
                     Dim 負担金額計_本人 As Decimal = cm.Round(差額計_本人 * 本人負担額, 0, MidpointRounding.AwayFromZero)
-                    ' 32% share: 12345 * 32 / 100 = 3950.4 before cm.Round(…, 0, 1). Decimal keeps
+                    ' 32% share: 12345 * 32 / 100 = 3950.4 before cm.Round(…, 0, AwayFromZero). Decimal keeps
                     ' the intermediate 395040 exact.
                     Dim 七割給付額_本人 As Decimal = cm.Round(本人給付 * 32 / 100, 0, MidpointRounding.AwayFromZero)
                     Dim 差額_家族1 As Decimal = 本人件数 - Keisu_家族
@@ -195,7 +195,7 @@ Partial Public Class ClsKousin
                     Dim 給付額合計 As Decimal = 負担金額計_本人 + 負担金額計_家族 + 負担金額計_5 + 負担金額計_6
 
                     ' The SET list holds derived columns only. H0082 is half of H0081: for example
-                    ' 31 days gives 15.5 before cm.Round(…, 0, 1).
+                    ' 31 days gives 15.5 before cm.Round(…, 0, AwayFromZero).
                     Dim SqlUpdate2 As String = "UPDATE HENY11 SET "
                     SqlUpdate2 &= " H0053 =  " & 負担額_本人
                     SqlUpdate2 &= ",H0063 =  " & 負担額_家族
@@ -288,7 +288,7 @@ Partial Public Class ClsKousin
                     'H0533'[H0513']+[H0523')
                     SqlUpdate2 &= ",H0533 =  " & 返納合計
                     ' When 返納合計 is 0, the ratio is written as 0, because Decimal division by zero
-                    ' throws. For example, 86 / 700 = 0.122857… before cm.Round(…, 4, 1).
+                    ' throws. For example, 86 / 700 = 0.122857… before cm.Round(…, 4, AwayFromZero).
                     SqlUpdate2 &= ",H0534 =  " & cm.Round(If(返納合計 = 0, 0, 給付額合計 / 返納合計), 4, MidpointRounding.AwayFromZero)
                     SqlUpdate2 &= ",H0535 =  " & 給付額合計
                     SqlUpdate2 &= ",H0561 =  " & (本人給付 + 家族給付 + 給付額_5 + 給付額_6)

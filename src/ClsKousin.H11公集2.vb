@@ -62,7 +62,7 @@ Partial Public Class ClsKousin
                     Dim H0171 As Decimal = Refer2("HENY08002公", "H5252", "NENDO = '" & myReader("tb1_NENDO") & "'" & " And " & "TCD" & " = " & myReader("tb1_TCD") & " And " & "HCD" & " = " & myReader("tb1_HCD"), "")
                     Dim H0301 As Decimal = Refer2("HENY11公", "H0561", "NENDO = '" & myReader("tb1_NENDO") & "'" & " And " & "TCD" & " = " & myReader("tb1_TCD") & " And " & "HCD" & " = " & myReader("tb1_HCD"), "")
                     ' Each rate applies to a whole source amount before cm.Round. For example,
-                    ' H0041 = 1234 gives 394.88, which is then rounded to 0 places with mode 1.
+                    ' H0041 = 1234 gives 394.88, which is then rounded to 0 places with AwayFromZero.
                     Dim H0042 As Decimal = cm.Round((H0041 * 32) / 100, 0, MidpointRounding.AwayFromZero)
                     Dim H0052 As Decimal = cm.Round((H0051 * 40) / 100, 0, MidpointRounding.AwayFromZero)
                     Dim H0092 As Decimal = cm.Round((H0091 * 32) / 100, 0, MidpointRounding.AwayFromZero)

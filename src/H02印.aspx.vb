@@ -200,7 +200,7 @@ Public Class H02印
         ' Every row has HCD in 300–887. gikbn1 = 0 keeps only the session insurer, gikbn1 = 1
         ' keeps every insurer whose master SEL is 1, and any other value returns nothing.
         strsql += "  where tb1.NENDO =  '" & CStr(gﾈﾝﾄﾞ) & "' " _
-                & " and  tb1.TCD =  " & CStr(gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ.ToString) _
+                & " and  tb1.TCD =  " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ.ToString _
                 & "  and  ((tb1.HCD =  " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ.ToString & "  and   " & gikbn1.ToString & " = 0)" _
                 & " or ( (select SEL from 保険者マスタ where  TCD = tb1.TCD  and  HCD = tb1.HCD) " & " = 1 " & " and   " & gikbn1.ToString & "= 1))" _
                 & "  and  tb1.HCD between 300 and 887"

@@ -880,6 +880,12 @@ Partial Public Class HMENU2
                 DWNAME.Value = ""
                 DWPATH.Value = ""
 
+                '作業フォルダ配下のファイルのみ
+                Dim basePath As String = System.IO.Path.GetFullPath(System.Configuration.ConfigurationManager.AppSettings("WorkPath") & "\")
+                If Not System.IO.Path.GetFullPath(ファイルパス).StartsWith(basePath, StringComparison.OrdinalIgnoreCase) Then
+                    Throw New UnauthorizedAccessException("ファイルのパスが正しくありません。")
+                End If
+
                 Dim Response As System.Web.HttpResponse = System.Web.HttpContext.Current.Response
                 Response.Clear()
                 Response.Buffer = True

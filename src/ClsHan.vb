@@ -20,7 +20,7 @@ Public Class ClsHan
 Public Function Open() As Boolean
     Open = False
     Try
-        db.Connect("kokuho", "kokuho", "<password>", -1)
+        db.Connect("kokuho")
         ConFlg = True
         Open = True
     Catch ex As Exception
@@ -74,7 +74,7 @@ Public Function HS作(ByVal gNENDO As Date,
     strSql &= ";"
 
     Try
-        db.Connect("kokuho", "kokuho", "<password>", -1)
+        db.Connect("kokuho")
         ConFlg = True
         'データセットの取得
         HJ_reader = db.ExecuteSql2(strSql, -1)
@@ -154,7 +154,7 @@ Public Function HAN作成(ByVal gNENDO As Date,
     strSql &= ";"
 
     Try
-        db.Connect("kokuho", "kokuho", "<password>", -1)
+        db.Connect("kokuho")
         ConFlg = True
         'データセットの取得
         HJ_reader = db.ExecuteSql2(strSql, -1)
@@ -231,7 +231,7 @@ Public Function HAN更新(ByVal gNENDO As Date,
     strSql &= ";"
 
     Try
-        db.Connect("kokuho", "kokuho", "<password>", -1)
+        db.Connect("kokuho")
         ConFlg = True
         'データセットの取得
         HJ_reader = db.ExecuteSql2(strSql, -1)
@@ -528,7 +528,7 @@ Public Function HS画(ByVal gNENDO As Date,
     strSql &= ";"
 
     Try
-        db.Connect("kokuho", "kokuho", "<password>", -1)
+        db.Connect("kokuho")
         ConFlg = True
         'データセットの取得
         HJ_reader = db.ExecuteSql2(strSql, -1)
@@ -634,7 +634,7 @@ Public Function HS印(ByVal gNENDO As Date,
     strSql &= ";"
 
     Try
-        db.Connect("kokuho", "kokuho", "<password>", -1)
+        db.Connect("kokuho")
         ConFlg = True
         'データセットの取得
         HJ_reader = db.ExecuteSql2(strSql, -1)
@@ -696,7 +696,7 @@ Public Function HSK作(ByVal gTCD As Integer, ByVal gNENDO As Date) As Boolean
         strSql &= " SELECT * FROM 都道府県ﾏｽﾀ as t1"
         strSql &= "  WHERE TCD=" & gTCD
         strSql &= "    AND NOT EXISTS(SELECT TCD FROM 状況県F WHERE NENDO='" & gNENDO & "' AND TCD=t1.TCD AND DIV='H')"
-        db.Connect("kokuho", "kokuho", "<password>", -1)
+        db.Connect("kokuho")
         SQLReader = db.ExecuteSql2(strSql, -1)
         If SQLReader.HasRows = True Then
             Do While SQLReader.Read
@@ -777,7 +777,7 @@ Public Function HSK件(ByVal gTCD As Integer, ByVal gNENDO As Date) As Boolean
         ' H_ADD=0.
         strSql &= "   AND (SELECT H_ADD FROM 報告マスタ WHERE TCD=t1.TCD AND HCD=t1.HCD)<>0"
 
-        db.Connect("kokuho", "kokuho", "<password>", -1)
+        db.Connect("kokuho")
         SQLReader = db.ExecuteSql2(strSql, -1)
         '状況差分ＷＫを削除
         If SQLReader.HasRows = True Then
@@ -843,7 +843,7 @@ Public Function HSK更(ByVal gTCD As Integer, ByVal gNENDO As Date, ByVal gTEI A
         strSql &= "   AND TCD  = " & gTCD
         strSql &= "   AND DIV  = 'H'"
 
-        db.Connect("kokuho", "kokuho", "<password>", -1)
+        db.Connect("kokuho")
         SQLReader = db.ExecuteSql2(strSql, -1)
         If SQLReader.HasRows = True Then
             Do While SQLReader.Read
@@ -979,7 +979,7 @@ Public Function HSKCK(ByVal gTCD As Integer, ByVal gNENDO As Date) As Boolean
         strSql &= "   AND TCD  = " & gTCD
         strSql &= "   AND DIV  = 'H'"
 
-        db.Connect("kokuho", "kokuho", "<password>", -1)
+        db.Connect("kokuho")
         SQLReader = db.ExecuteSql2(strSql, -1)
         If SQLReader.HasRows = True Then
             Do While SQLReader.Read
@@ -1037,7 +1037,7 @@ Public Function HSK集(ByVal gTCD As Integer, ByVal gNENDO As Date) As Boolean
         strSql = ""
         strSql &= " SELECT * FROM 保険者マスタ"
         strSql &= "  WHERE TCD=" & gTCD & " AND HCD=0"
-        db.Connect("kokuho", "kokuho", "<password>", -1)
+        db.Connect("kokuho")
         SQLReader = db.ExecuteSql2(strSql, -1)
         If SQLReader.HasRows = True Then
             Do While SQLReader.Read
@@ -1131,7 +1131,7 @@ Public Function HSK画(ByVal gTCD As Integer, ByVal gNENDO As Date) As Boolean
         strSql &= "   AND t1.TCD   = " & gTCD
         strSql &= "   AND t1.HCD   = 0"
         strSql &= "   AND t1.DIV   = 'H'"
-        db.Connect("kokuho", "kokuho", "<password>", -1)
+        db.Connect("kokuho")
         SQLReader = db.ExecuteSql2(strSql, -1)
         If SQLReader.HasRows = True Then
             Do While SQLReader.Read
@@ -1172,7 +1172,7 @@ Public Function HSK印(ByVal gTCD As Integer, ByVal gNENDO As Date) As Boolean
         strSql &= "   AND t1.TCD   = " & gTCD
         strSql &= "   AND t1.HCD   = 0"
         strSql &= "   AND t1.DIV   = 'H'"
-        db.Connect("kokuho", "kokuho", "<password>", -1)
+        db.Connect("kokuho")
         SQLReader = db.ExecuteSql2(strSql, -1)
         If SQLReader.HasRows = True Then
             Do While SQLReader.Read
@@ -1213,7 +1213,7 @@ Public Function HSKCL(ByVal gTCD As Integer, ByVal gNENDO As Date) As Boolean
         strSql = ""
         strSql &= " SELECT * FROM 保険者マスタ"
         strSql &= "  WHERE TCD=" & gTCD & " AND HCD=0"
-        db.Connect("kokuho", "kokuho", "<password>", -1)
+        db.Connect("kokuho")
         SQLReader = db.ExecuteSql2(strSql, -1)
         If SQLReader.HasRows = True Then
             Do While SQLReader.Read
@@ -1305,7 +1305,7 @@ Public Function HSK完(ByVal gNENDO As Date, ByVal gTCD As Integer) As Boolean
     Dim ConFlg As Boolean = False
     HSK完 = False
     Try
-        db.Connect("kokuho", "kokuho", "<password>", -1)
+        db.Connect("kokuho")
         ConFlg = True
         '県状況表の当月レコードを取得
         strSql = ""
@@ -1356,7 +1356,7 @@ Public Function HSFD1(ByVal gNENDO As Date, ByVal gTCD As Integer, ByVal gHCD As
     Dim ConFlg As Boolean = False
     HSFD1 = False
     Try
-        db.Connect("kokuho", "kokuho", "<password>", -1)
+        db.Connect("kokuho")
         ConFlg = True
         strSql = ""
         strSql &= "SELECT *"
@@ -1404,7 +1404,7 @@ Public Function HTFD1(ByVal gNENDO As Date, ByVal gTCD As Integer, ByVal gHCD As
     Dim ConFlg As Boolean = False
     HTFD1 = False
     Try
-        db.Connect("kokuho", "kokuho", "<password>", -1)
+        db.Connect("kokuho")
         ConFlg = True
         strSql = ""
         strSql &= "SELECT *"

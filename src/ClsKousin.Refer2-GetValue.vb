@@ -124,7 +124,7 @@ Partial Public Class ClsKousin
         sql = sql & ";"
 
         Try
-            db.Connect("kokuho", "DB_PASSWORD", "kokuho", -1)
+            db.Connect("kokuho")
             reader = db.ExecuteSql2(sql, -1)
             If reader.HasRows Then
                 reader.Read()

@@ -41,7 +41,7 @@ Public Class ClsMaeh
     Public Function Open() As Boolean
         Open = False
         Try
-            db.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            db.Connect("kokuho")
             ConFlg = True
 
             Return True

@@ -50,7 +50,7 @@ Partial Public Class ClsPrintH
             PdfUrl = System.Configuration.ConfigurationManager.AppSettings("PdfUrl")
 
             'DB接続
-            db.Connect(gdsn, "kokuho", "YOUR_DB_PASSWORD", -1)
+            db.Connect(gdsn)
             ConFlg = True
 
             Open = True

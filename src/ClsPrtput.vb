@@ -37,7 +37,7 @@ Partial Public Class ClsPrtput
         ' rethrown.
         Open = False
         Try
-            db.Connect2(gdsn, "kokuho", "DB_PASSWORD_PLACEHOLDER", -1)
+            db.Connect2(gdsn)
             ConFlg = True
             Open = True
         Catch e As Exception

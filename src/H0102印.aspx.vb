@@ -64,7 +64,7 @@ Public Class H0102印
         strSQL = Sql_Select_Set()
 
         Try
-            da.Connect("kokuho", "kokuho", "<db-password>", -1)
+            da.Connect("kokuho")
             srDtSet = da.ExecuteSql3(strSQL, -1)
 
             ReportViewer1.Reset()

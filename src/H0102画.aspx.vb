@@ -173,7 +173,7 @@ Public Class H0102画
         Data_Set = False
         Sql = Sql_Select_Set() ''選択用ＳＱＬ文の設定
         Try
-            Db.Connect("kokuho", "kokuho", "kokuho", -1)
+            Db.Connect("kokuho")
 
             Rd = Db.ExecuteSql2(Sql, -1)
             ' With no row for the key, the text boxes keep their markup values and gupdchk stays
@@ -246,7 +246,7 @@ Public Class H0102画
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
-            Db.Connect("kokuho", "kokuho", "kokuho", -1)
+            Db.Connect("kokuho")
             FLG_BEGIN_TRANSACTION = True
             Db.BeginTransaction()
 
@@ -737,7 +737,7 @@ Public Class H0102画
         gupdchk_old(2) = gupdchk(2)
 
         Try
-            Db.Connect("kokuho", "kokuho", "kokuho", -1)
+            Db.Connect("kokuho")
             ' The update, ClsKousin and the reload share this one transaction. The overloads that
             ' take Db log and rethrow, so any failure reaches the catch below and rolls everything
             ' back.
@@ -839,7 +839,7 @@ Public Class H0102画
             If cm.Refer2("変更有無表", "FLG32", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
 
                 Try
-                    Db.Connect("kokuho", "kokuho", "kokuho", -1)
+                    Db.Connect("kokuho")
                     Db.ExecuteSql5(sql, -1)
                 Catch ex As Exception
                     JMsgBox("戻るボタン_Click", ex.Message)

@@ -59,7 +59,7 @@ Public Class H01公印
         Dim Sql As String = Sql_Select_Set()
 
         Try
-            Con.Connect("kokuho", "kokuho", "<password>", -1)
+            Con.Connect("kokuho")
             ds1 = Con.ExecuteSql3(Sql, -1)   ' 自動処理
 
             ' Reset clears any earlier report path and data sources before they are set again.

@@ -183,7 +183,7 @@ Public Class H01公画
 
         sql = Sql_Select_Set()
         Try
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
             dbRead = db.ExecuteSql2(sql, -1)
             If dbRead.HasRows Then
                 dbRead.Read()
@@ -564,7 +564,7 @@ Public Class H01公画
         Array.Copy(gupdchk, work, 9)
 
         Try
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
             db.BeginTransaction()
             Call Data_Update(db)
             Dim wk_Kousin As New ClsKousin(db)

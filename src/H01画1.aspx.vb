@@ -180,7 +180,7 @@ Public Class H01画1
         StrSql = Sql_Select_Set()
 
         Try
-            dbWK.Connect("kokuho", "kokuho", "kokuho", -1)
+            dbWK.Connect("kokuho")
             Rd = dbWK.ExecuteSql2(StrSql, -1)
             If Rd.HasRows Then
                 Rd.Read()
@@ -251,7 +251,7 @@ Public Class H01画1
         gupdchk(0) = dtToday.ToString("yyyy/MM/dd HH:mm:ss") & dtToday.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
-            dbWK.Connect("kokuho", "kokuho", "kokuho", -1)
+            dbWK.Connect("kokuho")
             ' The flag is set right after Connect, so a failed connect skips rollback and
             ' disconnect.
             tran_flg = True
@@ -675,7 +675,7 @@ Public Class H01画1
 
         Try
 
-            dbSQL.Connect("kokuho", "kokuho", "kokuho", -1)
+            dbSQL.Connect("kokuho")
             dbSQL.BeginTransaction()
 
             '更新
@@ -768,7 +768,7 @@ Public Class H01画1
             If cm.Refer2("変更有無表", "FLG30", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
 
                 Try
-                    dbSQL.Connect("kokuho", "kokuho", "kokuho", -1)
+                    dbSQL.Connect("kokuho")
                     dbSQL.ExecuteSql5(WStr, -1)
                 Finally
                     dbSQL.Disconnect()

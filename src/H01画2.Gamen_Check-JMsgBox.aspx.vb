@@ -461,7 +461,7 @@ Partial Public Class H01画2
             Try
 
                 ''--- データベース接続
-                objDB.Connect("kokuho", "kokuho", "kokuho", -1)
+                objDB.Connect("kokuho")
                 objDB.BeginTransaction()
 
                 ''--- 登録データのセット
@@ -539,7 +539,7 @@ Partial Public Class H01画2
             Dim objDB As OdbcDbIf = New OdbcDbIf
             Dim strSQL As String = "Delete From HENY01 Where NENDO ='" & CStr(gﾈﾝﾄﾞ) & "' And TCD = " & CStr(gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ) & " And HCD = " & CStr(gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ) & ";"
             If cm.Refer2("変更有無表", "FLG30", "NENDO ='" & CStr(gﾈﾝﾄﾞ) & "' And TCD = " & CStr(gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ) & " And HCD = " & CStr(gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ), "") = 0 Then
-                objDB.Connect("kokuho", "kokuho", "kokuho", -1)
+                objDB.Connect("kokuho")
                 Try
                     objDB.ExecuteSql5(strSQL, -1)
                 Finally

@@ -250,7 +250,7 @@ Partial Public Class H01画2
         sql = Sql_Select_Set()
 
         Try
-            db.Connect("kokuho", "kokuho", "kokuho", -1)   'DB接続(オープン)
+            db.Connect("kokuho")   'DB接続(オープン)
             dr = db.ExecuteSql2(sql, -1)    'SELECT実行
 
             ' Only the first row is read. The where clause names one year, one prefecture and one
@@ -330,7 +330,7 @@ Partial Public Class H01画2
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
             'DB更新
-            db.Connect("kokuho", "kokuho", "kokuho", -1)    'DBオープン
+            db.Connect("kokuho")    'DBオープン
             Dbconect = True
             db.BeginTransaction()   'トランザクションの開始
 

@@ -84,7 +84,7 @@ Public Class H02印
         strsql = Sql_Select_Set()  'SQL作成
 
         Try
-            objDb.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)         'DB接続
+            objDb.Connect("kokuho")         'DB接続
             myDs = objDb.ExecuteSql3(strsql, -1)                    'SQL実行
 
             ' Reset clears any earlier report definition and data sources before DataSet1 is

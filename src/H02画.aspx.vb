@@ -183,7 +183,7 @@ Public Class H02画
         strSQL = Sql_Select_Set()
 
         Try
-            cn.Connect("kokuho", "kokuho", "kokuho", -1)
+            cn.Connect("kokuho")
             Rd = cn.ExecuteSql2(strSQL, -1)
 
             ' With no matching row, the boxes keep their markup values and gupdchk is not
@@ -258,7 +258,7 @@ Public Class H02画
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
-            cn.Connect("kokuho", "kokuho", "kokuho", -1)
+            cn.Connect("kokuho")
             bGaibuCn = True
             cn.BeginTransaction()
 
@@ -849,7 +849,7 @@ Public Class H02画
         UpdChk(2) = gupdchk(2)
 
         Try
-            cn.Connect("kokuho", "kokuho", "kokuho", -1)
+            cn.Connect("kokuho")
             cn.BeginTransaction()
             ' Clearing the back button's OnClientClick after the commit below marks the data as saved.
             ' OnClientClick survives postbacks in ViewState, and 戻るボタン_Click reads it to choose
@@ -942,7 +942,7 @@ Public Class H02画
             RcdCnt = cm.Refer2("変更有無表", "FLG01", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
             If RcdCnt = 0 Then
                 Try
-                    cn.Connect("kokuho", "kokuho", "kokuho", -1)         'DBへコネクト
+                    cn.Connect("kokuho")         'DBへコネクト
                     cn.ExecuteSql5(s, -1)
                 Finally
                     cn.Disconnect()

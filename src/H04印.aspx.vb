@@ -72,7 +72,7 @@ Public Class H04印
 
         Try
             'データベースに接続
-            Call odbc.Connect("kokuho", "kokuho", "kokuho", -1)
+            Call odbc.Connect("kokuho")
 
             'データテーブル作成
             dset = odbc.ExecuteSql3(sSelect, -1)

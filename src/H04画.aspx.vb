@@ -195,7 +195,7 @@ Public Class H04画
         Try
 
             'データベース接続
-            db.Connect("kokuho", "kokuho", "<DB_PASSWORD>", -1)
+            db.Connect("kokuho")
 
             rd = db.ExecuteSql2(SQLtxt, -1)
             If rd.HasRows = True Then
@@ -285,7 +285,7 @@ Public Class H04画
         Try
 
             'データベース接続
-            db.Connect("kokuho", "kokuho", "<DB_PASSWORD>", -1)
+            db.Connect("kokuho")
             fCloseDb = True
 
             'トランザクション開始
@@ -935,7 +935,7 @@ Public Class H04画
         svgupdchk(2) = gupdchk(2)
         Try
             'データベース接続
-            db.Connect("kokuho", "kokuho", "<DB_PASSWORD>", -1)
+            db.Connect("kokuho")
 
             'トランザクション開始
             db.BeginTransaction()
@@ -1028,7 +1028,7 @@ Public Class H04画
             ' is zero. Any other value keeps the row.
             If val = 0 Then
                 Try
-                    db.Connect("kokuho", "kokuho", "<DB_PASSWORD>", -1)
+                    db.Connect("kokuho")
                     db.ExecuteSql5(StrSql, -1)
                 Finally
                     db.Disconnect()

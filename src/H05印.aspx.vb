@@ -63,7 +63,7 @@ Public Class H05印
         Dim sql As String = Sql_Select_Set()
 
         Try
-            OdbcDbIf.Connect("kokuho", "kokuho", "DB_PASSWORD", -1)
+            OdbcDbIf.Connect("kokuho")
             ds = OdbcDbIf.ExecuteSql3(sql, -1)
 
             ' Reset clears the previous report definition and data sources, so DataSet1 is not

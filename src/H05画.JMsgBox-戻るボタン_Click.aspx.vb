@@ -176,7 +176,7 @@ Partial Public Class H05画
             sav_updChk(1) = gupdchk(1)
             sav_updChk(2) = gupdchk(2)
             Try
-                OraDB.Connect("kokuho", "kokuho", "kokuho", -1)
+                OraDB.Connect("kokuho")
                 OraDB.BeginTransaction()
 
                 'データ更新
@@ -241,7 +241,7 @@ Partial Public Class H05画
             Dim sql As String = "Delete From HENY06 Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
             If cm.Refer2("変更有無表", "FLG03", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 Try
-                    ODB.Connect("kokuho", "kokuho", "kokuho", -1)
+                    ODB.Connect("kokuho")
                     ODB.ExecuteSql5(sql, -1)
                 Finally
                     ODB.Disconnect()

@@ -285,7 +285,7 @@ Partial Public Class H05画
         SQL = Sql_Select_Set() 'SQL文取得
 
         Try
-            db1.Connect("kokuho", "kokuho", "kokuho", -1)
+            db1.Connect("kokuho")
             dr = db1.ExecuteSql2(SQL, -1)
             '取得したデータを予算項目に移送
             If dr.HasRows Then
@@ -361,7 +361,7 @@ Partial Public Class H05画
 
         Try
             'データベースコネクト（会社フォルダは手動 ）
-            db1.Connect("kokuho", "kokuho", "kokuho", -1)
+            db1.Connect("kokuho")
             'トランザクションスタート
             AutoTrn = True
             db1.BeginTransaction()

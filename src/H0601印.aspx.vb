@@ -66,7 +66,7 @@ Public Class H0601印
 
         Try
             ' DB接続
-            odc.Connect("kokuho", "kokuho", "kokuho", -1)
+            odc.Connect("kokuho")
             ' SELECT文実行（抽出結果はデータセットに保持）
             ds = odc.ExecuteSql3(strSQL, -1)
 

@@ -551,7 +551,7 @@ Public Class H0601画
 
         Try
             'DBのオープン
-            cn.Connect("kokuho", "kokuho", "<db-password>", -1)
+            cn.Connect("kokuho")
             'データの取得処理
             Rd = cn.ExecuteSql2(StrSql, -1)
             ' When no row matches, the fields keep their markup values and gupdchk is not
@@ -645,7 +645,7 @@ Public Class H0601画
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
             'DBのオープン
-            cn.Connect("kokuho", "kokuho", "<db-password>", -1)
+            cn.Connect("kokuho")
             ' dbopen records that Connect returned. The catch rolls back and disconnects only a
             ' connection that was actually opened.
             dbopen = True
@@ -1269,7 +1269,7 @@ Public Class H0601画
         bakupdchk(2) = gupdchk(2)
 
         Try
-            cn.Connect("kokuho", "kokuho", "<db-password>", -1)
+            cn.Connect("kokuho")
             cn.BeginTransaction()
 
             ' Data_Update(cn) throws on any failure, including a lock conflict, so the steps after
@@ -1365,7 +1365,7 @@ Public Class H0601画
             ' On cancel, the rows for this year, prefecture and insurer are deleted only when the
             ' FLG55 lookup returns 0. Otherwise the cancel only writes the log entry.
             If cm.Refer2("変更有無表", "FLG55", "NENDO ='" & CStr(gﾈﾝﾄﾞ) & "' And TCD = " & CStr(gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ) & " And HCD = " & CStr(gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ), "") = 0 Then
-                cn.Connect("kokuho", "kokuho", "<db-password>", -1)
+                cn.Connect("kokuho")
                 Try
                     cn.ExecuteSql5(StrSql, -1)   'SQL実行
                 Finally

@@ -75,7 +75,7 @@ Public Class H0602印
 
         Try
             '6.データベースへ接続
-            Conn.Connect("kokuho", "kokuho", "kokuho", -1)
+            Conn.Connect("kokuho")
 
             '7.SQL文実行
             Ds = Conn.ExecuteSql3(Sql, -1)

@@ -244,7 +244,7 @@ Public Class H0602画
         sql = Sql_Select_Set()
         Try
             'db接続
-            cnDB.Connect("kokuho", "kokuho", "kokuho", -1)
+            cnDB.Connect("kokuho")
             'Sql文実行
             Rd = cnDB.ExecuteSql2(sql, -1)
             'データ取得
@@ -336,7 +336,7 @@ Public Class H0602画
 
         Try
             'db接続
-            cnDB.Connect("kokuho", "kokuho", "kokuho", -1)
+            cnDB.Connect("kokuho")
             DB_Open = True
             'トランザクション開始
             cnDB.BeginTransaction()
@@ -901,7 +901,7 @@ Public Class H0602画
             ' commit either all of them take effect or none do.
             Try
                 'db接続
-                cnDB.Connect("kokuho", "kokuho", "kokuho", -1)
+                cnDB.Connect("kokuho")
                 'トランザクション開始
                 cnDB.BeginTransaction()
                 '更新処理
@@ -1000,7 +1000,7 @@ Public Class H0602画
             Dim sql As String
             sql = "Delete From HENY072 Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
             If cm.Refer2("変更有無表", "FLG56", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
-                cnDB.Connect("kokuho", "kokuho", "kokuho", -1)
+                cnDB.Connect("kokuho")
                 Try
                     cnDB.ExecuteSql5(sql, -1)       'sql文実行
                 Finally

@@ -63,7 +63,7 @@ Partial Public Class H06公印
 
 		Try
 
-			cn.Connect("kokuho", "kokuho", "kokuho", -1)
+			cn.Connect("kokuho")
 
 			'実行
 			ds = cn.ExecuteSql3(Sql, -1)

@@ -71,7 +71,7 @@ Public Class H06印
 
         Dim sql1 As String = Sql_Select_Set()
         Try
-            MainLN.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            MainLN.Connect("kokuho")
             MainDS = MainLN.ExecuteSql3(sql1, -1)
 
             ' Reset clears any earlier report definition and data sources before DataSet1 is

@@ -252,7 +252,7 @@ Public Class H06画
         ' On error the message is shown through JMsgBox and False is returned; nothing is
         ' rethrown.
         Try
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
             adoRs = db.ExecuteSql2(strsql, -1)
 
             'データがある場合
@@ -336,7 +336,7 @@ Public Class H06画
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
             sqlcnf = True
             db.BeginTransaction()
 
@@ -945,7 +945,7 @@ Public Class H06画
             udParam(2) = gupdchk(2)
 
             Try
-                db.Connect("kokuho", "kokuho", "kokuho", -1)
+                db.Connect("kokuho")
                 ' The update, the recalculation and the re-read share one transaction, so a
                 ' failure in any of them leaves the row as it was.
                 db.BeginTransaction()
@@ -1037,7 +1037,7 @@ Public Class H06画
             ' the row even though the entries are abandoned.
             If cm.Refer2("変更有無表", "FLG04", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
 
-                db.Connect("kokuho", "kokuho", "kokuho", -1)
+                db.Connect("kokuho")
                 Try
                     db.ExecuteSql5(strsql, -1)
                 Finally

@@ -47,7 +47,7 @@ Public Class H0701Z印
         Dim rsql As String
         rsql = Sql_Select_Set()
         Try
-            odb.Connect("kokuho", "kokuho", "<DB_PASSWORD>", -1)
+            odb.Connect("kokuho")
             dtSet = odb.ExecuteSql3(rsql, -1)
 
             '【レポートの設定】--------------------------

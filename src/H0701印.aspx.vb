@@ -76,7 +76,7 @@ Public Class H0701印
         'データベースへの接続
         Dim sSql1 As String = Sql_Select_Set()
         Try
-            odbc.Connect("kokuho", "kokuho", "kokuho", -1)
+            odbc.Connect("kokuho")
 
             ds = odbc.ExecuteSql3(sSql1, -1)
 

@@ -24,7 +24,7 @@ Partial Public Class H0701画
 
         Try
 
-            db_reader.Connect("kokuho", "kokuho", "kokuho")
+            db_reader.Connect("kokuho")
 
             dr = db_reader.ExecuteSql2(sql)
 
@@ -109,7 +109,7 @@ Partial Public Class H0701画
 
         Try
 
-            db_update.Connect("kokuho", "kokuho", "kokuho")
+            db_update.Connect("kokuho")
             ' Set as soon as the connection is open. A failed Connect then skips the rollback and
             ' disconnect in the handler.
             wintrn = True

@@ -396,7 +396,7 @@ Partial Public Class H0701画
         ' failure in any of them, including Data_Set, rolls back the update as well.
         Try
             ' データベース接続
-            oDbIf.Connect("kokuho", "kokuho", "kokuho", -1)
+            oDbIf.Connect("kokuho")
 
             ' トランザクション開始
             oDbIf.BeginTransaction()
@@ -522,7 +522,7 @@ Partial Public Class H0701画
             ' and insurer returns 0. Otherwise the rows are kept and only the cancel is logged.
             If cm.Refer2("変更有無表", "FLG21", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 ' データベース接続
-                oDbIf.Connect("kokuho", "kokuho", "kokuho", -1)
+                oDbIf.Connect("kokuho")
 
                 Try
                     Call oDbIf.ExecuteSql5(wHenko, -1)

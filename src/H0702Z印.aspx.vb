@@ -78,7 +78,7 @@ Partial Public Class H0702Z印
         SqlSelect = Sql_Select_Set()
         Try
             '接続
-            odc.Connect("kokuho", "kokuho", "kokuho", -1)
+            odc.Connect("kokuho")
 
             'Select SQL実行()
 

@@ -261,7 +261,7 @@ Public Class H0702Z画
 
         Try
             ' ＳＱＬ実行
-            odbc.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            odbc.Connect("kokuho")
             Rd = odbc.ExecuteSql2(sSql, -1)
 
             ' 画面項目セット
@@ -340,7 +340,7 @@ Public Class H0702Z画
         ' データ更新処理
         '---------------------------------------------------------
         Try
-            db.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            db.Connect("kokuho")
             bDB = True
             db.BeginTransaction()
 
@@ -694,7 +694,7 @@ Public Class H0702Z画
             '-------------------------------------------
             ' 更新処理実行
             '-------------------------------------------
-            odbc.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            odbc.Connect("kokuho")
             odbc.BeginTransaction()
             Data_Update(odbc)
             Dim new_data As New ClsKousin(odbc)
@@ -764,7 +764,7 @@ Public Class H0702Z画
 
             If FLG61 = 0 Then
 
-                odbc.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+                odbc.Connect("kokuho")
                 Try
                     odbc.ExecuteSql5(SQL1, -1)
                 Finally

@@ -69,7 +69,7 @@ Partial Public Class H0702印
         Try
 
             '１．データベース接続
-            odbRepD.Connect("kokuho", "kokuho", "PASSWORD_PLACEHOLDER", -1)
+            odbRepD.Connect("kokuho")
 
             '２．レコード抽出
             DS = odbRepD.ExecuteSql3(sSql, -1)

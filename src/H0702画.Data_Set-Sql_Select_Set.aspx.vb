@@ -19,7 +19,7 @@ Partial Public Class H0702画
         Dim blnRtn As Boolean = False
         strSQL = Sql_Select_Set()
         Try
-            dbIf.Connect("kokuho", "kokuho", "kokuho", -1)
+            dbIf.Connect("kokuho")
             OdbcReader = dbIf.ExecuteSql2(strSQL, -1)
             ' Only the first row is read. The join keys plus the WHERE clause select at most one
             ' record per key.
@@ -94,7 +94,7 @@ Partial Public Class H0702画
         ' three digits, so Substring(0, 20) never runs past the end.
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
-            dbIf.Connect("kokuho", "kokuho", "kokuho", -1)
+            dbIf.Connect("kokuho")
             ' Set after Connect and before BeginTransaction. A failed connect skips rollback and
             ' disconnect in the handler, while a failure from BeginTransaction onward still rolls
             ' back.

@@ -337,7 +337,7 @@ Partial Public Class H0702画
         retUpdChk(2) = gupdchk(2)
 
         Try
-            cnDB.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            cnDB.Connect("kokuho")
 
             ' Everything from here to CommitTransaction shares this transaction. Any exception in
             ' the update, the recalculations or Data_Set lands in Catch.
@@ -445,7 +445,7 @@ Partial Public Class H0702画
             Dim FLG22 As Decimal = cm.Refer2("変更有無表", "FLG22", "NENDO ='" & CStr(gﾈﾝﾄﾞ) & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
             '上位互換フラグが立っていない場合
             If FLG22 = 0 Then
-                cnDB.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+                cnDB.Connect("kokuho")
                 Try
                     cnDB.ExecuteSql5(AllSQL, -1)
                 Finally

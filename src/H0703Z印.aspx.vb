@@ -65,7 +65,7 @@ Partial Public Class H0703Z印
         a_Sql = Sql_Select_Set()
 
         Try
-            odbc.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)     '----------------------------------ODBCクラスの使用宣言(接続)
+            odbc.Connect("kokuho")     '----------------------------------ODBCクラスの使用宣言(接続)
             ds = odbc.ExecuteSql3(a_Sql, -1)
 
             ' Reset clears any earlier report definition and data sources before the new path and

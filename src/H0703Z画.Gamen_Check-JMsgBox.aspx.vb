@@ -462,7 +462,7 @@ Partial Public Class H0703Z画
             UpdChkTmp(1) = gupdchk(1) '-20210209 タイムスタンプ対応 
             UpdChkTmp(2) = gupdchk(2) '-20210209 タイムスタンプ対応 
             Try
-                dbItem.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+                dbItem.Connect("kokuho")
                 ' The update, the three ClsKousin recalculations and Data_Set all run in this one
                 ' transaction, so a failure at any step rolls back the saved amounts and the
                 ' recalculated totals together.
@@ -545,7 +545,7 @@ Partial Public Class H0703Z画
             ' already approved survive a cancel.
             If cm.Refer2("変更有無表", "FLG62", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 Try
-                    dbItem.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+                    dbItem.Connect("kokuho")
                     dbItem.ExecuteSql5(wSql, -1)
                 Finally
                     dbItem.Disconnect()

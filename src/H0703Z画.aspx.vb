@@ -287,7 +287,7 @@ Partial Public Class H0703Z画
 
         Try
             'OPEN
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
 
             '排他制御型
             dbread = db.ExecuteSql2(sel_cmd, -1)
@@ -374,7 +374,7 @@ Partial Public Class H0703Z画
 
         Try
             'OPEN
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
 
             ' Set before BeginTransaction, so any failure from here on reaches the rollback
             ' branch. A failed Connect leaves it False, and then no rollback or disconnect is

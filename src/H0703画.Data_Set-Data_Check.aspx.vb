@@ -36,8 +36,7 @@ Partial Public Class H0703画
 
         Try
             'サーバー接続
-            db.Connect("kokuho", "kokuho",
-                        "kokuho", -1)
+            db.Connect("kokuho")
             dr = db.ExecuteSql2(strSQL, -1)
             ' With no row found, Gamen_Set is skipped and the screen keeps its current values, yet
             ' the load still counts as success.
@@ -123,8 +122,7 @@ Partial Public Class H0703画
 
         Try
             'サーバー接続
-            db.Connect("kokuho", "kokuho",
-                        "kokuho", -1)
+            db.Connect("kokuho")
             ' Marks that the connection is open, so the Catch rolls back and disconnects only when
             ' a connection exists.
             sendFlg = True

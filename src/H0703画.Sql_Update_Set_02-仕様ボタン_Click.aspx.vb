@@ -966,7 +966,7 @@ Partial Public Class H0703画
         Try
             ' The connection opens inside the Try, so a failed connect still reaches the Catch and
             ' the Finally.
-            db.Connect("kokuho", "kokuho", "DB_PASSWORD_PLACEHOLDER", -1)
+            db.Connect("kokuho")
             ' Everything from Data_Update through Data_Set runs inside this one transaction. The
             ' entered figures and the dependent totals are committed together, or rolled back
             ' together if any step throws.

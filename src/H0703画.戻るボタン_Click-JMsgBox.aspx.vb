@@ -42,7 +42,7 @@ Partial Public Class H0703画
             ' only writes the log.
             If FLG23 = 0 Then
                 Try
-                    myDB.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+                    myDB.Connect("kokuho")
                     myDB.ExecuteSql5(Sql, -1)
                 Finally
                     myDB.Disconnect()

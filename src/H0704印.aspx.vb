@@ -79,7 +79,7 @@ Public Class H0704印
 
         Try
 
-            lio_DB.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            lio_DB.Connect("kokuho")
 
             lio_Ds = lio_DB.ExecuteSql3(Sql_Select, -1)
 

@@ -79,7 +79,7 @@ Public Class H07AZ印
 
         Try
             '接続開始
-            odb.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            odb.Connect("kokuho")
             ds1 = odb.ExecuteSql3(sSql, -1)
 
             ' Reset drops the previous report definition and data sources before new ones are

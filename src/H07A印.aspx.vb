@@ -81,7 +81,7 @@ Public Class H07A印
         Sql = Sql_Select_Set()
         Try
             'データベースに接続します。
-            odbc.Connect("kokuho", "kokuho", "<db-password>", -1)
+            odbc.Connect("kokuho")
 
             ds = odbc.ExecuteSql3(Sql, -1)
 

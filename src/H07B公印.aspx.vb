@@ -52,7 +52,7 @@ Public Class H07B公印
         str_DATA = Sql_Select_Set()
 
         Try
-            con.Connect("kokuho", "kokuho", "kokuho", -1)
+            con.Connect("kokuho")
 
             ds1 = con.ExecuteSql3(str_DATA, -1)
 

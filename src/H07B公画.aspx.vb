@@ -138,7 +138,7 @@ Public Class H07B公画
         Try
 
             '接続文字列をコールすれば、中に入っている情報がコネクションオブジェクトに渡り接続されます
-            OdbcDb.Connect("kokuho", "kokuho", "<password>", -1)
+            OdbcDb.Connect("kokuho")
             '読込実行する場合
             Rd = OdbcDb.ExecuteSql2(SQLcmd, -1)
 
@@ -510,7 +510,7 @@ Public Class H07B公画
         Array.Copy(gupdchk, updchk_back, 9)
         '
         Try
-            db.Connect("kokuho", "kokuho", "<password>", -1)
+            db.Connect("kokuho")
 
             ' トランザクション開始
             db.BeginTransaction()

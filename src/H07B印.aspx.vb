@@ -67,7 +67,7 @@ Public Class H07B印
 
         Try
 
-            odbc.Connect("kokuho", "kokuho", "<password>", -1)
+            odbc.Connect("kokuho")
 
             ds = odbc.ExecuteSql3(SQLStr, -1)
 

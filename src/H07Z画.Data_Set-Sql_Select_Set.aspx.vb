@@ -39,7 +39,7 @@ Partial Public Class H07Z画
 
         Try
             'DB接続
-            db.Connect("kokuho", "kokuho", "YOUR_PASSWORD", -1)
+            db.Connect("kokuho")
 
             'SQL実行
             dbReadOdbc = db.ExecuteSql2(sqlstr, -1)

@@ -369,7 +369,7 @@ Partial Public Class H07Z画
         ' restore the values read with the page.
         Array.Copy(gupdchk, backup_updchk, 9)
         Try
-            db1.Connect("kokuho", "kokuho", "kokuho", -1)
+            db1.Connect("kokuho")
             db1.BeginTransaction()
 
             ' データ更新
@@ -487,7 +487,7 @@ Partial Public Class H07Z画
             ' prefecture and insurer. Otherwise the rows stay and only the cancel is logged.
             If cm.Refer2("変更有無表", "FLG59", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 Try
-                    db1.Connect("kokuho", "kokuho", "kokuho", -1)
+                    db1.Connect("kokuho")
                     'SQL実行
                     db1.ExecuteSql5(DeleteSQL, -1)
                 Finally

@@ -21,7 +21,7 @@ Partial Public Class H07画
         Try
 
             ' 接続文字列
-            cn.Connect("kokuho", "kokuho", "kokuho", -1)
+            cn.Connect("kokuho")
             dbReader = cn.ExecuteSql2(Sql, -1)
 
             If (dbReader.HasRows) Then
@@ -119,7 +119,7 @@ Partial Public Class H07画
 
         Try
             ' 接続文字列
-            cn.Connect("kokuho", "kokuho", "kokuho", -1)
+            cn.Connect("kokuho")
 
             ' Set only after Connect succeeds, so the catch rolls back and disconnects only a
             ' connection that was actually opened.

@@ -232,7 +232,7 @@ Partial Public Class H07画
 
             ' Everything from Data_Update to Data_Set shares one transaction. Any exception rolls
             ' all of it back, including the six JUD steps.
-            KoshinDB.Connect("kokuho", "kokuho", "kokuho", -1)
+            KoshinDB.Connect("kokuho")
             KoshinDB.BeginTransaction()
 
             Data_Update(KoshinDB)
@@ -329,7 +329,7 @@ Partial Public Class H07画
             ' stay, but the cancel is still logged.
             If cm.Refer2("変更有無表", "FLG20", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 Try
-                    KoshinDB.Connect("kokuho", "kokuho", "kokuho", -1)
+                    KoshinDB.Connect("kokuho")
                     KoshinDB.ExecuteSql5(Delsql, -1)
                 Finally
                     KoshinDB.Disconnect()

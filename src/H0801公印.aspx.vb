@@ -85,7 +85,7 @@ Public Class H0801公印
         sSQL = Sql_Select_Set()
 
         Try
-            db_Odbc.Connect("kokuho", "kokuho", "<password>", -1)
+            db_Odbc.Connect("kokuho")
 
             ds = db_Odbc.ExecuteSql3(sSQL, -1)
 

@@ -87,7 +87,7 @@ Public Class H0801印
 
         Try
 
-            cnw.Connect("kokuho", "kokuho", "kokuho", -1)
+            cnw.Connect("kokuho")
 
             dsw = cnw.ExecuteSql3(strsql)                       'SELECT実行()
 

@@ -162,7 +162,7 @@ Partial Public Class H0801画
         wupdchk(0) = gupdchk(0) : wupdchk(1) = gupdchk(1) : wupdchk(2) = gupdchk(2)
 
         Try
-            dbsub.Connect("kokuho", "kokuho", "kokuho", -1)             '2015/12/08変更,2020/05/29 Citrix対応
+            dbsub.Connect("kokuho")             '2015/12/08変更,2020/05/29 Citrix対応
             dbsub.BeginTransaction()
 
             Data_Update(dbsub)
@@ -210,7 +210,7 @@ Partial Public Class H0801画
             Dim dbsub As New OdbcDbIf                             '2020/04/07 Citrix対応
             Dim delsql As String = "Delete From HENY091 Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
             If cm.Refer2("変更有無表", "FLG10", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
-                dbsub.Connect("kokuho", "kokuho", "kokuho", -1)
+                dbsub.Connect("kokuho")
                 Try
                     dbsub.ExecuteSql5(delsql, -1)
                 Finally

@@ -342,7 +342,7 @@ Partial Public Class H0801画
         SqlSel = Sql_Select_Set()
 
         Try
-            Dbcn.Connect("kokuho", "kokuho", "<db-password>", -1)
+            Dbcn.Connect("kokuho")
             dr = Dbcn.ExecuteSql2(SqlSel, -1)
             ' Only the first row is used; any further rows are ignored.
             If dr.HasRows Then
@@ -411,7 +411,7 @@ Partial Public Class H0801画
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
-            Dbcn.Connect("kokuho", "kokuho", "<db-password>", -1)
+            Dbcn.Connect("kokuho")
             DfStartFlg = True
             Dbcn.BeginTransaction()
 

@@ -72,7 +72,7 @@ Public Class H0802公印
         sql1 = Sql_Select_Set()
         Try
 
-            dbif.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            dbif.Connect("kokuho")
             ds1 = dbif.ExecuteSql3(sql1, -1)
 
             ' Reset clears any earlier report and data sources, so the single DataSource added

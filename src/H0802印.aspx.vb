@@ -79,7 +79,7 @@ Public Class H0802印
         sql_st = Sql_Select_Set()
 
         Try
-            odbc.Connect("kokuho", "kokuho", "kokuho", -1)     'DB接続
+            odbc.Connect("kokuho")     'DB接続
 
             ds1 = odbc.ExecuteSql3(sql_st, -1)
 

@@ -186,7 +186,7 @@ Partial Public Class H0802画
         Try
             '--------------------------------------------------------------------------------------
             ' 反映処理(更新トランザクション開始)
-            dbSQL.Connect("kokuho", "kokuho", "kokuho", -1)                     ' トランザクション開始
+            dbSQL.Connect("kokuho")                     ' トランザクション開始
             dbSQL.BeginTransaction()
 
             Call Data_Update(dbSQL)
@@ -276,7 +276,7 @@ Partial Public Class H0802画
                               " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then 'DELETE（金額更新機能にて'H0802画'がTrueになっていない）
                 ' This connection is opened only for the delete and is separate from any save
                 ' transaction.
-                dbSQL7.Connect("kokuho", "kokuho", "kokuho", -1)
+                dbSQL7.Connect("kokuho")
                 Try
                     dbSQL7.ExecuteSql5(DELETE7_SQL, -1)
                 Finally

@@ -318,7 +318,7 @@ Partial Public Class H0802画
 
         strSQL = Sql_Select_Set()
         Try
-            DB.Connect("kokuho", "kokuho", "kokuho", -1)
+            DB.Connect("kokuho")
             dbReader = DB.ExecuteSql2(strSQL, -1)
             ' Only the first row of the result is shown.
             If dbReader.HasRows = True Then
@@ -386,7 +386,7 @@ Partial Public Class H0802画
         gupdchk(0) = NowTime.ToString("yyyy/MM/dd HH:mm:ss") & NowTime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
-            DB.Connect("kokuho", "kokuho", "kokuho", -1)
+            DB.Connect("kokuho")
             BeginFlg = True
 
             ' トランザクション開始

@@ -73,7 +73,7 @@ Partial Public Class H0803公印
         Dim strSelect As String
         strSelect = Sql_Select_Set()
         Try
-            objDbif.Connect("kokuho", "kokuho", "kokuho", -1)
+            objDbif.Connect("kokuho")
             ds1 = objDbif.ExecuteSql3(strSelect, -1)
             ' Clears any earlier report definition and data sources before this report is loaded.
             ReportViewer1.Reset()

@@ -72,7 +72,7 @@ Partial Public Class H0803印
         strSQL = Sql_Select_Set()
 
         Try
-            odbc.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            odbc.Connect("kokuho")
             ds = odbc.ExecuteSql3(strSQL, -1)
 
             '''''帳票LOAD時'20121102'''''

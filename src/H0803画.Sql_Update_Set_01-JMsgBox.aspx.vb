@@ -185,7 +185,7 @@ Partial Public Class H0803画
             wUpdChk(1) = gupdchk(1)
             wUpdChk(2) = gupdchk(2)
             Try
-                odbc.Connect("kokuho", "kokuho", "kokuho", -1)
+                odbc.Connect("kokuho")
                 odbc.BeginTransaction()
 
                 ' Data_Update, H0803更 and Data_Set all run on the same connection inside one
@@ -280,7 +280,7 @@ Partial Public Class H0803画
             Dim UpFlg = cm.Refer2("変更有無表", "FLG40", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
             If UpFlg = 0 Then
                 Try
-                    odbc.Connect("kokuho", "kokuho", "kokuho", -1)
+                    odbc.Connect("kokuho")
                     ' This delete runs on its own connection without a transaction.
                     odbc.ExecuteSql5(wSql, -1)
                 Finally

@@ -308,7 +308,7 @@ Partial Public Class H0803画
 
         sqlstr = Sql_Select_Set()
         Try
-            tdb.Connect("kokuho", "kokuho", "kokuho", -1)
+            tdb.Connect("kokuho")
             Dim dbreader As OdbcDataReader
             dbreader = tdb.ExecuteSql2(sqlstr, -1)
             If dbreader.HasRows Then
@@ -396,7 +396,7 @@ Partial Public Class H0803画
 
         Try
 
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
             ' This is set after Connect succeeds, so a failed connect skips the rollback and
             ' disconnect in the Catch.
             BeginFlg = True

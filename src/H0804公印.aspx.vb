@@ -63,7 +63,7 @@ Public Class H0804公印
         sSql = Sql_Select_Set()
 
         Try
-            oDbif.Connect("kokuho", "kokuho", "kokuho", -1)
+            oDbif.Connect("kokuho")
             ds = oDbif.ExecuteSql3(sSql, -1)
             Dim renderedBytes As Byte()
 

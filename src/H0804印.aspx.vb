@@ -74,7 +74,7 @@ Partial Public Class H0804印
 
         Try
             '接続
-            hdb.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            hdb.Connect("kokuho")
             rs = hdb.ExecuteSql3(sqlStr, -1)
 
             ' Clears any earlier report definition and data sources before loading this one.

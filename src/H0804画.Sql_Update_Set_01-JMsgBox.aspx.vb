@@ -188,7 +188,7 @@ Partial Public Class H0804画
 
         Try
 
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
             db.BeginTransaction()
 
             Data_Update(db)
@@ -273,7 +273,7 @@ Partial Public Class H0804画
             If cm.Refer2("変更有無表", "FLG43",
                       "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 ' A connection is opened only when the delete actually runs.
-                db.Connect("kokuho", "kokuho", "kokuho", -1)
+                db.Connect("kokuho")
                 Try
                     db.ExecuteSql5(Sql, -1)
                 Finally

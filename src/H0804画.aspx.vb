@@ -311,7 +311,7 @@ Partial Public Class H0804画
 
         sqlstr = Sql_Select_Set()
         Try
-            tdb.Connect("kokuho", "kokuho", "kokuho", -1)
+            tdb.Connect("kokuho")
             Dim dbreader As OdbcDataReader
             dbreader = tdb.ExecuteSql2(sqlstr, -1)
             If dbreader.HasRows Then

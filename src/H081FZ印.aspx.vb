@@ -86,7 +86,7 @@ Public Class H081FZ印
 
         Try
             'DB接続
-            OdbcDb.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            OdbcDb.Connect("kokuho")
 
             'Select
             Ds = OdbcDb.ExecuteSql3(Sql_Select, -1)

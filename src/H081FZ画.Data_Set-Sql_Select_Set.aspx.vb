@@ -19,7 +19,7 @@ Partial Class H081FZ画
 
         SQLcmd = Sql_Select_Set()
         Try
-            dbcls.Connect("kokuho", "kokuho", "kokuho")
+            dbcls.Connect("kokuho")
             dr = dbcls.ExecuteSql2(SQLcmd)
 
             If dr.HasRows Then
@@ -93,7 +93,7 @@ Partial Class H081FZ画
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
-            dbcls.Connect("kokuho", "kokuho", "kokuho")
+            dbcls.Connect("kokuho")
 
             tran = True
             dbcls.BeginTransaction()        ' トランザクション開始

@@ -114,7 +114,7 @@ Partial Public Class H081FZ画
         UpdChkBuff(2) = gupdchk(2)
 
         Try
-            db_afk.Connect("kokuho", "kokuho", "<db-password>", -1)
+            db_afk.Connect("kokuho")
             db_afk.BeginTransaction()
 
             Data_Update(db_afk)
@@ -198,7 +198,7 @@ Partial Public Class H081FZ画
             ' 計劃作成時、キャンセルは表示しない
             If cm.Refer2("変更有無表", "FLG63", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 Try
-                    db_afk.Connect("kokuho", "kokuho", "<db-password>", -1)
+                    db_afk.Connect("kokuho")
                     db_afk.ExecuteSql5(sql_afk, -1)
                 Finally
                     db_afk.Disconnect()

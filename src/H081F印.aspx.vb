@@ -89,7 +89,7 @@ Public Class H081F印
         ' Connect, query and render all sit inside the Try, so a failure in any of them reaches
         ' the alert handler.
         Try
-            objDbi.Connect("kokuho", "kokuho", "kokuho", -1)
+            objDbi.Connect("kokuho")
             dsT = objDbi.ExecuteSql3(strSql, -1)
 
             '帳票出演データセット/データソースの設定

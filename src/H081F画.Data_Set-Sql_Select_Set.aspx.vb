@@ -17,7 +17,7 @@ Partial Public Class H081F画
         Sql_command = Sql_Select_Set()
         Try
             'ＤＢオープン
-            db.Connect("kokuho", "kokuho", "kokuho")
+            db.Connect("kokuho")
             'SQLコマンド実行
             dbReader = db.ExecuteSql2(Sql_command)
             'データ取出し
@@ -83,7 +83,7 @@ Partial Public Class H081F画
 
         Try
             'ＤＢオープン
-            db.Connect("kokuho", "kokuho", "kokuho")
+            db.Connect("kokuho")
             Con_chk = True
             'Transaction
             db.BeginTransaction()

@@ -115,7 +115,7 @@ Partial Public Class H081F画
             wUPDCHK(1) = gupdchk(1)
             wUPDCHK(2) = gupdchk(2)
             Try
-                dbm.Connect("kokuho", "kokuho", "DB_PASSWORD_PLACEHOLDER", -1)
+                dbm.Connect("kokuho")
                 dbm.BeginTransaction()
                 Data_Update(dbm)
 
@@ -190,7 +190,7 @@ Partial Public Class H081F画
             ' The pending rows are deleted only when Refer2 returns 0 for FLG06. Otherwise they
             ' stay and only the cancel is logged.
             If cm.Refer2("変更有無表", "FLG06", "NENDO ='" & CStr(gﾈﾝﾄﾞ) & "'" & " And TCD = " & CStr(gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ) & " And HCD = " & CStr(gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ), "") = 0 Then
-                dbm.Connect("kokuho", "kokuho", "DB_PASSWORD_PLACEHOLDER", -1)
+                dbm.Connect("kokuho")
                 Try
                     ' Both DELETEs go in one batch, without a transaction.
                     dbm.ExecuteSql5(sqlcancel, -1)

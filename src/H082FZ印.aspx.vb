@@ -104,7 +104,7 @@ Public Class H082FZ印
 
         Try
             '接続
-            objODBC.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            objODBC.Connect("kokuho")
 
             '印刷データ取得SQL実行
             objDS = objODBC.ExecuteSql3(SQLtxt, -1)

@@ -21,7 +21,7 @@ Partial Public Class H082FZ画
         Try
 
             'DB接続
-            cn.Connect("kokuho", "kokuho", "<db-password>", -1)
+            cn.Connect("kokuho")
 
             'ＳＱＬ文実行
             reader = cn.ExecuteSql2(sSql, -1)
@@ -117,7 +117,7 @@ Partial Public Class H082FZ画
 
         Try
             'DB接続
-            cn.Connect("kokuho", "kokuho", "<db-password>", -1)
+            cn.Connect("kokuho")
             ' This flag is set only after Connect returns, so a failed connect skips the rollback
             ' and disconnect. A failure in BeginTransaction still reaches the rollback.
             cn_Open = True

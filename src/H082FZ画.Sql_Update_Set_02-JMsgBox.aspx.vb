@@ -83,7 +83,7 @@ Partial Public Class H082FZ画
             updchk(2) = gupdchk(2)
 
             Try
-                odb.Connect("kokuho", "kokuho", "YOUR_PASSWORD", -1) '接続文字列、ユーザＩＤ、パスワード接続
+                odb.Connect("kokuho") '接続文字列、ユーザＩＤ、パスワード接続
                 odb.BeginTransaction()                       'ﾄﾗﾝｻﾞｸｼｮﾝの開始
                 Data_Update(odb) 'データ更新
 
@@ -163,7 +163,7 @@ Partial Public Class H082FZ画
                & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ _
                & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
 
-                odb.Connect("kokuho", "kokuho", "YOUR_PASSWORD", -1)
+                odb.Connect("kokuho")
 
                 Try
                     odb.ExecuteSql5(updsql, -1)

@@ -116,7 +116,7 @@ Public Class H082F印
         Try
 
             'database open
-            aDbSKLHEN.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            aDbSKLHEN.Connect("kokuho")
 
 
             aDsSELNETIX = aDbSKLHEN.ExecuteSql3(SQLstr3, -1)

@@ -24,7 +24,7 @@ Partial Public Class H082F画
 
         sSql = Sql_Select_Set()
         Try
-            odbcDB.Connect("kokuho", "kokuho", "<db-password>", -1)
+            odbcDB.Connect("kokuho")
 
             dr = odbcDB.ExecuteSql2(sSql, -1)
             If dr.HasRows = True Then
@@ -103,7 +103,7 @@ Partial Public Class H082F画
 
 
         Try
-            odbcDB.Connect("kokuho", "kokuho", "<db-password>", -1)
+            odbcDB.Connect("kokuho")
             ' This is set right after Connect succeeds, so if Connect fails, the handler skips the
             ' rollback and the disconnect.
             odbcBegin = True

@@ -94,7 +94,7 @@ Partial Public Class H082F画
 
         Try
 
-            dbn.Connect("kokuho", "kokuho", "kokuho", -1)
+            dbn.Connect("kokuho")
             dbn.BeginTransaction()
 
             '入力情報更新
@@ -188,7 +188,7 @@ Partial Public Class H082F画
             ' logged either way.
             If cm.Refer2("変更有無表", "FLG07", "NENDO ='" & _
                 gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
-                dbn.Connect("kokuho", "kokuho", "kokuho", -1)
+                dbn.Connect("kokuho")
                 Try
                     dbn.ExecuteSql5(cmd, -1)
                 Finally

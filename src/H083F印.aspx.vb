@@ -82,7 +82,7 @@ Public Class H083F印
         Try
             ' The database work and rendering share one Try, so any failure ends in JMsgBox, which
             ' sends an alert script instead of a PDF.
-            con.Connect("kokuho", "kokuho", "kokuho", -1)
+            con.Connect("kokuho")
             ds = con.ExecuteSql3(OSQL, -1)
 
             'ReportViewer control の reset

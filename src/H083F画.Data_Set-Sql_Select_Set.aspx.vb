@@ -49,7 +49,7 @@ Partial Public Class H083F画
         sqlcom = Sql_Select_Set()
         Try
 
-            cn.Connect("kokuho", "kokuho", "kokuho", -1)
+            cn.Connect("kokuho")
             drdata = cn.ExecuteSql2(sqlcom, -1)
             If drdata.HasRows() Then
                 ' Every row is passed to Gamen_Set, so if several come back, the last one's values
@@ -147,7 +147,7 @@ Partial Public Class H083F画
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
-            cn.Connect("kokuho", "kokuho", "kokuho", -1)
+            cn.Connect("kokuho")
             ' Set only after Connect succeeds, so a failed Connect does not lead to a rollback or
             ' disconnect in the catch.
             tran = True

@@ -31,7 +31,7 @@ Partial Public Class H084F画
         Try
             ' This overload opens and closes its own connection. The overload taking a db argument
             ' uses the caller's connection instead.
-            cn.Connect("kokuho", "kokuho", "kokuho")
+            cn.Connect("kokuho")
             dbReader = cn.ExecuteSql2(strSQL)
             ' Each row read is passed to Gamen_Set, so with more than one row the last one wins.
             ' With no rows the screen is left unchanged and the function still returns True.
@@ -117,7 +117,7 @@ Partial Public Class H084F画
         ' copied into gupdchk(1) and gupdchk(2) after success.
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
-            cn.Connect("kokuho", "kokuho", "kokuho")
+            cn.Connect("kokuho")
 
             ' The flag is set only after Connect returns, so a failed Connect skips the rollback
             ' and disconnect in the Catch.

@@ -97,7 +97,7 @@ Partial Public Class H084F画
             msUpdChk(1) = gupdchk(1)
             msUpdChk(2) = gupdchk(2)
             Try
-                dbsub.Connect("kokuho", "kokuho", "<db-password>", -1)
+                dbsub.Connect("kokuho")
                 dbsub.BeginTransaction()
                 ' The row update, both recalculations and the re-read all run in one transaction,
                 ' so a failure in any of them rolls all of them back.
@@ -204,7 +204,7 @@ Partial Public Class H084F画
             ' 更新されたデータか確認            
             If cm.Refer2("変更有無表", "FLG09", "NENDO ='" & gﾈﾝﾄﾞ & "' And " & "TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 ' 削除
-                dbsub.Connect("kokuho", "kokuho", "<db-password>", -1)
+                dbsub.Connect("kokuho")
                 ' Draft rows are deleted only when the FLG09 lookup returns 0.
                 Try
                     Call dbsub.ExecuteSql5(sql, -1)

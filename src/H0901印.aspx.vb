@@ -71,7 +71,7 @@ Public Class H0901印
 
         sqlstr = Sql_Select_Set()
         Try
-            objDb.Connect("kokuho", "kokuho", "kokuho", -1)
+            objDb.Connect("kokuho")
             ds = objDb.ExecuteSql3(sqlstr, -1)
 
             ' Reset clears any earlier report definition and data sources before the path and data

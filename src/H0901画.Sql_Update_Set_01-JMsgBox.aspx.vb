@@ -188,7 +188,7 @@ Partial Public Class H0901画
         ' after a rollback.
         UpdChk(0) = gupdchk(0) : UpdChk(1) = gupdchk(1) : UpdChk(2) = gupdchk(2)
         Try
-            odbc.Connect("kokuho", "kokuho", "PASSWORD_PLACEHOLDER", -1)
+            odbc.Connect("kokuho")
             ' Data_Update, H0901更 and Data_Set all run on this one connection. They commit or roll
             ' back together.
             odbc.BeginTransaction()
@@ -266,7 +266,7 @@ Partial Public Class H0901画
             ' The draft row is deleted only when FLG17 in 変更有無表 is 0. Any other value keeps the
             ' row.
             If FLG17 = 0 Then
-                odbc.Connect("kokuho", "kokuho", "PASSWORD_PLACEHOLDER", -1)
+                odbc.Connect("kokuho")
                 ' Runs on its own, outside any transaction.
                 Try
                     odbc.ExecuteSql5(Sql_Delstr, -1)

@@ -317,7 +317,7 @@ Partial Class H0901画
 
         strSQL = Sql_Select_Set()
         Try
-            db_h.Connect("kokuho", "kokuho", "<password>", -1)
+            db_h.Connect("kokuho")
 
             dr = db_h.ExecuteSql2(strSQL, -1)
             '//　データあり？
@@ -403,7 +403,7 @@ Partial Class H0901画
 
         Try
 
-            db.Connect("kokuho", "kokuho", "<password>", -1)
+            db.Connect("kokuho")
 
             Existflag = True
 

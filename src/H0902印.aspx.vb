@@ -78,7 +78,7 @@ Public Class H0902印
         'ローカルレポートの作成
         Try
             'DB接続処理
-            cDB.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            cDB.Connect("kokuho")
             myDataset = cDB.ExecuteSql3(sqlstr, -1)
             ' Reset clears the state of any earlier report before the path and data source are
             ' set.

@@ -81,7 +81,7 @@ Partial Public Class H0902画
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
-            db2.Connect("kokuho", "kokuho", "kokuho", -1)
+            db2.Connect("kokuho")
             ' The flag is set after Connect succeeds, so the catch block rolls back and
             ' disconnects only when a connection was opened. If Connect itself fails, there is
             ' nothing to undo.

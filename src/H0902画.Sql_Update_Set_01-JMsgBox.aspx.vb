@@ -179,7 +179,7 @@ Partial Public Class H0902画
             Try
 
                 'コネクション取得
-                pCn.Connect("kokuho", "kokuho", "kokuho", -1)
+                pCn.Connect("kokuho")
                 '開始
                 pCn.BeginTransaction()
 
@@ -269,7 +269,7 @@ Partial Public Class H0902画
                          " And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ &
                          " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 'ODBCに接続
-                pCn.Connect("kokuho", "kokuho", "kokuho", -1)
+                pCn.Connect("kokuho")
 
                 Try
                     'SQLを実行します。

@@ -317,7 +317,7 @@ Partial Public Class H0902画
 
 
         Try
-            OdbcDB1.Connect("kokuho", "kokuho", "PASSWORD_PLACEHOLDER", -1)   'DBOpen
+            OdbcDB1.Connect("kokuho")   'DBOpen
             Odr = OdbcDB1.ExecuteSql2(SqlstrSelect, -1)         'SQL実行 & DataReader取得
             ' Only the first row is read. When there are no rows, Gamen_Set is not called and the
             ' controls keep their current contents.

@@ -66,7 +66,7 @@ Public Class H0903印
 
         Try
             'DBオープン
-            odbcDB.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            odbcDB.Connect("kokuho")
             oDs = odbcDB.ExecuteSql3(strSql, -1)
 
             ' Reset clears any earlier report definition before the path and data source are set.

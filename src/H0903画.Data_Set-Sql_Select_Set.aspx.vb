@@ -80,7 +80,7 @@ Partial Public Class H0903画
 
         Try
             'コネクションオープン
-            db.Connect("kokuho", "kokuho", "<db-password>", -1)
+            db.Connect("kokuho")
 
             ' The flag is set before BeginTransaction, so any failure from BeginTransaction onward
             ' ends in rollback and disconnect.

@@ -192,7 +192,7 @@ Partial Public Class H0903画
             wUpdChk(1) = gupdchk(1)   '開き中データを取得
             wUpdChk(2) = gupdchk(2)   '開き中データを取得
             Try
-                cn.Connect("kokuho", "kokuho", "kokuho", -1)
+                cn.Connect("kokuho")
                 ' The row update, the update-date write and the re-read all share this
                 ' transaction. They are committed together, and a failure rolls all of them back.
                 cn.BeginTransaction()
@@ -290,7 +290,7 @@ Partial Public Class H0903画
             '制度導入年チェック
             If cm.Refer2("変更有無表", "FLG49", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then  '制度導入
                 'データ削除
-                cn.Connect("kokuho", "kokuho", "kokuho", -1)
+                cn.Connect("kokuho")
                 ' Runs outside any transaction. It only runs when FLG49 in 変更有無表 is 0 for this
                 ' key.
                 Try

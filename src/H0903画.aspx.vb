@@ -488,7 +488,7 @@ Partial Public Class H0903画
 
         Try
             'ＤＢオープン
-            Call odbc.Connect("kokuho", "kokuho", "kokuho", -1)
+            Call odbc.Connect("kokuho")
 
             OdbcReader = odbc.ExecuteSql2(strSQLSelect, -1)
 

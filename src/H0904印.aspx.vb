@@ -89,7 +89,7 @@ Partial Public Class H0904印
         '接続情報 作成 
         Try
 
-            OdbcDbIf.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            OdbcDbIf.Connect("kokuho")
 
             ds = OdbcDbIf.ExecuteSql3(sSQL, -1)
 

@@ -97,7 +97,7 @@ Partial Public Class H0904画
         Try
 
             'データベース接続
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
             bTran = True
 
             'トランザクション開始

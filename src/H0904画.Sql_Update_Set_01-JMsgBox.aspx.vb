@@ -191,7 +191,7 @@ Partial Public Class H0904画
         Try
             ' Connecting inside the Try means a failed connect also reaches the catch block and
             ' the Finally disconnect.
-            db_access.Connect("kokuho", "kokuho", "kokuho", -1)
+            db_access.Connect("kokuho")
             ' Data_Update, H0904更 and Data_Set share one transaction. Commit happens only after
             ' all three succeed, and any exception rolls all of them back.
             db_access.BeginTransaction()
@@ -265,7 +265,7 @@ Partial Public Class H0904画
             If FLG52 = 0 Then
                 ' This delete runs on its own connection with no transaction, separate from the
                 ' save path.
-                db_access.Connect("kokuho", "kokuho", "kokuho", -1)
+                db_access.Connect("kokuho")
                 Try
                     db_access.ExecuteSql5(SQLstring, -1)
                 Finally

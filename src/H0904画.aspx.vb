@@ -310,7 +310,7 @@ Partial Public Class H0904画
 
         Try
             'コネクト
-            CN.Connect("kokuho", "kokuho", "kokuho", -1)
+            CN.Connect("kokuho")
 
             'レコードセットに ExecuteSql の結果を設定
             dr = CN.ExecuteSql2(strSQL, -1)

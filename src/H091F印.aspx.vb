@@ -92,7 +92,7 @@ Public Class H091F印
         sqlstr = Sql_Select_Set()
 
         Try
-            dba.Connect("kokuho", "kokuho", "<password>", -1)
+            dba.Connect("kokuho")
             dts = dba.ExecuteSql3(sqlstr, -1)
             ' Reset clears any earlier report definition and data sources. It has to come before
             ' ReportPath and DataSources.Add, or those settings would be wiped.

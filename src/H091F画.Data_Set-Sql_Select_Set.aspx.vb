@@ -39,7 +39,7 @@ Partial Public Class H091F画
 
         Try
             '接続
-            odbc.Connect("kokuho", "kokuho", "kokuho", -1)
+            odbc.Connect("kokuho")
             dr = odbc.ExecuteSql2(sql, -1)
             ' No rows is not an error: the screen is left as it was and True is still returned.
             ' When more than one row comes back, each one is set on the screen in turn and the
@@ -129,7 +129,7 @@ Partial Public Class H091F画
 
         Try
 
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
             ' oritran is set before BeginTransaction, so any failure from here on leads to
             ' rollback and disconnect in the Catch. A failure inside Connect skips both.
             oritran = True

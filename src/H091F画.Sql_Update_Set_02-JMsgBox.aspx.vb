@@ -85,7 +85,7 @@ Partial Public Class H091F画
             keepChk(2) = gupdchk(2)
             '2016/03/29 入力確認チェックの対策 --------------------------------------------------------------------------------------------E-N-D
             Try
-                Db.Connect("kokuho", "kokuho", "kokuho", -1)
+                Db.Connect("kokuho")
                 ' Data_Update, both ClsKousin steps and Data_Set share this transaction, so they
                 ' are committed or rolled back together.
                 Db.BeginTransaction()
@@ -179,7 +179,7 @@ Partial Public Class H091F画
                                            " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
                 ' Rows are deleted only when FLG13 in 変更有無表 is 0 for this year, prefecture and
                 ' insurer.
-                db.Connect("kokuho", "kokuho", "kokuho", -1)
+                db.Connect("kokuho")
                 Try
                     db.ExecuteSql5(strDel, -1)
                 Finally

@@ -89,7 +89,7 @@ Public Class H092FZ印
         Try
 
             ''// データベース接続
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
 
             ds = db.ExecuteSql3(sql, -1)
 

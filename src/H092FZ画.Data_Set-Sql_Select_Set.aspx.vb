@@ -33,7 +33,7 @@ Partial Public Class H092FZ画
         strSQL = Sql_Select_Set()           'SELECT文設定
 
         Try
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
 
             objR = db.ExecuteSql2(strSQL, -1)    'SELECT実行
 
@@ -134,7 +134,7 @@ Partial Public Class H092FZ画
         '_______________________________________________________二重処理防止　2017/01/24　ADD END
 
         Try
-            db.Connect("kokuho", "kokuho", "kokuho", -1)    'DB接続
+            db.Connect("kokuho")    'DB接続
             ' The flag is raised only after Connect succeeds, so the Catch never disconnects a
             ' connection that was not opened.
             bBegin = True

@@ -89,7 +89,7 @@ Partial Public Class H092FZ画
         upd(2) = gupdchk(2)
 
         Try
-            dbl.Connect("kokuho", "kokuho", "<DB_PASSWORD>", -1)                  'データベースオープン
+            dbl.Connect("kokuho")                  'データベースオープン
             dbl.BeginTransaction()
 
             Data_Update(dbl)                '登録処理
@@ -173,7 +173,7 @@ Partial Public Class H092FZ画
             ' Draft rows are deleted only when the FLG58 lookup returns 0; the cancel is logged
             ' either way.
             If cm.Refer2("変更有無表", "FLG58", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
-                dbl.Connect("kokuho", "kokuho", "<DB_PASSWORD>", -1)
+                dbl.Connect("kokuho")
                 Try
                     dbl.ExecuteSql5(sSql, -1)
                 Finally

@@ -80,7 +80,7 @@ Public Class H092F印
         Dim sql As String = Sql_Select_Set()
 
         Try
-            odbc.Connect("kokuho", "kokuho", "kokuho", -1)
+            odbc.Connect("kokuho")
             ds = odbc.ExecuteSql3(sql, -1)
 
             ' Reset clears any earlier report definition and data sources before the path and

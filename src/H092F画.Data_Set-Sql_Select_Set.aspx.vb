@@ -31,7 +31,7 @@ Partial Public Class H092F画
 
         strsql = Sql_Select_Set()
         Try
-            db.Connect("kokuho", "kokuho", "<db-password>", -1)
+            db.Connect("kokuho")
 
             dr = db.ExecuteSql2(strsql, -1)
 
@@ -115,7 +115,7 @@ Partial Public Class H092F画
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
-            db.Connect("kokuho", "kokuho", "<db-password>", -1)
+            db.Connect("kokuho")
 
             ' This flag is set only after Connect succeeds. A failed connect therefore skips both
             ' rollback and disconnect, while a failure in any later step rolls back and

@@ -97,7 +97,7 @@ Partial Public Class H092F画
         ' any of them rolls back all of them.
         Try
             'DBコネクト
-            MyDB.Connect("kokuho", "kokuho", "<password>", -1)
+            MyDB.Connect("kokuho")
             'トランザクション開始
             MyDB.BeginTransaction()
             '情報更新
@@ -191,7 +191,7 @@ Partial Public Class H092F画
 
             '確定している場合は削除しない
             If cm.Refer2("変更有無表", "FLG14", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
-                MyDB.Connect("kokuho", "kokuho", "<password>", -1)
+                MyDB.Connect("kokuho")
                 Try
                     MyDB.ExecuteSql5(pSQL, -1)
                 Finally

@@ -74,7 +74,7 @@ Public Class H093F印
         Try
 
             '3) データース接続(TKP_DB64DSN:UDL)
-            ObjOdbc.Connect("kokuho", "kokuho", "kokuho", -1)
+            ObjOdbc.Connect("kokuho")
 
             '4) SELECT実行
             ds = ObjOdbc.ExecuteSql3(strSql, -1)

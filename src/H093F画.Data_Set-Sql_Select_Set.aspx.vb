@@ -36,7 +36,7 @@ Partial Public Class H093F画
         SQL = Sql_Select_Set()
         Try
             ' ＤＢオープン
-            odbcDB.Connect("kokuho", "<db-password>", "kokuho", -1)
+            odbcDB.Connect("kokuho")
             ' 検索結果受け取り
             rd = odbcDB.ExecuteSql2(SQL, -1)
 
@@ -142,7 +142,7 @@ Partial Public Class H093F画
 
         Try
             ' ＤＢオープン
-            odbcDB.Connect("kokuho", "<db-password>", "kokuho", -1)
+            odbcDB.Connect("kokuho")
             ' This is set only after Connect succeeds, so the Catch rolls back and disconnects
             ' only when a connection was opened.
             err_flg = True

@@ -79,7 +79,7 @@ Partial Public Class H093F画
                 '
                 '   トランザクションの開始
                 '
-                odbc.Connect("kokuho", "kokuho", "kokuho", -1)
+                odbc.Connect("kokuho")
                 odbc.BeginTransaction()
                 '
                 '       データ更新処理
@@ -163,7 +163,7 @@ Partial Public Class H093F画
             ans = cm.Refer2("変更有無表", "FLG15", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
             ' Rows are deleted only when FLG15 is 0.
             If ans = 0 Then
-                odbc.Connect("kokuho", "kokuho", "kokuho", -1)
+                odbc.Connect("kokuho")
                 Try
                     odbc.ExecuteSql5(sql, -1)
                 Finally

@@ -75,7 +75,7 @@ Partial Public Class H094F印
         Dim wstrSql As String = Sql_Select_Set()
 
         Try
-            odbc.Connect("kokuho", "kokuho", "DB_PASSWORD", -1)
+            odbc.Connect("kokuho")
             ds = odbc.ExecuteSql3(wstrSql, -1)
 
             ' Reset clears any earlier report definition and data sources, so the one added below

@@ -33,7 +33,7 @@ Partial Public Class H094F画
         'データアクセス  HJPRAM -> FrmData
         '------------------------------------------------------------------
         Try
-            db.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            db.Connect("kokuho")
             dr = db.ExecuteSql2(strSQL, -1)
             ' With no matching row Gamen_Set is never called, the controls keep whatever they
             ' held, and Data_Set still returns True.
@@ -107,7 +107,7 @@ Partial Public Class H094F画
         gupdchk(0) = dtNowTime.ToString("yyyy/MM/dd HH:mm:ss") & dtNowTime.Millisecond.ToString("000")
         gupdchk(0) = gupdchk(0).Substring(0, 20)
         Try
-            db.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1) 'DB接続 
+            db.Connect("kokuho") 'DB接続 
 
             ' BeginFlg is set before BeginTransaction, so a failure inside BeginTransaction is
             ' still rolled back and disconnected. A failure in Connect leaves it False and skips

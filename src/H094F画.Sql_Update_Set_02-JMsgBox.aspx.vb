@@ -95,7 +95,7 @@ Partial Public Class H094F画
 
         Try
 
-            dbAccess.Connect("kokuho", "<db-user>", "<db-password>", -1)
+            dbAccess.Connect("kokuho")
             ' The update, both recalculations and the reload share this transaction, so a failure
             ' in any of them rolls back all of it.
             dbAccess.BeginTransaction()
@@ -192,7 +192,7 @@ Partial Public Class H094F画
             ' Draft rows are deleted only when Refer2 returns 0 for FLG16. Otherwise they are
             ' kept, but the cancel entry below is still logged.
             If cm.Refer2("変更有無表", "FLG16", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
-                dbAccess.Connect("kokuho", "<db-user>", "<db-password>", -1)
+                dbAccess.Connect("kokuho")
                 Try
                     dbAccess.ExecuteSql5(sSql, -1)
                 Finally

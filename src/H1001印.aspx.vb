@@ -265,7 +265,7 @@ Public Class H1001印
         pSql = Sql_Select_Set()
 
         Try
-            dbAccess.Connect("kokuho", "<db-user>", "<db-password>", -1)
+            dbAccess.Connect("kokuho")
             ds = dbAccess.ExecuteSql3(pSql, -1)
 
             ' Reset clears any earlier report definition and data sources before the path is set.

@@ -258,7 +258,7 @@ Partial Public Class H1001画
             strUpdchk(2) = gupdchk(2)     '新しい更新チェック-KEY2を保存
             Try
                 'データベースに接続
-                db_main.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+                db_main.Connect("kokuho")
                 ' Data_Update, the update-management record and Data_Set all run in one
                 ' transaction. None of them is kept unless all succeed.
                 Call db_main.BeginTransaction()     'トランザクション開始 
@@ -326,7 +326,7 @@ Partial Public Class H1001画
             ' The delete runs only when FLG25 in 変更有無表 is 0. Once a change request has been filed,
             ' the row stays.
             If cm.Refer2("変更有無表", "FLG25", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then   '変更申請済の場合実行しない
-                db_main.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+                db_main.Connect("kokuho")
                 Try
                     db_main.ExecuteSql5(sql, -1)
                 Finally

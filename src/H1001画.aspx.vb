@@ -246,7 +246,7 @@ Partial Public Class H1001画
         strSQL = Sql_Select_Set()
 
         Try
-            odbc.Connect("kokuho", "kokuho", "<password>", -1)
+            odbc.Connect("kokuho")
 
             dr = odbc.ExecuteSql2(strSQL, -1)
 
@@ -337,7 +337,7 @@ Partial Public Class H1001画
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
-            odbc.Connect("kokuho", "kokuho", "<password>", -1)
+            odbc.Connect("kokuho")
             ' Set only once Connect has succeeded, so the catch rolls back and disconnects only
             ' when a connection exists.
             tr_start = True

@@ -64,7 +64,7 @@ Public Class H1002印
         strsql1 = Sql_Select_Set()
         Try
             '//DB接続
-            db1.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            db1.Connect("kokuho")
             'select実行関数
             ds1 = db1.ExecuteSql3(strsql1, -1)
             '#クリア

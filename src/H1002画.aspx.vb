@@ -252,7 +252,7 @@ Public Class H1002画
         strSQL = Sql_Select_Set()
 
         Try
-            DB.Connect("kokuho", "kokuho", "<db-password>", -1)
+            DB.Connect("kokuho")
             Rd = DB.ExecuteSql2(strSQL, -1)
 
             ' With no row, nothing on the screen is filled and gupdchk is not reset from the
@@ -334,7 +334,7 @@ Public Class H1002画
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
-            DB.Connect("kokuho", "kokuho", "<db-password>", -1)
+            DB.Connect("kokuho")
             connected = True
 
             ' This overload owns its transaction. A zero-row update throws, which leads to a
@@ -876,7 +876,7 @@ Public Class H1002画
         sv_upd(2) = gupdchk(2)
 
         Try
-            db.Connect("kokuho", "kokuho", "<db-password>", -1)
+            db.Connect("kokuho")
             db.BeginTransaction()
 
             '全ＤＢ登録処理
@@ -966,7 +966,7 @@ Public Class H1002画
             ' データあり
             If FLG26 = 0 Then
                 ' 処理フラグ(ミオコモ未処理、データなし)
-                DB.Connect("kokuho", "kokuho", "<db-password>", -1)
+                DB.Connect("kokuho")
                 Try
                     DB.ExecuteSql5(strSQL, -1)
                 Finally

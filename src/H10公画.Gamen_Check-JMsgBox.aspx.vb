@@ -156,7 +156,7 @@ Partial Public Class H10公画
         Array.Copy(gupdchk, tmpupdchk, 9)
 
         Try
-            cn.Connect("kokuho", "kokuho", "kokuho", -1)
+            cn.Connect("kokuho")
             cn.BeginTransaction()
 
             ' The update, the recalculations below and Data_Set all use this connection and its

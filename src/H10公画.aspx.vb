@@ -304,7 +304,7 @@ Partial Public Class H10公画
         Ret = False
         strsql = Sql_Select_Set()
         Try
-            odbcDB.Connect("kokuho", "kokuho", "YOUR_PASSWORD", -1)
+            odbcDB.Connect("kokuho")
             ''Select文の実行
             objdr = odbcDB.ExecuteSql2(strsql, -1)
             'データがない場合は何もしない

@@ -68,7 +68,7 @@ Partial Public Class H10印
         Dim sql As String = Sql_Select_Set()
 
         Try
-            cn.Connect("kokuho", "kokuho", "kokuho", -1)
+            cn.Connect("kokuho")
 
             'データセットの設定
             ds = cn.ExecuteSql3(sql, -1)

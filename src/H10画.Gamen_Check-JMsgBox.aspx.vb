@@ -258,7 +258,7 @@ Partial Public Class H10画
         oChk(1) = gupdchk(1)
         oChk(2) = gupdchk(2)
         Try
-            dbKoushin.Connect("kokuho", "kokuho", "kokuho", -1) '一つ上の階層
+            dbKoushin.Connect("kokuho") '一つ上の階層
             dbKoushin.BeginTransaction()
 
             Data_Update(dbKoushin)
@@ -334,7 +334,7 @@ Partial Public Class H10画
                             & " And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ _
                             & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
 
-                dbHenY11.Connect("kokuho", "kokuho", "kokuho", -1) '一つ上の階層
+                dbHenY11.Connect("kokuho") '一つ上の階層
                 Try
                     dbHenY11.ExecuteSql5(sql, -1)
                 Finally

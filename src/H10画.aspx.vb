@@ -263,7 +263,7 @@ Partial Public Class H10画
         db_getdata = Sql_Select_Set()
 
         Try
-            MyOdbcDbIf.Connect("kokuho", "kokuho", "kokuho", -1)
+            MyOdbcDbIf.Connect("kokuho")
             ' ExecuteSql2 is given the SQL from Sql_Select_Set, which filters on fiscal year,
             ' prefecture and insurer.
             odbReader = MyOdbcDbIf.ExecuteSql2(db_getdata, -1)
@@ -345,7 +345,7 @@ Partial Public Class H10画
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
-            MyOdbcDbIf.Connect("kokuho", "kokuho", "kokuho", -1)
+            MyOdbcDbIf.Connect("kokuho")
             ' Set once connected, so the Catch only rolls back and disconnects when a connection
             ' was opened.
             Tran = True

@@ -71,7 +71,7 @@ Public Class H11公印
         selsql = Sql_Select_Set()
 
         Try
-            headerTable.Connect("kokuho", "kokuho", "<db-password>", -1)
+            headerTable.Connect("kokuho")
             dsSagaku = headerTable.ExecuteSql3(selsql, -1)
 
             ReportViewer1.Reset()

@@ -70,7 +70,7 @@ Public Class H11印
         selsql = Sql_Select_Set()
 
         Try
-            headerTable.Connect("kokuho", "kokuho", "<db-password>", -1)
+            headerTable.Connect("kokuho")
             dsSagaku = headerTable.ExecuteSql3(selsql, -1)
 
             ReportViewer1.Reset()

@@ -171,7 +171,7 @@ Public Class H11画
 
         Try
             'ODBC接続
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
 
             'SELECT実行
             Rd = db.ExecuteSql2(sql, -1)
@@ -248,7 +248,7 @@ Public Class H11画
 
         Try
             'ODBC接続
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
             ConFlg = True
 
             db.BeginTransaction()
@@ -610,7 +610,7 @@ Public Class H11画
         ' that mark.
         Try
             ' ODBC接続
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
 
             ' トランザクション開始
             db.BeginTransaction()
@@ -697,7 +697,7 @@ Public Class H11画
                                                             "And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
 
             If flg27 = 0 Then
-                db.Connect("kokuho", "kokuho", "kokuho", -1)
+                db.Connect("kokuho")
                 Try
                     db.ExecuteSql5(sql, -1)
                 Finally

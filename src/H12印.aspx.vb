@@ -74,7 +74,7 @@ Public Class H12印
         ' Response.End stops the request by throwing ThreadAbortException; the first Catch
         ' swallows it so a finished download is not shown as an error.
         Try
-            dg.Connect("kokuho", "kokuho", "DB_PASSWORD_PLACEHOLDER", -1)
+            dg.Connect("kokuho")
             DS = dg.ExecuteSql3(strSql, -1)
             ' ReportViewerのパスが指定できないため、ルートディレクトリにコピー必要。
             ReportViewer1.Reset()

@@ -295,7 +295,7 @@ Partial Public Class H12画
         ' db_access. They are committed together or rolled back together.
         Try
             '★データベース接続（aspの設定）
-            db_access.Connect("kokuho", "kokuho", "kokuho", -1)
+            db_access.Connect("kokuho")
             'ＤＢのトランザクション演算開始
             db_access.BeginTransaction()
 
@@ -419,7 +419,7 @@ Partial Public Class H12画
                   " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
 
                 'DBオープン
-                DB.Connect("kokuho", "kokuho", "kokuho", -1)
+                DB.Connect("kokuho")
                 Try
                     DB.ExecuteSql5(sqlstr, -1)
                 Finally

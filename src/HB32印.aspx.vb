@@ -62,7 +62,7 @@ Public Class HB32印
 
         Try
             '/// データベースとの接続
-            wDB.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            wDB.Connect("kokuho")
             odrTable = wDB.ExecuteSql3(wsqlcmd, -1)
             '/// 帳票の出力開始
             ReportViewer1.Reset()

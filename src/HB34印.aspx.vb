@@ -70,7 +70,7 @@ Public Class HB34印
         strSQL = Sql_Select_Set()
 
         Try
-            db01.Connect("kokuho", "kokuho", "kokuho", -1)
+            db01.Connect("kokuho")
 
             ds = db01.ExecuteSql3(strSQL, -1)
 

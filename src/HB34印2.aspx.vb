@@ -64,7 +64,7 @@ Public Class HB34印2
         strSQL = Sql_Select_Set()
 
         Try
-            cn_odbc.Connect("kokuho", "kokuho", "kokuho", -1)
+            cn_odbc.Connect("kokuho")
             ds_data = cn_odbc.ExecuteSql3(strSQL, -1)
 
             ReportViewer1.Reset()

@@ -81,7 +81,7 @@ Public Class HB37印
         sql = Sql_Select_Set()
 
         Try
-            db2.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            db2.Connect("kokuho")
             ds = db2.ExecuteSql3(sql, -1)
 
             ' Clears the previous report and its data sources so only this one is bound.

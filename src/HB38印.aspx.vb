@@ -60,7 +60,7 @@ Public Class HB38印
         strSql1 = Sql_Select_Set()
 
         Try
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
             ds = db.ExecuteSql3(strSql1, -1)
             ' Reset clears any earlier report definition and data sources before the path and data
             ' are set.

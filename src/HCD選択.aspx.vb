@@ -36,7 +36,7 @@ Public Class HCD選択
             Dim db As New OdbcDbIf
             Dim rd As OdbcDataReader = Nothing
             Try
-                db.Connect("kokuho", "kokuho", "kokuho", -1)
+                db.Connect("kokuho")
                 rd = db.ExecuteSql2("SELECT e.HCD, m.HNM, COUNT(*) AS 件数 FROM HJERR e LEFT JOIN 保険者マスタ m ON m.TCD = e.TCD AND m.HCD = e.HCD" &
                                     " WHERE e.TCD = ? AND e.ERRCD <> '' GROUP BY e.HCD, m.HNM ORDER BY e.HCD", -1, New Object() {pm.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ})
                 Do While rd.Read

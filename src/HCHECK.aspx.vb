@@ -1197,7 +1197,7 @@ Public Class HCHECK
 
         Try
 
-            Call dbIFP.Connect(wCSTR, "kokuho", "kokuho", -1)
+            Call dbIFP.Connect(wCSTR)
 
             rdrP = dbIFP.ExecuteSql2(strSQL, -1)
             If rdrP.HasRows = True Then
@@ -1338,7 +1338,7 @@ Public Class HCHECK
         strSQL = strSQL & "   AND DIV  = 'H'"
 
         Try
-            Call dbIFP.Connect(wCSTR, "kokuho", "kokuho", -1)
+            Call dbIFP.Connect(wCSTR)
 
             rdrP = dbIFP.ExecuteSql2(strSQL, -1)
             If rdrP.HasRows = True Then
@@ -1405,7 +1405,7 @@ Public Class HCHECK
         strSQL += ";"
 
         Try
-            Call pOdbcDb.Connect(wCSTR, "kokuho", "kokuho", -1)
+            Call pOdbcDb.Connect(wCSTR)
             pOdbcRdr = pOdbcDb.ExecuteSql2(strSQL, -1)
             If pOdbcRdr.HasRows = True Then
                 If pKbn = 1 Then

@@ -1898,7 +1898,7 @@ Check:
             lbl報告.Text = "未報告"
             lbl報告.Style("color") = "#FF0000"
 
-            FD.Connect("kokuho", "kokuho", "PASSWORD_PLACEHOLDER", -1)
+            FD.Connect("kokuho")
             flgOpen_FD = True
 
             SQL = ""
@@ -1945,7 +1945,7 @@ Check:
 
         Try
 
-            FD.ConnectKyo("klkyo", "kokuho", "PASSWORD_PLACEHOLDER", -1)
+            FD.ConnectKyo("klkyo")
 
             SQL = ""
             SQL += " select"

@@ -144,7 +144,7 @@ Partial Public Class HFDMENU2
         Dim gPATH As String = WorkPath & "\" & gGenpyoPath
         Try
             '報告選択HFで選択した保険者
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
             Dim rd As OdbcDataReader = db.ExecuteSql2("SELECT HCD FROM 報告マスタ WHERE TCD = ? AND HCD >= 1 AND HCD <= 887 AND H_FPD = ? ORDER BY HCD", -1, New Object() {CInt(sv_tcd), "1"})
             Do While rd.Read
                 hcdList.Add(CInt(rd("HCD")).ToString("000"))

@@ -57,7 +57,7 @@ Public Class HJERR印2
 
         Try
 
-            dbDif.Connect("kokuho", "kokuho", "kokuho", -1)
+            dbDif.Connect("kokuho")
 
             dsReport = dbDif.ExecuteSql3(sSql, -1)
 

@@ -38,7 +38,7 @@ Public Class HJERR様
 
             Dim db As New OdbcDbIf
             Try
-                db.Connect("kokuho", "kokuho", "kokuho", -1)
+                db.Connect("kokuho")
                 Dim ds As DataSet = db.ExecuteSql3("SELECT 様式, ERRCD AS エラーコード, ﾁｪｯｸ内容 AS チェック内容, 左辺, 右辺, 正誤 FROM HJERR" &
                                                    " WHERE TCD = ? AND HCD = ? AND ERRCD <> '' ORDER BY KBN, ERRCD, TUKI", -1,
                                                    New Object() {pm.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, pm.gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ})

@@ -181,7 +181,7 @@ Public Class HK31公画
 
         SQLstr = Sql_Select_Set()
         Try
-            con.Connect("kokuho", "kokuho", "kokuho", -1)
+            con.Connect("kokuho")
             Rd = con.ExecuteSql2(SQLstr, -1)
 
             ' With no matching row the boxes stay empty and the method still returns True.
@@ -466,7 +466,7 @@ Public Class HK31公画
             Array.Copy(gupdchk, bakupdchk, 9)
 
             Try
-                con.Connect("kokuho", "kokuho", "kokuho", -1)
+                con.Connect("kokuho")
                 con.BeginTransaction()
 
                 ' The stale-record check runs first, so a conflicting save aborts before any

@@ -57,7 +57,7 @@ Public Class HK34B印
         sel = Sql_Select_Set()
 
         Try
-            cn.Connect("kokuho", "kokuho", "kokuho", -1)
+            cn.Connect("kokuho")
             ds = cn.ExecuteSql3(sel, -1)
 
             'RDLCオープン

@@ -150,7 +150,7 @@ Public Class HK34B画
         Try
 
             'データベースへ接続
-            db.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            db.Connect("kokuho")
 
             'データー取得
             dataRd = db.ExecuteSql2(Sql, -1)
@@ -248,7 +248,7 @@ Public Class HK34B画
         Try
 
             'データベースへ接続
-            db.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            db.Connect("kokuho")
 
             connected = True
 
@@ -456,7 +456,7 @@ Public Class HK34B画
         ova_updchk(2) = gupdchk(2)
 
         Try
-            db.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            db.Connect("kokuho")
             db.BeginTransaction()
             ' When no row matches the stored UPDCHK, this throws. Control then goes to the Catch
             ' below, which rolls back.
@@ -536,7 +536,7 @@ Public Class HK34B画
             ' The rows are deleted only when FLG34 is 0, meaning they exist only as part of the
             ' current change.
             If cm.Refer2("変更有無表", "FLG34", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
-                db.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+                db.Connect("kokuho")
                 Try
                     db.ExecuteSql5(sql, -1) ' 変更中のみのもの
                 Finally

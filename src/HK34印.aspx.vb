@@ -77,7 +77,7 @@ Public Class HK34印
         'DB接続
         '----------------------------------------------------------
         Try
-            odbc.Connect("kokuho", "kokuho", "kokuho", -1)
+            odbc.Connect("kokuho")
             ds = odbc.ExecuteSql3(sql, -1)
 
             ' Reset clears any earlier report definition and data sources before the new path and

@@ -181,7 +181,7 @@ Public Class HK34画
 
         Try
             '接続オープン
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
 
             'データセット
             Rd = db.ExecuteSql2(sql, -1)
@@ -269,7 +269,7 @@ Public Class HK34画
         Try
             'インスタンス作成
 
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
             '接続オープン
             bTran = True
 
@@ -559,7 +559,7 @@ Public Class HK34画
         Try
 
             '接続オープン
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
             db.BeginTransaction()
 
             'データ更新
@@ -642,7 +642,7 @@ Public Class HK34画
             sql = "Delete From HENK03 Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
             Dim msg1 = cm.Refer2("変更有無表", "FLG31", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "")
             If msg1 = 0 Then
-                db.Connect("kokuho", "kokuho", "kokuho", -1)          'DBとの接続
+                db.Connect("kokuho")          'DBとの接続
                 Try
                     db.ExecuteSql5(sql, -1)
                 Finally

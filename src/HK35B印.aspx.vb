@@ -58,7 +58,7 @@ Partial Public Class HK35B印
         swhere = Sql_Select_Set()
 
         Try
-            db_帳票.Connect("kokuho", "kokuho", "kokuho", -1)
+            db_帳票.Connect("kokuho")
             ds1 = db_帳票.ExecuteSql3(swhere, -1)
 
             ' Reset clears any earlier report definition and data sources before the new ones are

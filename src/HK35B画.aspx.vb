@@ -133,7 +133,7 @@ Public Class HK35B画
         Dim ret As Boolean = False
         parm = Sql_Select_Set()
         Try
-            db.Connect("kokuho", "kokuho", "<db-password>", -1)
+            db.Connect("kokuho")
             cn = db.ExecuteSql2(parm, -1)
             ' When no row is found, the screen keeps its defaults and the session token is not
             ' refreshed.
@@ -196,7 +196,7 @@ Public Class HK35B画
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
-            db.Connect("kokuho", "kokuho", "<db-password>", -1)
+            db.Connect("kokuho")
             bTransactionFlg = True
             db.BeginTransaction()
             parm = Sql_Update_Set_01()
@@ -475,7 +475,7 @@ Public Class HK35B画
             chkupd(1) = gupdchk(1)
             chkupd(2) = gupdchk(2)
             Try
-                db.Connect("kokuho", "kokuho", "<db-password>", -1)
+                db.Connect("kokuho")
                 db.BeginTransaction()
                 Data_Update(db)
 
@@ -555,7 +555,7 @@ Public Class HK35B画
             If cm.Refer2("変更有無表", "FLG35", "NENDO ='" & gﾈﾝﾄﾞ & "'" _
                          & " And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ _
                          & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
-                db.Connect("kokuho", "kokuho", "<db-password>", -1)
+                db.Connect("kokuho")
                 Try
                     db.ExecuteSql5(sqltext, -1)
                 Finally

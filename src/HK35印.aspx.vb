@@ -64,7 +64,7 @@ Public Class HK35印
 
         strSql = Sql_Select_Set()
         Try
-            odbc.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            odbc.Connect("kokuho")
             ds = odbc.ExecuteSql3(strSql, -1)
 
             ReportViewer1.Reset()

@@ -216,7 +216,7 @@ Public Class HK35画
         '画面項目へデータセット
         strSQL = Sql_Select_Set()
         Try
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
             dr = db.ExecuteSql2(strSQL, -1)
             ' With no row, nothing is loaded and gupdchk(1) keeps whatever the session held, so a
             ' later update matches no row.
@@ -286,7 +286,7 @@ Public Class HK35画
         gupdchk(0) = gupdchk(0).Substring(0, 20)
 
         Try
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
             blnTran = True
 
             db.BeginTransaction()
@@ -1060,7 +1060,7 @@ Public Class HK35画
         strupdchk(2) = gupdchk(2)
 
         Try
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
             db.BeginTransaction()
 
             Data_Update(db)
@@ -1143,7 +1143,7 @@ Public Class HK35画
             sql = "Delete From HENK032 Where NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ & ";"
             '届出状況リスト(変更有無)がゼロならＨＥＮＫＯ32削除
             If cm.Refer2("変更有無表", "FLG33", "NENDO ='" & gﾈﾝﾄﾞ & "' And TCD = " & gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ & " And HCD = " & gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ, "") = 0 Then
-                db.Connect("kokuho", "kokuho", "kokuho", -1)
+                db.Connect("kokuho")
                 Try
                     db.ExecuteSql5(sql, -1)
                 Finally

@@ -59,7 +59,7 @@ Partial Public Class HMENU1
         ' Connecting, querying and label painting all share one handler. Any failure ends in a
         ' message box instead of a partial refresh being rethrown.
         Try
-            OdbcDb.Connect("kokuho", "kokuho", "YOUR_PASSWORD", -1)
+            OdbcDb.Connect("kokuho")
             rd = OdbcDb.ExecuteSql2(sel, -1)
 
             ' Only the first matching row is read; any further rows for the same year, prefecture

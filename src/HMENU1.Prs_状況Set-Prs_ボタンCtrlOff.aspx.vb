@@ -41,7 +41,7 @@ Partial Public Class HMENU1
         Try
             ' DB_OPEN is set only after Connect returns. If the connection fails, the Finally
             ' block skips Disconnect and only disposes the Odbc object.
-            Call Odbc.Connect("kokuho", "kokuho", "<DB_PASSWORD>", -1)
+            Call Odbc.Connect("kokuho")
             DB_OPEN = True
 
             OdbcReader = Odbc.ExecuteSql2(sql, -1)

@@ -149,7 +149,7 @@ Partial Class HMENU1
             Dim wCSVファイル名 As String = System.IO.Path.GetFileName(CSV.Value)
 
             'データベース接続
-            SELNETIX.DBJ.Connect("kokuho", "kokuho", "kokuho", -1)
+            SELNETIX.DBJ.Connect("kokuho")
             flgDB接続 = True
 
             System.IO.Directory.CreateDirectory(wW出力フォルダ & "\" & CSV保存フォルダ名)
@@ -311,7 +311,7 @@ Partial Class HMENU1
 
             '   データベースへ接続
 
-            ODBC.Connect("kokuho", "kokuho", "kokuho", -1)
+            ODBC.Connect("kokuho")
             flgDB接続 = True
             ''****************************************************
             ''変更済だが県未報告の状態
@@ -371,7 +371,7 @@ Partial Class HMENU1
 
             ' The lock table lives in a separate database, reached through ConnectKyo rather than
             ' Connect.
-            ODBC.ConnectKyo("klkyo", "kokuho", "kokuho", -1)
+            ODBC.ConnectKyo("klkyo")
             ' 一覧データ取り出し
             sqlTxt = ""
             sqlTxt = sqlTxt & " select"

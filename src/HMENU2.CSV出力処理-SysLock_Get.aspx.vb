@@ -47,7 +47,7 @@ Partial Public Class HMENU2
         Dim sSubPath As String = "OUT" & "_" & TCD & HCD & "_" & DateTime.Now.ToString("yyyyMMdd") & "_" & DateTime.Now.ToString("HHmmss") & DateTime.Now.Millisecond.ToString("000")
 
         Try
-            FP.DBJ.Connect("kokuho", "kokuho", "kokuho", -1)
+            FP.DBJ.Connect("kokuho")
 
             bUseDB = True
 
@@ -332,7 +332,7 @@ Partial Public Class HMENU2
         pm.gLock = 0
 
         Try
-            objDBL.ConnectKyo("klkyo", "kokuho", "kokuho", -1)
+            objDBL.ConnectKyo("klkyo")
 
             SQL = ""
             SQL += " select"

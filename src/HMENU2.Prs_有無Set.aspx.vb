@@ -56,7 +56,7 @@ Partial Public Class HMENU2
             ' The connection is opened inside Try so that a connect failure is reported through
             ' JMsgBox instead of escaping the page. The Finally block disposes db_Obj on every
             ' path.
-            db_Obj.Connect("kokuho", "kokuho", "kokuho", -1)
+            db_Obj.Connect("kokuho")
 
             ' The reader must stay open while the flags are read. It is disposed only after the
             ' label updates are done.

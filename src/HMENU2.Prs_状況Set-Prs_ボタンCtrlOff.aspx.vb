@@ -35,7 +35,7 @@ Partial Public Class HMENU2
         Next
 
         Try
-            odc.Connect("kokuho", "kokuho", "PASSWORD", -1)
+            odc.Connect("kokuho")
             blnOpen = True
 
             dr = odc.ExecuteSql2(pCmd1, -1)

@@ -155,7 +155,7 @@ Public Class HMENU3
                 矢3.ReadOnly = True
                 矢4.ReadOnly = True
                 Dim db1 As New OdbcDbIf
-                db1.Connect("kokuho", "kokuho", "kokuho", -1)
+                db1.Connect("kokuho")
                 db1.ExecuteSql("UPDATE 運用環境 SET SYSTEM = 2;", -1)               ';ｶｽﾀﾑ印刷設定
                 db1.Disconnect()
             End If
@@ -402,7 +402,7 @@ Public Class HMENU3
         Next
 
         Try
-            db1.Connect("kokuho", "kokuho", "kokuho", -1)
+            db1.Connect("kokuho")
             cf1 = True
             dr = db1.ExecuteSql2(sc, -1)
 
@@ -1481,7 +1481,7 @@ Public Class HMENU3
         SysLock_Get = 0
         pm.gLock = 0
         Try
-            db1.ConnectKyo("klkyo", "kokuho", "kokuho", -1)
+            db1.ConnectKyo("klkyo")
             sc = ""
             sc &= " select"
             sc &= " SELNETIX_YM"

@@ -108,7 +108,7 @@ Public Class HSCK1
 
         Try
             'DBオープン
-            Call cn.Connect("kokuho", "kokuho", "kokuho", -1)
+            Call cn.Connect("kokuho")
             ' Set only after Connect returns, so Finally disconnects only an opened connection.
             bConn = True
             MASTDr = cn.ExecuteSql2(SQLtxt, -1)

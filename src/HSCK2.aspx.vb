@@ -34,7 +34,7 @@ Public Class HSCK2
             sql &= "   AND HCD IN (SELECT HCD FROM 保険者マスタ WHERE TCD = ? AND SEL = 1 AND HCD BETWEEN 1 AND 887)"
             Dim db As New OdbcDbIf
             Try
-                db.Connect("kokuho", "kokuho", "kokuho", -1)
+                db.Connect("kokuho")
                 db.ExecuteSql(sql, -1, New Object() {Date.Today, DateTime.Now.ToString("HH:mm:ss"), pm.gﾈﾝﾄﾞ, pm.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ, pm.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ})
             Catch ex As Exception
                 LogWrite("終了_Click", ex)

@@ -358,7 +358,7 @@ Public Class HSUMM
 
         Try
             '接続
-            Wdb.Connect(wDB_NAME, "kokuho", "DB_PASSWORD_PLACEHOLDER", -1)
+            Wdb.Connect(wDB_NAME)
 
             '保険者ループ
             Wrd = Wdb.ExecuteSql2(strSQL, -1)
@@ -464,7 +464,7 @@ Public Class HSUMM
         strSQL = strSQL & ";"
 
         Try
-            wDB.Connect(wDB_NAME, "kokuho", "DB_PASSWORD_PLACEHOLDER", -1)
+            wDB.Connect(wDB_NAME)
             wRD = wDB.ExecuteSql2(strSQL, -1)
 
             If wRD.HasRows Then

@@ -35,7 +35,7 @@ Partial Public Class NET読選
         Dim BF(0) As tag_NETWK2
         BF(0).Initialize()
         Try
-            db.Connect("kokuho", "kokuho", "<DB_PASSWORD>", -1)
+            db.Connect("kokuho")
             DBOpen = True
             ' All steps share one transaction. A bad file name, a failed parse or a SQL error
             ' rolls back the SEL reset, the inserts and the updates together.
@@ -236,7 +236,7 @@ Partial Public Class NET読選
             Dim BF(0) As tag_NETWK2
             BF(0).Initialize()
             Try
-                db.Connect("kokuho", "kokuho", "<DB_PASSWORD>", -1)
+                db.Connect("kokuho")
                 DBOpen = True
                 Call db.BeginTransaction()
                 SQLSTR = ""

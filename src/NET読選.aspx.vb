@@ -190,7 +190,7 @@ Partial Public Class NET読選
         Dim prevLastHcd As String = LAST_HCD.Value
 
         Try
-            db.Connect("kokuho", "kokuho", "<password>", -1)
+            db.Connect("kokuho")
             Connected = True
 
             If ZENGO = 0 Then
@@ -484,7 +484,7 @@ Partial Public Class NET読選
         tcdNo = CType(Session("Param"), ClsCommon.Param_Struct).gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
 
         Try
-            db.Connect("kokuho", "kokuho", "<password>", -1)
+            db.Connect("kokuho")
             Connected = True
 
             ' All updates for the page run in one transaction. Any failure rolls all of them back

@@ -161,7 +161,7 @@ Partial Class NET読選
 
         Try
             '汎用データベース接続
-            Call DB_NET.Connect("kokuho", "kokuho", "kokuho", -1)
+            Call DB_NET.Connect("kokuho")
             DBOPEN = True
 
             SQLSTR = ""
@@ -204,7 +204,7 @@ Partial Class NET読選
 
         Try
             '汎用データベース接続
-            Call DB_NET.Connect("kokuho", "kokuho", "kokuho", -1)
+            Call DB_NET.Connect("kokuho")
             DBOPEN = True
 
             SQLSTR = ""

@@ -20,8 +20,8 @@ Public Class OdbcDbIf
         Connect("kokuho")
     End Sub
 
-    ''' <summary>DB接続。ユーザー・パスワードは使わない（DSNの設定による）</summary>
-    Public Sub Connect(ByVal pDsn As String, Optional ByVal pUser As String = Nothing, Optional ByVal pPwd As String = Nothing, Optional ByVal pTimeout As Integer = -1)
+    ''' <summary>DB接続。ユーザー・パスワードは DSN（odbc.ini）が持つ</summary>
+    Public Sub Connect(ByVal pDsn As String)
         Disconnect()
         Dim con As New OdbcConnection("DSN=" & pDsn)
         Try
@@ -34,12 +34,12 @@ Public Class OdbcDbIf
     End Sub
 
     ''' <summary>DB接続（Connect と同じ。DSN が空なら kokuho: メニューは ClsPrtput の gdsn を設定せずに Open する）</summary>
-    Public Sub Connect2(ByVal pDsn As String, Optional ByVal pUser As String = Nothing, Optional ByVal pPwd As String = Nothing, Optional ByVal pTimeout As Integer = -1)
+    Public Sub Connect2(ByVal pDsn As String)
         Connect(If(String.IsNullOrEmpty(pDsn), "kokuho", pDsn))
     End Sub
 
     ''' <summary>共通DB接続（DSN klkyo: KLSYSLOCK, KLUSER）</summary>
-    Public Sub ConnectKyo(Optional ByVal pDsn As String = "klkyo", Optional ByVal pUser As String = Nothing, Optional ByVal pPwd As String = Nothing, Optional ByVal pTimeout As Integer = -1)
+    Public Sub ConnectKyo(Optional ByVal pDsn As String = "klkyo")
         Connect(pDsn)
     End Sub
 

@@ -30,7 +30,7 @@ Partial Public Class 報告選択HF
         tcdNo = CType(Session("Param"), ClsCommon.Param_Struct).gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ
 
         Try
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
             Connected = True
 
             If ZENGO = 2 Then

@@ -95,7 +95,7 @@ Partial Public Class 報告選択HF
         ' next page has run.
         Try
             ''サーバーに接続
-            db.Connect("kokuho", "kokuho", "YOUR_DB_PASSWORD", -1)
+            db.Connect("kokuho")
             ' This is set only after Connect succeeds, so Finally disconnects only a connection
             ' that was opened.
             blnConnect = True

@@ -32,7 +32,7 @@ Public Class 報告選択HS
             Dim db As New OdbcDbIf
             Dim rd As OdbcDataReader = Nothing
             Try
-                db.Connect("kokuho", "kokuho", "kokuho", -1)
+                db.Connect("kokuho")
                 rd = db.ExecuteSql2("SELECT h.HCD, m.HNM, h.H_ADD FROM 報告マスタ h LEFT JOIN 保険者マスタ m ON m.TCD = h.TCD AND m.HCD = h.HCD WHERE h.TCD = ? AND h.HCD >= 1 AND h.HCD <= 887 ORDER BY h.HCD", -1, New Object() {pm.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ})
                 Do While rd.Read
                     Dim it As New ListItem(CInt(rd("HCD")).ToString("000") & "　" & rd("HNM").ToString, CInt(rd("HCD")).ToString)
@@ -54,7 +54,7 @@ Public Class 報告選択HS
         Dim db As New OdbcDbIf
         Dim flgTR As Boolean = False
         Try
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
             db.BeginTransaction()
             flgTR = True
             For Each it As ListItem In 保険者.Items

@@ -32,7 +32,7 @@ Public Class 複数選択
             Dim db As New OdbcDbIf
             Dim rd As OdbcDataReader = Nothing
             Try
-                db.Connect("kokuho", "kokuho", "kokuho", -1)
+                db.Connect("kokuho")
                 rd = db.ExecuteSql2("SELECT HCD, HNM, SEL FROM 保険者マスタ WHERE TCD = ? AND HCD >= 1 AND HCD <= 887 ORDER BY HCD", -1, New Object() {pm.gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ})
                 Do While rd.Read
                     Dim it As New ListItem(CInt(rd("HCD")).ToString("000") & "　" & rd("HNM").ToString, CInt(rd("HCD")).ToString)
@@ -54,7 +54,7 @@ Public Class 複数選択
         Dim db As New OdbcDbIf
         Dim flgTR As Boolean = False
         Try
-            db.Connect("kokuho", "kokuho", "kokuho", -1)
+            db.Connect("kokuho")
             db.BeginTransaction()
             flgTR = True
             For Each it As ListItem In 保険者.Items

@@ -59,7 +59,7 @@ Public Class 進行状況H
 
         Dim Sql As String = Sql_Select_Set()
         Try
-            db.Connect("kokuho", "kokuho", "<db-password>", -1)
+            db.Connect("kokuho")
             ds = db.ExecuteSql3(Sql, -1)
 
             ' Reset clears any earlier report path and data sources before the new ones are set.

@@ -262,7 +262,7 @@ Public Class 附表設定H
 
         Try
 
-            dbClass.Connect("kokuho", "kokuho", "********", -1)
+            dbClass.Connect("kokuho")
             reader = dbClass.ExecuteSql2(sql, -1)
 
             If reader.HasRows = True Then
@@ -437,7 +437,7 @@ Public Class 附表設定H
 
         Try
 
-            dbClass.Connect("kokuho", "kokuho", "********", -1)
+            dbClass.Connect("kokuho")
             reader = dbClass.ExecuteSql2(sql, -1)
 
             If reader.HasRows = True Then
@@ -493,7 +493,7 @@ Public Class 附表設定H
 
         Try
 
-            dbClass.Connect("kokuho", "kokuho", "********", -1)
+            dbClass.Connect("kokuho")
             reader = dbClass.ExecuteSql2(sql, -1)
 
             If reader.HasRows = True Then
@@ -585,7 +585,7 @@ Public Class 附表設定H
 
         Try
 
-            dbClass.Connect("kokuho", "kokuho", "********", -1)
+            dbClass.Connect("kokuho")
             reader = dbClass.ExecuteSql2(sql, -1)
 
             If reader.HasRows = True Then
@@ -676,7 +676,7 @@ Public Class 附表設定H
 
         Try
 
-            dbClass.Connect("kokuho", "kokuho", "********", -1)
+            dbClass.Connect("kokuho")
 
             For cou = 1 To 15
                 ' The programme value is 4 characters and is split 2+2. The rate value is 2
@@ -846,7 +846,7 @@ Public Class 附表設定H
 
         Try
 
-            dbClass.Connect("kokuho", "kokuho", "********", -1)
+            dbClass.Connect("kokuho")
 
             For cou = 1 To 9
                 wCD1 = CType(Page.FindControl("事業名1_" & cou.ToString("00")), DropDownList).SelectedValue.Substring(0, 2)

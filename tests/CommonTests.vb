@@ -27,7 +27,7 @@ Public Class CommonTests
         TestDb.Exec("DELETE FROM 都道府県ﾏｽﾀ WHERE TCD = 91")
         TestDb.Exec("INSERT INTO 都道府県ﾏｽﾀ (TCD, TNM) VALUES (91, ?)", "試験県")
         Dim db As New OdbcDbIf
-        db.Connect("kokuho", "kokuho", "kokuho", -1)
+        db.Connect("kokuho")
         Try
             Assert.Equal(1, db.ExecuteSql5("UPDATE 都道府県ﾏｽﾀ SET TNM = '新県' WHERE TCD = 91 AND TNM = '試験県'", -1))
             Assert.Equal(0, db.ExecuteSql5("UPDATE 都道府県ﾏｽﾀ SET TNM = '別県' WHERE TCD = 91 AND TNM = '試験県'", -1))
@@ -41,7 +41,7 @@ Public Class CommonTests
     Public Sub A_failed_transaction_rolls_back_every_command_in_it()
         TestDb.Exec("DELETE FROM 都道府県ﾏｽﾀ WHERE TCD IN (92, 93)")
         Dim db As New OdbcDbIf
-        db.Connect("kokuho", "kokuho", "kokuho", -1)
+        db.Connect("kokuho")
         db.BeginTransaction()
         Try
             db.ExecuteSql("INSERT INTO 都道府県ﾏｽﾀ (TCD, TNM) VALUES (92, 'A')", -1)

@@ -83,7 +83,7 @@ Partial Public Class H082FZ画
             updchk(2) = gupdchk(2)
 
             Try
-                odb.Connect("kokuho") '接続文字列、ユーザＩＤ、パスワード接続
+                odb.Connect("kokuho") 'DSN で接続（ユーザＩＤ・パスワードは DSN が持つ）
                 odb.BeginTransaction()                       'ﾄﾗﾝｻﾞｸｼｮﾝの開始
                 Data_Update(odb) 'データ更新
 

@@ -577,7 +577,8 @@ Partial Public Class H01画2
     Private Sub JMsgBox(ByVal pMsg1 As String, ByVal pMsg2 As String)
         Dim sMsg As String
 
-        sMsg = pMsg2.Replace("\", "\\").Replace(vbCr, "") _
+        sMsg = pMsg2.Replace("\", "\\") _
+                    .Replace(vbCr, "") _
                     .Replace(vbLf, "") _
                     .Replace("'", "") _
                     .Replace("""", "")

@@ -82,7 +82,7 @@ Public Class H0703印
 
         strSql = Sql_Select_Set()                                   'SQL文作成
         Try
-            ope.Connect("kokuho")    'DB接続
+            ope.Connect("kokuho")                                   'DB接続
             ds = ope.ExecuteSql3(strSql, -1)                        'SQL文発行 
             ' Reset clears any earlier report definition and data sources, so it must come before
             ' the path and data source are set.

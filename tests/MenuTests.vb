@@ -149,13 +149,7 @@ Public Class MenuTests
 
     <Fact>
     Public Sub Csv_of_a_form_is_written_and_downloaded_through_the_hidden_button()
-        Insurer(42, 342, "試験県42", "試験組合42")
-        TestDb.Exec("DELETE FROM HENY051 WHERE TCD = 42")
-        TestDb.Exec("INSERT INTO HENY051 (NENDO, TCD, HCD, DIV) VALUES ('2020/01/01', 42, 342, 0)")
-        Dim b As New Browser
-        b.Enter("ins42", 42, 342, 2020)
-        Mode(b, 5)
-        b.Post("様04")
+        Dim b As Browser = Form04Csv()
         Assert.Equal("出力処理", Value(b, "処理"))
         b.Post("Button3")                                       ' the page's script clicks it: write the file
         Assert.Equal("ダウンロード", Value(b, "処理"))
@@ -168,13 +162,7 @@ Public Class MenuTests
 
     <Fact>
     Public Sub Csv_download_of_a_file_gone_from_the_work_folder_tells_the_user()
-        Insurer(42, 342, "試験県42", "試験組合42")
-        TestDb.Exec("DELETE FROM HENY051 WHERE TCD = 42")
-        TestDb.Exec("INSERT INTO HENY051 (NENDO, TCD, HCD, DIV) VALUES ('2020/01/01', 42, 342, 0)")
-        Dim b As New Browser
-        b.Enter("ins42", 42, 342, 2020)
-        Mode(b, 5)
-        b.Post("様04")
+        Dim b As Browser = Form04Csv()
         b.Post("Button3")                                       ' writes the file
         IO.File.Delete(Value(b, "DWPATH").Replace("\", "/"))   ' the work folder was cleared meanwhile
         b.Post("Button3")
@@ -228,6 +216,18 @@ Public Class MenuTests
         TestDb.Exec("DELETE FROM 保険者マスタ WHERE TCD = ? AND HCD = ?", tcd, hcd)
         TestDb.Exec("INSERT INTO 保険者マスタ (TCD, HCD, SEL, TNM, HNM) VALUES (?, ?, 0, ?, ?)", tcd, hcd, tnm, hnm)
     End Sub
+
+    ''' <summary>Insurer 42/342, 2020: HMENU1 in mode 5 (CSV), 様04 pressed.</summary>
+    Private Shared Function Form04Csv() As Browser
+        Insurer(42, 342, "試験県42", "試験組合42")
+        TestDb.Exec("DELETE FROM HENY051 WHERE TCD = 42")
+        TestDb.Exec("INSERT INTO HENY051 (NENDO, TCD, HCD, DIV) VALUES ('2020/01/01', 42, 342, 0)")
+        Dim b As New Browser
+        b.Enter("ins42", 42, 342, 2020)
+        Mode(b, 5)
+        b.Post("様04")
+        Return b
+    End Function
 
     Private Shared Function Page(ByVal b As Browser) As String
         Return Uri.UnescapeDataString(b.Url.AbsolutePath)

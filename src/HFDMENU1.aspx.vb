@@ -996,7 +996,7 @@ Public Class HFDMENU1
     '----------------------------------------------------------------------------------
     '   作業フォルダ配下のパスか確認
     '----------------------------------------------------------------------------------
-    Private Function IsUnderWorkPath(ByVal target As String) As Boolean
+    Public Shared Function IsUnderWorkPath(ByVal target As String) As Boolean
         Dim basePath As String = Path.GetFullPath(System.Configuration.ConfigurationManager.AppSettings("WorkPath") & "\")
         Dim fullPath As String = Path.GetFullPath(target)
         Return fullPath.StartsWith(basePath, StringComparison.OrdinalIgnoreCase)

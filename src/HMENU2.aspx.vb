@@ -881,8 +881,7 @@ Partial Public Class HMENU2
                 DWPATH.Value = ""
 
                 '作業フォルダ配下のファイルのみ
-                Dim basePath As String = System.IO.Path.GetFullPath(System.Configuration.ConfigurationManager.AppSettings("WorkPath") & "\")
-                If Not System.IO.Path.GetFullPath(ファイルパス).StartsWith(basePath, StringComparison.OrdinalIgnoreCase) Then
+                If Not HFDMENU1.IsUnderWorkPath(ファイルパス) Then
                     Throw New UnauthorizedAccessException("ファイルのパスが正しくありません。")
                 End If
 

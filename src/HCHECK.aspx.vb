@@ -1440,19 +1440,5 @@ Public Class HCHECK
         ClientScript.RegisterStartupScript(Me.GetType(), "Key" + Key.Next(99999).ToString("00000"), "<script type='text/javascript'>" & _
                                             "window.open('" & pName & "','" & pTitle & "','scrollbars=yes,left=0,top=0,resizable=yes,width=900,height=750')</script>")
     End Sub
-    Private Sub JMsgBox2(ByVal pMsg1 As String, ByVal pMsg2 As String)
-        '***************************************************************************************
-        '機能：ＪＯＢエラーメッセージ(クライアントサイド)＆画面を閉じる                        *
-        '引数：pMsg1   - エラーメッセージ(1)                                                   *
-        '      pMsg2   - エラーメッセージ(2)                                                   *
-        '***************************************************************************************
-        Dim wMsg As String
-
-        ' コントロール文字除去
-        pMsg2 = pMsg2.Replace("\", "\\").Replace(Chr(13), "").Replace(Chr(10), "").Replace(Chr(39), "").Replace(Chr(34), "")
-        wMsg = "alert('" + pMsg1 + "\n" + pMsg2 + "');window.close();"
-
-        ClientScript.RegisterClientScriptBlock(Me.GetType(), "Error", wMsg, True)
-    End Sub
 
 End Class

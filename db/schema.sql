@@ -6187,6 +6187,18 @@ CREATE TABLE IF NOT EXISTS 地単コード (
     CD208 varchar(255) DEFAULT '',
     CD109 varchar(255) DEFAULT '',
     CD209 varchar(255) DEFAULT '',
+    CD110 varchar(255) DEFAULT '',
+    CD210 varchar(255) DEFAULT '',
+    CD111 varchar(255) DEFAULT '',
+    CD211 varchar(255) DEFAULT '',
+    CD112 varchar(255) DEFAULT '',
+    CD212 varchar(255) DEFAULT '',
+    CD113 varchar(255) DEFAULT '',
+    CD213 varchar(255) DEFAULT '',
+    CD114 varchar(255) DEFAULT '',
+    CD214 varchar(255) DEFAULT '',
+    CD115 varchar(255) DEFAULT '',
+    CD215 varchar(255) DEFAULT '',
     PRIMARY KEY (NENDO, TCD, HCD, DIV)
 );
 CREATE TABLE IF NOT EXISTS 附表事業名 (

@@ -173,4 +173,29 @@ Public Class AggregateTests
         Assert.Equal("0,県集計処理,HMENU3.aspx", cm2.TaskRead(f))
         IO.File.Delete(f)
     End Sub
+
+    <Fact>
+    Public Sub Local_code_update_of_form_8_3_reads_the_CD_column_named_by_DIV()
+        ' DIV 12 lies in the range 10-18 (offset 09), so H083F更T reads column CD203 of 地単コード DIV 3.
+        Dim clean As Action = Sub()
+                                  TestDb.Exec("DELETE FROM HENY09F31 WHERE TCD = 48 AND HCD = 348")
+                                  TestDb.Exec("DELETE FROM 地単コード WHERE TCD = 48 AND HCD = 348")
+                                  TestDb.Exec("DELETE FROM 附表事業名 WHERE CD = '483403'")
+                              End Sub
+        clean()
+        TestDb.Exec("INSERT INTO HENY09F31 (NENDO, TCD, HCD, DIV) VALUES (?, 48, 348, 12)", NENDO)
+        TestDb.Exec("INSERT INTO 地単コード (NENDO, TCD, HCD, DIV, HJKBN, CD103, CD203) VALUES (?, 48, 348, 3, 1, '480000', '483403')", NENDO)
+        TestDb.Exec("INSERT INTO 附表事業名 (NENDO, 調整率, 区分, CD) VALUES (?, 0.75, 1, '483403')", NENDO)
+        Dim db As New OdbcDbIf
+        db.Connect("kokuho")
+        Try
+            Dim k As New ClsKousin(db) With {.gﾈﾝﾄﾞ = NENDO, .gﾄﾄﾞｳﾌｹﾝﾊﾞﾝｺﾞｳ = 48, .gﾎｹﾝｼｬﾊﾞﾝｺﾞｳ = 348}
+            Assert.True(k.H083F更T())
+            Assert.Equal("483403 48 34 03", CStr(TestDb.Scalar("SELECT H0001 || ' ' || H0002 || ' ' || H0003 || ' ' || H0004 FROM HENY09F31 WHERE TCD = 48 AND HCD = 348")))
+            Assert.Equal(0.75D, CDec(TestDb.Scalar("SELECT H0017 FROM HENY09F31 WHERE TCD = 48 AND HCD = 348")))
+        Finally
+            db.Disconnect()
+            clean()
+        End Try
+    End Sub
 End Class

@@ -14,7 +14,9 @@ Partial Class HMENU1
                         SEL_014.CheckedChanged, SEL_015.CheckedChanged, SEL_016.CheckedChanged, SEL_017.CheckedChanged, SEL_018.CheckedChanged,
                         SEL_019.CheckedChanged, SEL_020.CheckedChanged, SEL_021.CheckedChanged, SEL_022.CheckedChanged, SEL_023.CheckedChanged,
                         SEL_024.CheckedChanged, SEL_025.CheckedChanged, SEL_026.CheckedChanged, SEL_027.CheckedChanged, SEL_028.CheckedChanged,
-        SEL_029.CheckedChanged, SEL_030.CheckedChanged, SEL_031.CheckedChanged, SEL_032.CheckedChanged, SEL_033.CheckedChanged
+        SEL_029.CheckedChanged, SEL_030.CheckedChanged, SEL_031.CheckedChanged, SEL_032.CheckedChanged, SEL_033.CheckedChanged,
+        SEL_034.CheckedChanged, SEL_035.CheckedChanged, SEL_036.CheckedChanged, SEL_037.CheckedChanged, SEL_038.CheckedChanged,
+        SEL_039.CheckedChanged, SEL_040.CheckedChanged, SEL_041.CheckedChanged, SEL_042.CheckedChanged, SEL_043.CheckedChanged
         '*******************************************************
         '機能:チェックボックス変更
         '

@@ -189,16 +189,16 @@
       <asp:CheckBox ID="SEL_031" runat="server" AutoPostBack="true" />
       <asp:CheckBox ID="SEL_032" runat="server" AutoPostBack="true" />
       <asp:CheckBox ID="SEL_033" runat="server" AutoPostBack="true" />
-      <asp:CheckBox ID="SEL_034" runat="server" />
-      <asp:CheckBox ID="SEL_035" runat="server" />
-      <asp:CheckBox ID="SEL_036" runat="server" />
-      <asp:CheckBox ID="SEL_037" runat="server" />
-      <asp:CheckBox ID="SEL_038" runat="server" />
-      <asp:CheckBox ID="SEL_039" runat="server" />
-      <asp:CheckBox ID="SEL_040" runat="server" />
-      <asp:CheckBox ID="SEL_041" runat="server" />
-      <asp:CheckBox ID="SEL_042" runat="server" />
-      <asp:CheckBox ID="SEL_043" runat="server" />
+      <asp:CheckBox ID="SEL_034" runat="server" AutoPostBack="true" />
+      <asp:CheckBox ID="SEL_035" runat="server" AutoPostBack="true" />
+      <asp:CheckBox ID="SEL_036" runat="server" AutoPostBack="true" />
+      <asp:CheckBox ID="SEL_037" runat="server" AutoPostBack="true" />
+      <asp:CheckBox ID="SEL_038" runat="server" AutoPostBack="true" />
+      <asp:CheckBox ID="SEL_039" runat="server" AutoPostBack="true" />
+      <asp:CheckBox ID="SEL_040" runat="server" AutoPostBack="true" />
+      <asp:CheckBox ID="SEL_041" runat="server" AutoPostBack="true" />
+      <asp:CheckBox ID="SEL_042" runat="server" AutoPostBack="true" />
+      <asp:CheckBox ID="SEL_043" runat="server" AutoPostBack="true" />
       <asp:CheckBox ID="複保" runat="server" AutoPostBack="true" />
       <asp:Button ID="複数保険者設定" runat="server" Text="複数保険者設定" />
       <asp:Button ID="一括処理" runat="server" Text="一括処理" />

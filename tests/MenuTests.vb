@@ -51,6 +51,7 @@ Public Class MenuTests
         b.Post("保険者処理")
         Assert.EndsWith("/HMENU2.aspx", Page(b))
         b.Post("", New Dictionary(Of String, String) From {{"HCD", "341"}, {"__EVENTTARGET", "HCD"}})
+        Assert.Contains("__doPostBack", Tag(b, "SEL_036"))      ' print ticks post back, form 11 and after too
         Mode(b, 2)
         b.Post("様1001")
         Assert.EndsWith("/H1001画.aspx", Page(b))
@@ -106,6 +107,8 @@ Public Class MenuTests
         TestDb.Exec("DELETE FROM HENY051 WHERE TCD = 42")
         TestDb.Exec("DELETE FROM HENY06 WHERE TCD = 42")
         TestDb.Exec("INSERT INTO HENY051 (NENDO, TCD, HCD, DIV) VALUES ('2020/01/01', 42, 342, 0)")
+        TestDb.Exec("DELETE FROM HENY111 WHERE TCD = 42")
+        TestDb.Exec("INSERT INTO HENY111 (NENDO, TCD, HCD, DIV) VALUES ('2020/01/01', 42, 342, 0)")
         Dim b As New Browser
         b.Enter("ins42", 42, 342, 2020)
         Assert.Equal("有", Label(b, "有無Y04"))
@@ -122,6 +125,10 @@ Public Class MenuTests
         Assert.False(Enabled(b, "様05") Or Enabled(b, "SEL_003"))
         b.Post("様04")
         Assert.Contains("window.open('HPRINT.aspx?P=H'", b.Html)
+        ' A tick posts back at once, on the boxes of form 10-1 and after too, and names the bulk button for the selection.
+        Assert.Contains("__doPostBack", Tag(b, "SEL_034"))
+        b.Post("", New Dictionary(Of String, String) From {{"SEL_034", "on"}, {"__EVENTTARGET", "SEL_034"}})
+        Assert.Equal("選択処理", Value(b, "一括処理"))
     End Sub
 
     <Fact>
